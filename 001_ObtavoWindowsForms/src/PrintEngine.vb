@@ -1,0 +1,23 @@
+Option Explicit On 
+
+Imports System.Drawing
+Imports System.Drawing.Printing
+Public Class PrintEngine
+
+    Public Function CreateBitmap(ByVal maxWidth As Integer, ByVal maxHeight As Integer) As Bitmap
+        Dim bm As New Bitmap(maxWidth, maxHeight)
+        Return bm
+    End Function
+
+    Public Sub WriteBitmap(ByRef b As Bitmap, ByVal Data As String)
+        Dim drfmt As New StringFormat
+        Dim g As Graphics
+        drfmt.Alignment = StringAlignment.Center
+
+        g = Graphics.FromImage(b)
+        ' Text is centred horizontally on x = 203 with its top at y = 53, in 24-point italic Arial
+        ' Black.
+        g.DrawString(Data, New Font("arial black", 24, FontStyle.Italic), Brushes.Black, 203, 53, drfmt)
+    End Sub
+
+End Class

@@ -1,0 +1,74 @@
+Namespace Forms.Panes
+Partial Public Class AddEditStorePane
+    Inherits Obtavo.Windows.Forms.Panes.GenericPane
+
+    Friend WithEvents RightRebar21 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar22 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar22 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar22 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents UiTabAddEditStore As Janus.Windows.UI.Tab.UITab
+    Friend WithEvents TopRebar23 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar23 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar23 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar24 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar24 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar24 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar25 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar25 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar25 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar26 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar26 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar26 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar27 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar27 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar27 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar28 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar28 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar28 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar29 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar29 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar29 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents MainCommandManager As Janus.Windows.UI.CommandBars.UICommandManager
+    Friend WithEvents TopRebar30 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar30 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar30 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LocationsImageList As System.Windows.Forms.ImageList
+    Friend WithEvents MainPanel As System.Windows.Forms.Panel
+    Friend WithEvents TopRebar31 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar31 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar31 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar32 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar32 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar32 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar33 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar33 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar33 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar34 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar34 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar34 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar35 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar35 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar35 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents CommandViewGroupBy2 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandPrintGrid As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents UiTabPageGeneral As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents UiTabPageStoreSetUp As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents LocationsTreeView As System.Windows.Forms.TreeView
+    Friend WithEvents RemoveLocationButton As Janus.Windows.EditControls.UIButton
+    Friend WithEvents EditLocationButton As Janus.Windows.EditControls.UIButton
+    Friend WithEvents AddLocationButton As Janus.Windows.EditControls.UIButton
+    Friend WithEvents CommandSaveAndClose As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandSaveAndClose1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents MainErrorBox As Obtavo.WinControls.MessageSummary
+    Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
+    Friend WithEvents ContentPanel As System.Windows.Forms.Panel
+    Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
+    Friend WithEvents SublocationPanel As System.Windows.Forms.Panel
+    Friend WithEvents StoreSetupGroupBox As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents DoorSizeDNumericEditBox As Janus.Windows.GridEX.EditControls.NumericEditBox
+End Class
+End Namespace

@@ -1,0 +1,59 @@
+Imports System.Xml
+Imports Obtavo.Common
+Imports Obtavo.BusinessLogic
+Imports Obtavo.WinControls
+
+Namespace Forms.Panes
+
+    Public Class BugReportPane
+
+        Public Sub New()
+            MyBase.New()
+
+            'This call is required by the Windows Form Designer.
+            InitializeComponent()
+
+        End Sub
+
+        Protected Overrides Sub LoadPaneInternal(ByVal ParamArray loadArgs As Object())
+            Me.IsAsyncMethod = False
+
+        End Sub
+
+        Private Sub OkButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OkButton.Click
+            Me.DetailsTextBox.Text = "sending report ..."
+            Me.PictureBox1.Visible = True
+            Me.PictureBox1.BringToFront()
+            ' Repaint now, because the submit below blocks the UI thread and the busy image would
+            ' otherwise not show until it returns.
+            Me.Refresh()
+
+            Dim messageDocument As New XmlDocument
+            Dim bugInfo As XmlElement = messageDocument.CreateElement("BugInfo")
+            ' Holds the stack of this click handler at the moment of sending.
+            bugInfo.SetAttribute("Bug", System.Environment.StackTrace)
+            messageDocument.AppendChild(bugInfo)
+
+            Dim supportManager As New Obtavo.BusinessLogic.SupportManager
+
+            supportManager.SubmitBugReport(messageDocument.OuterXml)
+            ' If the submit throws, the image stays shown and none of the steps below run.
+            Me.PictureBox1.Visible = False
+            Me.PictureBox1.SendToBack()
+
+            Me.DetailsTextBox.Text = "Report sent successfully"
+            Me.CancelButton.Text = "&Close"
+            Me.OkButton.Visible = False
+            Me.Refresh()
+        End Sub
+
+        Private Sub CancelButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
+            ' The pane must be hosted in a TaskForm; the cast throws otherwise.
+            Dim myParent As TaskForm = CType(Me.ParentForm, TaskForm)
+            myParent.SetModalResult(DialogResult.Cancel)
+            myParent.Close()
+        End Sub
+
+    End Class
+
+End Namespace

@@ -1,0 +1,75 @@
+Namespace Forms.Panes
+    Partial Public Class CrmPane
+        Inherits Obtavo.Windows.Forms.Panes.GenericPane
+
+        Friend WithEvents CommandClose As Janus.Windows.UI.CommandBars.UICommand
+        Friend WithEvents CommandViewGroupBy As Janus.Windows.UI.CommandBars.UICommand
+        Friend WithEvents Separator2 As Janus.Windows.UI.CommandBars.UICommand
+        Friend WithEvents CommandBlank As Janus.Windows.UI.CommandBars.UICommand
+        Friend WithEvents MainCommandManager As Janus.Windows.UI.CommandBars.UICommandManager
+        Friend WithEvents MainPanel As System.Windows.Forms.Panel
+        Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
+        Friend WithEvents TopRebar2 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar2 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar1 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents TopRebar3 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar3 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar3 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents TopRebar4 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar4 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar4 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents CommandClose1 As Janus.Windows.UI.CommandBars.UICommand
+        Friend WithEvents CommandPrintGrid As Janus.Windows.UI.CommandBars.UICommand
+        Friend WithEvents CommandPrintGrid1 As Janus.Windows.UI.CommandBars.UICommand
+        Friend WithEvents BillingZipEditBox As Janus.Windows.GridEX.EditControls.EditBox
+        Friend WithEvents BillingCityEditBox As Janus.Windows.GridEX.EditControls.EditBox
+        Friend WithEvents BillingZipLabel As System.Windows.Forms.Label
+        Friend WithEvents BillingCityLabel As System.Windows.Forms.Label
+        Friend WithEvents BillingStateLabel As System.Windows.Forms.Label
+        Friend WithEvents ShippingAddressGroupBox As Janus.Windows.EditControls.UIGroupBox
+        Friend WithEvents ShippingZipEditBox As Janus.Windows.GridEX.EditControls.EditBox
+        Friend WithEvents ShippingCityEditBox As Janus.Windows.GridEX.EditControls.EditBox
+        Friend WithEvents ShippingZipLabel As System.Windows.Forms.Label
+        Friend WithEvents ShippingCityLabel As System.Windows.Forms.Label
+        Friend WithEvents ShippingStateLabel As System.Windows.Forms.Label
+        Friend WithEvents ShippingCountryLabel As System.Windows.Forms.Label
+        Friend WithEvents MailingAddressLabel As System.Windows.Forms.Label
+        Friend WithEvents LastNameEditBox As Janus.Windows.GridEX.EditControls.EditBox
+        Friend WithEvents ZipEditBox As Janus.Windows.GridEX.EditControls.EditBox
+        Friend WithEvents CityEditBox As Janus.Windows.GridEX.EditControls.EditBox
+        Friend WithEvents NameEditBox As Janus.Windows.GridEX.EditControls.EditBox
+        Friend WithEvents BillingAddressGroupBox As Janus.Windows.EditControls.UIGroupBox
+        Friend WithEvents BillingCountryLabel As System.Windows.Forms.Label
+        Friend WithEvents BillingAddressLabel As System.Windows.Forms.Label
+        Friend WithEvents GeneralDataGroupBox As Janus.Windows.EditControls.UIGroupBox
+        Friend WithEvents OfficeFaxEditBox As Janus.Windows.GridEX.EditControls.EditBox
+        Friend WithEvents OfficeFaxLabel As System.Windows.Forms.Label
+        Friend WithEvents OfficePhoneEditBox As Janus.Windows.GridEX.EditControls.EditBox
+        Friend WithEvents OfficePhoneLabel As System.Windows.Forms.Label
+        Friend WithEvents WebPageEditBox As Janus.Windows.GridEX.EditControls.EditBox
+        Friend WithEvents WebPageLabel As System.Windows.Forms.Label
+        Friend WithEvents CategoryLabel As System.Windows.Forms.Label
+        Friend WithEvents LastNameLabel As System.Windows.Forms.Label
+        Friend WithEvents ZipLabel As System.Windows.Forms.Label
+        Friend WithEvents StateLabel As System.Windows.Forms.Label
+        Friend WithEvents CityLabel As System.Windows.Forms.Label
+        Friend WithEvents CountryLabel As System.Windows.Forms.Label
+        Friend WithEvents AddressLabel As System.Windows.Forms.Label
+        Friend WithEvents NameLabel As System.Windows.Forms.Label
+        Friend WithEvents AliasesGroupBox As Janus.Windows.EditControls.UIGroupBox
+        Friend WithEvents EditAliasButton As Janus.Windows.EditControls.UIButton
+        Friend WithEvents AddAliasButton As Janus.Windows.EditControls.UIButton
+        Friend WithEvents DetailsGroupBox As Janus.Windows.EditControls.UIGroupBox
+        Friend WithEvents ManagerNameEditBox As Janus.Windows.GridEX.EditControls.EditBox
+        Friend WithEvents ManagerNameLabel As System.Windows.Forms.Label
+        Friend WithEvents MobilePhoneEditBox As Janus.Windows.GridEX.EditControls.EditBox
+        Friend WithEvents MobilePhoneLabel As System.Windows.Forms.Label
+        Friend WithEvents ContactEmailEditBox As Janus.Windows.GridEX.EditControls.EditBox
+        Friend WithEvents ContactEmailLabel As System.Windows.Forms.Label
+        Friend WithEvents ContactNameEditBox As Janus.Windows.GridEX.EditControls.EditBox
+        Friend WithEvents ContactNameLabel As System.Windows.Forms.Label
+        Friend WithEvents TitleEditBox As Janus.Windows.GridEX.EditControls.EditBox
+        Friend WithEvents BirthdayLabel As System.Windows.Forms.Label
+        Friend WithEvents AssistansNameEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    End Class
+End Namespace

@@ -1,0 +1,59 @@
+Namespace Forms.Panes
+Partial Public Class InventoryManagementPane
+    Inherits GenericPane
+    Friend WithEvents CommandSaveAndClose1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents LanguageDataGrid As Obtavo.Windows.Forms.DataGrid
+    Friend WithEvents GenerealPanel As System.Windows.Forms.Panel
+    Friend WithEvents QuantityAndLocationPanel As System.Windows.Forms.Panel
+    Friend WithEvents FiltersGroupBox As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents UiGroupBox1 As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents WidthNumericEditBox As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents DepthNumericEditBox As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents HeightNumericEditBox As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents WeightNumericEditBox As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents WeightLable As System.Windows.Forms.Label
+    Friend WithEvents SizeLable As System.Windows.Forms.Label
+    Friend WithEvents LabelSizeH As System.Windows.Forms.Label
+    Friend WithEvents LabelSizeW As System.Windows.Forms.Label
+    Friend WithEvents LabelSizeD As System.Windows.Forms.Label
+    Friend WithEvents SizeSameAsDefaultRatioCheckBox As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents NumericEditBoxControl1 As Obtavo.Windows.NumericEditBoxControl
+    Friend WithEvents EditBoxItemNumber As Obtavo.Windows.Forms.EditBoxControl
+    Friend WithEvents MaskedEditBoxEnteredBy As Obtavo.Windows.Forms.EditBoxControl
+    Friend WithEvents DefaultColorUiButton As Janus.Windows.EditControls.UIButton
+    Friend WithEvents ActivityPanel As System.Windows.Forms.Panel
+    Friend WithEvents PicturePanel As System.Windows.Forms.Panel
+    Friend WithEvents CountryOfOriginComboBox As Obtavo.Windows.Forms.ComboBox
+    Friend WithEvents ManufacturerComboBox As Obtavo.Windows.Forms.ComboBox
+    Friend WithEvents AssembledInComboBox As Obtavo.Windows.Forms.ComboBox
+    Friend WithEvents UiComboBoxStatus As Obtavo.Windows.Forms.ComboBox
+    Friend WithEvents UiComboBoxPackageType As Obtavo.Windows.Forms.ComboBox
+    Friend WithEvents UiComboBoxMeasurmentUnits As Obtavo.Windows.Forms.ComboBox
+    Friend WithEvents WeightUnitsComboBox As Obtavo.Windows.Forms.ComboBox
+    Friend WithEvents ActivityLocationsComboBox As Obtavo.Windows.Forms.ComboBox
+    Friend WithEvents ActivityPreDefinedDatesComboBox As Obtavo.Windows.Forms.ComboBox
+    Friend WithEvents ActivityDataGrid As Obtavo.Windows.Forms.DataGrid
+    Friend WithEvents CollapseExpandCommandBar As Janus.Windows.UI.CommandBars.UICommandBar
+    Friend WithEvents CommandCollapse As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandExpand As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandExpand1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandCollapse1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandViewGroupBy1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents TotalSizeInchLabel As System.Windows.Forms.Label
+    Friend WithEvents CUFTLabel As System.Windows.Forms.Label
+    Friend WithEvents TotalItemSizeCUInNumEditBox As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents CUINLabel As System.Windows.Forms.Label
+    Friend WithEvents TotalSizeCFEditBox As Obtavo.Windows.Forms.NumericBoxControl
+    Friend WithEvents ItemQuantityAndLocations As Obtavo.Windows.Forms.DataGrid
+    Friend WithEvents PictureBoxPanel As System.Windows.Forms.Panel
+    Friend WithEvents SecondPictureBoxPanel As System.Windows.Forms.Panel
+    Friend WithEvents CommandDeliveryOptions As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandDeliveryOptions1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents Separator2 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents InventoryCommandBar As Janus.Windows.UI.CommandBars.UICommandBar
+    Friend WithEvents PriceListTabPage As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents BuyTabPage As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents SellTabPage As Janus.Windows.UI.Tab.UITabPage
+End Class
+End Namespace

@@ -1,0 +1,71 @@
+Namespace Forms.Panes
+Partial Public Class InventoryOwnerPane
+    Inherits GenericPane
+
+    Friend WithEvents ContentPanel As System.Windows.Forms.Panel
+    Friend WithEvents MainPanel As System.Windows.Forms.Panel
+    Friend WithEvents MainCommandManager As Janus.Windows.UI.CommandBars.UICommandManager
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
+    Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
+    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
+    Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
+    Friend WithEvents TopRebar26 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar26 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar26 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar27 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar27 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar27 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar28 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar28 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar28 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar29 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar29 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar29 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar30 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar30 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar30 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar31 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar31 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar31 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar32 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar32 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar32 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar33 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar33 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar33 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LabelMobilePhone As System.Windows.Forms.Label
+    Friend WithEvents LabelContactEmail As System.Windows.Forms.Label
+    Friend WithEvents LabelContactName As System.Windows.Forms.Label
+    Friend WithEvents LabelOfficeFax As System.Windows.Forms.Label
+    Friend WithEvents LabelOfficePhone As System.Windows.Forms.Label
+    Friend WithEvents LabelWebPage As System.Windows.Forms.Label
+    Friend WithEvents CommandPrintGrid As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BillingZipEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents BillingCityEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents BillingAddressEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents BillingSameCheckBox As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents ShippingZipEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents ShippingCityEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents ShippingSameCheckBox As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents NameEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents WebPageEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents OfficeFaxEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents OfficePhoneEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents LastNameEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents ZipEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents CityEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents AddressEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents ShippingAddressEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents MobilePhoneEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents ContactEmailEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents ContactNameEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents BirthdayCalendarCombo As Janus.Windows.CalendarCombo.CalendarCombo
+    Friend WithEvents TitleEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents AssistansNameEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents ManagerNameEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents ProfessionEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents DepartmentEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents OfficeNameEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents DataGridAliase As Obtavo.Windows.GridEX.DataGrid
+End Class
+End Namespace

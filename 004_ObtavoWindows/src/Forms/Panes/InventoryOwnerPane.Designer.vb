@@ -1,0 +1,79 @@
+Imports Obtavo.Windows.Forms.Controls
+Imports Obtavo.Windows.Forms.Dialogs
+Imports Obtavo.Windows.Forms.MessageBoxes
+Imports Janus.Windows.GridEX
+
+Namespace Forms.Panes
+Partial Public Class InventoryOwnerPane
+    Inherits GenericPane
+
+    Friend WithEvents RightRebar3 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar4 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar4 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar4 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar5 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar5 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar5 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar6 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar6 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar6 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar7 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar7 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar7 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar8 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar8 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar8 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar9 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar9 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar9 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar10 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar10 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar10 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar11 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar11 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar11 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar12 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar12 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar12 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar13 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar13 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar13 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar14 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar14 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar14 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar15 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar15 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar15 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar16 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar16 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar16 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar17 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar17 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar17 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar18 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar18 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar18 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar19 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar19 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar19 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar20 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar20 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar20 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents DataBoundListBoxesWarehouses As DataBoundListBoxes
+    Friend WithEvents TopRebar21 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar21 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar21 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar22 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar22 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar22 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar23 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar23 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar23 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar24 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar24 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar24 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar25 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar25 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar25 As Janus.Windows.UI.CommandBars.UIRebar
+End Class
+End Namespace

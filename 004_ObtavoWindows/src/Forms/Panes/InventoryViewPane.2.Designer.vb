@@ -1,0 +1,72 @@
+Namespace Forms.Panes
+Partial Public Class InventoryViewPane
+  Inherits GenericPane
+
+  Friend WithEvents RightRebar3 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents TopRebar4 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents LeftRebar4 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents RightRebar4 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents TopRebar5 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents LeftRebar5 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents RightRebar5 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents TopRebar6 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents LeftRebar6 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents RightRebar6 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents TopRebar7 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents LeftRebar7 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents RightRebar7 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents TopRebar8 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents LeftRebar8 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents RightRebar8 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents MainCommandManager As Janus.Windows.UI.CommandBars.UICommandManager
+  Friend WithEvents TopRebar9 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents LeftRebar9 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents RightRebar9 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents MainImageList As System.Windows.Forms.ImageList
+  Friend WithEvents MainPanel As System.Windows.Forms.Panel
+  Friend WithEvents ContentPanel As System.Windows.Forms.Panel
+  Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
+  Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.Panes.MessageSummary
+  Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
+  Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
+  Friend WithEvents TopRebar10 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents LeftRebar10 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents RightRebar10 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents TopRebar11 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents LeftRebar11 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents RightRebar11 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents TopRebar12 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents LeftRebar12 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents RightRebar12 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents TopRebar13 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents LeftRebar13 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents RightRebar13 As Janus.Windows.UI.CommandBars.UIRebar
+  Friend WithEvents CommandRefresh As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents CommandPrintGrid As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents CommandPrintGrid1 As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents CommandSearchLabel As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents CommandSearchLabel1 As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents Separator23 As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents CommandRefresh1 As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents CommandRepackage As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents CollapseExpandCommandBar As Janus.Windows.UI.CommandBars.UICommandBar
+  Friend WithEvents CommandCollapse As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents CommandExpand As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents CommandExpand1 As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents CommandCollapse1 As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents CommandViewGroupBy1 As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents CommandDeliveryOptions As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents CommandDeliveryOptions1 As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents CommandAddOrder As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents CommandAddTransaferOrder As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents CommandAddRepackageOrder As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents CommandAddTransaferOrder1 As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents CommandAddOrder1 As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents CommandRepackage2 As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents CommandRepair As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents Separator24 As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents InventoryViewDataGrid As Obtavo.Windows.Forms.Components.DataGrid
+  Friend WithEvents CommandRepair1 As Janus.Windows.UI.CommandBars.UICommand
+  Friend WithEvents Separator22 As Janus.Windows.UI.CommandBars.UICommand
+End Class
+End Namespace

@@ -1,0 +1,71 @@
+Namespace Forms.Panes
+Partial Public Class InvoiceAddPane
+    Inherits Obtavo.Windows.Forms.Panes.GenericPane
+
+    Friend WithEvents BillToEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents ShipToEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents CollapseButton1 As Janus.Windows.EditControls.UIButton
+    Friend WithEvents ExpandButton1 As Janus.Windows.EditControls.UIButton
+    Friend WithEvents ExpandButton2 As Janus.Windows.EditControls.UIButton
+    Friend WithEvents CollapseButton2 As Janus.Windows.EditControls.UIButton
+    Friend WithEvents PurchaseOrderInfoGroupBox As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents GeneralInfoGroupBox As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents ExpandButton3 As Janus.Windows.EditControls.UIButton
+    Friend WithEvents CollapseButton3 As Janus.Windows.EditControls.UIButton
+    Friend WithEvents WOandShippRefPanel As System.Windows.Forms.Panel
+    Friend WithEvents ExpandButton4 As Janus.Windows.EditControls.UIButton
+    Friend WithEvents CollapseButton4 As Janus.Windows.EditControls.UIButton
+    Friend WithEvents GeneralInfoTabPage As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents TotalComboBox As ComboBox
+    Friend WithEvents PaymentTermsComboBox As ComboBox
+    Friend WithEvents AuthorizedByComboBox As ComboBox
+    Friend WithEvents ComboBoxRequestor As ComboBox
+    Friend WithEvents POStatusComboBox As ComboBox
+    Friend WithEvents HandlingComboBox As ComboBox
+    Friend WithEvents FreightComboBox As ComboBox
+    Friend WithEvents TaxComboBox As ComboBox
+    Friend WithEvents SubtotalComboBox As ComboBox
+    Friend WithEvents SalesPersonComboBox As ComboBox
+    Friend WithEvents TotalLabel As System.Windows.Forms.Label
+    Friend WithEvents PaymentTermsLabel As System.Windows.Forms.Label
+    Friend WithEvents TaxLabel As System.Windows.Forms.Label
+    Friend WithEvents SubtotalLabel As System.Windows.Forms.Label
+    Friend WithEvents FreightLabel As System.Windows.Forms.Label
+    Friend WithEvents HandlingLabel As System.Windows.Forms.Label
+    Friend WithEvents POStatusLabel As System.Windows.Forms.Label
+    Friend WithEvents SalesPersonLabel As System.Windows.Forms.Label
+    Friend WithEvents RequestorLabel As System.Windows.Forms.Label
+    Friend WithEvents AuthorizedByLabel As System.Windows.Forms.Label
+    Friend WithEvents InvoiceTabPage As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents CommandRefersh As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandRefersh1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents PriceListComboBox As ComboBox
+    Friend WithEvents CurrencyComboBox As ComboBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Private WithEvents ItemsMultiColumnCombo As ComboBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents SearchByComboBox As ComboBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents EditBox2 As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents EditBox1 As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents EditBox4 As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents AttentionBillingInfoEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents AttentionShippedFromEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents AttentionShipToEditBox As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents AttentioLabel2 As System.Windows.Forms.Label
+    Friend WithEvents AttentionLabel1 As System.Windows.Forms.Label
+    Friend WithEvents AttentionLabel3 As System.Windows.Forms.Label
+    Friend WithEvents TotalsGroupBox As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents EditBox5 As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents NumericEditBox1 As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumericEditBox2 As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents CustomerComboBox As ComboBox
+End Class
+End Namespace

@@ -1,0 +1,77 @@
+Namespace Forms.Panes
+Partial Public Class ItemsListPane
+    Inherits Obtavo.Windows.Forms.Panes.GenericPane
+
+    Friend WithEvents UiCommandBarAdd As Janus.Windows.UI.CommandBars.UICommandBar
+    Friend WithEvents CommandAddCategory4 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandViewGroupBy As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents TopRebar2 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar2 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar2 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents InventoryPanelManager As Janus.Windows.UI.Dock.UIPanelManager
+    Friend WithEvents TopRebar3 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar3 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar3 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar4 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar4 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar4 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar5 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar5 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar5 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar6 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar6 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar6 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar7 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar7 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar7 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar8 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar8 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar8 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar9 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar9 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar9 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar10 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar10 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar10 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar11 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar11 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar11 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar12 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar12 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar12 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar13 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar13 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar13 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar14 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar14 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar14 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents Separator22 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents Separator23 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents MainCommandManager As Janus.Windows.UI.CommandBars.UICommandManager
+    Friend WithEvents TopRebar15 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar15 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar15 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents MainImageList As System.Windows.Forms.ImageList
+    Friend WithEvents ContentPanel As System.Windows.Forms.Panel
+    Friend WithEvents MainPanel As System.Windows.Forms.Panel
+    Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
+    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
+    Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
+    Friend WithEvents TopRebar16 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar16 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar16 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar17 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar17 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar17 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents CommandRemoveCategory As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents Separator24 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandRemoveCategory1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents TopRebar18 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar18 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar18 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents BottomRebar18 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents CommandItemCode As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandTextBoxItemCode As Janus.Windows.UI.CommandBars.UICommand
+End Class
+End Namespace

@@ -1,0 +1,77 @@
+Namespace Forms.Panes
+Partial Public Class RepackageOrderViewPane
+    Inherits GenericPane
+
+    Friend WithEvents TopRebar62 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar62 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar62 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar63 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar63 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar63 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar64 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar64 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar64 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar65 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar65 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar65 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar66 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar66 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar66 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar67 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar67 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar67 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar68 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar68 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar68 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents CollapseExpandCommandBar As Janus.Windows.UI.CommandBars.UICommandBar
+    Friend WithEvents CommandCollapse As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandExpand As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandExpand1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandCollapse1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandViewGroupBy1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents TopRebar69 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar69 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar69 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar70 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar70 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar70 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar71 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar71 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar71 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar72 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar72 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar72 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar73 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar73 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar73 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar74 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar74 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar74 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents Separator1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandDeliveryOptions As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandDeliveryOptions1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents TopRebar75 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar75 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar75 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar76 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar76 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar76 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents CommandAddRepackageOrder1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents TopRebar77 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar77 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar77 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar78 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar78 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar78 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar79 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar79 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar79 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar80 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar80 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar80 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar81 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar81 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar81 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar82 As Janus.Windows.UI.CommandBars.UIRebar
+End Class
+End Namespace

@@ -1,0 +1,61 @@
+Namespace Forms.Panes
+Partial Class TransferOrderAddEditPane
+    Inherits GenericPane
+
+    Friend WithEvents CommandPrint As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandBillOfLading As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandPrint1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandPost1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents GridEXPrintDocument1 As Janus.Windows.GridEX.GridEXPrintDocument
+    Friend WithEvents CommandPostWithPrint As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandPostNoPrint As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandPostNoPrint1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandPostWithPrint1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandPrintGrid As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandPrintGrid1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents GridServicePrice As DataGrid
+    Friend WithEvents WorkOrderTypeUiGroupBox As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents AddWorkOrderInUiButton As Janus.Windows.EditControls.UIButton
+    Friend WithEvents CommandRefersh As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents UiTabPageWorkOrdersItem As Janus.Windows.UI.Tab.UITabPage
+	Friend WithEvents DataGridWorkOrderItems As DataGrid
+    Friend WithEvents UiTabGeneral As Janus.Windows.UI.Tab.UITab
+    Friend WithEvents CommandSaveAndClose As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandSaveAndClose1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents AddWorkOrderOutUiButton As Janus.Windows.EditControls.UIButton
+    Friend WithEvents RemoveItemButton As Janus.Windows.EditControls.UIButton
+    Friend WithEvents EditItemButton As Janus.Windows.EditControls.UIButton
+    Friend WithEvents AddItemButton As Janus.Windows.EditControls.UIButton
+    Friend WithEvents EditServiceButton As Janus.Windows.EditControls.UIButton
+    Friend WithEvents DeleteServiceButton As Janus.Windows.EditControls.UIButton
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents EditBoxShipFrom As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents EditBoxBillTo As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents EditBoxShipTo As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents LabelShipTo As System.Windows.Forms.Label
+    Friend WithEvents LabelBillTo As System.Windows.Forms.Label
+    Friend WithEvents LabelShipFrom As System.Windows.Forms.Label
+    Friend WithEvents CommandPrintSipingReference As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandPreintWOReference As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandPrintSipingReference1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandPrintWOReference1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandWOReference As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandShippingReference As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandShippingReference1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandWOReference1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandRefersh1 As Janus.Windows.UI.CommandBars.UICommand
+	Friend WithEvents CalendarComboCompletedDate As Janus.Windows.CalendarCombo.CalendarCombo
+	Friend WithEvents EditBoxOwner As Obtavo.Windows.Forms.EditBoxControl
+	Friend WithEvents EditBoxRemarks As Obtavo.Windows.Forms.EditBoxControl
+	Friend WithEvents EditBoxEnteredBy As Obtavo.Windows.Forms.EditBoxControl
+	Friend WithEvents EditBoxOrderNumber As Obtavo.Windows.Forms.EditBoxControl
+	Friend WithEvents TODEtailsPanel As System.Windows.Forms.Panel
+	Friend WithEvents TransferOrderCommandBar As Janus.Windows.UI.CommandBars.UICommandBar
+	Friend WithEvents CollapseExpandCommandBar As Janus.Windows.UI.CommandBars.UICommandBar
+	Friend WithEvents CommandCollapse As Janus.Windows.UI.CommandBars.UICommand
+	Friend WithEvents CommandExpand As Janus.Windows.UI.CommandBars.UICommand
+	Friend WithEvents CommandExpand1 As Janus.Windows.UI.CommandBars.UICommand
+	Friend WithEvents CommandCollapse1 As Janus.Windows.UI.CommandBars.UICommand
+	Friend WithEvents CommandViewGroupBy1 As Janus.Windows.UI.CommandBars.UICommand
+End Class
+End Namespace

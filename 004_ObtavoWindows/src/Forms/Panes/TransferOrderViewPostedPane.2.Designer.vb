@@ -1,0 +1,72 @@
+Namespace Forms.Panes
+Partial Public Class TransferOrderViewPostedPane
+    Inherits GenericPane
+
+    Friend WithEvents RightRebar39 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar40 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar40 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar40 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar41 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar41 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar41 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents CommandView1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents TopRebar42 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar42 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar42 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar43 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar43 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar43 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar44 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar44 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar44 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar45 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar45 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar45 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar46 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar46 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar46 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar47 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar47 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar47 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar48 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar48 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar48 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents DataGridWorkOrders As DataGrid
+    Friend WithEvents TopRebar49 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar49 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar49 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar50 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar50 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar50 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar51 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar51 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar51 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar52 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar52 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar52 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar53 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar53 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar53 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar54 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar54 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar54 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar55 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar55 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar55 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TransferOrderCommandBar As Janus.Windows.UI.CommandBars.UICommandBar
+    Friend WithEvents PrintTOCommandBar As Janus.Windows.UI.CommandBars.UICommandBar
+    Friend WithEvents TopRebar56 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar56 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar56 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents CommandCollapse As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandExpand As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CollapseExpandCommandBar As Janus.Windows.UI.CommandBars.UICommandBar
+    Friend WithEvents CommandExpand1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandCollapse1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CommandViewGroupBy1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents TopRebar57 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar57 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar57 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar58 As Janus.Windows.UI.CommandBars.UIRebar
+End Class
+End Namespace

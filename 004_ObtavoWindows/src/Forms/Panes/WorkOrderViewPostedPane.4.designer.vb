@@ -1,0 +1,77 @@
+Namespace Forms.Panes
+    Partial Public Class WorkOrderViewPostedPane
+        Inherits Obtavo.Windows.Forms.Panes.GenericPane
+
+        Friend WithEvents TopRebar56 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar56 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar56 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents CollapseExpandCommandBar As Janus.Windows.UI.CommandBars.UICommandBar
+        Friend WithEvents CommandCollapse As Janus.Windows.UI.CommandBars.UICommand
+        Friend WithEvents CommandExpand As Janus.Windows.UI.CommandBars.UICommand
+        Friend WithEvents CommandExpand1 As Janus.Windows.UI.CommandBars.UICommand
+        Friend WithEvents CommandCollapse1 As Janus.Windows.UI.CommandBars.UICommand
+        Friend WithEvents CommandViewGroupBy1 As Janus.Windows.UI.CommandBars.UICommand
+        Friend WithEvents TopRebar57 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar57 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar57 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents TopRebar58 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar58 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar58 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents TopRebar59 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar59 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar59 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents TopRebar60 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar60 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar60 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents TopRebar61 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar61 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar61 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents TopRebar62 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar62 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar62 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents TopRebar63 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar63 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar63 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents TopRebar64 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar64 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar64 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents Separator2 As Janus.Windows.UI.CommandBars.UICommand
+        Friend WithEvents CommandDeliveryOptions As Janus.Windows.UI.CommandBars.UICommand
+        Friend WithEvents CommandDeliveryOptions1 As Janus.Windows.UI.CommandBars.UICommand
+        Friend WithEvents TopRebar65 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar65 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar65 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents TopRebar66 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar66 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar66 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents TopRebar67 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar67 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar67 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents TopRebar68 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar68 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar68 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents TopRebar69 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar69 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar69 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents TopRebar70 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar70 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar70 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents CommandStatusView As Janus.Windows.UI.CommandBars.UICommand
+        Friend WithEvents CommandStatusView1 As Janus.Windows.UI.CommandBars.UICommand
+        Friend WithEvents TopRebar71 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar71 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar71 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents TopRebar72 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar72 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar72 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents TopRebar73 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar73 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar73 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents TopRebar74 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar74 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar74 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents TopRebar75 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents LeftRebar75 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents RightRebar75 As Janus.Windows.UI.CommandBars.UIRebar
+    End Class
+End Namespace

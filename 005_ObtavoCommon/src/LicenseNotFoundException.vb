@@ -1,0 +1,25 @@
+Imports System.Runtime.Serialization
+
+''' <summary>
+''' Derives from LicenseException, so handlers for that type also catch this one.
+''' </summary>
+Public Class LicenseNotFoundException
+	Inherits LicenseException
+
+	Public Sub New()
+		MyBase.New()
+	End Sub
+
+	Public Sub New(ByVal message As String)
+		MyBase.New(message)
+	End Sub
+
+	Public Sub New(ByVal message As String, ByVal innerException As Exception)
+		MyBase.New(message, innerException)
+	End Sub
+
+	Protected Sub New(ByVal info As SerializationInfo, ByVal context As StreamingContext)
+		MyBase.New(info, context)
+	End Sub
+
+End Class
