@@ -388,9 +388,7 @@ Namespace Obtavo.DataServices.CacheReference
     End Class
     
     '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42"),  _
-     System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
     Public Delegate Sub CheckModifiedDataCompletedEventHandler(ByVal sender As Object, ByVal e As CheckModifiedDataCompletedEventArgs)
     
     '''<remarks/>
@@ -423,9 +421,7 @@ Namespace Obtavo.DataServices.CacheReference
     End Class
     
     '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42"),  _
-     System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
     Public Delegate Sub RequestLockForUpdateCompletedEventHandler(ByVal sender As Object, ByVal e As RequestLockForUpdateCompletedEventArgs)
     
     '''<remarks/>
@@ -453,9 +449,7 @@ Namespace Obtavo.DataServices.CacheReference
     End Class
     
     '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42"),  _
-     System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
     Public Delegate Sub UnlockAfterUpdateCompletedEventHandler(ByVal sender As Object, ByVal e As UnlockAfterUpdateCompletedEventArgs)
     
     '''<remarks/>
