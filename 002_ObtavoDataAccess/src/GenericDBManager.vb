@@ -188,12 +188,35 @@ Public MustInherit Class GenericDBManager
         AllowCache = 1
         WithoutSchema = 2
         ForceDb = 4
+        ' Names the callers give a plain read through the cache.
+        Read = AllowCache
+        Load = AllowCache
+        [ReadOnly] = AllowCache
+        Initial = AllowCache
+        Completed = AllowCache
+        Search = AllowCache
+        ForSearch = AllowCache
+        ForPreLoad = AllowCache
+        Config = AllowCache
+        Masterdata = AllowCache
+        All = AllowCache
+        Flat = AllowCache
+        KeepOpen = AllowCache
+        KEEP_OPEN = AllowCache
+        CloseConnection = AllowCache
+        FillOutputParameters = AllowCache
+        DoNotMergeSchemaToDataSet = AllowCache
+        ' Names the callers give a read that always queries.
+        Refresh = ForceDb Or AllowCache
+        Enforce = ForceDb Or AllowCache
     End Enum
 
     Public Enum Provider As Integer
         SqlServerDBManager = 1
         AccessDBManager = 2
         WebServiceDBManager = 3
+        SqlServer = SqlServerDBManager
+        WebService = WebServiceDBManager
     End Enum
 
     Protected Sub New()

@@ -224,6 +224,11 @@ Public Class SessionManager
     Server
     Client
     Standalone
+    ' Older names of the modes: on line with the server, a client with its own cache, and a
+    ' cache with no database behind it, which no AccessMode setting selects.
+    InternetOnline = Server
+    InternetOffline = Client
+    CacheOnly
   End Enum
 
   Private Shared _CurrentSession As SessionManager

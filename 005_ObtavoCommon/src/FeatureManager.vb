@@ -13,6 +13,8 @@ Public Class FeatureManager : Inherits GenericManager
         Financial = 2
         WithRatioEditting = 4
         AutoLogin = 8
+        AllowAutoLogin = AutoLogin
+        CanEdit = WithRatioEditting
     End Enum
 
     Protected Sub New()

@@ -91,6 +91,13 @@ Public Class FilterCondition
         Return Append(LogicalCondition.And, condition)
     End Function
 
+    ''' <summary>
+    ''' A new filter: condition AND this one.
+    ''' </summary>
+    Public Function Prepend(ByVal condition As FilterCondition) As FilterCondition
+        Return New FilterCondition(condition, LogicalCondition.And, Me)
+    End Function
+
     Public ReadOnly Property AsString() As String
         Get
             Return ToString()

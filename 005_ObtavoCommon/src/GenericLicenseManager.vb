@@ -43,6 +43,9 @@ Public Class GenericLicenseManager
 		LicenseExpired
 		MacAddressWrong
 		Success
+		Legal
+		Expired
+		NoLicense
 	End Enum
 
 #End Region

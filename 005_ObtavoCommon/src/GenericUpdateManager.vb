@@ -30,6 +30,8 @@ Public Class GenericUpdateManager
         InvalidRequestDocumen = 7
         CustomerNotExist = 8
         CustomerExist = 9
+        ' No fault reported.
+        Valid = None
     End Enum
 #End Region
 

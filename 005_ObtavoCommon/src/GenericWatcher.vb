@@ -23,6 +23,8 @@ Public MustInherit Class GenericWatcher
         Disposed = 4
         [Error] = 5
         Renamed = 6
+        Change = Changed
+        Create = Created
     End Enum
 
 #End Region

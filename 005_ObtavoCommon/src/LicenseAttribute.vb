@@ -21,6 +21,7 @@ Public Class LicenseAttribute
 	Public Enum LicensedFeatures
 		None
 		Basic
+		Inventory = 2
 	End Enum
 
 #End Region

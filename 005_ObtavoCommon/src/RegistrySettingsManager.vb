@@ -142,6 +142,8 @@ Public Class RegistrySettingsManager : Inherits GenericSettingsManager : Impleme
         HKPD
         HKCC
         HKDD
+        USERS = HKUS
+        WMBasics = HKLM
     End Enum
 
     Public Overloads Shared Function GetRegistryPath(ByVal sectionCode As RegistrySectionCode, ByVal path As String) As String

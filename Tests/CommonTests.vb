@@ -1,0 +1,73 @@
+Imports System.IO
+Imports Obtavo.Common
+Imports Xunit
+
+Public Class CommonTests
+
+    Private Shared Function CreateTable() As DataTable
+        Dim table As New DataTable("Info")
+        table.Columns.Add("EntityId", GetType(Integer))
+        table.Columns.Add("Name", GetType(String))
+        table.Columns.Add("Created", GetType(Date))
+        table.Rows.Add(1, "O'Brien", New Date(2026, 1, 10))
+        table.Rows.Add(2, "Smith", New Date(2026, 3, 5))
+        table.Rows.Add(3, DBNull.Value, New Date(2026, 6, 1))
+        Return table
+    End Function
+
+    Private Shared Function Ids(ByVal rows() As DataRow) As String
+        Return String.Join(",", rows.Select(Function(r) CStr(r("EntityId"))).OrderBy(Function(s) s))
+    End Function
+
+    <Fact>
+    Public Sub FilterConditionSelectsRowsOfDataTable()
+        Dim table As DataTable = CreateTable()
+
+        ' Or-chain built from an empty filter, as GenericDBManager gathers ids.
+        Dim anyOf As New FilterCondition()
+        anyOf.Append(FilterCondition.LogicalCondition.Or, New FilterCondition("EntityId", FilterCondition.EqualityCondition.EqualTo, 1))
+        anyOf.Append(FilterCondition.LogicalCondition.Or, New FilterCondition("EntityId", FilterCondition.EqualityCondition.eq, 3))
+        Assert.Equal("1,3", Ids(table.Select(anyOf.ToString)))
+
+        ' And binds the whole or-chain, not only its last term.
+        Dim both As New FilterCondition(anyOf, FilterCondition.LogicalCondition.And, _
+            New FilterCondition("Name", FilterCondition.EqualityCondition.[Is], "NULL"))
+        Assert.Equal("3", Ids(table.Select(AsString(both))))
+
+        ' A quote inside a string argument.
+        Dim quoted As New FilterCondition("Name", FilterCondition.EqualityCondition.Equals, FilterCondition.CreateStringArgument("O'Brien"))
+        Assert.Equal("1", Ids(table.Select(quoted.AsString)))
+
+        ' Dates: a Date value, and the ISO text WorkOrderEntity passes.
+        Dim after As New FilterCondition("Created", FilterCondition.EqualityCondition.GreaterThan, New Date(2026, 3, 5))
+        Assert.Equal("3", Ids(table.Select(after.ToString)))
+        Dim since As New FilterCondition("Created", FilterCondition.EqualityCondition.EqualOrGreaterThan, _
+            FilterCondition.CreateDateTimeArgument(New String() {"2026-03-05T00:00:00.000"}))
+        Assert.Equal("2,3", Ids(table.Select(since.ToString)))
+
+        ' In-lists with and without their parentheses.
+        Assert.Equal("1,2", Ids(table.Select(New FilterCondition("EntityId", FilterCondition.EqualityCondition.IsIn, "1,2").ToString)))
+        Assert.Equal("3", Ids(table.Select(New FilterCondition("EntityId", FilterCondition.EqualityCondition.IsNotIn, "(1,2)").ToString)))
+    End Sub
+
+    <Fact>
+    Public Sub LicenceFileWrittenEncryptedIsReadBack()
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "obtavo-lic-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Try
+            ' Written as RegistrationPane writes it: encrypted UTF-8 text.
+            Dim xml As String = "<License><Customer CustomerId=""42"" Name=""Ärger &amp; Co""/></License>"
+            Dim enc As EncryptionManager = New SimpleEncryptionManager
+            Dim cipher As String = enc.Encrypt(xml)
+            Assert.DoesNotContain("Customer", cipher)
+            File.WriteAllText(Path.Combine(folder, GenericLicenseManager.LICENSE_FileName), cipher, System.Text.Encoding.UTF8)
+
+            GenericLicenseManager.AppStartPath = folder
+            Assert.Equal("42", GenericLicenseManager.CustomerId)
+            Assert.Equal(xml, New SimpleEncryptionManager().Decrypt(cipher))
+        Finally
+            Directory.Delete(folder, True)
+        End Try
+    End Sub
+
+End Class
