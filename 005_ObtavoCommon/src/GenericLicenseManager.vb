@@ -642,6 +642,16 @@ Public Class GenericLicenseManager
 				Next
 			Next
 
+			' Legal when a licence node's dates cover today and its node names this machine.
+			If LicenseDocument.SelectSingleNode(String.Format("//License/Node[not(Limits/Duration) or Limits/Duration[@StartDate <= {0} and @EndDate >= {0}]]", DateTime.Now.ToString(DATE_FORMAT_yyyyMMdd))) Is Nothing Then
+				status = LicenseMessageState.Expired
+			ElseIf CheckMacAddress() Then
+				status = LicenseMessageState.Legal
+			Else
+				status = LicenseMessageState.MacAddressWrong
+			End If
+		Else
+			status = LicenseMessageState.NoLicense
 		End If
 
 		Return status
