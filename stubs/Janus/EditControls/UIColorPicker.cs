@@ -75,6 +75,8 @@ namespace Janus.Windows.EditControls
 
         public event EventHandler SelectedColorChanged;
 
+        public bool ShowMoreColorsButton { get; set; }
+
         public void BeginInit() { }
         public void EndInit() { }
 

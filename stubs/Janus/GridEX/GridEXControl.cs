@@ -1,0 +1,668 @@
+// Stand-in for the commercial Janus.Windows.GridEX.GridEX grid and its GridEXDropDown list: a
+// UserControl hosting a DataGridView that shows the rows of the bound list (columns from the data
+// when no layout is given), with sorting, filtering, format conditions, editing and the grid's events.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace Janus.Windows.GridEX
+{
+    /// <summary>The engine shared by GridEX and GridEXDropDown.</summary>
+    [ToolboxItem(false)]
+    public class GridEXControlBase : UserControl, ISupportInitialize
+    {
+        internal readonly DataGridView View = new DataGridView();
+        private object dataSource;
+        private string dataMember = "";
+        private IList list;
+        private PropertyDescriptorCollection properties;
+        private readonly List<GridEXRow> rows = new List<GridEXRow>();
+        private bool filling;
+        private readonly Dictionary<object, Dictionary<GridEXColumn, object>> unbound = new Dictionary<object, Dictionary<GridEXColumn, object>>();
+        private int lastRowCount;
+        private InheritableBoolean allowEdit = InheritableBoolean.Default;
+        private InheritableBoolean columnHeaders = InheritableBoolean.Default;
+        private bool columnAutoResize;
+
+        public GridEXControlBase()
+        {
+            RootTable = new GridEXTable(this);
+            Tables = new GridEXTableCollection(this, RootTable);
+            SelectedItems = new GridEXSelectedItemCollection(this);
+            View.Dock = DockStyle.Fill;
+            View.AutoGenerateColumns = false;
+            View.AllowUserToAddRows = false;
+            View.AllowUserToDeleteRows = false;
+            View.RowHeadersVisible = false;
+            View.SelectionMode = DataGridViewSelectionMode.FullRowSelect;
+            View.MultiSelect = false;
+            View.BackgroundColor = SystemColors.Window;
+            View.EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2;
+            Controls.Add(View);
+
+            View.CellDoubleClick += (s, e) => { if (e.RowIndex >= 0) OnRowDoubleClick(new RowActionEventArgs(rows[e.RowIndex])); };
+            View.SelectionChanged += (s, e) => { if (!filling) OnSelectionChanged(EventArgs.Empty); };
+            View.CurrentCellChanged += (s, e) => { if (!filling) OnCurrentCellChanged(EventArgs.Empty); };
+            View.ColumnHeaderMouseClick += View_ColumnHeaderMouseClick;
+            View.CellBeginEdit += View_CellBeginEdit;
+            View.CellEndEdit += View_CellEndEdit;
+            View.Scroll += (s, e) => OnScroll(e);
+            View.MouseDown += (s, e) => OnMouseDown(e);
+            View.MouseUp += (s, e) => OnMouseUp(e);
+            View.MouseMove += (s, e) => OnMouseMove(e);
+            View.Click += (s, e) => OnClick(e);
+            View.DoubleClick += (s, e) => OnDoubleClick(e);
+            View.KeyDown += (s, e) => OnKeyDown(e);
+            View.KeyUp += (s, e) => OnKeyUp(e);
+            View.KeyPress += (s, e) => OnKeyPress(e);
+            View.GotFocus += (s, e) => OnGotFocus(e);
+            View.LostFocus += (s, e) => OnLostFocus(e);
+            View.DataError += (s, e) => { e.ThrowException = false; };
+        }
+
+        #region Events
+        public event RowActionEventHandler RowDoubleClick;
+        public event RowLoadEventHandler LoadingRow;
+        public event RowLoadEventHandler FormattingRow;
+        public event EventHandler SelectionChanged;
+        public event EventHandler CurrentCellChanged;
+        public event EventHandler RowCountChanged;
+        public event EventHandler SortKeysChanged;
+        public event EventHandler FilterApplied;
+        public event ColumnActionEventHandler ColumnHeaderClick;
+        public event ColumnActionEventHandler CellEdited;
+        public event EditingCellEventHandler EditingCell;
+
+        protected virtual void OnRowDoubleClick(RowActionEventArgs e) { RowDoubleClick?.Invoke(this, e); }
+        protected virtual void OnSelectionChanged(EventArgs e) { SelectionChanged?.Invoke(this, e); }
+        protected virtual void OnCurrentCellChanged(EventArgs e) { CurrentCellChanged?.Invoke(this, e); }
+        #endregion
+
+        #region Data
+        /// <summary>The list shown: a DataTable, DataView, DataSet (with DataMember) or any IList/IListSource.</summary>
+        public object DataSource
+        {
+            get { return dataSource; }
+            set { SetDataBinding(value, dataMember); }
+        }
+
+        public void SetDataBinding(object source, string member)
+        {
+            IBindingList old = list as IBindingList;
+            if (old != null) old.ListChanged -= List_ListChanged;
+            dataSource = source;
+            dataMember = member ?? "";
+            ReadList();
+            IBindingList bl = list as IBindingList;
+            if (bl != null) bl.ListChanged += List_ListChanged;
+            unbound.Clear();
+            Refetch();
+        }
+
+        /// <summary>Gets the list behind the data source and the members of its items.</summary>
+        private void ReadList()
+        {
+            list = dataSource == null ? null : ListBindingHelper.GetList(dataSource, dataMember) as IList;
+            if (list == null && dataSource is IEnumerable && !(dataSource is string))
+            {
+                ArrayList copy = new ArrayList();
+                foreach (object o in (IEnumerable)dataSource) copy.Add(o);
+                list = copy;
+            }
+            properties = null;
+            if (list is ITypedList) properties = ((ITypedList)list).GetItemProperties(null);
+            else if (list != null)
+            {
+                Type t = ItemType(list);
+                if (t != null && t != typeof(object)) properties = TypeDescriptor.GetProperties(t);
+                else if (list.Count > 0 && list[0] != null) properties = TypeDescriptor.GetProperties(list[0]);
+            }
+        }
+
+        /// <summary>The item type a list declares through its most derived typed indexer.</summary>
+        private static Type ItemType(IList list)
+        {
+            Type best = null, declaring = null;
+            foreach (System.Reflection.PropertyInfo p in list.GetType().GetProperties())
+            {
+                if (p.Name != "Item") continue;
+                System.Reflection.ParameterInfo[] ps = p.GetIndexParameters();
+                if (ps.Length != 1 || ps[0].ParameterType != typeof(int)) continue;
+                if (declaring == null || p.DeclaringType.IsSubclassOf(declaring)) { best = p.PropertyType; declaring = p.DeclaringType; }
+            }
+            return best;
+        }
+
+        private void List_ListChanged(object sender, ListChangedEventArgs e)
+        {
+            if (!filling && e.ListChangedType != ListChangedType.ItemChanged) Refetch();
+            else if (e.ListChangedType == ListChangedType.ItemChanged && e.NewIndex >= 0) RefreshItem(list[e.NewIndex]);
+        }
+
+        /// <summary>Rebuilds the root table's columns from the bound list's members.</summary>
+        public void RetrieveStructure(bool includeChildTables) { RetrieveStructure(); }
+
+        public void RetrieveStructure()
+        {
+            ReadStructure();
+            Refetch();
+        }
+
+        private List<string> Members()
+        {
+            List<string> names = new List<string>();
+            if (properties != null)
+                foreach (PropertyDescriptor pd in properties)
+                    if (!typeof(IList).IsAssignableFrom(pd.PropertyType) || pd.PropertyType == typeof(byte[])) names.Add(pd.Name);
+            return names;
+        }
+
+        /// <summary>True when the columns already made from the data match the bound list's members.</summary>
+        private bool SameMembers()
+        {
+            List<string> have = RootTable.Columns.DataMembers(), want = Members();
+            return have.Count == want.Count && have.TrueForAll(want.Contains);
+        }
+
+        private void ReadStructure()
+        {
+            RootTable.Columns.ClearAll();
+            RootTable.SortKeys.SetSilently(null);
+            foreach (string name in Members())
+                RootTable.Columns.AddFromData(new GridEXColumn(name) { Caption = properties.Find(name, false).DisplayName });
+            RootTable.UserColumns = false;
+        }
+
+        /// <summary>
+        /// Without a layout, a combo's list shows only its display column (the others stay for lookups).
+        /// </summary>
+        internal void ShowOnlyDisplayColumn(string member)
+        {
+            if (RootTable.UserColumns || string.IsNullOrEmpty(member)) return;
+            bool any = false;
+            foreach (GridEXColumn c in RootTable.Columns) if (c.FromData && c.Matches(member)) any = true;
+            if (!any) return;
+            foreach (GridEXColumn c in RootTable.Columns) if (c.FromData) c.SetVisible(c.Matches(member));
+            OnStructureChanged();
+        }
+
+        internal PropertyDescriptor Property(GridEXColumn column)
+        {
+            if (properties == null || column == null || string.IsNullOrEmpty(column.DataMember)) return null;
+            return properties.Find(column.DataMember, true);
+        }
+
+        internal object ReadValue(object item, GridEXColumn column)
+        {
+            if (item == null || column == null) return null;
+            PropertyDescriptor pd = Property(column);
+            if (pd != null) return pd.GetValue(item);
+            Dictionary<GridEXColumn, object> values;
+            object v;
+            return unbound.TryGetValue(item, out values) && values.TryGetValue(column, out v) ? v : null;
+        }
+
+        internal void WriteValue(GridEXRow row, GridEXColumn column, object value)
+        {
+            PropertyDescriptor pd = Property(column);
+            if (pd != null && !pd.IsReadOnly)
+            {
+                if (value != null && value != DBNull.Value && !pd.PropertyType.IsInstanceOfType(value))
+                {
+                    Type t = Nullable.GetUnderlyingType(pd.PropertyType) ?? pd.PropertyType;
+                    try { value = t.IsEnum ? Enum.ToObject(t, value) : Convert.ChangeType(value, t); } catch (Exception) { }
+                }
+                if (value == null && pd.PropertyType.IsValueType && Nullable.GetUnderlyingType(pd.PropertyType) == null && row.DataRow is System.Data.DataRowView) value = DBNull.Value;
+                pd.SetValue(row.DataRow, value);
+            }
+            else
+            {
+                Dictionary<GridEXColumn, object> values;
+                if (!unbound.TryGetValue(row.DataRow, out values)) unbound[row.DataRow] = values = new Dictionary<GridEXColumn, object>();
+                values[column] = value;
+            }
+            if (!filling) RefreshRow(row);
+        }
+
+        /// <summary>Re-reads the bound list, applying the filter and sort keys, and raises LoadingRow for each row.</summary>
+        public void Refetch()
+        {
+            GridEXRow current = GetRow();
+            object currentItem = current == null ? null : current.DataRow;
+            if (list is ArrayList && !(dataSource is IList) || properties == null || properties.Count == 0)
+            {
+                IBindingList bl = list as IBindingList;
+                if (bl != null) bl.ListChanged -= List_ListChanged;
+                ReadList();
+                bl = list as IBindingList;
+                if (bl != null) bl.ListChanged += List_ListChanged;
+            }
+            if (!RootTable.UserColumns && !SameMembers()) ReadStructure();
+            filling = true;
+            try
+            {
+                rows.Clear();
+                List<object> items = new List<object>();
+                if (list != null)
+                    foreach (object o in list)
+                        if (RootTable.FilterCondition == null || RootTable.FilterCondition.Evaluate(this, o)) items.Add(o);
+                if (RootTable.SortKeys.Count > 0)
+                {
+                    Comparer<object> byKeys = Comparer<object>.Create((a, b) =>
+                    {
+                        foreach (GridEXSortKey k in RootTable.SortKeys)
+                        {
+                            int c = GridEXFilterCondition.CompareValues(ReadValue(a, k.Column), ReadValue(b, k.Column));
+                            if (c != 0) return k.SortOrder == SortOrder.Descending ? -c : c;
+                        }
+                        return 0;
+                    });
+                    items = System.Linq.Enumerable.ToList(System.Linq.Enumerable.OrderBy(items, x => x, byKeys));
+                }
+                for (int i = 0; i < items.Count; i++) rows.Add(new GridEXRow(this, items[i], i));
+                BuildView();
+                int columns = RootTable.Columns.Count;
+                foreach (GridEXRow r in rows)
+                {
+                    LoadingRow?.Invoke(this, new RowLoadEventArgs(r));
+                    FormattingRow?.Invoke(this, new RowLoadEventArgs(r));
+                    if (RootTable.Columns.Count == columns) RefreshRow(r);
+                }
+                if (RootTable.Columns.Count != columns) BuildView();
+                int again = currentItem == null ? -1 : rows.FindIndex(r => r.DataRow == currentItem);
+                MoveToPosition(again >= 0 ? again : (rows.Count > 0 ? 0 : -1));
+            }
+            finally { filling = false; }
+            if (rows.Count != lastRowCount) { lastRowCount = rows.Count; RowCountChanged?.Invoke(this, EventArgs.Empty); }
+        }
+
+        private void BuildView()
+        {
+            View.Rows.Clear();
+            View.Columns.Clear();
+            foreach (GridEXColumn c in RootTable.Columns)
+            {
+                DataGridViewTextBoxColumn vc = new DataGridViewTextBoxColumn();
+                vc.HeaderText = c.Caption;
+                vc.Visible = c.Visible;
+                vc.Width = c.Width;
+                vc.SortMode = DataGridViewColumnSortMode.Programmatic;
+                vc.Tag = c;
+                vc.ReadOnly = Property(c) == null ? false : Property(c).IsReadOnly;
+                View.Columns.Add(vc);
+            }
+            View.ColumnHeadersVisible = columnHeaders != InheritableBoolean.False;
+            View.AutoSizeColumnsMode = columnAutoResize ? DataGridViewAutoSizeColumnsMode.Fill : DataGridViewAutoSizeColumnsMode.None;
+            View.ReadOnly = allowEdit == InheritableBoolean.False;
+            foreach (GridEXSortKey k in RootTable.SortKeys)
+            {
+                int i = RootTable.Columns.IndexOf(k.Column);
+                if (i >= 0) View.Columns[i].HeaderCell.SortGlyphDirection = k.SortOrder == SortOrder.Descending ? System.Windows.Forms.SortOrder.Descending : System.Windows.Forms.SortOrder.Ascending;
+            }
+            if (View.Columns.Count == 0) return;
+            foreach (GridEXRow r in rows) View.Rows.Add(Values(r));
+            foreach (GridEXRow r in rows) PaintRow(r);
+        }
+
+        private object[] Values(GridEXRow r)
+        {
+            object[] values = new object[RootTable.Columns.Count];
+            for (int i = 0; i < values.Length; i++) values[i] = Display(ReadValue(r.DataRow, RootTable.Columns[i]));
+            return values;
+        }
+
+        private static object Display(object v) { return v == null || v == DBNull.Value ? "" : v; }
+
+        internal void RefreshRow(GridEXRow r)
+        {
+            if (r.Position < 0 || r.Position >= View.Rows.Count || View.Columns.Count != RootTable.Columns.Count) return;
+            object[] values = Values(r);
+            bool was = filling;
+            filling = true;
+            try { for (int i = 0; i < values.Length; i++) View.Rows[r.Position].Cells[i].Value = values[i]; }
+            finally { filling = was; }
+            PaintRow(r);
+        }
+
+        private void RefreshItem(object item)
+        {
+            GridEXRow r = rows.Find(x => x.DataRow == item);
+            if (r != null) RefreshRow(r);
+        }
+
+        /// <summary>Applies the table's format conditions and the row's own style to its cells.</summary>
+        private void PaintRow(GridEXRow r)
+        {
+            if (r.Position >= View.Rows.Count) return;
+            DataGridViewCellStyle style = View.Rows[r.Position].DefaultCellStyle;
+            Janus.Windows.Common.FormatStyleBase applied = r.RowStyle;
+            foreach (GridEXFormatCondition fc in RootTable.FormatConditions)
+                if (fc.Column != null && GridEXFilterCondition.Compare(ReadValue(r.DataRow, fc.Column), fc.ConditionOperator, fc.Value1))
+                    applied = fc.FormatStyle;
+            if (applied == null) return;
+            if (!applied.ForeColor.IsEmpty) style.ForeColor = applied.ForeColor;
+            if (!applied.BackColor.IsEmpty) style.BackColor = applied.BackColor;
+            Font f = applied.ApplyTo(Font);
+            if (f != null && f != Font) style.Font = f;
+        }
+        #endregion
+
+        #region Columns, sorting, filtering
+        public GridEXTable RootTable { get; private set; }
+        public GridEXTableCollection Tables { get; private set; }
+
+        /// <summary>Shows changed columns or conditions without re-reading the list.</summary>
+        internal void OnStructureChanged()
+        {
+            if (filling) return;
+            GridEXRow current = GetRow();
+            filling = true;
+            try { BuildView(); }
+            finally { filling = false; }
+            if (current != null) MoveToPosition(current.Position);
+        }
+
+        internal void OnSortKeysChanged()
+        {
+            Refetch();
+            SortKeysChanged?.Invoke(this, EventArgs.Empty);
+        }
+
+        internal void OnFilterChanged()
+        {
+            Refetch();
+            FilterApplied?.Invoke(this, EventArgs.Empty);
+        }
+
+        public void RemoveFilters() { RootTable.FilterCondition = null; }
+
+        private void View_ColumnHeaderMouseClick(object sender, DataGridViewCellMouseEventArgs e)
+        {
+            GridEXColumn c = View.Columns[e.ColumnIndex].Tag as GridEXColumn;
+            if (c == null) return;
+            ColumnHeaderClick?.Invoke(this, new ColumnActionEventArgs(c));
+            SortOrder order = SortOrder.Ascending;
+            if (RootTable.SortKeys.Count > 0 && RootTable.SortKeys[0].Column == c && RootTable.SortKeys[0].SortOrder == SortOrder.Ascending)
+                order = SortOrder.Descending;
+            RootTable.SortKeys.SetSilently(new GridEXSortKey(c, order));
+            OnSortKeysChanged();
+        }
+
+        /// <summary>
+        /// Cells are edited when AllowEdit is True, or when it is left at Default and the code handles
+        /// cell edits (the layouts that set it per grid don't ship).
+        /// </summary>
+        private void View_CellBeginEdit(object sender, DataGridViewCellCancelEventArgs e)
+        {
+            if (allowEdit == InheritableBoolean.False
+                || (allowEdit == InheritableBoolean.Default && EditingCell == null && CellEdited == null))
+            {
+                e.Cancel = true;
+                return;
+            }
+            GridEXColumn c = View.Columns[e.ColumnIndex].Tag as GridEXColumn;
+            EditingCellEventArgs args = new EditingCellEventArgs(c, ReadValue(rows[e.RowIndex].DataRow, c));
+            EditingCell?.Invoke(this, args);
+            e.Cancel = args.Cancel;
+        }
+
+        private void View_CellEndEdit(object sender, DataGridViewCellEventArgs e)
+        {
+            if (filling || e.RowIndex < 0 || e.RowIndex >= rows.Count) return;
+            GridEXColumn c = View.Columns[e.ColumnIndex].Tag as GridEXColumn;
+            object v = View.Rows[e.RowIndex].Cells[e.ColumnIndex].Value;
+            if (v is string && ((string)v).Length == 0) v = null;
+            WriteValue(rows[e.RowIndex], c, v);
+            CellEdited?.Invoke(this, new ColumnActionEventArgs(c));
+        }
+        #endregion
+
+        #region Rows and navigation
+        public int RowCount { get { return rows.Count; } }
+
+        /// <summary>The current row, or Nothing when the grid has none.</summary>
+        public GridEXRow GetRow()
+        {
+            int p = Row;
+            return p >= 0 && p < rows.Count ? rows[p] : null;
+        }
+
+        public GridEXRow GetRow(int position) { return position >= 0 && position < rows.Count ? rows[position] : null; }
+        public GridEXRow[] GetRows() { return rows.ToArray(); }
+
+        /// <summary>The current row's position; setting it moves the current row.</summary>
+        public int Row
+        {
+            get { return View.CurrentCell == null ? -1 : View.CurrentCell.RowIndex; }
+            set { MoveTo(value); }
+        }
+
+        /// <summary>The current column's index.</summary>
+        public int Col
+        {
+            get { return View.CurrentCell == null ? -1 : View.CurrentCell.ColumnIndex; }
+            set
+            {
+                int r = Math.Max(Row, 0);
+                if (r < View.Rows.Count && value >= 0 && value < View.Columns.Count && View.Columns[value].Visible)
+                    View.CurrentCell = View.Rows[r].Cells[value];
+            }
+        }
+
+        public void MoveTo(int position) { MoveToPosition(position); }
+        public void MoveTo(GridEXRow row) { if (row != null) MoveToPosition(row.Position); }
+        public void MoveFirst() { MoveToPosition(0); }
+        public void MoveLast() { MoveToPosition(rows.Count - 1); }
+
+        private void MoveToPosition(int position)
+        {
+            if (position < 0 || position >= View.Rows.Count)
+            {
+                if (position < 0) View.CurrentCell = null;
+                return;
+            }
+            int col = View.CurrentCell != null ? View.CurrentCell.ColumnIndex : -1;
+            if (col < 0 || !View.Columns[col].Visible)
+                for (col = 0; col < View.Columns.Count && !View.Columns[col].Visible; col++) { }
+            if (col < View.Columns.Count)
+            {
+                View.CurrentCell = View.Rows[position].Cells[col];
+                View.Rows[position].Selected = true;
+            }
+        }
+
+        public void EnsureVisible() { EnsureVisible(Row); }
+
+        /// <summary>Scrolls so that the row at this position shows.</summary>
+        public void EnsureVisible(int r)
+        {
+            if (r >= 0 && r < View.Rows.Count && !View.Rows[r].Displayed) View.FirstDisplayedScrollingRowIndex = r;
+        }
+
+        /// <summary>
+        /// Moves to the first row after startRow (-1 = from the top; direction 1 forward, -1 back)
+        /// whose value in the column meets the condition. Returns False when none does.
+        /// </summary>
+        public bool Find(GridEXColumn column, ConditionOperator conditionOperator, object value, int startRow, int direction)
+        {
+            int step = direction < 0 ? -1 : 1;
+            int i = startRow < 0 ? (step > 0 ? 0 : rows.Count - 1) : startRow;
+            for (; i >= 0 && i < rows.Count; i += step)
+                if (GridEXFilterCondition.Compare(ReadValue(rows[i].DataRow, column), conditionOperator, value))
+                {
+                    MoveToPosition(i);
+                    return true;
+                }
+            return false;
+        }
+
+        /// <summary>Sets the value of a column in the current row.</summary>
+        public void SetValue(string columnKey, object value) { SetValue(RootTable.Columns[columnKey], value); }
+        public void SetValue(int columnIndex, object value) { SetValue(RootTable.Columns[columnIndex], value); }
+        public void SetValue(GridEXColumn column, object value)
+        {
+            GridEXRow r = GetRow();
+            if (r != null) WriteValue(r, column, value);
+        }
+
+        public object GetValue(string columnKey) { return GetValue(RootTable.Columns[columnKey]); }
+        public object GetValue(int columnIndex) { return GetValue(RootTable.Columns[columnIndex]); }
+        public object GetValue(GridEXColumn column)
+        {
+            GridEXRow r = GetRow();
+            return r == null ? null : ReadValue(r.DataRow, column);
+        }
+
+        public GridEXSelectedItemCollection SelectedItems { get; private set; }
+
+        internal bool IsSelected(int position) { return position >= 0 && position < View.Rows.Count && View.Rows[position].Selected; }
+
+        internal List<int> SelectedPositions()
+        {
+            List<int> l = new List<int>();
+            foreach (DataGridViewRow r in View.SelectedRows) l.Add(r.Index);
+            l.Sort();
+            return l;
+        }
+
+        internal void SelectPosition(int position, bool selected)
+        {
+            if (position >= 0 && position < View.Rows.Count) View.Rows[position].Selected = selected;
+        }
+
+        internal void ClearSelection() { View.ClearSelection(); }
+
+        /// <summary>Groups are shown plain, so there is nothing to collapse or expand.</summary>
+        public void CollapseRecords() { }
+        public void ExpandRecords() { }
+        #endregion
+
+        #region Appearance and behaviour
+        public InheritableBoolean AllowEdit
+        {
+            get { return allowEdit; }
+            set { allowEdit = value; View.ReadOnly = value == InheritableBoolean.False; }
+        }
+
+        public InheritableBoolean ColumnHeaders
+        {
+            get { return columnHeaders; }
+            set { columnHeaders = value; View.ColumnHeadersVisible = value != InheritableBoolean.False; }
+        }
+
+        public bool ColumnAutoResize
+        {
+            get { return columnAutoResize; }
+            set { columnAutoResize = value; View.AutoSizeColumnsMode = value ? DataGridViewAutoSizeColumnsMode.Fill : DataGridViewAutoSizeColumnsMode.None; }
+        }
+
+        public SelectionMode SelectionMode
+        {
+            get { return View.MultiSelect ? SelectionMode.MultipleSelection : SelectionMode.SingleSelection; }
+            set { View.MultiSelect = value == SelectionMode.MultipleSelection; }
+        }
+
+        public GridLines GridLines { get; set; }
+        public string DisplayMember { get; set; }
+        public string ValueMember { get; set; }
+        public string Key { get; set; }
+
+        public GridEXFormatStyle RowFormatStyle { get; } = new GridEXFormatStyle();
+        public GridEXFormatStyle AlternatingRowFormatStyle { get; } = new GridEXFormatStyle();
+        public GridEXFormatStyle HeaderFormatStyle { get; } = new GridEXFormatStyle();
+        public GridEXFormatStyle SelectedFormatStyle { get; } = new GridEXFormatStyle();
+        public GridEXFormatStyle SelectedInactiveFormatStyle { get; } = new GridEXFormatStyle();
+        public GridEXFormatStyle FocusCellFormatStyle { get; } = new GridEXFormatStyle();
+        public Janus.Windows.Common.ControlStyleSettings ControlStyle { get; } = new Janus.Windows.Common.ControlStyleSettings();
+        public GridEXLayoutCollection Layouts { get; } = new GridEXLayoutCollection();
+        public GridEXLayout DesignTimeLayout { get; set; }
+        public VisualStyle VisualStyle { get; set; }
+
+        public void BeginInit() { }
+        public void EndInit() { }
+        #endregion
+    }
+
+    /// <summary>The grid: shows the rows of its DataSource (DataTable, DataView or list of objects).</summary>
+    public class GridEX : GridEXControlBase
+    {
+        private bool alternatingColors;
+
+        public GridEX() { }
+
+        public event DropDownHideEventHandler DropDownHide;
+        protected virtual void OnDropDownHide(DropDownHideEventArgs e) { DropDownHide?.Invoke(this, e); }
+
+        public GridEXDropDownCollection DropDowns { get; } = new GridEXDropDownCollection();
+
+        public bool AlternatingColors
+        {
+            get { return alternatingColors; }
+            set
+            {
+                alternatingColors = value;
+                View.AlternatingRowsDefaultCellStyle.BackColor = value ? Color.FromArgb(240, 240, 240) : Color.Empty;
+            }
+        }
+
+        public InheritableBoolean RowHeaders
+        {
+            get { return View.RowHeadersVisible ? InheritableBoolean.True : InheritableBoolean.False; }
+            set { View.RowHeadersVisible = value == InheritableBoolean.True; }
+        }
+
+        public new BorderStyle BorderStyle { get; set; }
+        public bool GroupByBoxVisible { get; set; }
+        public bool Hierarchical { get; set; }
+        public bool RecordNavigator { get; set; }
+        public bool RepeatHeaders { get; set; }
+        public bool HideColumnsWhenGrouped { get; set; }
+        public bool ExpandableGroups { get; set; }
+        public bool DynamicFiltering { get; set; }
+        public InheritableBoolean TotalRow { get; set; }
+        public InheritableBoolean AllowDelete { get; set; }
+        public InheritableBoolean AllowAddNew { get; set; }
+        public InheritableBoolean TableHeaders { get; set; }
+        public GroupMode GroupMode { get; set; }
+        public GroupRowVisualStyle GroupRowVisualStyle { get; set; }
+        public GroupTotals GroupTotals { get; set; }
+        public HideSelection HideSelection { get; set; }
+        public FilterMode FilterMode { get; set; }
+        public TabKeyBehavior TabKeyBehavior { get; set; }
+        public EnterKeyBehavior EnterKeyBehavior { get; set; }
+        public UpdateMode UpdateMode { get; set; }
+        public FocusStyle FocusStyle { get; set; }
+        public GridLineStyle GridLineStyle { get; set; }
+        public ThemedArea ThemedAreas { get; set; }
+        public Color TreeLineColor { get; set; }
+        public Color FlatBorderColor { get; set; }
+        public int Indent { get; set; }
+        public int GroupIndent { get; set; }
+        public int CardSpacing { get; set; }
+        public int TableSpacing { get; set; }
+        public string FilterRowInfoText { get; set; }
+        public GridEXRow FilterRow { get { return null; } }
+        public Janus.Windows.Common.ControlStyleSettings EditorsControlStyle { get; } = new Janus.Windows.Common.ControlStyleSettings();
+        public Janus.Windows.Common.VisualStyleAreaSettings VisualStyleAreas { get; } = new Janus.Windows.Common.VisualStyleAreaSettings();
+        public GridEXFormatStyle FilterRowFormatStyle { get; } = new GridEXFormatStyle();
+        public GridEXFormatStyle GroupRowFormatStyle { get; } = new GridEXFormatStyle();
+        public GridEXFormatStyle GroupTotalRowFormatStyle { get; } = new GridEXFormatStyle();
+        public GridEXFormatStyle TotalRowFormatStyle { get; } = new GridEXFormatStyle();
+        public GridEXFormatStyle TableHeaderFormatStyle { get; } = new GridEXFormatStyle();
+        public GridEXFormatStyle GroupByBoxInfoFormatStyle { get; } = new GridEXFormatStyle();
+        public GridEXFormatStyle NewRowFormatStyle { get; } = new GridEXFormatStyle();
+    }
+
+    /// <summary>A drop-down list of a multi-column combo or of a grid column.</summary>
+    public class GridEXDropDown : GridEX
+    {
+        public GridEXDropDown() { }
+
+        public GridEXColumnCollection Columns { get { return RootTable.Columns; } }
+        public GridEXSortKeyCollection SortKeys { get { return RootTable.SortKeys; } }
+        public GridEXFormatConditionCollection FormatConditions { get { return RootTable.FormatConditions; } }
+    }
+}

@@ -1,0 +1,499 @@
+// Stand-in for the data model of the commercial Janus.Windows.GridEX grid: tables, columns, rows,
+// cells, sort keys, filter and format conditions, layouts and the event arguments the grid raises.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Drawing;
+
+namespace Janus.Windows.GridEX
+{
+    /// <summary>Colours and font of a part of the grid.</summary>
+    public class GridEXFormatStyle : Janus.Windows.Common.FormatStyleBase
+    {
+        public GridEXFormatStyle() { }
+    }
+
+    /// <summary>A column of a grid table: bound to DataMember of the row objects, or unbound when no such member exists.</summary>
+    public class GridEXColumn
+    {
+        private string caption;
+        private bool visible = true;
+        private int width = 100;
+
+        public GridEXColumn() { }
+        public GridEXColumn(string key) { Key = key; DataMember = key; }
+
+        internal GridEXTable Table { get; set; }
+        internal bool FromData { get; set; }
+        public string Key { get; set; }
+        public string DataMember { get { return dataMember; } set { dataMember = value; Changed(); } }
+        private string dataMember;
+        public ColumnType ColumnType { get; set; }
+        public EditType EditType { get; set; }
+        public GridEXDropDown DropDown { get; set; }
+        public SelectableCells SelectableCells { get; set; }
+        public GridEXFormatStyle CellStyle { get; } = new GridEXFormatStyle();
+        public string Caption { get { return caption ?? Key ?? DataMember; } set { caption = value; Changed(); } }
+        public bool Visible { get { return visible; } set { visible = value; Changed(); } }
+        internal void SetVisible(bool value) { visible = value; }
+        public int Width { get { return width; } set { width = value; Changed(); } }
+        public int Index { get { return Table == null ? -1 : Table.Columns.IndexOf(this); } }
+
+        private void Changed() { if (Table != null) Table.OnStructureChanged(); }
+
+        internal bool Matches(string name)
+        {
+            return string.Equals(Key, name, StringComparison.OrdinalIgnoreCase)
+                || string.Equals(DataMember, name, StringComparison.OrdinalIgnoreCase);
+        }
+    }
+
+    /// <summary>The columns of a table, found by position, key or data member.</summary>
+    public class GridEXColumnCollection : IEnumerable
+    {
+        private readonly List<GridEXColumn> list = new List<GridEXColumn>();
+        private readonly GridEXTable table;
+
+        internal GridEXColumnCollection(GridEXTable table) { this.table = table; }
+
+        public int Count { get { return list.Count; } }
+        /// <summary>The column at this position; layouts don't ship, so a position past the end adds columns up to it.</summary>
+        public GridEXColumn this[int index]
+        {
+            get
+            {
+                while (index >= list.Count) Add();
+                return list[index];
+            }
+        }
+
+        /// <summary>
+        /// The column with this key (or data member). Grid layouts don't ship, so a column the code
+        /// names that the data did not produce is added as an unbound column.
+        /// </summary>
+        public GridEXColumn this[string key]
+        {
+            get
+            {
+                foreach (GridEXColumn c in list) if (string.Equals(c.Key, key, StringComparison.OrdinalIgnoreCase)) return c;
+                foreach (GridEXColumn c in list) if (c.Matches(key)) return c;
+                GridEXColumn added = new GridEXColumn(key) { Table = table };
+                list.Add(added);
+                table.OnStructureChanged();
+                return added;
+            }
+        }
+
+        public GridEXColumn Add() { return Add(new GridEXColumn()); }
+        public GridEXColumn Add(string key) { return Add(new GridEXColumn(key)); }
+        public GridEXColumn Add(string key, ColumnType type)
+        {
+            GridEXColumn c = new GridEXColumn(key);
+            c.ColumnType = type;
+            return Add(c);
+        }
+        public GridEXColumn Add(GridEXColumn column)
+        {
+            column.Table = table;
+            list.Add(column);
+            table.UserColumns = true;
+            table.OnStructureChanged();
+            return column;
+        }
+
+        public bool Contains(string key) { return list.Exists(c => c.Matches(key)); }
+        public int IndexOf(GridEXColumn column) { return list.IndexOf(column); }
+        internal void ClearAll() { list.Clear(); }
+        internal void AddFromData(GridEXColumn column) { column.Table = table; column.FromData = true; list.Add(column); }
+        internal List<string> DataMembers() { return list.FindAll(c => c.FromData).ConvertAll(c => c.DataMember); }
+        public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
+    }
+
+    public class GridEXSortKey
+    {
+        public GridEXSortKey() { }
+        public GridEXSortKey(GridEXColumn column, SortOrder sortOrder) { Column = column; SortOrder = sortOrder; }
+        public GridEXColumn Column { get; set; }
+        public SortOrder SortOrder { get; set; }
+    }
+
+    public class GridEXSortKeyCollection : IEnumerable
+    {
+        private readonly List<GridEXSortKey> list = new List<GridEXSortKey>();
+        private readonly GridEXTable table;
+        internal GridEXSortKeyCollection(GridEXTable table) { this.table = table; }
+
+        public int Count { get { return list.Count; } }
+        public GridEXSortKey this[int index] { get { return list[index]; } }
+        public int Add(GridEXSortKey key) { list.Add(key); table.OnSortChanged(); return list.Count - 1; }
+        public void Clear() { list.Clear(); table.OnSortChanged(); }
+        internal void SetSilently(GridEXSortKey key) { list.Clear(); if (key != null) list.Add(key); }
+        public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
+    }
+
+    /// <summary>A condition on a column's value, used to filter rows.</summary>
+    public class GridEXFilterCondition
+    {
+        public GridEXFilterCondition() { }
+        public GridEXFilterCondition(GridEXColumn column, ConditionOperator conditionOperator, object value1)
+        {
+            Column = column; ConditionOperator = conditionOperator; Value1 = value1;
+        }
+        public GridEXColumn Column { get; set; }
+        public ConditionOperator ConditionOperator { get; set; }
+        public object Value1 { get; set; }
+        public object Value2 { get; set; }
+        public GridEXColumn ValueColumn1 { get; set; }
+
+        /// <summary>Whether a row's value meets the condition (text conditions compare case-insensitively).</summary>
+        internal bool Evaluate(GridEXControlBase grid, object item)
+        {
+            if (Column == null) return true;
+            object v = grid.ReadValue(item, Column);
+            object other = ValueColumn1 != null ? grid.ReadValue(item, ValueColumn1) : Value1;
+            return Compare(v, ConditionOperator, other);
+        }
+
+        internal static bool Compare(object v, ConditionOperator op, object other)
+        {
+            string sv = Convert.ToString(v) ?? "", so = Convert.ToString(other) ?? "";
+            switch (op)
+            {
+                case ConditionOperator.BeginsWith: return sv.StartsWith(so, StringComparison.OrdinalIgnoreCase);
+                case ConditionOperator.Contains: return sv.IndexOf(so, StringComparison.OrdinalIgnoreCase) >= 0;
+                case ConditionOperator.Like:
+                    return Microsoft.VisualBasic.CompilerServices.LikeOperator.LikeString(sv.ToUpperInvariant(), so.ToUpperInvariant().Replace('%', '*'), Microsoft.VisualBasic.CompareMethod.Binary);
+                case ConditionOperator.GreaterThan: return CompareValues(v, other) > 0;
+                default: return CompareValues(v, other) == 0;
+            }
+        }
+
+        internal static int CompareValues(object a, object b)
+        {
+            if (a == DBNull.Value) a = null;
+            if (b == DBNull.Value) b = null;
+            if (a == null || b == null) return a == null ? (b == null ? 0 : -1) : 1;
+            if (a is string || b is string) return string.Compare(Convert.ToString(a), Convert.ToString(b), StringComparison.OrdinalIgnoreCase);
+            try
+            {
+                if (a.GetType() != b.GetType() && a is IConvertible && b is IConvertible && !(a is DateTime))
+                    return Convert.ToDecimal(a).CompareTo(Convert.ToDecimal(b));
+                if (a is IComparable) return ((IComparable)a).CompareTo(b);
+            }
+            catch (Exception) { }
+            return string.Compare(a.ToString(), b.ToString(), StringComparison.OrdinalIgnoreCase);
+        }
+    }
+
+    /// <summary>A format applied to the rows whose column value meets the condition.</summary>
+    public class GridEXFormatCondition
+    {
+        public GridEXFormatCondition() { }
+        public GridEXFormatCondition(GridEXColumn column, ConditionOperator conditionOperator, object value1)
+        {
+            Column = column; ConditionOperator = conditionOperator; Value1 = value1;
+        }
+        public GridEXColumn Column { get; set; }
+        public ConditionOperator ConditionOperator { get; set; }
+        public object Value1 { get; set; }
+        public GridEXFormatStyle FormatStyle { get; } = new GridEXFormatStyle();
+    }
+
+    public class GridEXFormatConditionCollection : IEnumerable
+    {
+        private readonly List<GridEXFormatCondition> list = new List<GridEXFormatCondition>();
+        private readonly GridEXTable table;
+        internal GridEXFormatConditionCollection(GridEXTable table) { this.table = table; }
+        public int Count { get { return list.Count; } }
+        public GridEXFormatCondition this[int index] { get { return list[index]; } }
+        public int Add(GridEXFormatCondition condition) { list.Add(condition); table.OnStructureChanged(); return list.Count - 1; }
+        public void Clear() { list.Clear(); table.OnStructureChanged(); }
+        public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
+    }
+
+    /// <summary>A total shown in group headers (kept; the stand-in shows no groups).</summary>
+    public class GridEXGroupHeaderTotal
+    {
+        public AggregateFunction AggregateFunction { get; set; }
+        public GridEXColumn Column { get; set; }
+        public string Key { get; set; }
+        public GridEXFilterCondition FilterCondition { get; set; }
+        public string TotalPrefix { get; set; }
+        public string TotalSuffix { get; set; }
+    }
+
+    public class GridEXGroupHeaderTotalCollection : CollectionBase
+    {
+        public GridEXGroupHeaderTotal this[int index] { get { return (GridEXGroupHeaderTotal)List[index]; } }
+        public int Add(GridEXGroupHeaderTotal total) { return List.Add(total); }
+    }
+
+    /// <summary>A grouping of the rows by a column.</summary>
+    public class GridEXGroup
+    {
+        public GridEXGroup() { }
+        public GridEXGroup(GridEXColumn column) { Column = column; }
+        public GridEXColumn Column { get; set; }
+        public GridEXGroupHeaderTotalCollection GroupHeaderTotals { get; } = new GridEXGroupHeaderTotalCollection();
+    }
+
+    public class GridEXGroupCollection : CollectionBase
+    {
+        public GridEXGroup this[int index] { get { return (GridEXGroup)List[index]; } }
+        public int Add(GridEXGroup group) { return List.Add(group); }
+    }
+
+    public class GridEXColumnSet
+    {
+        public string Key { get; set; }
+        public int ColumnCount { get; set; }
+    }
+
+    public class GridEXColumnSetCollection : IEnumerable
+    {
+        private readonly List<GridEXColumnSet> list = new List<GridEXColumnSet>();
+        public int Count { get { return list.Count; } }
+        public GridEXColumnSet this[int index] { get { return list[index]; } }
+        /// <summary>The set with this key; layouts don't ship, so a named set is created on first use.</summary>
+        public GridEXColumnSet this[string key]
+        {
+            get
+            {
+                GridEXColumnSet s = list.Find(x => x.Key == key);
+                if (s == null) { s = new GridEXColumnSet { Key = key }; list.Add(s); }
+                return s;
+            }
+        }
+        public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
+    }
+
+    /// <summary>A table of the grid: its columns, sort keys, conditions and child tables.</summary>
+    public class GridEXTable
+    {
+        private GridEXFilterCondition filterCondition;
+
+        internal GridEXTable(GridEXControlBase grid)
+        {
+            Grid = grid;
+            Columns = new GridEXColumnCollection(this);
+            SortKeys = new GridEXSortKeyCollection(this);
+            FormatConditions = new GridEXFormatConditionCollection(this);
+        }
+
+        internal GridEXControlBase Grid { get; private set; }
+        internal bool UserColumns { get; set; }
+        public string Key { get; set; }
+        public string Caption { get; set; }
+        public GridEXColumnCollection Columns { get; private set; }
+        public GridEXSortKeyCollection SortKeys { get; private set; }
+        public GridEXFormatConditionCollection FormatConditions { get; private set; }
+        public GridEXGroupHeaderTotalCollection GroupHeaderTotals { get; } = new GridEXGroupHeaderTotalCollection();
+        public GridEXGroupCollection Groups { get; } = new GridEXGroupCollection();
+        public GridEXColumnSetCollection ColumnSets { get; } = new GridEXColumnSetCollection();
+        public GridEXTableCollection ChildTables { get { return childTables ?? (childTables = new GridEXTableCollection(Grid)); } }
+        private GridEXTableCollection childTables;
+
+        public GridEXFilterCondition FilterCondition
+        {
+            get { return filterCondition; }
+            set { filterCondition = value; if (Grid != null) Grid.OnFilterChanged(); }
+        }
+
+        internal void OnStructureChanged() { if (Grid != null && Grid.RootTable == this) Grid.OnStructureChanged(); }
+        internal void OnSortChanged() { if (Grid != null && Grid.RootTable == this) Grid.OnSortKeysChanged(); }
+    }
+
+    /// <summary>Tables found by position or key. Child tables come from layouts that don't ship, so they are created on first use.</summary>
+    public class GridEXTableCollection : IEnumerable
+    {
+        private readonly List<GridEXTable> list = new List<GridEXTable>();
+        private readonly GridEXControlBase grid;
+
+        internal GridEXTableCollection(GridEXControlBase grid) { this.grid = grid; }
+        internal GridEXTableCollection(GridEXControlBase grid, GridEXTable root) { this.grid = grid; list.Add(root); }
+
+        public int Count { get { return list.Count; } }
+        public GridEXTable this[int index]
+        {
+            get
+            {
+                while (index >= list.Count) list.Add(new GridEXTable(grid));
+                return list[index];
+            }
+        }
+        public GridEXTable this[string key]
+        {
+            get
+            {
+                GridEXTable t = list.Find(x => string.Equals(x.Key, key, StringComparison.OrdinalIgnoreCase));
+                if (t == null && list.Count > 0 && list[0] == grid.RootTable && (grid.RootTable.Key == null || key == null)) return list[0];
+                if (t == null) { t = new GridEXTable(grid) { Key = key }; list.Add(t); }
+                return t;
+            }
+        }
+        public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
+    }
+
+    /// <summary>A saved grid layout. The layout strings live in .resx files that don't ship; the grid shows its data's columns.</summary>
+    public class GridEXLayout
+    {
+        public GridEXLayout() { }
+        public string LayoutString { get; set; }
+        public bool IsCurrentLayout { get; set; }
+        public string Key { get; set; }
+    }
+
+    public class GridEXLayoutCollection : IEnumerable
+    {
+        private readonly List<GridEXLayout> list = new List<GridEXLayout>();
+        public int Count { get { return list.Count; } }
+        public GridEXLayout this[int index] { get { return list[index]; } }
+        public GridEXLayout this[string key] { get { return list.Find(x => x.Key == key); } }
+        public void Add(GridEXLayout layout) { list.Add(layout); }
+        public void AddRange(GridEXLayout[] layouts) { list.AddRange(layouts); }
+        public void Clear() { list.Clear(); }
+        public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
+    }
+
+    /// <summary>A cell of a row: reads and writes the column's member of the row object.</summary>
+    public class GridEXCell
+    {
+        private readonly GridEXRow row;
+        internal GridEXCell(GridEXRow row, GridEXColumn column) { this.row = row; Column = column; }
+
+        public GridEXColumn Column { get; private set; }
+        public GridEXFormatStyle FormatStyle { get; set; }
+        public object Value
+        {
+            get { return row.Grid.ReadValue(row.DataRow, Column); }
+            set { row.Grid.WriteValue(row, Column, value); }
+        }
+        public string Text { get { return Convert.ToString(Value) ?? ""; } }
+    }
+
+    public class GridEXCellCollection
+    {
+        private readonly GridEXRow row;
+        internal GridEXCellCollection(GridEXRow row) { this.row = row; }
+        public int Count { get { return row.Grid.RootTable.Columns.Count; } }
+        public GridEXCell this[int index] { get { return new GridEXCell(row, row.Grid.RootTable.Columns[index]); } }
+        public GridEXCell this[string key] { get { return new GridEXCell(row, row.Grid.RootTable.Columns[key]); } }
+        public GridEXCell this[GridEXColumn column] { get { return new GridEXCell(row, column); } }
+    }
+
+    /// <summary>A row of the grid; DataRow is the bound list item (a DataRowView for tables).</summary>
+    public class GridEXRow
+    {
+        internal GridEXRow(GridEXControlBase grid, object item, int position)
+        {
+            Grid = grid; DataRow = item; Position = position;
+            Cells = new GridEXCellCollection(this);
+        }
+
+        internal GridEXControlBase Grid { get; private set; }
+        public object DataRow { get; private set; }
+        public int Position { get; internal set; }
+        public int RowIndex { get { return Position; } }
+        public RowType RowType { get { return RowType.Record; } }
+        public GridEXRow Parent { get { return null; } }
+        public bool Expanded { get; set; }
+        public bool Selected { get { return Grid.IsSelected(Position); } }
+        public GridEXCellCollection Cells { get; private set; }
+        public GridEXFormatStyle RowStyle { get; set; }
+        public GridEXRow[] GetChildRecords() { return new GridEXRow[0]; }
+
+        public void BeginEdit() { IEditableObject e = DataRow as IEditableObject; if (e != null) e.BeginEdit(); }
+        public void EndEdit() { IEditableObject e = DataRow as IEditableObject; if (e != null) e.EndEdit(); Grid.RefreshRow(this); }
+    }
+
+    public class GridEXSelectedItem
+    {
+        private readonly GridEXControlBase grid;
+        internal GridEXSelectedItem(GridEXControlBase grid, int position) { this.grid = grid; Position = position; }
+        public int Position { get; private set; }
+        public RowType RowType { get { return RowType.Record; } }
+        public GridEXRow GetRow() { return grid.GetRow(Position); }
+    }
+
+    /// <summary>The selected rows; adding a position selects that row.</summary>
+    public class GridEXSelectedItemCollection : IEnumerable
+    {
+        private readonly GridEXControlBase grid;
+        internal GridEXSelectedItemCollection(GridEXControlBase grid) { this.grid = grid; }
+        public int Count { get { return grid.SelectedPositions().Count; } }
+        public GridEXSelectedItem this[int index] { get { return new GridEXSelectedItem(grid, grid.SelectedPositions()[index]); } }
+        public void Add(int position) { grid.SelectPosition(position, true); }
+        public void Clear() { grid.ClearSelection(); }
+        public IEnumerator GetEnumerator()
+        {
+            foreach (int p in grid.SelectedPositions()) yield return new GridEXSelectedItem(grid, p);
+        }
+    }
+
+    public class GridEXDropDownCollection : IEnumerable
+    {
+        private readonly List<GridEXDropDown> list = new List<GridEXDropDown>();
+        public int Count { get { return list.Count; } }
+        /// <summary>The drop-down at this position; the layouts that define them don't ship, so they are created on first use.</summary>
+        public GridEXDropDown this[int index]
+        {
+            get { while (index >= list.Count) list.Add(new GridEXDropDown()); return list[index]; }
+        }
+        public GridEXDropDown this[string key]
+        {
+            get
+            {
+                GridEXDropDown d = list.Find(x => x.Key == key);
+                if (d == null) { d = new GridEXDropDown { Key = key }; list.Add(d); }
+                return d;
+            }
+        }
+        public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
+    }
+
+    public class RowActionEventArgs : EventArgs
+    {
+        public RowActionEventArgs(GridEXRow row) { Row = row; }
+        public GridEXRow Row { get; private set; }
+    }
+
+    public class RowLoadEventArgs : EventArgs
+    {
+        public RowLoadEventArgs(GridEXRow row) { Row = row; }
+        public GridEXRow Row { get; private set; }
+    }
+
+    public class ColumnActionEventArgs : EventArgs
+    {
+        public ColumnActionEventArgs(GridEXColumn column) { Column = column; }
+        public GridEXColumn Column { get; private set; }
+    }
+
+    public class EditingCellEventArgs : CancelEventArgs
+    {
+        public EditingCellEventArgs(GridEXColumn column, object value) { Column = column; Value = value; }
+        public GridEXColumn Column { get; private set; }
+        public object Value { get; set; }
+    }
+
+    public class DropDownHideEventArgs : EventArgs
+    {
+        public DropDownHideEventArgs(GridEXColumn column, bool valueSelected) { Column = column; ValueSelected = valueSelected; }
+        public GridEXColumn Column { get; private set; }
+        public bool ValueSelected { get; private set; }
+    }
+
+    public class ComboDropDownHideEventArgs : EventArgs
+    {
+        public ComboDropDownHideEventArgs(bool valueSelected) { ValueSelected = valueSelected; }
+        public bool ValueSelected { get; private set; }
+    }
+
+    public delegate void RowActionEventHandler(object sender, RowActionEventArgs e);
+    public delegate void RowLoadEventHandler(object sender, RowLoadEventArgs e);
+    public delegate void ColumnActionEventHandler(object sender, ColumnActionEventArgs e);
+    public delegate void EditingCellEventHandler(object sender, EditingCellEventArgs e);
+    public delegate void DropDownHideEventHandler(object sender, DropDownHideEventArgs e);
+    public delegate void ComboDropDownHideEventHandler(object sender, ComboDropDownHideEventArgs e);
+}

@@ -1,0 +1,265 @@
+// Stand-in for Janus.Windows.GridEX.EditControls.MultiColumnCombo (commercial Janus suite): a text
+// box with a drop-down grid (DropDownList) listing its DataSource; the chosen row gives Value
+// (the ValueMember), SelectedItem (the row object) and Text (the DisplayMember).
+using System;
+using System.ComponentModel;
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace Janus.Windows.GridEX.EditControls
+{
+    public class MultiColumnCombo : EditBase
+    {
+        private readonly GridEXDropDown dropDown = new GridEXDropDown();
+        private readonly Button arrow = new Button();
+        private Form popup;
+        private int selectedIndex = -1;
+        private object lastValue;
+        private bool settingText;
+
+        public MultiColumnCombo()
+        {
+            arrow.Dock = DockStyle.Right;
+            arrow.Width = 18;
+            arrow.Text = "v";
+            arrow.TabStop = false;
+            arrow.Click += (s, e) => { DroppedDown = !DroppedDown; Box.Focus(); };
+            Controls.Add(arrow);
+            dropDown.Dock = DockStyle.Fill;
+            dropDown.ColumnAutoResize = true;
+            dropDown.AllowEdit = InheritableBoolean.False;
+            dropDown.View.CellClick += (s, e) => { if (e.RowIndex >= 0) CloseDropDown(true); };
+            dropDown.View.KeyDown += (s, e) =>
+            {
+                if (e.KeyCode == Keys.Enter) { CloseDropDown(true); e.Handled = true; }
+                else if (e.KeyCode == Keys.Escape) { CloseDropDown(false); e.Handled = true; }
+            };
+            Box.KeyDown += Box_KeyDown;
+        }
+
+        public event EventHandler ValueChanged;
+        public event EventHandler DropDown;
+        public event ComboDropDownHideEventHandler DropDownHide;
+
+        /// <summary>The grid listing the rows; its current row is the highlighted one.</summary>
+        public GridEXDropDown DropDownList { get { return dropDown; } }
+
+        public object DataSource
+        {
+            get { return dropDown.DataSource; }
+            set
+            {
+                object keep = Value;
+                dropDown.SetDataBinding(value, "");
+                dropDown.ShowOnlyDisplayColumn(DisplayMember);
+                selectedIndex = -1;
+                if (keep != null) Value = keep;
+                else { dropDown.MoveTo(-1); ShowSelection(); }
+            }
+        }
+
+        public string DisplayMember
+        {
+            get { return dropDown.DisplayMember ?? ""; }
+            set { dropDown.DisplayMember = value; dropDown.ShowOnlyDisplayColumn(value); ShowSelection(); }
+        }
+
+        public string ValueMember
+        {
+            get { return dropDown.ValueMember ?? ""; }
+            set { dropDown.ValueMember = value; }
+        }
+
+        public GridEXLayout DesignTimeLayout { get; set; }
+        public bool SelectInDataSource { get; set; }
+
+        /// <summary>Position of the chosen row in the list, -1 for none.</summary>
+        public int SelectedIndex
+        {
+            get { return selectedIndex; }
+            set
+            {
+                if (value < -1 || value >= dropDown.RowCount) value = -1;
+                selectedIndex = value;
+                dropDown.MoveTo(value);
+                ShowSelection();
+                CheckValueChanged();
+            }
+        }
+
+        /// <summary>The chosen row object (a DataRowView for tables), Nothing for none.</summary>
+        public object SelectedItem
+        {
+            get { GridEXRow r = dropDown.GetRow(selectedIndex); return r == null ? null : r.DataRow; }
+            set { SelectedIndex = IndexOf(r => Equals(r.DataRow, value)); }
+        }
+
+        /// <summary>The chosen row's ValueMember (the row itself without one); setting it chooses the row with that value.</summary>
+        public object Value
+        {
+            get
+            {
+                GridEXRow r = dropDown.GetRow(selectedIndex);
+                return r == null ? null : ValueOf(r);
+            }
+            set
+            {
+                int i = value == null || value == DBNull.Value ? -1 : IndexOf(r => SameValue(ValueOf(r), value));
+                SelectedIndex = i;
+            }
+        }
+
+        /// <summary>True when the typed text names no row of the list.</summary>
+        public bool NotInList
+        {
+            get { return Text.Length > 0 && IndexOf(r => string.Equals(DisplayOf(r), Text, StringComparison.CurrentCultureIgnoreCase)) < 0; }
+        }
+
+        public bool DroppedDown
+        {
+            get { return popup != null && popup.Visible; }
+            set { if (value) OpenDropDown(); else CloseDropDown(false); }
+        }
+
+        private object ValueOf(GridEXRow r)
+        {
+            return string.IsNullOrEmpty(ValueMember) ? r.DataRow : dropDown.ReadValue(r.DataRow, dropDown.RootTable.Columns[ValueMember]);
+        }
+
+        private string DisplayOf(GridEXRow r)
+        {
+            object v = string.IsNullOrEmpty(DisplayMember) ? r.DataRow : dropDown.ReadValue(r.DataRow, dropDown.RootTable.Columns[DisplayMember]);
+            return v == null || v == DBNull.Value ? "" : v.ToString();
+        }
+
+        private static bool SameValue(object a, object b)
+        {
+            if (Equals(a, b)) return true;
+            if (a == null || b == null || a == DBNull.Value || b == DBNull.Value) return false;
+            return GridEXFilterCondition.CompareValues(a, b) == 0 && a.ToString() == b.ToString();
+        }
+
+        private int IndexOf(Predicate<GridEXRow> match)
+        {
+            GridEXRow[] rows = dropDown.GetRows();
+            for (int i = 0; i < rows.Length; i++) if (match(rows[i])) return i;
+            return -1;
+        }
+
+        private void ShowSelection()
+        {
+            GridEXRow r = dropDown.GetRow(selectedIndex);
+            settingText = true;
+            try { Box.Text = r == null ? "" : DisplayOf(r); }
+            finally { settingText = false; }
+        }
+
+        private void CheckValueChanged()
+        {
+            object v = Value;
+            if (Equals(v, lastValue)) return;
+            lastValue = v;
+            OnValueChanged(EventArgs.Empty);
+        }
+
+        protected virtual void OnValueChanged(EventArgs e) { ValueChanged?.Invoke(this, e); }
+
+        /// <summary>Typing chooses the row whose display text matches, or none.</summary>
+        protected override void OnTextChanged(EventArgs e)
+        {
+            if (!settingText)
+            {
+                int i = IndexOf(r => string.Equals(DisplayOf(r), Box.Text, StringComparison.CurrentCultureIgnoreCase));
+                selectedIndex = i;
+                if (i >= 0) dropDown.MoveTo(i);
+                CheckValueChanged();
+            }
+            base.OnTextChanged(e);
+        }
+
+        private void Box_KeyDown(object sender, KeyEventArgs e)
+        {
+            if (ReadOnly) return;
+            if (e.KeyCode == Keys.Down || e.KeyCode == Keys.Up)
+            {
+                if (!DroppedDown) { DroppedDown = true; e.Handled = true; return; }
+                int r = Math.Max(0, Math.Min(dropDown.RowCount - 1, dropDown.Row + (e.KeyCode == Keys.Down ? 1 : -1)));
+                dropDown.MoveTo(r);
+                e.Handled = true;
+            }
+            else if (e.KeyCode == Keys.Enter && DroppedDown) { CloseDropDown(true); e.Handled = true; }
+            else if (e.KeyCode == Keys.Escape && DroppedDown) { CloseDropDown(false); e.Handled = true; }
+            else if (e.KeyCode == Keys.F4) { DroppedDown = !DroppedDown; e.Handled = true; }
+        }
+
+        /// <summary>
+        /// While the list is open, focus moving into the list is not a loss of focus (the list belongs
+        /// to the combo); the check waits until the focus has landed.
+        /// </summary>
+        protected override void OnLostFocus(EventArgs e)
+        {
+            if (DroppedDown && IsHandleCreated)
+            {
+                BeginInvoke((MethodInvoker)delegate
+                {
+                    if (DroppedDown && (popup.ContainsFocus || ContainsFocus)) return;
+                    base.OnLostFocus(e);
+                    CloseDropDown(false);
+                });
+                return;
+            }
+            base.OnLostFocus(e);
+        }
+
+        private void OpenDropDown()
+        {
+            if (DroppedDown || ReadOnly || !Enabled) return;
+            if (popup == null)
+            {
+                popup = new DropDownForm();
+                popup.Controls.Add(dropDown);
+                popup.Deactivate += (s, e) => { if (!ContainsFocus) CloseDropDown(false); };
+            }
+            OnDropDown(EventArgs.Empty);
+            if (selectedIndex >= 0) dropDown.MoveTo(selectedIndex);
+            Point p = PointToScreen(new Point(0, Height));
+            popup.Bounds = new Rectangle(p, new Size(Math.Max(Width, 200), Math.Min(200, 24 + 22 * Math.Max(1, dropDown.RowCount))));
+            Form owner = FindForm();
+            if (owner != null && popup.Owner == null) popup.Owner = owner;
+            popup.Show();
+        }
+
+        /// <summary>Closes the list; with commit the highlighted row becomes the chosen one.</summary>
+        private void CloseDropDown(bool commit)
+        {
+            if (!DroppedDown) return;
+            popup.Hide();
+            bool chosen = commit && dropDown.GetRow() != null;
+            if (chosen) SelectedIndex = dropDown.GetRow().RowIndex;
+            OnDropDownHide(new ComboDropDownHideEventArgs(chosen));
+            if (CanFocus) Box.Focus();
+        }
+
+        protected virtual void OnDropDown(EventArgs e) { DropDown?.Invoke(this, e); }
+        protected virtual void OnDropDownHide(ComboDropDownHideEventArgs e) { DropDownHide?.Invoke(this, e); }
+
+        protected override void Dispose(bool disposing)
+        {
+            if (disposing && popup != null) { popup.Dispose(); popup = null; }
+            base.Dispose(disposing);
+        }
+
+        /// <summary>A borderless window that shows the list without taking the focus from the combo.</summary>
+        private sealed class DropDownForm : Form
+        {
+            public DropDownForm()
+            {
+                FormBorderStyle = FormBorderStyle.None;
+                ShowInTaskbar = false;
+                StartPosition = FormStartPosition.Manual;
+                TopMost = true;
+            }
+            protected override bool ShowWithoutActivation { get { return true; } }
+        }
+    }
+}

@@ -1,0 +1,146 @@
+// Stand-in for Janus.Windows.UI.Tab.UITab / UITabPage (commercial Janus suite): a TabControl whose
+// pages can be hidden (TabVisible) and which raises SelectedTabChanged with the page.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Windows.Forms;
+
+namespace Janus.Windows.UI.Tab
+{
+    public class TabEventArgs : EventArgs
+    {
+        public TabEventArgs(UITabPage page) { Page = page; }
+        public UITabPage Page { get; private set; }
+    }
+
+    public delegate void TabEventHandler(object sender, TabEventArgs e);
+
+    public class UITab : TabControl, ISupportInitialize
+    {
+        private bool showTabs = true;
+
+        public UITab() { TabPages = new UITabPageCollection(this); }
+
+        public event TabEventHandler SelectedTabChanged;
+
+        /// <summary>All pages, shown or hidden.</summary>
+        public new UITabPageCollection TabPages { get; private set; }
+
+        public new UITabPage SelectedTab
+        {
+            get { return base.SelectedTab as UITabPage; }
+            set { if (value != null && base.TabPages.Contains(value)) base.SelectedTab = value; }
+        }
+
+        public bool ShowTabs
+        {
+            get { return showTabs; }
+            set { showTabs = value; Appearance = TabAppearance.Normal; ItemSize = value ? new System.Drawing.Size(0, 18) : new System.Drawing.Size(0, 1); SizeMode = value ? TabSizeMode.Normal : TabSizeMode.Fixed; }
+        }
+
+        /// <summary>Space around the pages' content (applied to each page).</summary>
+        public new Padding Padding
+        {
+            get { return padding; }
+            set { padding = value; foreach (UITabPage p in TabPages) p.Padding = value; }
+        }
+        private Padding padding;
+
+        public TabVisualStyle VisualStyle { get; set; }
+        public TabDisplay TabDisplay { get; set; }
+        public TabStripAlignment TabStripAlignment { get; set; }
+        public bool UseThemes { get; set; }
+        public FormatStyle PanelFormatStyle { get; } = new FormatStyle();
+
+        protected override void OnSelectedIndexChanged(EventArgs e)
+        {
+            base.OnSelectedIndexChanged(e);
+            UITabPage p = SelectedTab;
+            if (p != null) SelectedTabChanged?.Invoke(this, new TabEventArgs(p));
+        }
+
+        protected override void OnControlAdded(ControlEventArgs e)
+        {
+            base.OnControlAdded(e);
+            UITabPage p = e.Control as UITabPage;
+            if (p != null && !TabPages.Contains(p)) TabPages.AddInternal(p);
+        }
+
+        /// <summary>Shows or hides a page's tab, keeping the pages' order.</summary>
+        internal void ShowPage(UITabPage page, bool show)
+        {
+            if (show == base.TabPages.Contains(page)) return;
+            if (!show) { base.TabPages.Remove(page); return; }
+            int at = 0;
+            foreach (UITabPage p in TabPages)
+            {
+                if (p == page) break;
+                if (base.TabPages.Contains(p)) at++;
+            }
+            base.TabPages.Insert(at, page);
+        }
+
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public class UITabPage : TabPage, ISupportInitialize
+    {
+        public void BeginInit() { }
+        public void EndInit() { }
+
+        private bool tabVisible = true;
+
+        public UITabPage() { }
+
+        internal UITab Owner { get; set; }
+        public string Key { get; set; }
+        public Janus.Windows.UI.StateManagement.StateStyleSet StateStyles { get; } = new Janus.Windows.UI.StateManagement.StateStyleSet();
+
+        /// <summary>Position among all the tab's pages.</summary>
+        public int Index { get { return Owner == null ? -1 : Owner.TabPages.IndexOf(this); } }
+
+        public bool TabVisible
+        {
+            get { return tabVisible; }
+            set { tabVisible = value; if (Owner != null) Owner.ShowPage(this, value); }
+        }
+
+        public bool Selected
+        {
+            get { return Owner != null && Owner.SelectedTab == this; }
+            set { if (value && Owner != null) Owner.SelectedTab = this; }
+        }
+    }
+
+    public class UITabPageCollection : IEnumerable
+    {
+        private readonly List<UITabPage> list = new List<UITabPage>();
+        private readonly UITab tab;
+        internal UITabPageCollection(UITab tab) { this.tab = tab; }
+
+        public int Count { get { return list.Count; } }
+        public UITabPage this[int index] { get { return list[index]; } }
+        public UITabPage this[string key] { get { return list.Find(p => p.Key == key || p.Name == key); } }
+
+        public void Add(UITabPage page)
+        {
+            if (!list.Contains(page)) AddInternal(page);
+            if (page.TabVisible && !tab.Controls.Contains(page)) tab.ShowPage(page, true);
+        }
+
+        internal void AddInternal(UITabPage page)
+        {
+            list.Add(page);
+            page.Owner = tab;
+            if (!page.TabVisible) tab.ShowPage(page, false);
+        }
+
+        public void AddRange(UITabPage[] pages) { foreach (UITabPage p in pages) Add(p); }
+        public bool Contains(UITabPage page) { return list.Contains(page); }
+        public int IndexOf(UITabPage page) { return list.IndexOf(page); }
+        public void Remove(UITabPage page) { list.Remove(page); tab.ShowPage(page, false); }
+        public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
+    }
+}
