@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class LoginForm
-    Inherits Obtavo.Windows.Forms.TaskForm
+    Inherits Obtavo.Windows.TaskForm
 
     'Form overrides dispose to clean up the component list.
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)

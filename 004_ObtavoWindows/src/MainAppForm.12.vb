@@ -734,12 +734,12 @@ Partial Public Class MainAppForm
     ''' Stops at once, unlike StopProgressBarCallBack, which waits for the worker count to reach
     ''' zero.
     ''' </summary>
-    Public Sub SuspendProgressBar() Implements IProgrssBarIndicator.SuspendProgressBar
+    Public Sub SuspendProgressBar()
 
         Me.RealStopProgressBar()
     End Sub
 
-    Public Sub StopProgressBarCallBack()
+    Public Sub StopProgressBarCallBack() Implements IProgrssBarIndicator.StopProgressBarCallBack
 
         ' Progress stops only when the last worker finishes; earlier callers return and leave
         ' the bar running.
@@ -753,7 +753,7 @@ Partial Public Class MainAppForm
         Me.Invoke(hKitchen)
     End Sub
 
-    Public Sub RealStopProgressBar() Implements IProgrssBarIndicator.StopProgressBar
+    Public Sub RealStopProgressBar()
 
         Me.MainStatusBar.Panels.Item(STATUS_Ready).Visible = True
         Me.MainStatusBar.Panels.Item(STATUS_ProgressBar).Visible = False

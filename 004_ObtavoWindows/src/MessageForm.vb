@@ -228,6 +228,82 @@ Public Class MessageForm
     End Function
 
     ''' <summary>
+    ''' The same message for callers that leave arguments out: each takes the value most callers
+    ''' pass, and up to two details follow the subtitle. The details are Object so that a call
+    ''' that gives every argument still goes to the method above.
+    ''' </summary>
+    Public Shared Function ShowMessage(ByVal owner As IWin32Window, _
+                                       Optional ByVal msgType As Forms.TaskBroadcaster.MessageType = Forms.TaskBroadcaster.MessageType.Info, _
+                                       Optional ByVal buttons As MessageBoxButtons = MessageBoxButtons.OK, _
+                                       Optional ByVal defaultButton As MessageBoxDefaultButton = MessageBoxDefaultButton.Button1, _
+                                       Optional ByVal cancelButton As MessageBoxDefaultButton = MessageBoxDefaultButton.Button1, _
+                                       Optional ByVal allowSubmit As Boolean = False, _
+                                       Optional ByVal timeout As Integer = 0, _
+                                       Optional ByVal title As String = Nothing, _
+                                       Optional ByVal subtitle As String = Nothing, _
+                                       Optional ByVal detail1 As Object = Nothing, _
+                                       Optional ByVal detail2 As Object = Nothing) As DialogResult
+        Dim details As String() = New Object() {detail1, detail2}.Where(Function(d) d IsNot Nothing).Select(Function(d) CStr(d)).ToArray()
+        Return ShowMessage(owner, msgType, buttons, defaultButton, cancelButton, allowSubmit, timeout, title, subtitle, details)
+    End Function
+
+    ''' <summary>
+    ''' The same message under the names some callers pass by name: content is the subtitle and
+    ''' additionalInfo the details.
+    ''' </summary>
+    Public Shared Function ShowMessage(ByVal parent As IWin32Window, _
+                                       ByVal type As Forms.TaskBroadcaster.MessageType, _
+                                       ByVal title As String, _
+                                       ByVal content As String, _
+                                       Optional ByVal additionalInfo As String() = Nothing, _
+                                       Optional ByVal buttons As MessageBoxButtons = MessageBoxButtons.OK, _
+                                       Optional ByVal defaultButton As MessageBoxDefaultButton = MessageBoxDefaultButton.Button1, _
+                                       Optional ByVal escapeButton As MessageBoxDefaultButton = MessageBoxDefaultButton.Button1, _
+                                       Optional ByVal showDontShowAgain As Boolean = False, _
+                                       Optional ByVal dontShowAgainId As Integer = 0) As DialogResult
+        Return ShowMessage(parent, type, buttons, defaultButton, escapeButton, showDontShowAgain, dontShowAgainId, title, content, additionalInfo)
+    End Function
+
+    ''' <summary>
+    ''' Subjects of the catalogued messages; each gives the title (MessageTitles, by value).
+    ''' </summary>
+    Public Enum MessageTypes
+        RemoveLocation
+    End Enum
+
+    ''' <summary>
+    ''' Catalogued messages; each gives the subtitle and details (MessageTexts, by value).
+    ''' </summary>
+    Public Enum MessageKeys
+        NoLocationSelected
+        RemoveBaseLocationError
+        HasChildLocations
+        HasActivities
+    End Enum
+
+    Private Shared ReadOnly MessageTitles As String() = {"Remove Location"}
+    Private Shared ReadOnly MessageTexts As String()() = { _
+        New String() {"Please select a location to remove"}, _
+        New String() {"The base location cannot be removed"}, _
+        New String() {"The location cannot be removed", "The location has child locations", "Please remove the child locations and try again."}, _
+        New String() {"The location cannot be removed", "The location cannot be removed because it has activities"}}
+
+    Public Shared Function ShowError(ByVal owner As IWin32Window, ByVal subject As MessageTypes, ByVal key As MessageKeys) As DialogResult
+        Return ShowCatalogued(owner, Forms.TaskBroadcaster.MessageType.Error, subject, key)
+    End Function
+
+    Public Shared Function ShowWarning(ByVal owner As IWin32Window, ByVal subject As MessageTypes, ByVal key As MessageKeys) As DialogResult
+        Return ShowCatalogued(owner, Forms.TaskBroadcaster.MessageType.Warning, subject, key)
+    End Function
+
+    Private Shared Function ShowCatalogued(ByVal owner As IWin32Window, ByVal msgType As Forms.TaskBroadcaster.MessageType, _
+                                           ByVal subject As MessageTypes, ByVal key As MessageKeys) As DialogResult
+        Dim texts As String() = MessageTexts(key)
+        Return ShowMessage(owner, msgType, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1, MessageBoxDefaultButton.Button1, _
+                           False, 0, MessageTitles(subject), texts(0), texts.Skip(1).ToArray())
+    End Function
+
+    ''' <summary>
     ''' The path is plain concatenation, so TempDirPath needs a trailing separator. An existing
     ''' file is overwritten, and any exception yields Nothing.
     ''' </summary>

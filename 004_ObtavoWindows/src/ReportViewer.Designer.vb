@@ -1,5 +1,5 @@
 Partial Class ReportViewer
-    Inherits Obtavo.Windows.Forms.TaskForm
+    Inherits Obtavo.Windows.TaskForm
 
     'Form overrides dispose to clean up the component list.
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)

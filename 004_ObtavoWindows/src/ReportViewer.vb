@@ -10,7 +10,7 @@ Imports Obtavo.Common
 Imports Obtavo.Windows.Forms
 
 Public Class ReportViewer
-    Inherits Obtavo.Windows.Forms.TaskForm
+    Inherits Obtavo.Windows.TaskForm
 
 #Region " Windows Form Designer generated code "
     Public Sub New()
@@ -138,7 +138,7 @@ Public Class ReportViewer
         Dim report As CrystalDecisions.CrystalReports.Engine.ReportClass
         ' An empty name throws. A name that Type.GetType cannot resolve, or that does not create a
         ' ReportClass, returns Nothing instead.
-        If Not Obtavo.Common.IsEmpty(reportName) Then
+        If Not Obtavo.Common.Basic.IsEmpty(reportName) Then
             Try
                 Dim t As Type = Type.GetType(reportName)
                 report = CType(Activator.CreateInstance(t), CrystalDecisions.CrystalReports.Engine.ReportClass)
@@ -153,7 +153,7 @@ Public Class ReportViewer
 
     End Function
 
-    Public Sub PrintReport(ByVal popup As Boolean)
+    Public Sub PrintReport(Optional ByVal popup As Boolean = False)
         If Not _DeliveryOptions.IsPrinterInstalled Then
             MessageForm.ShowMessage(ParentForm, _
 TaskBroadcaster.MessageType.Warning, _

@@ -3,6 +3,8 @@ Imports System.ComponentModel
 Imports System.IO
 Imports Obtavo.Common
 Imports Obtavo.BusinessLogic
+Imports LicenseManager = Obtavo.BusinessLogic.LicenseManager
+Imports LicenseException = Obtavo.Common.LicenseException
 Imports Obtavo.Windows.Forms
 Imports Obtavo.Windows.Forms.Panes
 
@@ -498,6 +500,17 @@ Partial Public Class WMSmartApplicationContext : Inherits ApplicationContext
 #End Region
 
 #Region " Form Switching "
+
+    ''' <summary>
+    ''' The tray form builds every task form; with ensureInvoked, a call from another thread is
+    ''' run on the tray form's thread, so the new form belongs to the message loop's thread.
+    ''' </summary>
+    Public Function CreateForm(ByVal frm As ApplicationTaskForm, ByVal ensureInvoked As Boolean) As TaskForm
+        If ensureInvoked AndAlso (sysTray.InvokeRequired OrElse Thread.CurrentThread.IsThreadPoolThread) Then
+            Return CType(MainForm.Invoke(New SysTrayForm.CreateFormHandler(AddressOf sysTray.CreateForm), New Object() {frm, False}), TaskForm)
+        End If
+        Return sysTray.CreateForm(frm, ensureInvoked)
+    End Function
 
     Private Sub SwitchForm(ByVal sender As TaskForm, ByVal target As TaskForm)
         Me.SwitchForm(sender, target, True)

@@ -53,13 +53,13 @@ Partial Public Class AddEditStorePane
     Friend WithEvents CommandPrintGrid As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents UiTabPageGeneral As Janus.Windows.UI.Tab.UITabPage
     Friend WithEvents UiTabPageStoreSetUp As Janus.Windows.UI.Tab.UITabPage
-    Friend WithEvents LocationsTreeView As System.Windows.Forms.TreeView
+    Friend WithEvents LocationsTreeView As Obtavo.Windows.Forms.TreeView
     Friend WithEvents RemoveLocationButton As Janus.Windows.EditControls.UIButton
     Friend WithEvents EditLocationButton As Janus.Windows.EditControls.UIButton
     Friend WithEvents AddLocationButton As Janus.Windows.EditControls.UIButton
     Friend WithEvents CommandSaveAndClose As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandSaveAndClose1 As Janus.Windows.UI.CommandBars.UICommand
-    Friend WithEvents MainErrorBox As Obtavo.WinControls.MessageSummary
+    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
     Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
     Friend WithEvents ContentPanel As System.Windows.Forms.Panel
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider

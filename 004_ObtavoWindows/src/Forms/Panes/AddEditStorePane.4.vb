@@ -94,8 +94,8 @@ Namespace Forms.Panes
             _LocationLayoutDoc.LoadXml(layoutXml)
 
             'Initialize the Location MultiColumnCombos
-            InitMultiColumnCombo(CountryComboBox, MultiColumnCombo.Column.CountryDescription)
-            InitMultiColumnCombo(StateComboBox, MultiColumnCombo.Column.StateDescription)
+            InitMultiColumnCombo(CountryComboBox, ViewComboState.CountryView)
+            InitMultiColumnCombo(StateComboBox, ViewComboState.CountryView)
 
             ' Country and state values are Ids because ValueMember is "Id". Setting Value later
             ' therefore expects an Id, not an entity.

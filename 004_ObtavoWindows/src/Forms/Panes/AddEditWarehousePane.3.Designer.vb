@@ -9,7 +9,7 @@ Partial Public Class AddEditWarehousePane
     Friend WithEvents MobileNumberLabel As System.Windows.Forms.Label
     Friend WithEvents FaxNumberLabel As System.Windows.Forms.Label
     Friend WithEvents UiTabPageWarehouseSetUp As Janus.Windows.UI.Tab.UITabPage
-    Friend WithEvents LocationsTreeView As System.Windows.Forms.TreeView
+    Friend WithEvents LocationsTreeView As Obtavo.Windows.Forms.TreeView
     Friend WithEvents RemoveLocationButton As Janus.Windows.EditControls.UIButton
     Friend WithEvents EditLocationButton As Janus.Windows.EditControls.UIButton
     Friend WithEvents AddLocationButton As Janus.Windows.EditControls.UIButton

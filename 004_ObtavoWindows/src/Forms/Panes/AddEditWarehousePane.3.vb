@@ -349,7 +349,7 @@ Namespace Forms.Panes
 
                 ' With warehouses present but no current owner, module permissions are recomputed.
                 If (warehouseCollection.Count > 0 AndAlso IsEmpty(AppUser.CurrentOwner)) Then
-                    Obtavo.Windows.Forms.AppForm.RefreshUserPermisionsToModules()
+                    Me.AppForm.RefreshUserPermisionsToModules()
                 End If
 
             End If
@@ -470,7 +470,7 @@ Namespace Forms.Panes
                 Dim newNode As New DataBoundNode(addedLocation, layoutdoc)
                 ' SortedAdd keeps siblings ordered. The entity joins the parent's Locations only
                 ' when the dialog is accepted.
-                parentNode.SortedAdd(newNode)
+                parentDBNode.SortedAdd(newNode)
 
                 parentLocation.Locations.Add(addedLocation)
                 ' Select the node just added.

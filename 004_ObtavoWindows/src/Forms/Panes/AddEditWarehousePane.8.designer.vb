@@ -1,6 +1,6 @@
 Namespace Forms.Panes
 Partial Public Class AddEditWarehousePane
-    Inherits Obtavo.Windows.Forms.GenericPane
+    Inherits Obtavo.Windows.Forms.Panes.GenericPane
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponentPart5()

@@ -14,7 +14,7 @@ Imports System.Xml.XPath
 Namespace Forms.Panes
 
     Partial Public Class AddEditWarehousePane
-        Inherits Obtavo.Windows.Forms.GenericPane
+        Inherits Obtavo.Windows.Forms.Panes.GenericPane
 
         'Required by the Window Form Designer
         Private components As System.ComponentModel.IContainer

@@ -25,7 +25,7 @@ Partial Class AddExistingPropertyPane
         Me.MainPanel = New System.Windows.Forms.Panel
         Me.ContentPanel = New System.Windows.Forms.Panel
         Me.PropertiesGroupBox = New Janus.Windows.EditControls.UIGroupBox
-        Me.OwnerPropertiesDataGrid = New Obtavo.Windows.Forms.Controls.DataGrid
+        Me.OwnerPropertiesDataGrid = New Obtavo.Windows.Forms.DataGrid
         Me.MainErrorSplitter = New System.Windows.Forms.Splitter
         Me.MainErrorBox = New Obtavo.Windows.Forms.MessageSummary
         Me.TopRebar1 = New Janus.Windows.UI.CommandBars.UIRebar
@@ -824,7 +824,7 @@ Partial Class AddExistingPropertyPane
     Friend WithEvents RightRebar14 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
     Friend WithEvents PropertiesGroupBox As Janus.Windows.EditControls.UIGroupBox
-    Friend WithEvents OwnerPropertiesDataGrid As Obtavo.Windows.Forms.Controls.DataGrid
+    Friend WithEvents OwnerPropertiesDataGrid As Obtavo.Windows.Forms.DataGrid
     Friend WithEvents CommandSave As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandClose As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandSave2 As Janus.Windows.UI.CommandBars.UICommand

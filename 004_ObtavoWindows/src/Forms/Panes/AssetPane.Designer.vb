@@ -24,8 +24,8 @@ Partial Class AssetPane
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AssetPane))
         Me.MainPanel = New System.Windows.Forms.Panel()
         Me.ContentPanel = New System.Windows.Forms.Panel()
-        Me.WarehouseComboBox = New Obtavo.WinControls.ComboBox()
-        Me.AssetTypeComboBox = New Obtavo.WinControls.ComboBox()
+        Me.WarehouseComboBox = New Obtavo.Windows.Forms.ComboBox()
+        Me.AssetTypeComboBox = New Obtavo.Windows.Forms.ComboBox()
         Me.PurchaseDateCalendarCombo = New Janus.Windows.CalendarCombo.CalendarCombo()
         Me.ExpirationDateCalendarCombo = New Janus.Windows.CalendarCombo.CalendarCombo()
         Me.AssetNameEditBox = New Janus.Windows.GridEX.EditControls.EditBox()
@@ -39,7 +39,7 @@ Partial Class AssetPane
         Me.ExpirationDateLabel = New System.Windows.Forms.Label()
         Me.PurchaseDateLabel = New System.Windows.Forms.Label()
         Me.MainErrorSplitter = New System.Windows.Forms.Splitter()
-        Me.MainErrorBox = New Obtavo.Windows.MessageSummary()
+        Me.MainErrorBox = New Obtavo.Windows.Forms.MessageSummary()
         Me.TopRebar1 = New Janus.Windows.UI.CommandBars.UIRebar()
         Me.UiCommandBarAsset = New Janus.Windows.UI.CommandBars.UICommandBar()
         Me.MainCommandManager = New Janus.Windows.UI.CommandBars.UICommandManager(Me.components)
@@ -84,7 +84,7 @@ Partial Class AssetPane
         Me.LeftRebar2 = New Janus.Windows.UI.CommandBars.UIRebar()
         Me.RightRebar2 = New Janus.Windows.UI.CommandBars.UIRebar()
         Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
-        Me.MainErrorTextBoxValidator = New Obtavo.WinControls.TextBoxValidator(Me.components)
+        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.TextBoxValidator(Me.components)
         Me.MainPanel.SuspendLayout()
         Me.ContentPanel.SuspendLayout()
         CType(Me.TopRebar1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -171,7 +171,7 @@ Partial Class AssetPane
         Me.WarehouseComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.WarehouseComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.WarehouseComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.WarehouseComboBox, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.WarehouseComboBox, Obtavo.Windows.Forms.DataTypeConstants.None)
         GridEXLayout3.LayoutString = resources.GetString("GridEXLayout3.LayoutString")
         Me.WarehouseComboBox.DesignTimeLayout = GridEXLayout3
         Me.WarehouseComboBox.DisplayMember = "Name"
@@ -200,7 +200,7 @@ Partial Class AssetPane
         Me.AssetTypeComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.AssetTypeComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.AssetTypeComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.AssetTypeComboBox, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.AssetTypeComboBox, Obtavo.Windows.Forms.DataTypeConstants.None)
         GridEXLayout4.LayoutString = resources.GetString("GridEXLayout4.LayoutString")
         Me.AssetTypeComboBox.DesignTimeLayout = GridEXLayout4
         Me.AssetTypeComboBox.DisplayMember = "Name"
@@ -266,7 +266,7 @@ Partial Class AssetPane
         Me.AssetNameEditBox.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.AssetNameEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.AssetNameEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.AssetNameEditBox, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.AssetNameEditBox, Obtavo.Windows.Forms.DataTypeConstants.None)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.AssetNameEditBox, "Name")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.AssetNameEditBox, "")
         Me.AssetNameEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -288,7 +288,7 @@ Partial Class AssetPane
         Me.AssetDescriptionEditBox.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.AssetDescriptionEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.AssetDescriptionEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.AssetDescriptionEditBox, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.AssetDescriptionEditBox, Obtavo.Windows.Forms.DataTypeConstants.None)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.AssetDescriptionEditBox, "Description")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.AssetDescriptionEditBox, "")
         Me.AssetDescriptionEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -308,7 +308,7 @@ Partial Class AssetPane
         Me.NumericEditBoxPrice.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.NumericEditBoxPrice, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.NumericEditBoxPrice, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.NumericEditBoxPrice, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.NumericEditBoxPrice, Obtavo.Windows.Forms.DataTypeConstants.None)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.NumericEditBoxPrice, "Price")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.NumericEditBoxPrice, "")
         Me.NumericEditBoxPrice.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -930,9 +930,9 @@ Partial Class AssetPane
     Friend WithEvents LeftRebar9 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents RightRebar9 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
-    Friend WithEvents MainErrorTextBoxValidator As Obtavo.WinControls.TextBoxValidator
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
     Friend WithEvents MainPanel As System.Windows.Forms.Panel
-    Friend WithEvents MainErrorBox As Obtavo.Windows.MessageSummary
+    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
     Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
     Friend WithEvents TopRebar10 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents LeftRebar10 As Janus.Windows.UI.CommandBars.UIRebar
@@ -952,7 +952,7 @@ Partial Class AssetPane
     Friend WithEvents WarehouseLabel As System.Windows.Forms.Label
     Friend WithEvents ExpirationDateCalendarCombo As Janus.Windows.CalendarCombo.CalendarCombo
     Friend WithEvents PurchaseDateCalendarCombo As Janus.Windows.CalendarCombo.CalendarCombo
-    Friend WithEvents AssetTypeComboBox As Obtavo.WinControls.ComboBox
-    Friend WithEvents WarehouseComboBox As Obtavo.WinControls.ComboBox
+    Friend WithEvents AssetTypeComboBox As Obtavo.Windows.Forms.ComboBox
+    Friend WithEvents WarehouseComboBox As Obtavo.Windows.Forms.ComboBox
 End Class
 End Namespace

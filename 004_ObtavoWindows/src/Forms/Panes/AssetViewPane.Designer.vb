@@ -50,8 +50,8 @@ Partial Class AssetViewPane
     Friend WithEvents RightRebar6 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents MainPanel As System.Windows.Forms.Panel
     Friend WithEvents ContentPanel As System.Windows.Forms.Panel
-    Friend WithEvents MainErrorBox As Obtavo.WinControls.MessageSummary
-    Friend WithEvents MainErrorTextBoxValidator As Obtavo.WinControls.TextBoxValidator
+    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
     Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
     Friend WithEvents TopRebar7 As Janus.Windows.UI.CommandBars.UIRebar
@@ -68,7 +68,7 @@ Partial Class AssetViewPane
     Friend WithEvents RightRebar10 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents CommandPrintGrid As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandPrintGrid1 As Janus.Windows.UI.CommandBars.UICommand
-    Friend WithEvents AssetDataGrid As Obtavo.WinControls.DataGrid
+    Friend WithEvents AssetDataGrid As Obtavo.Windows.Forms.DataGrid
     Friend WithEvents CommandRefresh As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandRefresh1 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandExpand As Janus.Windows.UI.CommandBars.UICommand
@@ -91,9 +91,9 @@ Partial Class AssetViewPane
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AssetViewPane))
         Me.MainPanel = New System.Windows.Forms.Panel
         Me.ContentPanel = New System.Windows.Forms.Panel
-        Me.AssetDataGrid = New Obtavo.WinControls.DataGrid
+        Me.AssetDataGrid = New Obtavo.Windows.Forms.DataGrid
         Me.MainErrorSplitter = New System.Windows.Forms.Splitter
-        Me.MainErrorBox = New Obtavo.WinControls.MessageSummary
+        Me.MainErrorBox = New Obtavo.Windows.Forms.MessageSummary
         Me.TopRebar1 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.CollapseExpandCommandBar = New Janus.Windows.UI.CommandBars.UICommandBar
         Me.MainCommandManager = New Janus.Windows.UI.CommandBars.UICommandManager(Me.components)
@@ -153,7 +153,7 @@ Partial Class AssetViewPane
         Me.TopRebar2 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.LeftRebar2 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.RightRebar2 = New Janus.Windows.UI.CommandBars.UIRebar
-        Me.MainErrorTextBoxValidator = New Obtavo.WinControls.TextBoxValidator(Me.components)
+        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.TextBoxValidator(Me.components)
         Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.MainPanel.SuspendLayout()
         Me.ContentPanel.SuspendLayout()

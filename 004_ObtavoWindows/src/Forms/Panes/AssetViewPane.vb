@@ -163,7 +163,7 @@ Public Class AssetViewPane
 
     'catch the record selected for double click row
     Private Sub AssetDataGrid_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AssetDataGrid.MouseDown
-        Dim grd As Obtavo.WinControls.DataGrid = CType(sender, Obtavo.WinControls.DataGrid)
+        Dim grd As Obtavo.Windows.Forms.DataGrid = CType(sender, Obtavo.Windows.Forms.DataGrid)
 
         If e.Button = MouseButtons.Left Then
             If Not grd.GetRow Is Nothing Then

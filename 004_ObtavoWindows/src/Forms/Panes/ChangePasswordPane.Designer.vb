@@ -25,9 +25,9 @@ Partial Class ChangePasswordPane
         Me.ConfirmPasswordLabel = New System.Windows.Forms.Label
         Me.NewPasswordLabel = New System.Windows.Forms.Label
         Me.ContentPanel = New System.Windows.Forms.Panel
-        Me.MainErrorBox = New Obtavo.Windows.Forms.Panes.MessageSummary
+        Me.MainErrorBox = New Obtavo.Windows.Forms.MessageSummary
         Me.MainPanel = New System.Windows.Forms.Panel
-        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.Panes.TextBoxValidator(Me.components)
+        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.TextBoxValidator(Me.components)
         Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.ContentPanel.SuspendLayout()
         Me.MainPanel.SuspendLayout()
@@ -170,9 +170,9 @@ Partial Class ChangePasswordPane
     Friend WithEvents NewPasswordEditBox As Janus.Windows.GridEX.EditControls.EditBox
     Friend WithEvents ConfirmPasswordEditBox As Janus.Windows.GridEX.EditControls.EditBox
     Friend WithEvents ContentPanel As System.Windows.Forms.Panel
-    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.Panes.MessageSummary
+    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
     Friend WithEvents MainPanel As System.Windows.Forms.Panel
-    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.Panes.TextBoxValidator
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
     Friend WithEvents ConfirmPasswordLabel As System.Windows.Forms.Label
     Friend WithEvents NewPasswordLabel As System.Windows.Forms.Label

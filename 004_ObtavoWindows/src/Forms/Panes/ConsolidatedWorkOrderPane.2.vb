@@ -309,7 +309,7 @@ Namespace Forms.Panes
                     FillWorkOrderClassInfoTable(reportType)
 
                     'When report query is success
-                    Dim isReportQuerySuccess As Boolean = currentReport.ShowReportQuery(reportType)
+                    Dim isReportQuerySuccess As Boolean = currentReport(reportType)
 
                     'Sending report by mail requires Preview taken every time
                     If isReportQuerySuccess AndAlso ( _

@@ -236,7 +236,7 @@ Partial Class ConsolidatedWorkOrderPane
         Me.AttentionBillingInfoEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.AttentionBillingInfoEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.AttentionBillingInfoEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.AttentionBillingInfoEditBox, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.AttentionBillingInfoEditBox, Obtavo.Windows.Forms.DataTypeConstants.None)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.AttentionBillingInfoEditBox, "ATTN")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.AttentionBillingInfoEditBox, "")
         Me.AttentionBillingInfoEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -254,7 +254,7 @@ Partial Class ConsolidatedWorkOrderPane
         Me.AttentionShippedFromEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.AttentionShippedFromEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.AttentionShippedFromEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.AttentionShippedFromEditBox, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.AttentionShippedFromEditBox, Obtavo.Windows.Forms.DataTypeConstants.None)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.AttentionShippedFromEditBox, "ATTN")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.AttentionShippedFromEditBox, "")
         Me.AttentionShippedFromEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -272,7 +272,7 @@ Partial Class ConsolidatedWorkOrderPane
         Me.AttentionShipToEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.AttentionShipToEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.AttentionShipToEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.AttentionShipToEditBox, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.AttentionShipToEditBox, Obtavo.Windows.Forms.DataTypeConstants.None)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.AttentionShipToEditBox, "ATTN")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.AttentionShipToEditBox, "")
         Me.AttentionShipToEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -320,7 +320,7 @@ Partial Class ConsolidatedWorkOrderPane
         Me.UiComboBoxShipTo.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.UiComboBoxShipTo, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.UiComboBoxShipTo, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.UiComboBoxShipTo, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.UiComboBoxShipTo, Obtavo.Windows.Forms.DataTypeConstants.None)
         GridEXLayout1.LayoutString = resources.GetString("GridEXLayout1.LayoutString")
         Me.UiComboBoxShipTo.DesignTimeLayout = GridEXLayout1
         Me.UiComboBoxShipTo.DisplayMember = "Name"
@@ -347,7 +347,7 @@ Partial Class ConsolidatedWorkOrderPane
         Me.UiComboBoxBillTo.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.UiComboBoxBillTo, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.UiComboBoxBillTo, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.UiComboBoxBillTo, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.UiComboBoxBillTo, Obtavo.Windows.Forms.DataTypeConstants.None)
         GridEXLayout2.LayoutString = resources.GetString("GridEXLayout2.LayoutString")
         Me.UiComboBoxBillTo.DesignTimeLayout = GridEXLayout2
         Me.UiComboBoxBillTo.DisplayMember = "Name"
@@ -374,7 +374,7 @@ Partial Class ConsolidatedWorkOrderPane
         Me.UiComboBoxShipFrom.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.UiComboBoxShipFrom, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.UiComboBoxShipFrom, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.UiComboBoxShipFrom, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.UiComboBoxShipFrom, Obtavo.Windows.Forms.DataTypeConstants.None)
         GridEXLayout3.LayoutString = resources.GetString("GridEXLayout3.LayoutString")
         Me.UiComboBoxShipFrom.DesignTimeLayout = GridEXLayout3
         Me.UiComboBoxShipFrom.DisplayMember = "Name"
@@ -401,7 +401,7 @@ Partial Class ConsolidatedWorkOrderPane
         Me.EditBoxShipFrom.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.EditBoxShipFrom, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EditBoxShipFrom, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxShipFrom, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxShipFrom, Obtavo.Windows.Forms.DataTypeConstants.None)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.EditBoxShipFrom, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.EditBoxShipFrom, "")
         Me.EditBoxShipFrom.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -433,7 +433,7 @@ Partial Class ConsolidatedWorkOrderPane
         Me.EditBoxBillTo.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.EditBoxBillTo, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EditBoxBillTo, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxBillTo, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxBillTo, Obtavo.Windows.Forms.DataTypeConstants.None)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.EditBoxBillTo, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.EditBoxBillTo, "")
         Me.EditBoxBillTo.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -455,7 +455,7 @@ Partial Class ConsolidatedWorkOrderPane
         Me.EditBoxShipTo.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.EditBoxShipTo, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EditBoxShipTo, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxShipTo, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxShipTo, Obtavo.Windows.Forms.DataTypeConstants.None)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.EditBoxShipTo, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.EditBoxShipTo, "")
         Me.EditBoxShipTo.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -693,7 +693,7 @@ Partial Class ConsolidatedWorkOrderPane
         Me.NumberOfPalletsEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.NumberOfPalletsEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.NumberOfPalletsEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.NumberOfPalletsEditBox, Obtavo.Common.DataTypeConstants.EmptyIntegerIsNull)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.NumberOfPalletsEditBox, Obtavo.Windows.Forms.DataTypeConstants.EmptyIntegerIsNull)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.NumberOfPalletsEditBox, "Number of Pallets")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.NumberOfPalletsEditBox, "")
         Me.NumberOfPalletsEditBox.Location = New System.Drawing.Point(420, 112)
@@ -714,7 +714,7 @@ Partial Class ConsolidatedWorkOrderPane
         Me.ImporterExporterComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ImporterExporterComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ImporterExporterComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ImporterExporterComboBox, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ImporterExporterComboBox, Obtavo.Windows.Forms.DataTypeConstants.None)
         GridEXLayout6.LayoutString = resources.GetString("GridEXLayout6.LayoutString")
         Me.ImporterExporterComboBox.DesignTimeLayout = GridEXLayout6
         Me.ImporterExporterComboBox.DisplayMember = "Name"
@@ -917,7 +917,7 @@ Partial Class ConsolidatedWorkOrderPane
         Me.EditBoxRemarks.BackColor = System.Drawing.SystemColors.Window
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.EditBoxRemarks, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EditBoxRemarks, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxRemarks, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxRemarks, Obtavo.Windows.Forms.DataTypeConstants.None)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.EditBoxRemarks, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.EditBoxRemarks, "")
         Me.EditBoxRemarks.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))

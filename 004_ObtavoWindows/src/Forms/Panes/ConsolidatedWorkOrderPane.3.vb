@@ -418,7 +418,7 @@ Partial Public Class ConsolidatedWorkOrderPane
 
         Dim workOrderIDs As String = String.Empty
         Dim itemsNumber As Integer = 0
-        Dim BillDirection As String = CStr(Direction.Source)
+        Dim BillDirection As String = CStr(WorkOrderEntryEntity.Direction.DirectionOut)
         ' The order ids are joined by commas with no trailing comma, so ids 5, 9 and 12 give
         ' "5,9,12".
         For workOrderIndex As Integer = 0 To Me.WorkOrderBoundListboxes.TargetCollection.Count - 1
@@ -439,7 +439,7 @@ Partial Public Class ConsolidatedWorkOrderPane
 
         reportTypeEntity.SetParameterValue("WorkOrderFilter", WorkOrdersFilter)
 
-        reportTypeEntity.SetParameterValue("Direction", CStr(Direction.Source))
+        reportTypeEntity.SetParameterValue("Direction", CStr(WorkOrderEntryEntity.Direction.DirectionOut))
 
         reportTypeEntity.ConsolidatedWorkOrderDS = reportTypeEntity.RetrieveData
 

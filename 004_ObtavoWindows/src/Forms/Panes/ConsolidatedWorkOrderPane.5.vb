@@ -196,7 +196,7 @@ Partial Public Class ConsolidatedWorkOrderPane
 
                 ' This notice appears as soon as the email work is started, not when it finishes,
                 ' so it says nothing about whether sending succeeded.
-                MessageForm.ShowMessage(Me.ParentForm, TaskBroadcaster.MessageType.Information, Nothing, Nothing, Nothing, 0, Me.MESSAGE_SHOW_Timeout, "Email Report", "The report is being sent.", "It may take up to a few minutes for the report to reach its destination.")
+                MessageForm.ShowMessage(Me.ParentForm, TaskBroadcaster.MessageType.Information, Nothing, Nothing, Nothing, False, Me.MESSAGE_SHOW_Timeout, "Email Report", "The report is being sent.", "It may take up to a few minutes for the report to reach its destination.")
             End If
         End If
     End Sub

@@ -5,8 +5,8 @@ Partial Public Class ConsolidatedWorkOrderPane
   Inherits Panes.GenericPane
 
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
-    Friend WithEvents MainErrorTextBoxValidator As Obtavo.WinControls.TextBoxValidator
-    Friend WithEvents MainErrorBox As Obtavo.WinControls.MessageSummary
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
+    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
     Friend WithEvents TopRebar7 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents LeftRebar7 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents RightRebar7 As Janus.Windows.UI.CommandBars.UIRebar

@@ -1,6 +1,6 @@
 Namespace Forms.Panes
 Partial Class CounterManagePane
-    Inherits Obtavo.Windows.Forms.GenericPane
+    Inherits Obtavo.Windows.Forms.Panes.GenericPane
 
     'Form overrides dispose to clean up the component list.
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)

@@ -52,7 +52,7 @@ Namespace Forms.Panes
                 ' The second argument decides add mode, with the contact's New state passed to
                 ' Basic.AsBoolean as the default, so a caller passing a contact also passes a
                 ' second element.
-                _IsAdd = Basic.AsBoolean(loadArgs(1), currentContact.State = DataAwareState.New)
+                _IsAdd = Basic.AsBoolean(loadArgs(1), currentContact.State = DataAwareManager.LoadState.NewLoaded)
                 displayName = currentContact.Name
             Else
                 Dim id As Integer = Basic.AsInteger(loadArgs(0))

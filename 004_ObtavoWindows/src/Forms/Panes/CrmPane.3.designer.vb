@@ -1,6 +1,6 @@
 Namespace Forms.Panes
 Partial Public Class CrmPane
-    Inherits Obtavo.WinControls.GenericPane
+    Inherits Obtavo.Windows.Forms.Panes.GenericPane
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -146,7 +146,7 @@ Partial Public Class CrmPane
         Me.MainPanel = New System.Windows.Forms.Panel
         Me.ContentPanel1 = New System.Windows.Forms.Panel
         Me.MainErrorSplitter = New System.Windows.Forms.Splitter
-        Me.MainErrorBox = New Obtavo.WinControls.MessageSummary
+        Me.MainErrorBox = New Obtavo.Windows.Forms.MessageSummary
         Me.TopRebar4 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.LeftRebar4 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.RightRebar4 = New Janus.Windows.UI.CommandBars.UIRebar
@@ -157,7 +157,7 @@ Partial Public Class CrmPane
         Me.LeftRebar2 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.RightRebar1 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
-        Me.MainErrorTextBoxValidator = New Obtavo.WinControls.TextBoxValidator(Me.components)
+        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.TextBoxValidator(Me.components)
         CType(Me.UiTabManagerDefinition, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.UiTabManagerDefinition.SuspendLayout()
         Me.UiTabPage1.SuspendLayout()
@@ -290,7 +290,7 @@ Partial Public Class CrmPane
         Me.ShippingAddressEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ShippingAddressEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ShippingAddressEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ShippingAddressEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ShippingAddressEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.ShippingAddressEditBox, "General==>Shipping Address")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.ShippingAddressEditBox, "")
         Me.ShippingAddressEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -314,7 +314,7 @@ Partial Public Class CrmPane
         Me.ShippingStateComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ShippingStateComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ShippingStateComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ShippingStateComboBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ShippingStateComboBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         ShippingStateComboBox_DesignTimeLayout.LayoutString = resources.GetString("GridEXLayout1.LayoutString")
         Me.ShippingStateComboBox.DesignTimeLayout = ShippingStateComboBox_DesignTimeLayout
         Me.ShippingStateComboBox.DisplayMember = "Id"
@@ -345,7 +345,7 @@ Partial Public Class CrmPane
         Me.ShippingCountryComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ShippingCountryComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ShippingCountryComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ShippingCountryComboBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ShippingCountryComboBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         ShippingCountryComboBox_DesignTimeLayout.LayoutString = resources.GetString("GridEXLayout2.LayoutString")
         Me.ShippingCountryComboBox.DesignTimeLayout = ShippingCountryComboBox_DesignTimeLayout
         Me.ShippingCountryComboBox.DisplayMember = "Id"
@@ -375,7 +375,7 @@ Partial Public Class CrmPane
         Me.ShippingZipEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ShippingZipEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ShippingZipEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ShippingZipEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ShippingZipEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.ShippingZipEditBox, "General==>Shipping Zip Code")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.ShippingZipEditBox, "")
         Me.ShippingZipEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -396,7 +396,7 @@ Partial Public Class CrmPane
         Me.ShippingCityEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ShippingCityEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ShippingCityEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ShippingCityEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ShippingCityEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.ShippingCityEditBox, "General==>Shipping City")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.ShippingCityEditBox, "")
         Me.ShippingCityEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -497,7 +497,7 @@ Partial Public Class CrmPane
         Me.BillingAddressEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.BillingAddressEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.BillingAddressEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.BillingAddressEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.BillingAddressEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.BillingAddressEditBox, "General==>Billing Address")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.BillingAddressEditBox, "")
         Me.BillingAddressEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -521,7 +521,7 @@ Partial Public Class CrmPane
         Me.BillingStateComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.BillingStateComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.BillingStateComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.BillingStateComboBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.BillingStateComboBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         ComboBoxSta2_DesignTimeLayout.LayoutString = resources.GetString("GridEXLayout3.LayoutString")
         Me.BillingStateComboBox.DesignTimeLayout = ComboBoxSta2_DesignTimeLayout
         Me.BillingStateComboBox.DisplayMember = "Id"
@@ -552,7 +552,7 @@ Partial Public Class CrmPane
         Me.BillingCountryComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.BillingCountryComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.BillingCountryComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.BillingCountryComboBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.BillingCountryComboBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         ComboBoxCty2_DesignTimeLayout.LayoutString = resources.GetString("GridEXLayout4.LayoutString")
         Me.BillingCountryComboBox.DesignTimeLayout = ComboBoxCty2_DesignTimeLayout
         Me.BillingCountryComboBox.DisplayMember = "Id"
@@ -582,7 +582,7 @@ Partial Public Class CrmPane
         Me.BillingZipEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.BillingZipEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.BillingZipEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.BillingZipEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.BillingZipEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.BillingZipEditBox, "General==>Billing Zip Code")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.BillingZipEditBox, "")
         Me.BillingZipEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -603,7 +603,7 @@ Partial Public Class CrmPane
         Me.BillingCityEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.BillingCityEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.BillingCityEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.BillingCityEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.BillingCityEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.BillingCityEditBox, "General==>Billing City")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.BillingCityEditBox, "")
         Me.BillingCityEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -719,7 +719,7 @@ Partial Public Class CrmPane
         Me.AddressEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.AddressEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.AddressEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.AddressEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.AddressEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.AddressEditBox, "General==>Address")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.AddressEditBox, "")
         Me.AddressEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -743,7 +743,7 @@ Partial Public Class CrmPane
         Me.UiComboBoxStatus.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.UiComboBoxStatus, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.UiComboBoxStatus, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.UiComboBoxStatus, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.UiComboBoxStatus, Obtavo.Windows.Forms.DataTypeConstants.String)
         ComboBoxStatus1_DesignTimeLayout.LayoutString = resources.GetString("GridEXLayout5.LayoutString")
         Me.UiComboBoxStatus.DesignTimeLayout = ComboBoxStatus1_DesignTimeLayout
         Me.UiComboBoxStatus.DisplayMember = "Description"
@@ -775,7 +775,7 @@ Partial Public Class CrmPane
         Me.CountryComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.CountryComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.CountryComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.CountryComboBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.CountryComboBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         ComboBoxCry_DesignTimeLayout.LayoutString = resources.GetString("GridEXLayout6.LayoutString")
         Me.CountryComboBox.DesignTimeLayout = ComboBoxCry_DesignTimeLayout
         Me.CountryComboBox.DisplayMember = "Id"
@@ -806,7 +806,7 @@ Partial Public Class CrmPane
         Me.StateComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.StateComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.StateComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.StateComboBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.StateComboBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         ComboBoxSt_DesignTimeLayout.LayoutString = resources.GetString("GridEXLayout7.LayoutString")
         Me.StateComboBox.DesignTimeLayout = ComboBoxSt_DesignTimeLayout
         Me.StateComboBox.DisplayMember = "Name"
@@ -840,7 +840,7 @@ Partial Public Class CrmPane
         Me.EditBoxItemCategory.ButtonStyle = Janus.Windows.GridEX.EditControls.EditButtonStyle.Ellipsis
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.EditBoxItemCategory, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EditBoxItemCategory, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxItemCategory, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxItemCategory, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.EditBoxItemCategory, "General==>Category")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.EditBoxItemCategory, "")
         Me.EditBoxItemCategory.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -861,7 +861,7 @@ Partial Public Class CrmPane
         Me.OfficeFaxEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.OfficeFaxEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.OfficeFaxEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.OfficeFaxEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.OfficeFaxEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.OfficeFaxEditBox, "General==>Office Fax")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.OfficeFaxEditBox, "")
         Me.OfficeFaxEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -882,7 +882,7 @@ Partial Public Class CrmPane
         Me.OfficePhoneEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.OfficePhoneEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.OfficePhoneEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.OfficePhoneEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.OfficePhoneEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.OfficePhoneEditBox, "General==>Office Phone")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.OfficePhoneEditBox, "")
         Me.OfficePhoneEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -904,7 +904,7 @@ Partial Public Class CrmPane
         Me.WebPageEditBox.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.WebPageEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.WebPageEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.WebPageEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.WebPageEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.WebPageEditBox, "General==>Web Page")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.WebPageEditBox, "")
         Me.WebPageEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -925,7 +925,7 @@ Partial Public Class CrmPane
         Me.LastNameEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.LastNameEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.LastNameEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.LastNameEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.LastNameEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.LastNameEditBox, "General==>Initials")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.LastNameEditBox, "")
         Me.LastNameEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -946,7 +946,7 @@ Partial Public Class CrmPane
         Me.ZipEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ZipEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ZipEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ZipEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ZipEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.ZipEditBox, "General==>Zip Code")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.ZipEditBox, "")
         Me.ZipEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -967,7 +967,7 @@ Partial Public Class CrmPane
         Me.CityEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.CityEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.CityEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.CityEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.CityEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.CityEditBox, "General==>City")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.CityEditBox, "")
         Me.CityEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -988,7 +988,7 @@ Partial Public Class CrmPane
         Me.NameEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.NameEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.NameEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.NameEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.NameEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.NameEditBox, "Name")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.NameEditBox, "")
         Me.MainErrorProvider.SetError(Me.NameEditBox, "General==>Name is required.")
@@ -1295,7 +1295,7 @@ Partial Public Class CrmPane
         Me.ManagerNameEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ManagerNameEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ManagerNameEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ManagerNameEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ManagerNameEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.ManagerNameEditBox, "Details==>Manager Name")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.ManagerNameEditBox, "")
         Me.ManagerNameEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -1316,7 +1316,7 @@ Partial Public Class CrmPane
         Me.MobilePhoneEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.MobilePhoneEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.MobilePhoneEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.MobilePhoneEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.MobilePhoneEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.MobilePhoneEditBox, "Details==>Mobile Phone")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.MobilePhoneEditBox, "")
         Me.MobilePhoneEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -1337,7 +1337,7 @@ Partial Public Class CrmPane
         Me.ContactEmailEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ContactEmailEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ContactEmailEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ContactEmailEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ContactEmailEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.ContactEmailEditBox, "Details ==>Contact Email")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.ContactEmailEditBox, "")
         Me.ContactEmailEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -1358,7 +1358,7 @@ Partial Public Class CrmPane
         Me.ContactNameEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ContactNameEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ContactNameEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ContactNameEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ContactNameEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.ContactNameEditBox, "Details==>Contact Name")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.ContactNameEditBox, "")
         Me.ContactNameEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -1379,7 +1379,7 @@ Partial Public Class CrmPane
         Me.TitleEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.TitleEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.TitleEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.TitleEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.TitleEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.TitleEditBox, "Details==>Title")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.TitleEditBox, "")
         Me.TitleEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -1401,7 +1401,7 @@ Partial Public Class CrmPane
         Me.AssistansNameEditBox.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.AssistansNameEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.AssistansNameEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.AssistansNameEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.AssistansNameEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.AssistansNameEditBox, "Details==>Assitant Name")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.AssistansNameEditBox, "")
         Me.AssistansNameEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -1423,7 +1423,7 @@ Partial Public Class CrmPane
         Me.ProfessionEditBox.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ProfessionEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ProfessionEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ProfessionEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ProfessionEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.ProfessionEditBox, "Details==>Profession")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.ProfessionEditBox, "")
         Me.ProfessionEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -1445,7 +1445,7 @@ Partial Public Class CrmPane
         Me.DepartmentEditBox.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.DepartmentEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.DepartmentEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.DepartmentEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.DepartmentEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.DepartmentEditBox, "Details==>Department")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.DepartmentEditBox, "")
         Me.DepartmentEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -1467,7 +1467,7 @@ Partial Public Class CrmPane
         Me.OfficeNameEditBox.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.OfficeNameEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.OfficeNameEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.OfficeNameEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.OfficeNameEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.OfficeNameEditBox, "Details==>Office")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.OfficeNameEditBox, "")
         Me.OfficeNameEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

@@ -1,7 +1,7 @@
 Namespace Forms.Panes
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class CrmViewPane
-    Inherits Obtavo.Windows.Forms.GenericPane
+    Inherits Obtavo.Windows.Forms.Panes.GenericPane
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -109,7 +109,7 @@ Partial Class CrmViewPane
         Me.RightRebar2 = New Janus.Windows.UI.CommandBars.UIRebar()
         Me.MainUiPanelManager = New Janus.Windows.UI.Dock.UIPanelManager(Me.components)
         Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
-        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.Panes.TextBoxValidator(Me.components)
+        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.TextBoxValidator(Me.components)
         Me.SearchTextBox1 = New Janus.Windows.UI.CommandBars.UICommand("SearchTextBox")
         Me.MainPanel.SuspendLayout()
         Me.ContentPanel.SuspendLayout()
@@ -1132,7 +1132,7 @@ Partial Class CrmViewPane
     Friend WithEvents RightRebar5 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents MainPanel As System.Windows.Forms.Panel
     Friend WithEvents MainUiPanelManager As Janus.Windows.UI.Dock.UIPanelManager
-    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.Panes.TextBoxValidator
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
     Friend WithEvents MainImageList As System.Windows.Forms.ImageList
     Friend WithEvents TopRebar6 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents LeftRebar6 As Janus.Windows.UI.CommandBars.UIRebar

@@ -1,7 +1,7 @@
 Namespace Forms.Panes
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class CycleCountingViewPane
-    Inherits Obtavo.Windows.Forms.GenericPane
+    Inherits Obtavo.Windows.Forms.Panes.GenericPane
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -54,7 +54,7 @@ Partial Class DeliveryOptionPane
     Friend WithEvents TopRebar10 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents LeftRebar10 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents RightRebar10 As Janus.Windows.UI.CommandBars.UIRebar
-    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.Panes.MessageSummary
+    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
     Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
     Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
@@ -123,7 +123,7 @@ Partial Class DeliveryOptionPane
         Me.PreviewSendCheckBox = New Janus.Windows.EditControls.UICheckBox
         Me.Label2 = New System.Windows.Forms.Label
         Me.MainErrorSplitter = New System.Windows.Forms.Splitter
-        Me.MainErrorBox = New Obtavo.Windows.Forms.Panes.MessageSummary
+        Me.MainErrorBox = New Obtavo.Windows.Forms.MessageSummary
         Me.TopRebar1 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.UiCommandBar1 = New Janus.Windows.UI.CommandBars.UICommandBar
         Me.MainCommandManager = New Janus.Windows.UI.CommandBars.UICommandManager(Me.components)
@@ -365,7 +365,7 @@ Partial Class DeliveryOptionPane
         Me.PrinterNameComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.PrinterNameComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.PrinterNameComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.PrinterNameComboBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.PrinterNameComboBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         GridEXLayout1.LayoutString = resources.GetString("GridEXLayout1.LayoutString")
         Me.PrinterNameComboBox.DesignTimeLayout = GridEXLayout1
         Me.PrinterNameComboBox.DisplayMember = "PrinterName"
@@ -412,7 +412,7 @@ Partial Class DeliveryOptionPane
         Me.EmailEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.EmailEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EmailEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.EmailEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.EmailEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.EmailEditBox, "email")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.EmailEditBox, "")
         Me.MainErrorProvider.SetError(Me.EmailEditBox, "Email is required.")
@@ -486,7 +486,7 @@ Partial Class DeliveryOptionPane
         Me.SubjectEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.SubjectEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.SubjectEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.SubjectEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.SubjectEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.SubjectEditBox, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.SubjectEditBox, "")
         Me.SubjectEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))

@@ -61,7 +61,7 @@ Partial Class EditPropertySetValuePane
     Friend WithEvents RightRebar12 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
     Friend WithEvents MainPanel As System.Windows.Forms.Panel
-    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.Panes.MessageSummary
+    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
     Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
     Friend WithEvents TopRebar13 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents LeftRebar13 As Janus.Windows.UI.CommandBars.UIRebar
@@ -69,7 +69,7 @@ Partial Class EditPropertySetValuePane
     Friend WithEvents TopRebar14 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents LeftRebar14 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents RightRebar14 As Janus.Windows.UI.CommandBars.UIRebar
-    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.Panes.TextBoxValidator
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
     Friend WithEvents CommandSave As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandClose As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandAdd As Janus.Windows.UI.CommandBars.UICommand
@@ -92,7 +92,7 @@ Partial Class EditPropertySetValuePane
         Me.PropertySetListCombo = New Obtavo.Windows.Forms.ComboBox
         Me.NameLabel = New System.Windows.Forms.Label
         Me.MainErrorSplitter = New System.Windows.Forms.Splitter
-        Me.MainErrorBox = New Obtavo.Windows.Forms.Panes.MessageSummary
+        Me.MainErrorBox = New Obtavo.Windows.Forms.MessageSummary
         Me.TopRebar1 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.UiCommandBar1 = New Janus.Windows.UI.CommandBars.UICommandBar
         Me.MainCommandManager = New Janus.Windows.UI.CommandBars.UICommandManager(Me.components)
@@ -150,7 +150,7 @@ Partial Class EditPropertySetValuePane
         Me.Separator1 = New Janus.Windows.UI.CommandBars.UICommand("Separator")
         Me.CommandClose1 = New Janus.Windows.UI.CommandBars.UICommand(COMMAND_Close)
         Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
-        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.Panes.TextBoxValidator(Me.components)
+        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.TextBoxValidator(Me.components)
         Me.CommandChooseValue1 = New Janus.Windows.UI.CommandBars.UICommand(COMMAND_Add)
         Me.MainPanel.SuspendLayout()
         Me.ContentPanel.SuspendLayout()
@@ -231,7 +231,7 @@ Partial Class EditPropertySetValuePane
         Me.PropertySetListCombo.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.PropertySetListCombo, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.PropertySetListCombo, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.PropertySetListCombo, Obtavo.Windows.Forms.Panes.DataTypeConstants.DataTypeNotSet)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.PropertySetListCombo, Obtavo.Windows.Forms.DataTypeConstants.DataTypeNotSet)
         GridEXLayout1.LayoutString = resources.GetString("GridEXLayout1.LayoutString")
         Me.PropertySetListCombo.DesignTimeLayout = GridEXLayout1
         Me.PropertySetListCombo.DisplayMember = "Name"

@@ -341,7 +341,7 @@ Namespace Forms.Panes
 #End Region
 
 #Region " IsModified Property "
-        Public Property IsModified() As Boolean
+        Public Property IsModified() As Boolean Implements ITaskListener.IsModified
             Get
                 Return _IsModified
             End Get
@@ -388,7 +388,7 @@ Namespace Forms.Panes
 #End Region
 
 #Region " Threads Count Property "
-        Public Property ThreadsCount() As Integer
+        Public Property ThreadsCount() As Integer Implements IValidatorPane.ThreadsCount
             Get
                 Return _ThreadsCount
             End Get
@@ -1193,7 +1193,7 @@ Namespace Forms.Panes
             End If
             Return datum
         End Function
-        Protected Function UpdateComboData(ByVal combo As Combo, _
+        Protected Function UpdateComboData(ByVal combo As MultiColumnCombo, _
                                            ByVal datum As DataAwareManager) As DataAwareManager
             If combo.SelectedIndex = -1 Then
                 datum.Name = combo.Text
@@ -1400,7 +1400,7 @@ Namespace Forms.Panes
 
             ElseIf AppForm.CurrentPane.Equals(Me) Then
                 Select Case e.Message.MessageTypeId
-                    Case MessageTypes.VersionConflict
+                    Case GenericMessage.Messages.Modified
                         MessageForm.ShowMessage(Me.ParentForm, _
                                                 TaskBroadcaster.MessageType.[Error], _
                                                 MessageBoxButtons.OK, _
@@ -1413,7 +1413,7 @@ Namespace Forms.Panes
                                                 "It appears that you are working on an old version of the data.", _
                                                 "This can happen when more than one person works on the same data at the same time.", _
                                                 "It is recommended that you refresh your data and try again in a few moments.")
-                    Case MessageTypes.Connection
+                    Case GenericMessage.Messages.NetworkMessage
 
                         ShowConnectionErrorMessage(e.Message)
 

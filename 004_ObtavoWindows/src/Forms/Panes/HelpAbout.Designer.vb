@@ -604,7 +604,7 @@ Partial Class HelpAbout
         '
         'SplashImageBox
         '
-        Me.SplashImageBox.Image = My.Resources.Resources.splash1
+        Me.SplashImageBox.Image = Global.Obtavo.Windows.My.Resources.Resources.splash1
         Me.SplashImageBox.Location = New System.Drawing.Point(0, 0)
         Me.SplashImageBox.Name = "SplashImageBox"
         Me.SplashImageBox.Size = New System.Drawing.Size(548, 289)

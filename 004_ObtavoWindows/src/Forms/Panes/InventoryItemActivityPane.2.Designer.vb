@@ -73,7 +73,7 @@ Partial Public Class InventoryItemActivityPane
     Friend WithEvents RightRebar38 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
     Friend WithEvents MainPanel As System.Windows.Forms.Panel
-    Friend WithEvents MainTextBoxValidator As Obtavo.WinControls.TextBoxValidator
+    Friend WithEvents MainTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
     Friend WithEvents TopRebar39 As Janus.Windows.UI.CommandBars.UIRebar
 End Class
 End Namespace

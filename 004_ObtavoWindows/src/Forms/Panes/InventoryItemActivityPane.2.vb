@@ -13,6 +13,7 @@ Imports Janus
 Imports Janus.Windows
 Imports Janus.Windows.GridEX
 Imports Janus.Windows.UI
+Imports InheritableBoolean = Janus.Windows.UI.InheritableBoolean
 Imports Janus.Windows.UI.Dock
 Imports Janus.Windows.UI.CommandBars
 Imports Janus.Windows.ExplorerBar
@@ -193,7 +194,7 @@ Namespace Forms.Panes
 
             _reportTypeEntity.SetParameterValue("Filters", GetSelectedFilters)
 
-            _IsViewReport = viewer.ViewReport(_reportTypeEntity)
+            _IsViewReport = viewer(_reportTypeEntity)
 
             ' And binds tighter than Or, so this reads (mail And mail preview) Or (no mail And
             ' print preview). Both preview cases show the report in the viewer once ReportLoaded
@@ -549,7 +550,7 @@ Namespace Forms.Panes
         End Sub
 
         Private Sub UpdateDateRange()
-            Dim row As DateRangeEntity = CType(PreDefinedDatesDropDown.GetRow().DataRow, DateRangeEntity)
+            Dim row As DateRangeEntity = CType(ActivityPreDefinedDatesComboBox.DropDownList.GetRow().DataRow, DateRangeEntity)
             ' _IsPostBack is held True while SetDatesRange updates the calendars. InitActivityData
             ' skips its reload while the flag is set.
             _IsPostBack = True
@@ -558,7 +559,7 @@ Namespace Forms.Panes
             _ActivityStartDate = Me.ActivityStartDateCalendarCombo.Value
             _ActivityEndDate = Me.ActivityEndDateCalendarCombo.Value
             ' For scope 11 the range is not editable, so both calendars are locked.
-            If PreDefinedDatesDropDown.GetRow().Cells("Scope").Value = 11 Then
+            If ActivityPreDefinedDatesComboBox.DropDownList.GetRow().Cells("Scope").Value = 11 Then
                 Me.ActivityStartDateCalendarCombo.Enabled = False
                 Me.ActivityEndDateCalendarCombo.Enabled = False
 

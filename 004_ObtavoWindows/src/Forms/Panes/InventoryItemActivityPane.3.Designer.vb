@@ -24,7 +24,7 @@ Namespace Forms.Panes
       Friend WithEvents CommandPrintGrid As Janus.Windows.UI.CommandBars.UICommand
       Friend WithEvents CommandPrintGrid1 As Janus.Windows.UI.CommandBars.UICommand
       Friend WithEvents CommandRefresh As Janus.Windows.UI.CommandBars.UICommand
-      Friend WithEvents ActivityDataGrid As Obtavo.Windows.Forms.Panes.DataGrid
+      Friend WithEvents ActivityDataGrid As Obtavo.Windows.Forms.DataGrid
       Friend WithEvents ActivityButton As Janus.Windows.EditControls.UIButton
       Friend WithEvents ActivityEndDateCalendarCombo As Janus.Windows.CalendarCombo.CalendarCombo
       Friend WithEvents ActivityStartDateCalendarCombo As Janus.Windows.CalendarCombo.CalendarCombo
@@ -34,15 +34,15 @@ Namespace Forms.Panes
       Friend WithEvents ItemGroupBox As Janus.Windows.EditControls.UIGroupBox
       Friend WithEvents Label3 As System.Windows.Forms.Label
       Friend WithEvents Label5 As System.Windows.Forms.Label
-      Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.Panes.TextBoxValidator
-      Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.Panes.MessageSummary
+      Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
+      Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
       Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
       Friend WithEvents ActivityGroupBox As Janus.Windows.EditControls.UIGroupBox
       Friend WithEvents ContentPanel As System.Windows.Forms.Panel
       Friend WithEvents ActivityPanel As System.Windows.Forms.Panel
-      Friend WithEvents ItemsMultiColumnCombo As Obtavo.Windows.Forms.Panes.ComboBox
-      Friend WithEvents ActivityPreDefinedDatesComboBox As Obtavo.Windows.Forms.Panes.ComboBox
-      Friend WithEvents ActivityLocationsComboBox As Obtavo.Windows.Forms.Panes.ComboBox
+      Friend WithEvents ItemsMultiColumnCombo As Obtavo.Windows.Forms.ComboBox
+      Friend WithEvents ActivityPreDefinedDatesComboBox As Obtavo.Windows.Forms.ComboBox
+      Friend WithEvents ActivityLocationsComboBox As Obtavo.Windows.Forms.ComboBox
       Friend WithEvents Separator2 As Janus.Windows.UI.CommandBars.UICommand
       Friend WithEvents CommandDeliveryOptions As Janus.Windows.UI.CommandBars.UICommand
       Friend WithEvents CommandDeliveryOptions1 As Janus.Windows.UI.CommandBars.UICommand

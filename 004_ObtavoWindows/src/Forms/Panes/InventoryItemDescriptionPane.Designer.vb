@@ -77,8 +77,8 @@ Partial Class InventoryItemDescriptionPane
     Friend WithEvents CommandClose2 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents DescriptionLabel As System.Windows.Forms.Label
     Friend WithEvents CultureType As System.Windows.Forms.Label
-    Friend WithEvents CultureMultiComboBox As Obtavo.WinControls.ComboBox
-    Friend WithEvents MainDescriptionComboBox As Obtavo.WinControls.ComboBox
+    Friend WithEvents CultureMultiComboBox As Obtavo.Windows.Forms.ComboBox
+    Friend WithEvents MainDescriptionComboBox As Obtavo.Windows.Forms.ComboBox
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
@@ -88,8 +88,8 @@ Partial Class InventoryItemDescriptionPane
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(InventoryItemDescriptionPane))
         Me.MainPanel = New System.Windows.Forms.Panel
         Me.ContentPanel = New System.Windows.Forms.Panel
-        Me.MainDescriptionComboBox = New Obtavo.WinControls.ComboBox
-        Me.CultureMultiComboBox = New Obtavo.WinControls.ComboBox
+        Me.MainDescriptionComboBox = New Obtavo.Windows.Forms.ComboBox
+        Me.CultureMultiComboBox = New Obtavo.Windows.Forms.ComboBox
         Me.DescriptionLabel = New System.Windows.Forms.Label
         Me.CultureType = New System.Windows.Forms.Label
         Me.MainErrorSplitter = New System.Windows.Forms.Splitter

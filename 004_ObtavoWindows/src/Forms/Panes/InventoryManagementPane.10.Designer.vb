@@ -243,7 +243,7 @@ Namespace Forms.Panes
             Me.EditBoxWeight.AutoScrollMinSize = New System.Drawing.Size(0, 0)
             Me.MainErrorTextBoxValidator.SetConstrainToList(Me.EditBoxWeight, False)
             Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EditBoxWeight, True)
-            Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxWeight, Obtavo.Common.DataTypeConstants.Default)
+            Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxWeight, Obtavo.Windows.Forms.DataTypeConstants.Default)
             Me.MainErrorTextBoxValidator.SetDisplayName(Me.EditBoxWeight, "")
             Me.MainErrorTextBoxValidator.SetEmptyText(Me.EditBoxWeight, "")
             Me.EditBoxWeight.Location = New System.Drawing.Point(512, 160)

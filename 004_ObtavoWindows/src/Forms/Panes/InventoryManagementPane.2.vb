@@ -162,7 +162,7 @@ Namespace Forms.Panes
                 Me.Title = Me.Title + " - " + _Item.Name
             End If
 
-            If Item.State = ObjectStates.New Then
+            If Item.State = DataAwareManager.LoadState.NewLoaded Then
 
                 _ItemNewLOaded = True
                 UiTabPageActivity.TabVisible = False

@@ -792,7 +792,7 @@ Partial Public Class InventoryManagementPane
         Me.MainDescriptionComboBox.ControlStyle.ControlColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.MainDescriptionComboBox.Cursor = System.Windows.Forms.Cursors.Default
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.MainDescriptionComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.MainDescriptionComboBox, Obtavo.Common.DataTypeConstants.NoRule)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.MainDescriptionComboBox, Obtavo.Windows.Forms.DataTypeConstants.NoRule)
         GridEXLayout1.LayoutString = resources.GetString("GridEXLayout1.LayoutString")
         Me.MainDescriptionComboBox.DesignTimeLayout = GridEXLayout1
         Me.MainDescriptionComboBox.DisplayMember = "Name"

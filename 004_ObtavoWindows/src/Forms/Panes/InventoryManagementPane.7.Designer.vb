@@ -12,7 +12,7 @@ Partial Public Class InventoryManagementPane
     Dim GridEXLayout5 As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout
     Dim GridEXLayout6 As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout
     Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EditBoxItemCode, False)
-    Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxItemCode, Obtavo.BusinessLogic.Validator.DataTypeConstants.String)
+    Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxItemCode, Obtavo.Windows.Forms.DataTypeConstants.String)
     Me.MainErrorTextBoxValidator.SetDisplayName(Me.EditBoxItemCode, "General==>Item Code")
     Me.MainErrorTextBoxValidator.SetEmptyText(Me.EditBoxItemCode, "")
     Me.MainErrorProvider.SetError(Me.EditBoxItemCode, "General==>Item Code is required.")
@@ -58,7 +58,7 @@ Partial Public Class InventoryManagementPane
     Me.EditBoxItemCategory.ButtonStyle = Janus.Windows.GridEX.EditControls.EditButtonStyle.Ellipsis
     Me.MainErrorTextBoxValidator.SetConstrainToList(Me.EditBoxItemCategory, False)
     Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EditBoxItemCategory, False)
-    Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxItemCategory, Obtavo.BusinessLogic.Validator.DataTypeConstants.String)
+    Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxItemCategory, Obtavo.Windows.Forms.DataTypeConstants.String)
     Me.MainErrorTextBoxValidator.SetDisplayName(Me.EditBoxItemCategory, "General==>Item Category")
     Me.MainErrorTextBoxValidator.SetEmptyText(Me.EditBoxItemCategory, "")
     Me.EditBoxItemCategory.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -97,7 +97,7 @@ Partial Public Class InventoryManagementPane
     Me.EditBoxUPCNumber.AutoScrollMinSize = New System.Drawing.Size(0, 0)
     Me.MainErrorTextBoxValidator.SetConstrainToList(Me.EditBoxUPCNumber, False)
     Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EditBoxUPCNumber, False)
-    Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxUPCNumber, Obtavo.BusinessLogic.Validator.DataTypeConstants.String)
+    Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxUPCNumber, Obtavo.Windows.Forms.DataTypeConstants.String)
     Me.MainErrorTextBoxValidator.SetDisplayName(Me.EditBoxUPCNumber, "General==>UPC No.")
     Me.MainErrorTextBoxValidator.SetEmptyText(Me.EditBoxUPCNumber, "")
     Me.EditBoxUPCNumber.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -119,7 +119,7 @@ Partial Public Class InventoryManagementPane
     Me.CountryOfOriginComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
     Me.MainErrorTextBoxValidator.SetConstrainToList(Me.CountryOfOriginComboBox, True)
     Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.CountryOfOriginComboBox, True)
-    Me.MainErrorTextBoxValidator.SetDataType(Me.CountryOfOriginComboBox, Obtavo.BusinessLogic.Validator.DataTypeConstants.String)
+    Me.MainErrorTextBoxValidator.SetDataType(Me.CountryOfOriginComboBox, Obtavo.Windows.Forms.DataTypeConstants.String)
     GridEXLayout2.LayoutString = resources.GetString("GridEXLayout2.LayoutString")
     Me.CountryOfOriginComboBox.DesignTimeLayout = GridEXLayout2
     Me.CountryOfOriginComboBox.DisplayMember = "DisplayName"
@@ -152,7 +152,7 @@ Partial Public Class InventoryManagementPane
     Me.ManufacturerComboBox.ControlStyle.ControlColor = System.Drawing.Color.FromArgb((CType(255, Byte)), (CType(192, Byte)), (CType(192, Byte)))
     Me.ManufacturerComboBox.Cursor = System.Windows.Forms.Cursors.Default
     Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ManufacturerComboBox, True)
-    Me.MainErrorTextBoxValidator.SetDataType(Me.ManufacturerComboBox, Obtavo.BusinessLogic.Validator.DataTypeConstants.String)
+    Me.MainErrorTextBoxValidator.SetDataType(Me.ManufacturerComboBox, Obtavo.Windows.Forms.DataTypeConstants.String)
     GridEXLayout3.LayoutString = resources.GetString("GridEXLayout3.LayoutString")
     Me.ManufacturerComboBox.DesignTimeLayout = GridEXLayout3
     Me.ManufacturerComboBox.DisplayMember = "Name"
@@ -185,7 +185,7 @@ Partial Public Class InventoryManagementPane
     Me.AssembledInComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
     Me.MainErrorTextBoxValidator.SetConstrainToList(Me.AssembledInComboBox, True)
     Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.AssembledInComboBox, True)
-    Me.MainErrorTextBoxValidator.SetDataType(Me.AssembledInComboBox, Obtavo.BusinessLogic.Validator.DataTypeConstants.String)
+    Me.MainErrorTextBoxValidator.SetDataType(Me.AssembledInComboBox, Obtavo.Windows.Forms.DataTypeConstants.String)
     GridEXLayout4.LayoutString = resources.GetString("GridEXLayout4.LayoutString")
     Me.AssembledInComboBox.DesignTimeLayout = GridEXLayout4
     Me.AssembledInComboBox.DisplayMember = "Id"
@@ -216,7 +216,7 @@ Partial Public Class InventoryManagementPane
     Me.UiComboBoxStatus.AutoScrollMinSize = New System.Drawing.Size(0, 0)
     Me.MainErrorTextBoxValidator.SetConstrainToList(Me.UiComboBoxStatus, True)
     Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.UiComboBoxStatus, True)
-    Me.MainErrorTextBoxValidator.SetDataType(Me.UiComboBoxStatus, Obtavo.BusinessLogic.Validator.DataTypeConstants.String)
+    Me.MainErrorTextBoxValidator.SetDataType(Me.UiComboBoxStatus, Obtavo.Windows.Forms.DataTypeConstants.String)
     GridEXLayout5.LayoutString = resources.GetString("GridEXLayout5.LayoutString")
     Me.UiComboBoxStatus.DesignTimeLayout = GridEXLayout5
     Me.UiComboBoxStatus.DisplayMember = "Description"
@@ -430,7 +430,7 @@ Partial Public Class InventoryManagementPane
     Me.MaskedEditBoxEnteredBy.BackColor = System.Drawing.SystemColors.Window
     Me.MainErrorTextBoxValidator.SetConstrainToList(Me.MaskedEditBoxEnteredBy, False)
     Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.MaskedEditBoxEnteredBy, True)
-    Me.MainErrorTextBoxValidator.SetDataType(Me.MaskedEditBoxEnteredBy, Obtavo.BusinessLogic.Validator.DataTypeConstants.String)
+    Me.MainErrorTextBoxValidator.SetDataType(Me.MaskedEditBoxEnteredBy, Obtavo.Windows.Forms.DataTypeConstants.String)
     Me.MainErrorTextBoxValidator.SetDisplayName(Me.MaskedEditBoxEnteredBy, "")
     Me.MainErrorTextBoxValidator.SetEmptyText(Me.MaskedEditBoxEnteredBy, "")
     Me.MaskedEditBoxEnteredBy.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -454,7 +454,7 @@ Partial Public Class InventoryManagementPane
     Me.EditBoxItemNumber.BackColor = System.Drawing.SystemColors.Window
     Me.MainErrorTextBoxValidator.SetConstrainToList(Me.EditBoxItemNumber, False)
     Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EditBoxItemNumber, True)
-    Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxItemNumber, Obtavo.BusinessLogic.Validator.DataTypeConstants.String)
+    Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxItemNumber, Obtavo.Windows.Forms.DataTypeConstants.String)
     Me.MainErrorTextBoxValidator.SetDisplayName(Me.EditBoxItemNumber, "")
     Me.MainErrorTextBoxValidator.SetEmptyText(Me.EditBoxItemNumber, "")
     Me.EditBoxItemNumber.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))

@@ -256,7 +256,7 @@ Partial Public Class InventoryManagementPane
         Me.GenericCurrencyComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.GenericCurrencyComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.GenericCurrencyComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.GenericCurrencyComboBox, Obtavo.BusinessLogic.DataTypeConstants.NotSet)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.GenericCurrencyComboBox, Obtavo.Windows.Forms.DataTypeConstants.NotSet)
         GridEXLayout9.LayoutString = resources.GetString("GridEXLayout9.LayoutString")
         Me.GenericCurrencyComboBox.DesignTimeLayout = GridEXLayout9
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.GenericCurrencyComboBox, "Dimensions==>Currency")
@@ -284,7 +284,7 @@ Partial Public Class InventoryManagementPane
         Me.GenericSellPriceNumericEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.GenericSellPriceNumericEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.GenericSellPriceNumericEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.GenericSellPriceNumericEditBox, Obtavo.BusinessLogic.DataTypeConstants.Money)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.GenericSellPriceNumericEditBox, Obtavo.Windows.Forms.DataTypeConstants.Money)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.GenericSellPriceNumericEditBox, "Dimensions==>Item Weight")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.GenericSellPriceNumericEditBox, "")
         Me.GenericSellPriceNumericEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -306,7 +306,7 @@ Partial Public Class InventoryManagementPane
         Me.GenericBuyPriceNumericEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.GenericBuyPriceNumericEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.GenericBuyPriceNumericEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.GenericBuyPriceNumericEditBox, Obtavo.BusinessLogic.DataTypeConstants.Money)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.GenericBuyPriceNumericEditBox, Obtavo.Windows.Forms.DataTypeConstants.Money)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.GenericBuyPriceNumericEditBox, "Dimensions==>Item Weight")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.GenericBuyPriceNumericEditBox, "")
         Me.GenericBuyPriceNumericEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -418,7 +418,7 @@ Partial Public Class InventoryManagementPane
         Me.TotalSizeCFEditBox.BackColor = System.Drawing.SystemColors.Window
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.TotalSizeCFEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.TotalSizeCFEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.TotalSizeCFEditBox, Obtavo.BusinessLogic.DataTypeConstants.NotSet)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.TotalSizeCFEditBox, Obtavo.Windows.Forms.DataTypeConstants.NotSet)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.TotalSizeCFEditBox, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.TotalSizeCFEditBox, "")
         Me.TotalSizeCFEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -443,7 +443,7 @@ Partial Public Class InventoryManagementPane
         Me.UiComboBoxPackageType.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.UiComboBoxPackageType, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.UiComboBoxPackageType, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.UiComboBoxPackageType, Obtavo.BusinessLogic.DataTypeConstants.NotSet)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.UiComboBoxPackageType, Obtavo.Windows.Forms.DataTypeConstants.NotSet)
         GridEXLayout10.LayoutString = resources.GetString("GridEXLayout10.LayoutString")
         Me.UiComboBoxPackageType.DesignTimeLayout = GridEXLayout10
         Me.UiComboBoxPackageType.DisplayMember = "Name"
@@ -476,7 +476,7 @@ Partial Public Class InventoryManagementPane
         Me.TotalItemSizeCUInNumEditBox.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.TotalItemSizeCUInNumEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.TotalItemSizeCUInNumEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.TotalItemSizeCUInNumEditBox, Obtavo.BusinessLogic.DataTypeConstants.Money)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.TotalItemSizeCUInNumEditBox, Obtavo.Windows.Forms.DataTypeConstants.Money)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.TotalItemSizeCUInNumEditBox, "Dimensions==>Total Size")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.TotalItemSizeCUInNumEditBox, "")
         Me.TotalItemSizeCUInNumEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -534,7 +534,7 @@ Partial Public Class InventoryManagementPane
         Me.WidthNumericEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.WidthNumericEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.WidthNumericEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.WidthNumericEditBox, Obtavo.BusinessLogic.DataTypeConstants.Money)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.WidthNumericEditBox, Obtavo.Windows.Forms.DataTypeConstants.Money)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.WidthNumericEditBox, "Dimensions==>Item Weight")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.WidthNumericEditBox, "")
         Me.WidthNumericEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -557,7 +557,7 @@ Partial Public Class InventoryManagementPane
         Me.WeightUnitsComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.WeightUnitsComboBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.WeightUnitsComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.WeightUnitsComboBox, Obtavo.BusinessLogic.DataTypeConstants.NotSet)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.WeightUnitsComboBox, Obtavo.Windows.Forms.DataTypeConstants.NotSet)
         GridEXLayout11.LayoutString = resources.GetString("GridEXLayout11.LayoutString")
         Me.WeightUnitsComboBox.DesignTimeLayout = GridEXLayout11
         Me.WeightUnitsComboBox.DisplayMember = "Name"
@@ -589,7 +589,7 @@ Partial Public Class InventoryManagementPane
         Me.UiComboBoxMeasurmentUnits.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.UiComboBoxMeasurmentUnits, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.UiComboBoxMeasurmentUnits, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.UiComboBoxMeasurmentUnits, Obtavo.BusinessLogic.DataTypeConstants.NotSet)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.UiComboBoxMeasurmentUnits, Obtavo.Windows.Forms.DataTypeConstants.NotSet)
         GridEXLayout12.LayoutString = resources.GetString("GridEXLayout12.LayoutString")
         Me.UiComboBoxMeasurmentUnits.DesignTimeLayout = GridEXLayout12
         Me.UiComboBoxMeasurmentUnits.DisplayMember = "Name"

@@ -66,6 +66,6 @@ Partial Public Class InventoryOwnerPane
     Friend WithEvents ProfessionEditBox As Janus.Windows.GridEX.EditControls.EditBox
     Friend WithEvents DepartmentEditBox As Janus.Windows.GridEX.EditControls.EditBox
     Friend WithEvents OfficeNameEditBox As Janus.Windows.GridEX.EditControls.EditBox
-    Friend WithEvents DataGridAliase As Obtavo.Windows.GridEX.DataGrid
+    Friend WithEvents DataGridAliase As Obtavo.Windows.Forms.DataGrid
 End Class
 End Namespace

@@ -105,7 +105,7 @@ Namespace Forms.Panes
             Me.LabelManagerName = New System.Windows.Forms.Label
             Me.UiTabPagePricingAndWarehouses = New Janus.Windows.UI.Tab.UITabPage
             Me.PanelWarehousesDefinition = New System.Windows.Forms.Panel
-            Me.DataBoundListBoxesWarehouses = New Obtavo.WinControls.DataBoundListBoxes
+            Me.DataBoundListBoxesWarehouses = New Obtavo.Windows.Forms.DataBoundListBoxes
             Me.UiTabPageHistoryAndGeneralInfo = New Janus.Windows.UI.Tab.UITabPage
             Me.PanelGeneralInfo = New System.Windows.Forms.Panel
             Me.UiGroupBoxGeneralInformation = New Janus.Windows.EditControls.UIGroupBox
@@ -135,7 +135,7 @@ Namespace Forms.Panes
             Me.CountersPanel = New System.Windows.Forms.Panel
             Me.CountersDataGrid = New DataGrid
             Me.MainErrorSplitter = New System.Windows.Forms.Splitter
-            Me.MainErrorBox = New Obtavo.WinControls.MessageSummary
+            Me.MainErrorBox = New Obtavo.Windows.Forms.MessageSummary
             Me.BottomRebar1 = New Janus.Windows.UI.CommandBars.UIRebar
             Me.MainCommandManager = New Janus.Windows.UI.CommandBars.UICommandManager(Me.components)
             Me.UiCommandBarInventoryOwner = New Janus.Windows.UI.CommandBars.UICommandBar
@@ -259,7 +259,7 @@ Namespace Forms.Panes
             Me.TopRebar2 = New Janus.Windows.UI.CommandBars.UIRebar
             Me.LeftRebar2 = New Janus.Windows.UI.CommandBars.UIRebar
             Me.RightRebar2 = New Janus.Windows.UI.CommandBars.UIRebar
-            Me.MainErrorTextBoxValidator = New Obtavo.WinControls.TextBoxValidator(Me.components)
+            Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.TextBoxValidator(Me.components)
             Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
             Me.MainPanel.SuspendLayout()
             Me.ContentPanel.SuspendLayout()
@@ -504,7 +504,7 @@ Namespace Forms.Panes
             Me.BillingCountryComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
             Me.MainErrorTextBoxValidator.SetConstrainToList(Me.BillingCountryComboBox, True)
             Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.BillingCountryComboBox, True)
-            Me.MainErrorTextBoxValidator.SetDataType(Me.BillingCountryComboBox, Obtavo.WinControls.DataTypeConstants.[String])
+            Me.MainErrorTextBoxValidator.SetDataType(Me.BillingCountryComboBox, Obtavo.Windows.Forms.DataTypeConstants.[String])
             GridEXLayout1.LayoutString = resources.GetString("GridEXLayout1.LayoutString")
             Me.BillingCountryComboBox.DesignTimeLayout = GridEXLayout1
             Me.BillingCountryComboBox.DisplayMember = "Id"
@@ -536,7 +536,7 @@ Namespace Forms.Panes
             Me.BillingStateComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
             Me.MainErrorTextBoxValidator.SetConstrainToList(Me.BillingStateComboBox, True)
             Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.BillingStateComboBox, True)
-            Me.MainErrorTextBoxValidator.SetDataType(Me.BillingStateComboBox, Obtavo.WinControls.DataTypeConstants.[String])
+            Me.MainErrorTextBoxValidator.SetDataType(Me.BillingStateComboBox, Obtavo.Windows.Forms.DataTypeConstants.[String])
             GridEXLayout2.LayoutString = resources.GetString("GridEXLayout2.LayoutString")
             Me.BillingStateComboBox.DesignTimeLayout = GridEXLayout2
             Me.BillingStateComboBox.DisplayMember = "Id"
@@ -566,7 +566,7 @@ Namespace Forms.Panes
             Me.BillingZipEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
             Me.MainErrorTextBoxValidator.SetConstrainToList(Me.BillingZipEditBox, False)
             Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.BillingZipEditBox, True)
-            Me.MainErrorTextBoxValidator.SetDataType(Me.BillingZipEditBox, Obtavo.WinControls.DataTypeConstants.[String])
+            Me.MainErrorTextBoxValidator.SetDataType(Me.BillingZipEditBox, Obtavo.Windows.Forms.DataTypeConstants.[String])
             Me.MainErrorTextBoxValidator.SetDisplayName(Me.BillingZipEditBox, "General==>Billing Zip Code")
             Me.MainErrorTextBoxValidator.SetEmptyText(Me.BillingZipEditBox, "")
             Me.MainErrorProvider.SetError(Me.BillingZipEditBox, "General==>Billing Zip Code is required.")
@@ -588,7 +588,7 @@ Namespace Forms.Panes
             Me.BillingCityEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
             Me.MainErrorTextBoxValidator.SetConstrainToList(Me.BillingCityEditBox, False)
             Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.BillingCityEditBox, True)
-            Me.MainErrorTextBoxValidator.SetDataType(Me.BillingCityEditBox, Obtavo.WinControls.DataTypeConstants.[String])
+            Me.MainErrorTextBoxValidator.SetDataType(Me.BillingCityEditBox, Obtavo.Windows.Forms.DataTypeConstants.[String])
             Me.MainErrorTextBoxValidator.SetDisplayName(Me.BillingCityEditBox, "General==>Billing City")
             Me.MainErrorTextBoxValidator.SetEmptyText(Me.BillingCityEditBox, "")
             Me.MainErrorProvider.SetError(Me.BillingCityEditBox, "General==>Billing City is required.")
@@ -610,7 +610,7 @@ Namespace Forms.Panes
             Me.BillingAddressEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
             Me.MainErrorTextBoxValidator.SetConstrainToList(Me.BillingAddressEditBox, False)
             Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.BillingAddressEditBox, True)
-            Me.MainErrorTextBoxValidator.SetDataType(Me.BillingAddressEditBox, Obtavo.WinControls.DataTypeConstants.[String])
+            Me.MainErrorTextBoxValidator.SetDataType(Me.BillingAddressEditBox, Obtavo.Windows.Forms.DataTypeConstants.[String])
             Me.MainErrorTextBoxValidator.SetDisplayName(Me.BillingAddressEditBox, "General==>Billing Address")
             Me.MainErrorTextBoxValidator.SetEmptyText(Me.BillingAddressEditBox, "")
             Me.MainErrorProvider.SetError(Me.BillingAddressEditBox, "General==>Billing Address is required.")
@@ -718,7 +718,7 @@ Namespace Forms.Panes
             Me.ShippingCountryComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
             Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ShippingCountryComboBox, True)
             Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ShippingCountryComboBox, True)
-            Me.MainErrorTextBoxValidator.SetDataType(Me.ShippingCountryComboBox, Obtavo.WinControls.DataTypeConstants.[String])
+            Me.MainErrorTextBoxValidator.SetDataType(Me.ShippingCountryComboBox, Obtavo.Windows.Forms.DataTypeConstants.[String])
             GridEXLayout3.LayoutString = resources.GetString("GridEXLayout3.LayoutString")
             Me.ShippingCountryComboBox.DesignTimeLayout = GridEXLayout3
             Me.ShippingCountryComboBox.DisplayMember = "Id"

@@ -1,6 +1,6 @@
 Imports Obtavo.Common
 Imports Obtavo.BusinessLogic
-Imports Obtavo.Windows.TaskBroadcaster
+Imports Obtavo.Windows.Forms.TaskBroadcaster
 Imports Janus.Windows.GridEX
 Imports System.Drawing.Printing
 Imports Obtavo.WinControls
@@ -321,7 +321,7 @@ Namespace Forms.Panes
 
             Me.LoadAliasesGrid()
 
-            Me.InitMultiColumnCombo(Me.StatusComboBox, StatusType.SystemStatus.All)
+            Me.InitMultiColumnCombo(Me.StatusComboBox, ViewComboState.CountryView)
 
             Dim Entity As OwnerEntity = Me.InventoryOwner
 

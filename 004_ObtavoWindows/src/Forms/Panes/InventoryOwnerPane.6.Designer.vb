@@ -1,6 +1,6 @@
 Namespace Forms.Panes
 Partial Public Class InventoryOwnerPane
-    Inherits Obtavo.WinControls.GenericPane
+    Inherits Obtavo.Windows.Forms.Panes.GenericPane
 
     <System.Diagnostics.DebuggerStepThrough()> _
   Private Sub InitializeComponentPart4()
@@ -17,7 +17,7 @@ Partial Public Class InventoryOwnerPane
         Me.EditBoxTotalItems.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         MainErrorTextBoxValidator.SetConstrainToList(Me.EditBoxTotalItems, False)
         MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EditBoxTotalItems, True)
-        MainErrorTextBoxValidator.SetDataType(Me.EditBoxTotalItems, Obtavo.WinControls.DataTypeConstants.None)
+        MainErrorTextBoxValidator.SetDataType(Me.EditBoxTotalItems, Obtavo.Windows.Forms.DataTypeConstants.None)
         MainErrorTextBoxValidator.SetDisplayName(Me.EditBoxTotalItems, "")
         MainErrorTextBoxValidator.SetEmptyText(Me.EditBoxTotalItems, "")
         Me.EditBoxTotalItems.Enabled = False
@@ -55,7 +55,7 @@ Partial Public Class InventoryOwnerPane
         Me.EditBoxTotalBalancedItems.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         MainErrorTextBoxValidator.SetConstrainToList(Me.EditBoxTotalBalancedItems, False)
         MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EditBoxTotalBalancedItems, True)
-        MainErrorTextBoxValidator.SetDataType(Me.EditBoxTotalBalancedItems, Obtavo.WinControls.DataTypeConstants.None)
+        MainErrorTextBoxValidator.SetDataType(Me.EditBoxTotalBalancedItems, Obtavo.Windows.Forms.DataTypeConstants.None)
         MainErrorTextBoxValidator.SetDisplayName(Me.EditBoxTotalBalancedItems, "")
         MainErrorTextBoxValidator.SetEmptyText(Me.EditBoxTotalBalancedItems, "")
         Me.EditBoxTotalBalancedItems.Enabled = False
@@ -170,7 +170,7 @@ Partial Public Class InventoryOwnerPane
         Me.CurrencyComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         MainErrorTextBoxValidator.SetConstrainToList(Me.CurrencyComboBox, False)
         MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.CurrencyComboBox, True)
-        MainErrorTextBoxValidator.SetDataType(Me.CurrencyComboBox, Obtavo.WinControls.DataTypeConstants.None)
+        MainErrorTextBoxValidator.SetDataType(Me.CurrencyComboBox, Obtavo.Windows.Forms.DataTypeConstants.None)
         DataGridCombo_DesignTimeLayout.LayoutString = Resources.GetString("GridEXLayout10.LayoutString")
         Me.CurrencyComboBox.DesignTimeLayout = DataGridCombo_DesignTimeLayout
         MainErrorTextBoxValidator.SetDisplayName(Me.CurrencyComboBox, "Financial==>Default Currency")

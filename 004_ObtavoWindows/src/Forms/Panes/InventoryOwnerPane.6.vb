@@ -1,5 +1,6 @@
 Imports Obtavo.Common
 Imports Obtavo.BusinessLogic
+Imports Janus.Windows.GridEX
 
 Namespace Forms.Panes
 

@@ -378,7 +378,7 @@ Partial Public Class InventoryReportMonthlyVolumePane
             _ReportStartDate = StartDateCalendarCombo.Value
             _ReportEndDate = EndDateCalendarCombo.Value
             ' A Range scope locks both calendar combos; any other scope lets the user edit them.
-            If DirectCast(PreDefinedDatesComboBox.DropDownList.GetRow.Cells("Scope").Value, Integer) = SearchScope.Range Then
+            If DirectCast(PreDefinedDatesComboBox.DropDownList.GetRow.Cells("Scope").Value, Integer) = DateRangeEntity.RangeScope.Custom Then
                 StartDateCalendarCombo.Enabled = False
                 EndDateCalendarCombo.Enabled = False
             Else

@@ -285,7 +285,7 @@ Partial Public Class InventoryReportMonthlyVolumePane
         Me.EditBox1.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.EditBox1, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EditBox1, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBox1, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBox1, Obtavo.Windows.Forms.DataTypeConstants.None)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.EditBox1, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.EditBox1, "")
         Me.EditBox1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
@@ -314,7 +314,7 @@ Partial Public Class InventoryReportMonthlyVolumePane
         Me.PackageTypeComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.PackageTypeComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.PackageTypeComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.PackageTypeComboBox, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.PackageTypeComboBox, Obtavo.Windows.Forms.DataTypeConstants.None)
         GridEXLayout10.LayoutString = resources.GetString("GridEXLayout10.LayoutString")
         Me.PackageTypeComboBox.DesignTimeLayout = GridEXLayout10
         Me.PackageTypeComboBox.DisplayMember = "Name"
@@ -342,7 +342,7 @@ Partial Public Class InventoryReportMonthlyVolumePane
         Me.RatioComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.RatioComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.RatioComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.RatioComboBox, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.RatioComboBox, Obtavo.Windows.Forms.DataTypeConstants.None)
         GridEXLayout11.LayoutString = resources.GetString("GridEXLayout11.LayoutString")
         Me.RatioComboBox.DesignTimeLayout = GridEXLayout11
         Me.RatioComboBox.DisplayMember = "Name"
@@ -370,7 +370,7 @@ Partial Public Class InventoryReportMonthlyVolumePane
         Me.ColorComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ColorComboBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ColorComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ColorComboBox, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ColorComboBox, Obtavo.Windows.Forms.DataTypeConstants.None)
         GridEXLayout12.LayoutString = resources.GetString("GridEXLayout12.LayoutString")
         Me.ColorComboBox.DesignTimeLayout = GridEXLayout12
         Me.ColorComboBox.DisplayMember = "Name"
@@ -400,7 +400,7 @@ Partial Public Class InventoryReportMonthlyVolumePane
         Me.ItemsMultiColumnCombo.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ItemsMultiColumnCombo, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ItemsMultiColumnCombo, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ItemsMultiColumnCombo, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ItemsMultiColumnCombo, Obtavo.Windows.Forms.DataTypeConstants.None)
         GridEXLayout9.LayoutString = resources.GetString("GridEXLayout9.LayoutString")
         Me.ItemsMultiColumnCombo.DesignTimeLayout = GridEXLayout9
         Me.ItemsMultiColumnCombo.DisplayMember = "Name"
@@ -442,7 +442,7 @@ Partial Public Class InventoryReportMonthlyVolumePane
         Me.ManufacturerComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ManufacturerComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ManufacturerComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ManufacturerComboBox, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ManufacturerComboBox, Obtavo.Windows.Forms.DataTypeConstants.None)
         GridEXLayout13.LayoutString = resources.GetString("GridEXLayout13.LayoutString")
         Me.ManufacturerComboBox.DesignTimeLayout = GridEXLayout13
         Me.ManufacturerComboBox.DisplayMember = "Name"
@@ -470,7 +470,7 @@ Partial Public Class InventoryReportMonthlyVolumePane
         Me.LocationComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.LocationComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.LocationComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.LocationComboBox, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.LocationComboBox, Obtavo.Windows.Forms.DataTypeConstants.None)
         GridEXLayout14.LayoutString = resources.GetString("GridEXLayout14.LayoutString")
         Me.LocationComboBox.DesignTimeLayout = GridEXLayout14
         Me.LocationComboBox.DisplayMember = "Name"
@@ -535,7 +535,7 @@ Partial Public Class InventoryReportMonthlyVolumePane
         Me.PreDefinedDatesComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.PreDefinedDatesComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.PreDefinedDatesComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.PreDefinedDatesComboBox, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.PreDefinedDatesComboBox, Obtavo.Windows.Forms.DataTypeConstants.None)
         GridEXLayout15.LayoutString = resources.GetString("GridEXLayout15.LayoutString")
         Me.PreDefinedDatesComboBox.DesignTimeLayout = GridEXLayout15
         Me.PreDefinedDatesComboBox.DisplayMember = "Description"
@@ -564,7 +564,7 @@ Partial Public Class InventoryReportMonthlyVolumePane
         Me.ConditionTypeComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ConditionTypeComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ConditionTypeComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ConditionTypeComboBox, Obtavo.Common.DataTypeConstants.None)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ConditionTypeComboBox, Obtavo.Windows.Forms.DataTypeConstants.None)
         GridEXLayout16.LayoutString = resources.GetString("GridEXLayout16.LayoutString")
         Me.ConditionTypeComboBox.DesignTimeLayout = GridEXLayout16
         Me.ConditionTypeComboBox.DisplayMember = "Name"
@@ -661,7 +661,7 @@ Partial Public Class InventoryReportMonthlyVolumePane
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.PriceEditBox, False)
         Me.PriceEditBox.Cursor = System.Windows.Forms.Cursors.Default
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.PriceEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.PriceEditBox, Obtavo.Common.DataTypeConstants.Currency)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.PriceEditBox, Obtavo.Windows.Forms.DataTypeConstants.Currency)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.PriceEditBox, "Price")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.PriceEditBox, "")
         Me.MainErrorProvider.SetError(Me.PriceEditBox, "Price is required")
@@ -680,7 +680,7 @@ Partial Public Class InventoryReportMonthlyVolumePane
         Me.DiscountEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.DiscountEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.DiscountEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.DiscountEditBox, Obtavo.Common.DataTypeConstants.Currency)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.DiscountEditBox, Obtavo.Windows.Forms.DataTypeConstants.Currency)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.DiscountEditBox, "Discount")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.DiscountEditBox, "")
         Me.DiscountEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -699,7 +699,7 @@ Partial Public Class InventoryReportMonthlyVolumePane
         Me.MaxPriceEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.MaxPriceEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.MaxPriceEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.MaxPriceEditBox, Obtavo.Common.DataTypeConstants.Currency)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.MaxPriceEditBox, Obtavo.Windows.Forms.DataTypeConstants.Currency)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.MaxPriceEditBox, "Maximum")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.MaxPriceEditBox, "")
         Me.MaxPriceEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -717,7 +717,7 @@ Partial Public Class InventoryReportMonthlyVolumePane
         Me.MinPriceEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.MinPriceEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.MinPriceEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.MinPriceEditBox, Obtavo.Common.DataTypeConstants.Currency)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.MinPriceEditBox, Obtavo.Windows.Forms.DataTypeConstants.Currency)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.MinPriceEditBox, "Minimum")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.MinPriceEditBox, "9999999999999.99")
         Me.MinPriceEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

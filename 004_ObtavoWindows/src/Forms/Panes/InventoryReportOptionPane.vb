@@ -476,7 +476,7 @@ Namespace Forms.Panes
 
             'RetrieveReportData
             '------------------
-            _IsViewReport = viewer.Item(_reportTypeEntity)
+            _IsViewReport = viewer(_reportTypeEntity)
             ' And binds tighter than Or, so this reads (mail And mail preview) Or (Not mail And
             ' print preview). In either preview case the report is shown on screen first. And and
             ' Or evaluate every operand, not only until the result is known.

@@ -26,7 +26,7 @@ Partial Public Class InventoryViewPane
   Friend WithEvents MainPanel As System.Windows.Forms.Panel
   Friend WithEvents ContentPanel As System.Windows.Forms.Panel
   Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
-  Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.Panes.MessageSummary
+  Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
   Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
   Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
   Friend WithEvents TopRebar10 As Janus.Windows.UI.CommandBars.UIRebar
@@ -65,7 +65,7 @@ Partial Public Class InventoryViewPane
   Friend WithEvents CommandRepackage2 As Janus.Windows.UI.CommandBars.UICommand
   Friend WithEvents CommandRepair As Janus.Windows.UI.CommandBars.UICommand
   Friend WithEvents Separator24 As Janus.Windows.UI.CommandBars.UICommand
-  Friend WithEvents InventoryViewDataGrid As Obtavo.Windows.Forms.Components.DataGrid
+  Friend WithEvents InventoryViewDataGrid As Obtavo.Windows.Forms.DataGrid
   Friend WithEvents CommandRepair1 As Janus.Windows.UI.CommandBars.UICommand
   Friend WithEvents Separator22 As Janus.Windows.UI.CommandBars.UICommand
 End Class

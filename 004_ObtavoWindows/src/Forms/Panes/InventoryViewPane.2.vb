@@ -70,9 +70,9 @@ Namespace Forms.Panes
             Me.TopRebar1 = New Janus.Windows.UI.CommandBars.UIRebar
             Me.MainPanel = New System.Windows.Forms.Panel
             Me.ContentPanel = New System.Windows.Forms.Panel
-            Me.InventoryViewDataGrid = New Obtavo.Windows.Forms.Panes.DataGrid
+            Me.InventoryViewDataGrid = New Obtavo.Windows.Forms.DataGrid
             Me.MainErrorSplitter = New System.Windows.Forms.Splitter
-            Me.MainErrorBox = New Obtavo.WindowsControls.MessageSummary
+            Me.MainErrorBox = New Obtavo.Windows.Forms.MessageSummary
             Me.BottomRebar1 = New Janus.Windows.UI.CommandBars.UIRebar
             Me.TopRebar13 = New Janus.Windows.UI.CommandBars.UIRebar
             Me.LeftRebar13 = New Janus.Windows.UI.CommandBars.UIRebar
@@ -166,7 +166,7 @@ Namespace Forms.Panes
             Me.CommandEditCategory3 = New Janus.Windows.UI.CommandBars.UICommand("CommandEditCategory")
             Me.CommandSave2 = New Janus.Windows.UI.CommandBars.UICommand(COMMAND_Save)
             Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
-            Me.MainErrorTextBoxValidator = New Obtavo.WindowsControls.TextBoxValidator(Me.components)
+            Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.TextBoxValidator(Me.components)
             CType(Me.MainCommandManager, System.ComponentModel.ISupportInitialize).BeginInit()
             CType(Me.BottomRebar2, System.ComponentModel.ISupportInitialize).BeginInit()
             CType(Me.UiCommandBarSearch, System.ComponentModel.ISupportInitialize).BeginInit()

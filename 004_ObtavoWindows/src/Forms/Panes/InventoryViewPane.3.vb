@@ -12,6 +12,7 @@ Imports Janus.Windows.GridEX
 Imports Janus.Windows.UI.CommandBars
 Imports System.ComponentModel
 Imports System.Windows.Forms
+Imports DialogResult = System.Windows.Forms.DialogResult
 
 Namespace Forms.Panes
 
@@ -24,6 +25,17 @@ Namespace Forms.Panes
         ''' </summary>
         Private Const BY_WHICH_COLUMN_TO_SORT As String = "Number"
         Private Const COLUMN_TO_SORT As String = "CounterText"
+
+        ''' <summary>
+        ''' Ids of the units a new default ratio is measured in: the first rows, as ItemsListPane's
+        ''' default ratio loads them.
+        ''' </summary>
+        Private Enum EnumLengthUnit
+            Centimeter = 1
+        End Enum
+        Private Enum EnumWeightUnit
+            Kilogram = 1
+        End Enum
 
 #Region " Pane-specific Functions "
 
@@ -76,7 +88,7 @@ Namespace Forms.Panes
                     ' again" warning.
                     Dim selectedInventoryQuantity As InventoryQuantity = InventoryViewDataGrid.GetRow().DataRow
                     If TypeOf selectedInventoryQuantity Is InventoryQuantity Then
-                        Dim repackageOrderType As WorkOrderType = WorkOrderType.GetWorkOrderType(Obtavo.BusinessLogic.EnumWorkOrderType.Repackage)
+                        Dim repackageOrderType As WorkOrderType = WorkOrderType.GetWorkOrderType(WorkOrderType.OrderType.RPKG)
 
                         Dim TransferOrderItemEntity As New WorkOrderItemEntity(AppUser.CurrentOwner)
 
@@ -196,7 +208,7 @@ Namespace Forms.Panes
 
 
             Dim masterCartonType As New MasterCartonRatioType
-            masterCartonType.Load(Obtavo.BusinessLogic.EnumItemUnitType.MasterCarton)
+            masterCartonType.Load(MasterCartonRatioType.RatioTypes.Permanent)
 
 
             Dim lengthUnit As New LengthUnitEntity(AppUser.CurrentOwner)
@@ -359,9 +371,9 @@ Namespace Forms.Panes
         Private Sub InventoryViewDataGrid_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles InventoryViewDataGrid.MouseDown
             If e.Button = System.Windows.Forms.MouseButtons.Left Then
 
-                If CType(sender, Obtavo.WinControls.DataGrid).GetRow() IsNot Nothing Then
+                If CType(sender, Obtavo.Windows.Forms.DataGrid).GetRow() IsNot Nothing Then
 
-                    If Not CType(sender, Obtavo.WinControls.DataGrid).GetRow().RowType = RowType.Record Then
+                    If Not CType(sender, Obtavo.Windows.Forms.DataGrid).GetRow().RowType = RowType.Record Then
                         Exit Sub
                     Else
                         ' Only double-clicks count, and clicks in the top 24 pixels of the grid

@@ -1,6 +1,6 @@
 Namespace Forms.Panes
 Partial Public Class InvoiceAddPane
-    Inherits Obtavo.WinControls.GenericPane
+    Inherits Obtavo.Windows.Forms.Panes.GenericPane
 
     'Required by the Windows Form Designer
     <System.Diagnostics.DebuggerStepThrough()> _
@@ -50,7 +50,7 @@ Partial Public Class InvoiceAddPane
         Me.BillToEditBox.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.BillToEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.BillToEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.BillToEditBox, Obtavo.WinControls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.BillToEditBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.BillToEditBox, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.BillToEditBox, "")
         Me.BillToEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -74,7 +74,7 @@ Partial Public Class InvoiceAddPane
         Me.ShipToEditBox.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ShipToEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ShipToEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ShipToEditBox, Obtavo.WinControls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ShipToEditBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.ShipToEditBox, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.ShipToEditBox, "")
         Me.ShipToEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -339,7 +339,7 @@ Partial Public Class InvoiceAddPane
         Me.TotalComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.TotalComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.TotalComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.TotalComboBox, Obtavo.WinControls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.TotalComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
         GridEXLayout7.LayoutString = resources.GetString("GridEXLayout7.LayoutString")
         Me.TotalComboBox.DesignTimeLayout = GridEXLayout7
         Me.TotalComboBox.DisplayMember = "Name"
@@ -368,7 +368,7 @@ Partial Public Class InvoiceAddPane
         Me.PaymentTermsComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.PaymentTermsComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.PaymentTermsComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.PaymentTermsComboBox, Obtavo.WinControls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.PaymentTermsComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
         GridEXLayout8.LayoutString = resources.GetString("GridEXLayout8.LayoutString")
         Me.PaymentTermsComboBox.DesignTimeLayout = GridEXLayout8
         Me.PaymentTermsComboBox.DisplayMember = "Name"
@@ -397,7 +397,7 @@ Partial Public Class InvoiceAddPane
         Me.AuthorizedByComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.AuthorizedByComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.AuthorizedByComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.AuthorizedByComboBox, Obtavo.WinControls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.AuthorizedByComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
         GridEXLayout9.LayoutString = resources.GetString("GridEXLayout9.LayoutString")
         Me.AuthorizedByComboBox.DesignTimeLayout = GridEXLayout9
         Me.AuthorizedByComboBox.DisplayMember = "Name"
@@ -426,7 +426,7 @@ Partial Public Class InvoiceAddPane
         Me.ComboBoxRequestor.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ComboBoxRequestor, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ComboBoxRequestor, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ComboBoxRequestor, Obtavo.WinControls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ComboBoxRequestor, Obtavo.Windows.Forms.DataTypeConstants.Text)
         GridEXLayout10.LayoutString = resources.GetString("GridEXLayout10.LayoutString")
         Me.ComboBoxRequestor.DesignTimeLayout = GridEXLayout10
         Me.ComboBoxRequestor.DisplayMember = "Name"
@@ -455,7 +455,7 @@ Partial Public Class InvoiceAddPane
         Me.POStatusComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.POStatusComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.POStatusComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.POStatusComboBox, Obtavo.WinControls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.POStatusComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
         GridEXLayout11.LayoutString = resources.GetString("GridEXLayout11.LayoutString")
         Me.POStatusComboBox.DesignTimeLayout = GridEXLayout11
         Me.POStatusComboBox.DisplayMember = "Name"
@@ -484,7 +484,7 @@ Partial Public Class InvoiceAddPane
         Me.HandlingComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.HandlingComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.HandlingComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.HandlingComboBox, Obtavo.WinControls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.HandlingComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
         GridEXLayout12.LayoutString = resources.GetString("GridEXLayout12.LayoutString")
         Me.HandlingComboBox.DesignTimeLayout = GridEXLayout12
         Me.HandlingComboBox.DisplayMember = "Name"
@@ -513,7 +513,7 @@ Partial Public Class InvoiceAddPane
         Me.FreightComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.FreightComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.FreightComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.FreightComboBox, Obtavo.WinControls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.FreightComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
         GridEXLayout13.LayoutString = resources.GetString("GridEXLayout13.LayoutString")
         Me.FreightComboBox.DesignTimeLayout = GridEXLayout13
         Me.FreightComboBox.DisplayMember = "Name"
@@ -542,7 +542,7 @@ Partial Public Class InvoiceAddPane
         Me.TaxComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.TaxComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.TaxComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.TaxComboBox, Obtavo.WinControls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.TaxComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
         GridEXLayout14.LayoutString = resources.GetString("GridEXLayout14.LayoutString")
         Me.TaxComboBox.DesignTimeLayout = GridEXLayout14
         Me.TaxComboBox.DisplayMember = "Name"
@@ -571,7 +571,7 @@ Partial Public Class InvoiceAddPane
         Me.SubtotalComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.SubtotalComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.SubtotalComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.SubtotalComboBox, Obtavo.WinControls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.SubtotalComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
         GridEXLayout15.LayoutString = resources.GetString("GridEXLayout15.LayoutString")
         Me.SubtotalComboBox.DesignTimeLayout = GridEXLayout15
         Me.SubtotalComboBox.DisplayMember = "Name"
@@ -600,7 +600,7 @@ Partial Public Class InvoiceAddPane
         Me.SalesPersonComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.SalesPersonComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.SalesPersonComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.SalesPersonComboBox, Obtavo.WinControls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.SalesPersonComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
         GridEXLayout16.LayoutString = resources.GetString("GridEXLayout16.LayoutString")
         Me.SalesPersonComboBox.DesignTimeLayout = GridEXLayout16
         Me.SalesPersonComboBox.DisplayMember = "Name"

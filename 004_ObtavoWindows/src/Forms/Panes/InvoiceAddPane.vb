@@ -11,9 +11,9 @@ Partial Public Class InvoiceAddPane : Inherits GenericPane
 
 #Region "Labels for Combobox"
 #End Region
-    Friend WithEvents ShipToComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents BilltoComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents ShipFromComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents ShipToComboBox As Obtavo.Windows.Forms.ComboBox
+    Friend WithEvents BilltoComboBox As Obtavo.Windows.Forms.ComboBox
+    Friend WithEvents ShipFromComboBox As Obtavo.Windows.Forms.ComboBox
 
     ''' <summary>
     ''' These constants, like every Private member here, can be read from all files of this partial

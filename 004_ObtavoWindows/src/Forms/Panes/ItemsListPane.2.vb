@@ -6,7 +6,7 @@ Imports Obtavo.Windows.Forms.Panes.GenericPane
 Imports Obtavo.Windows.Forms.Panes.PrintLabelPane
 Imports System.Xml
 Imports Obtavo.BusinessLogic.StatusType
-Imports TaskBroadcaster
+Imports Obtavo.Windows.Forms.TaskBroadcaster
 
 Namespace Forms.Panes
 
@@ -368,7 +368,7 @@ Namespace Forms.Panes
                     CategoriesTreeView.SelectedNode = _
                         CategoriesTreeView.FindNode( _
                             CType(CategoriesTreeView.Nodes(0), DataBoundNode), _
-                            _CurrentCategory.Id)
+                            _CurrentCategory.Id, Nothing)
                 End If
 
                 ' LoadNodePropertySet sets _CurrentCategory first, and LoadNodeCategory then binds
@@ -515,7 +515,7 @@ Namespace Forms.Panes
             End If
 
             Dim selectedNode As DataBoundNode = CType(CategoriesTreeView.SelectedNode, DataBoundNode)
-            Dim itemCategory As ItemCategoryPane = CType(CreatePane(PaneNames.ItemCategoryPane, ParentPane), ItemCategoryPane)
+            Dim itemCategory As ItemCategoryPane = CType(CreatePane("Obtavo.Windows.Forms.Panes.ItemCategoryPane", ParentPane), ItemCategoryPane)
 
             Dim category As CategoryEntity = CType(selectedNode.Entity, CategoryEntity)
             Dim dialog As DialogResult = DialogResult.None
@@ -572,7 +572,7 @@ Namespace Forms.Panes
                     ' the first root node.
                     CategoriesTreeView.SelectedNode = CategoriesTreeView.FindNode( _
                     CType(CategoriesTreeView.Nodes(0), DataBoundNode), _
-                    itemCategory.LocalCategory.Id)
+                    itemCategory.LocalCategory.Id, Nothing)
                 End If
 
                 category.Update()

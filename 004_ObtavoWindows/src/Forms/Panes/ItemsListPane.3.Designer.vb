@@ -22,9 +22,9 @@ Partial Public Class ItemsListPane
 
     Friend WithEvents ItemsUiTab As Janus.Windows.UI.Tab.UITab
     Friend WithEvents ItemListTabPage As Janus.Windows.UI.Tab.UITabPage
-    Friend WithEvents InventoryItemsDataGrid As Obtavo.WinControls.DataGrid
+    Friend WithEvents InventoryItemsDataGrid As Obtavo.Windows.Forms.DataGrid
     Friend WithEvents PropertySetTabPage As Janus.Windows.UI.Tab.UITabPage
-    Friend WithEvents PropertySetDataGrid As Obtavo.WinControls.DataGrid
-    Friend WithEvents CategoriesTreeView As Obtavo.WinControls.TreeView
+    Friend WithEvents PropertySetDataGrid As Obtavo.Windows.Forms.DataGrid
+    Friend WithEvents CategoriesTreeView As Obtavo.Windows.Forms.TreeView
 End Class
 End Namespace

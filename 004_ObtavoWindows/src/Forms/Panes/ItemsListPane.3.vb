@@ -20,7 +20,7 @@ Partial Public Class ItemsListPane
 #Region " Controls "
 
     '*General Variables
-    Friend WithEvents uiRebar1 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar1 As Janus.Windows.UI.CommandBars.UIRebar
 
     'Inventory Items
 

@@ -18,6 +18,9 @@ Partial Public Class LogForecastReportPane
     Private Const FILTER_LOCATION As String = "Location: "
     Private Const FILTER_DATE As String = "Date Range: "
     Private Const REPORT_NAME As String = "Forecast Report"
+    ' The Work Order In defaults, as its button sets them.
+    Private Const REPORT_DIMENSION_IN As String = "1"
+    Private Const WORK_ORDER_IN As String = "Work Order In"
     Private _Owner As OwnerEntity
     Private _Locations As WarehouseEntityCollection
     Private _ReportStartDate As Date = CDate(MINIMUM_DATE)
@@ -98,9 +101,9 @@ Partial Public Class LogForecastReportPane
         ' Inserts the "All Locations" placeholder at index 0 and selects it, so a report with no
         ' location filter is the default.
         SetDefaultValueInCombo(New WarehouseEntity(), LocationComboBox, _Locations, "All Locations", 0, _
-                                0, Constants.UI_COMBO_ALLLOCATION)
+                                0, ViewComboState.StandardView)
 
-        InitMultiColumnCombo(PreDefinedDatesComboBox, Constants.UI_COMBO_SELECTION)
+        InitMultiColumnCombo(PreDefinedDatesComboBox, ViewComboState.DatesView)
         PreDefinedDatesComboBox.DataSource = _Dates
         StartDateCalendarCombo.Value = _ReportStartDate
         ' Preselects by position in _Dates, so this depends on the order GetDateRanges returns.

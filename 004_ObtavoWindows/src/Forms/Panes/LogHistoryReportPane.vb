@@ -132,7 +132,7 @@ Namespace Forms.Panes
                 ' Mirrors the default radio button until ChangeWorkOrderCollection runs at report
                 ' time.
                 WorkOrderState.WorkOrderTypeId = WorkOrderType.OrderType.InType
-                WorkOrderState.DirectionId = Direction.In
+                WorkOrderState.DirectionId = WorkOrderEntryEntity.Direction.DirectionIn
                 WorkOrderState.ReportTitle = "Work Order In"
 
             End With
@@ -198,7 +198,7 @@ Namespace Forms.Panes
                 If WorkOrderInRadioButton.Checked Then
                     'The work order state will store temporary information which will be used as the report paramenters
                     WorkOrderState.WorkOrderTypeId = WorkOrderType.OrderType.InType
-                    WorkOrderState.DirectionId = Direction.In
+                    WorkOrderState.DirectionId = WorkOrderEntryEntity.Direction.DirectionIn
                     WorkOrderState.ReportTitle = "Work Order In"
 
                     _WorkOrders = .PostedWorkOrders.Select(New FilterCondition("WorkOrderTypeId", FilterCondition.EqualityCondition.Equal, WorkOrderType.OrderType.InType))
@@ -206,7 +206,7 @@ Namespace Forms.Panes
                 ElseIf WorkOrderOutRadioButton.Checked Then
 
                     WorkOrderState.WorkOrderTypeId = WorkOrderType.OrderType.OutType
-                    WorkOrderState.DirectionId = Direction.Out
+                    WorkOrderState.DirectionId = WorkOrderEntryEntity.Direction.DirectionOut
                     WorkOrderState.ReportTitle = "Work Order Out"
 
                     _WorkOrders = .PostedWorkOrders.Select(New FilterCondition("WorkOrderTypeId", FilterCondition.EqualityCondition.Equal, WorkOrderType.OrderType.OutType))
@@ -215,7 +215,7 @@ Namespace Forms.Panes
 
                     WorkOrderState.WorkOrderTypeId = WorkOrderType.OrderType.Transfer
                     ' Transfers and repackaging cover both directions, sent as a comma list.
-                    WorkOrderState.DirectionId = Direction.In & "," & Direction.Out
+                    WorkOrderState.DirectionId = WorkOrderEntryEntity.Direction.DirectionIn & "," & WorkOrderEntryEntity.Direction.DirectionOut
                     WorkOrderState.ReportTitle = "Transfer Order"
 
                     _WorkOrders = .PostedTransferOrders.Select(Nothing)
@@ -224,7 +224,7 @@ Namespace Forms.Panes
 
                     WorkOrderState.ReportTitle = "Repackage Order"
                     WorkOrderState.WorkOrderTypeId = WorkOrderType.OrderType.Repackage
-                    WorkOrderState.DirectionId = Direction.In & "," & Direction.Out
+                    WorkOrderState.DirectionId = WorkOrderEntryEntity.Direction.DirectionIn & "," & WorkOrderEntryEntity.Direction.DirectionOut
 
                     _WorkOrders = .PostedRepackageOrders.Select(Nothing)
 
@@ -590,7 +590,7 @@ Namespace Forms.Panes
                 _ReportStartDate = StartDateCalendarCombo.Value
                 _ReportEndDate = EndDateCalendarCombo.Value
 
-                If PreDefinedDatesComboBox.DropDownList.GetRow.Cells("Scope").Value = DateRangeConstants.Custom Then
+                If PreDefinedDatesComboBox.DropDownList.GetRow.Cells("Scope").Value = DateRangeEntity.RangeScope.Custom Then
                     StartDateCalendarCombo.Enabled = False
                     EndDateCalendarCombo.Enabled = False
                 Else

@@ -1076,7 +1076,7 @@ Partial Class MailAdminPane
     Friend WithEvents RightRebar12 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
     Friend WithEvents MainPanel As System.Windows.Forms.Panel
-    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.Panes.MessageSummary
+    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
     Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
     Friend WithEvents TopRebar13 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents LeftRebar13 As Janus.Windows.UI.CommandBars.UIRebar

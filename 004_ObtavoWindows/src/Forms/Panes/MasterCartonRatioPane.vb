@@ -73,31 +73,31 @@ Partial Public Class MasterCartonRatioPane
     Friend WithEvents CommandClose1 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents LabelPackageType As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents MainErrorBox As Obtavo.WinControls.MessageSummary
+    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
     Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
-    Friend WithEvents MainErrorTextBoxValidator As Obtavo.WinControls.TextBoxValidator
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
-    Friend WithEvents PackageTypeCombo As Obtavo.WinControls.ComboBox
-    Friend WithEvents TotalCartonSizeNumEditBox As Obtavo.WinControls.NumericBoxControl
-    Friend WithEvents WidthNumericEditBox As Obtavo.WinControls.NumericBoxControl
-    Friend WithEvents DepthNumericEditBox As Obtavo.WinControls.NumericBoxControl
-    Friend WithEvents HeightNumericEditBox As Obtavo.WinControls.NumericBoxControl
-    Friend WithEvents TotalCartonSizeCFEditBox As Obtavo.WinControls.NumericBoxControl
+    Friend WithEvents PackageTypeCombo As Obtavo.Windows.Forms.ComboBox
+    Friend WithEvents TotalCartonSizeNumEditBox As Obtavo.Windows.Forms.NumericBoxControl
+    Friend WithEvents WidthNumericEditBox As Obtavo.Windows.Forms.NumericBoxControl
+    Friend WithEvents DepthNumericEditBox As Obtavo.Windows.Forms.NumericBoxControl
+    Friend WithEvents HeightNumericEditBox As Obtavo.Windows.Forms.NumericBoxControl
+    Friend WithEvents TotalCartonSizeCFEditBox As Obtavo.Windows.Forms.NumericBoxControl
     Friend WithEvents CUINLabel As System.Windows.Forms.Label
     Friend WithEvents TotalSizeLabel As System.Windows.Forms.Label
     Friend WithEvents CUFTLabel As System.Windows.Forms.Label
     Friend WithEvents LabelSizeH As System.Windows.Forms.Label
     Friend WithEvents WeightLable As System.Windows.Forms.Label
     Friend WithEvents SizeLable As System.Windows.Forms.Label
-    Friend WithEvents WeightUnitsComboBox As Obtavo.WinControls.ComboBox
-    Friend WithEvents UiComboBoxMeasurmentUnits As Obtavo.WinControls.ComboBox
+    Friend WithEvents WeightUnitsComboBox As Obtavo.Windows.Forms.ComboBox
+    Friend WithEvents UiComboBoxMeasurmentUnits As Obtavo.Windows.Forms.ComboBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents LabelWeightUnits As System.Windows.Forms.Label
     Friend WithEvents LabelMeasurmentUnits As System.Windows.Forms.Label
-    Friend WithEvents WeightNumericEditBox As Obtavo.WinControls.NumericBoxControl
-    Friend WithEvents DescriptionEditBox As Obtavo.WinControls.EditBoxControl
-    Friend WithEvents RatioNumericBox As Obtavo.WinControls.NumericBoxControl
+    Friend WithEvents WeightNumericEditBox As Obtavo.Windows.Forms.NumericBoxControl
+    Friend WithEvents DescriptionEditBox As Obtavo.Windows.Forms.EditBoxControl
+    Friend WithEvents RatioNumericBox As Obtavo.Windows.Forms.NumericBoxControl
     Friend WithEvents MessageEditBox As Janus.Windows.GridEX.EditControls.EditBox
     Friend WithEvents RatioDefinitionGroupBox As Janus.Windows.EditControls.UIGroupBox
     Friend WithEvents GenericPricesGroupBox As Janus.Windows.EditControls.UIGroupBox
@@ -106,7 +106,7 @@ Partial Public Class MasterCartonRatioPane
     Friend WithEvents Label16 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label13 As System.Windows.Forms.Label
-    Friend WithEvents GenericCurrencyComboBox As Obtavo.WinControls.ComboBox
+    Friend WithEvents GenericCurrencyComboBox As Obtavo.Windows.Forms.ComboBox
     Friend WithEvents DefaultCheckBox As Janus.Windows.EditControls.UICheckBox
 #End Region
 

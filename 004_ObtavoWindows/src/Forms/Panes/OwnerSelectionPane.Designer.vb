@@ -25,10 +25,10 @@ Partial Class OwnerSelectionPane
         Me.AccountCaptionLabel = New System.Windows.Forms.Label
         Me.OwnerLabel = New System.Windows.Forms.Label
         Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
-        Me.MainErrorTextBoxValidator = New Obtavo.Windows.TextBoxValidator(Me.components)
-        Me.MainErrorBox = New Obtavo.Windows.MessageSummary
+        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.TextBoxValidator(Me.components)
+        Me.MainErrorBox = New Obtavo.Windows.Forms.MessageSummary
         Me.MainErrorSplitter = New System.Windows.Forms.Splitter
-        Me.OwnerComboBox = New Obtavo.Windows.ComboBox
+        Me.OwnerComboBox = New Obtavo.Windows.Forms.ComboBox
         Me.ContentPanel = New System.Windows.Forms.Panel
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
         CType(Me.MainErrorProvider, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -108,7 +108,7 @@ Partial Class OwnerSelectionPane
         Me.OwnerComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.OwnerComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.OwnerComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.OwnerComboBox, Obtavo.Windows.DataTypeConstants.NotSpecified)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.OwnerComboBox, Obtavo.Windows.Forms.DataTypeConstants.NotSpecified)
         GridEXLayout1.LayoutString = resources.GetString("GridEXLayout1.LayoutString")
         Me.OwnerComboBox.DesignTimeLayout = GridEXLayout1
         Me.OwnerComboBox.DisplayMember = "Name"
@@ -179,12 +179,12 @@ Partial Class OwnerSelectionPane
     Friend WithEvents UiButtonLogin As Janus.Windows.EditControls.UIButton
     Friend WithEvents OwnerLabel As System.Windows.Forms.Label
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
-    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.TextBoxValidator
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
     Friend WithEvents AccountCaptionLabel As System.Windows.Forms.Label
-    Friend WithEvents MainErrorBox As Obtavo.Windows.MessageSummary
+    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
     Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
     Friend WithEvents ContentPanel As System.Windows.Forms.Panel
-    Friend WithEvents OwnerComboBox As Obtavo.Windows.ComboBox
+    Friend WithEvents OwnerComboBox As Obtavo.Windows.Forms.ComboBox
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
 End Class
 End Namespace

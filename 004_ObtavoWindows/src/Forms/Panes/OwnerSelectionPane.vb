@@ -25,7 +25,7 @@ Public Class OwnerSelectionPane
 
     Protected Overrides Sub LoadPaneInternal(ByVal ParamArray loadArgs() As Object)
         Me.IsAsyncMethod = True
-        Me.InitMultiColumnCombo(OwnerComboBox, OwnerEntity.Fields.Name)
+        Me.InitMultiColumnCombo(OwnerComboBox, ViewComboState.StandardView)
     End Sub
 
     Public Function SelectOwner() As Boolean

@@ -38,7 +38,7 @@ Namespace Forms.Panes
             Me.DiscountNumericEditBox = New Janus.Windows.GridEX.EditControls.NumericEditBox
             Me.ServiceDiscountLabel = New System.Windows.Forms.Label
             Me.MainErrorSplitter = New System.Windows.Forms.Splitter
-            Me.MainErrorBox = New Obtavo.WinControls.MessageSummary
+            Me.MainErrorBox = New Obtavo.Windows.Forms.MessageSummary
             Me.TopRebar1 = New Janus.Windows.UI.CommandBars.UIRebar
             Me.UiCommandBar1 = New Janus.Windows.UI.CommandBars.UICommandBar
             Me.MainCommandManager = New Janus.Windows.UI.CommandBars.UICommandManager(Me.components)
@@ -849,7 +849,7 @@ Namespace Forms.Panes
         Friend WithEvents RightRebar6 As Janus.Windows.UI.CommandBars.UIRebar
         Friend WithEvents ContentPanel As System.Windows.Forms.Panel
         Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
-        Friend WithEvents MainErrorBox As Obtavo.WinControls.MessageSummary
+        Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
         Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
         Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
         Friend WithEvents TopRebar7 As Janus.Windows.UI.CommandBars.UIRebar

@@ -4,7 +4,7 @@ Imports Obtavo.Common
 
 Namespace Forms.Panes
     Public Class PosTransactionPane
-        Inherits Obtavo.Windows.Forms.GenericPane
+        Inherits Obtavo.Windows.Forms.Panes.GenericPane
 
 #Region "Member Variables"
 

@@ -1,6 +1,6 @@
 Namespace Forms.Panes
 Partial Class PriceListAddPane
-    Inherits Obtavo.Windows.Forms.GenericPane
+    Inherits Obtavo.Windows.Forms.Panes.GenericPane
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

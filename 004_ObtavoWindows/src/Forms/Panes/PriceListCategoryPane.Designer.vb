@@ -43,9 +43,9 @@ Partial Class PriceListCategoryPane
     Friend WithEvents RightRebar5 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
     Friend WithEvents MainPanel As System.Windows.Forms.Panel
-    Friend WithEvents MainErrorBox As Obtavo.WinControls.MessageSummary
+    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
     Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
-    Friend WithEvents CategoriesTreeView As Obtavo.WinControls.TreeView
+    Friend WithEvents CategoriesTreeView As Obtavo.Windows.Forms.TreeView
     Friend WithEvents ContentPanel As System.Windows.Forms.Panel
     Friend WithEvents TopRebar6 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents LeftRebar6 As Janus.Windows.UI.CommandBars.UIRebar
@@ -61,7 +61,7 @@ Partial Class PriceListCategoryPane
     Friend WithEvents TopRebar9 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents LeftRebar9 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents RightRebar9 As Janus.Windows.UI.CommandBars.UIRebar
-    Friend WithEvents MainErrorTextBoxValidator As Obtavo.WinControls.TextBoxValidator
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
@@ -75,10 +75,10 @@ Partial Class PriceListCategoryPane
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(PriceListCategoryPane))
         Me.MainPanel = New System.Windows.Forms.Panel
         Me.ContentPanel = New System.Windows.Forms.Panel
-        Me.CategoriesTreeView = New Obtavo.WinControls.TreeView(Me.components)
+        Me.CategoriesTreeView = New Obtavo.Windows.Forms.TreeView(Me.components)
         Me.CategoriesImageList = New System.Windows.Forms.ImageList(Me.components)
         Me.MainErrorSplitter = New System.Windows.Forms.Splitter
-        Me.MainErrorBox = New Obtavo.WinControls.MessageSummary
+        Me.MainErrorBox = New Obtavo.Windows.Forms.MessageSummary
         Me.TopRebar1 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.UiCommandBarCategory = New Janus.Windows.UI.CommandBars.UICommandBar
         Me.MainCommandManager = New Janus.Windows.UI.CommandBars.UICommandManager(Me.components)
@@ -114,7 +114,7 @@ Partial Class PriceListCategoryPane
         Me.LeftRebar2 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.RightRebar2 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
-        Me.MainErrorTextBoxValidator = New Obtavo.WinControls.TextBoxValidator(Me.components)
+        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.TextBoxValidator(Me.components)
         Me.MainPanel.SuspendLayout()
         Me.ContentPanel.SuspendLayout()
         CType(Me.TopRebar1, System.ComponentModel.ISupportInitialize).BeginInit()

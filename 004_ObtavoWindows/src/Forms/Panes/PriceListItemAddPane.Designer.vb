@@ -1,6 +1,6 @@
 Namespace Forms.Panes
 Partial Class PriceListItemAddPane
-    Inherits Obtavo.Windows.Forms.GenericPane
+    Inherits Obtavo.Windows.Forms.Panes.GenericPane
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -68,7 +68,7 @@ Partial Class PriceListItemAddPane
         Me.ItemsMultiColumnCombo = New Obtavo.Windows.Forms.ComboBox
         Me.Label2 = New System.Windows.Forms.Label
         Me.Label1 = New System.Windows.Forms.Label
-        Me.MainErrorTextBoxValidator = New Obtavo.WinControls.TextBoxValidator(Me.components)
+        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.TextBoxValidator(Me.components)
         Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.ComboFocusTimer = New System.Windows.Forms.Timer(Me.components)
         CType(Me.MainCommandManager, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -495,7 +495,7 @@ Partial Class PriceListItemAddPane
         Me.SearchByComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.SearchByComboBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.SearchByComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.SearchByComboBox, CType(0, Obtavo.WinControls.DataTypeConstants))
+        Me.MainErrorTextBoxValidator.SetDataType(Me.SearchByComboBox, CType(0, Obtavo.Windows.Forms.DataTypeConstants))
         GridEXLayout3.LayoutString = resources.GetString("GridEXLayout3.LayoutString")
         Me.SearchByComboBox.DesignTimeLayout = GridEXLayout3
         Me.SearchByComboBox.DisplayMember = DISPLAY_KEY_SearchType
@@ -525,7 +525,7 @@ Partial Class PriceListItemAddPane
         Me.ItemsMultiColumnCombo.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ItemsMultiColumnCombo, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ItemsMultiColumnCombo, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ItemsMultiColumnCombo, CType(0, Obtavo.WinControls.DataTypeConstants))
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ItemsMultiColumnCombo, CType(0, Obtavo.Windows.Forms.DataTypeConstants))
         GridEXLayout4.LayoutString = resources.GetString("GridEXLayout4.LayoutString")
         Me.ItemsMultiColumnCombo.DesignTimeLayout = GridEXLayout4
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.ItemsMultiColumnCombo, "Select an Item")
@@ -644,9 +644,9 @@ Partial Class PriceListItemAddPane
     Friend WithEvents CommandPrintWorkOrder1 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandPrintInventory1 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandRefresh As Janus.Windows.UI.CommandBars.UICommand
-    Friend WithEvents MainErrorTextBoxValidator As Obtavo.WinControls.TextBoxValidator
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
-    Friend WithEvents MainErrorBox As Obtavo.WinControls.MessageSummary
+    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
     Friend WithEvents CommandSave2 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandClose2 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents TopRebar2 As Janus.Windows.UI.CommandBars.UIRebar

@@ -21,10 +21,10 @@ Namespace Forms.Panes
             Me.NameEditBox = New Janus.Windows.GridEX.EditControls.EditBox
             Me.DefaultPropertySetCheckBox = New System.Windows.Forms.CheckBox
             Me.PropertiesGroupBox = New Janus.Windows.EditControls.UIGroupBox
-            Me.PropertiesDataGrid = New Obtavo.Windows.Forms.Panes.DataGrid
+            Me.PropertiesDataGrid = New Obtavo.Windows.Forms.DataGrid
             Me.NameLabel = New System.Windows.Forms.Label
             Me.MainErrorSplitter = New System.Windows.Forms.Splitter
-            Me.MainErrorBox = New Obtavo.Windows.Forms.Panes.MessageSummary
+            Me.MainErrorBox = New Obtavo.Windows.Forms.MessageSummary
             Me.TopRebar1 = New Janus.Windows.UI.CommandBars.UIRebar
             Me.UiCommandBar1 = New Janus.Windows.UI.CommandBars.UICommandBar
             Me.MainCommandManager = New Janus.Windows.UI.CommandBars.UICommandManager(Me.components)
@@ -94,7 +94,7 @@ Namespace Forms.Panes
             Me.Separator1 = New Janus.Windows.UI.CommandBars.UICommand("Separator")
             Me.CommandClose1 = New Janus.Windows.UI.CommandBars.UICommand(Obtavo.Windows.Forms.Panes.PropertySetPane.COMMAND_Close)
             Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
-            Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.Panes.TextBoxValidator(Me.components)
+            Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.TextBoxValidator(Me.components)
             Me.CommandAddPropertyValue1 = New Janus.Windows.UI.CommandBars.UICommand("CommandAddPropertyValue")
             Me.CommandAddPropertyValue2 = New Janus.Windows.UI.CommandBars.UICommand("CommandAddPropertyValue")
             Me.CommandAddExistingProperty1 = New Janus.Windows.UI.CommandBars.UICommand("CommandAddExistingProperty")
@@ -182,7 +182,7 @@ Namespace Forms.Panes
             Me.NameEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
             Me.MainErrorTextBoxValidator.SetConstrainToList(Me.NameEditBox, False)
             Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.NameEditBox, True)
-            Me.MainErrorTextBoxValidator.SetDataType(Me.NameEditBox, Obtavo.Windows.Forms.Panes.DataTypeConstants.[String])
+            Me.MainErrorTextBoxValidator.SetDataType(Me.NameEditBox, Obtavo.Windows.Forms.DataTypeConstants.[String])
             Me.MainErrorTextBoxValidator.SetDisplayName(Me.NameEditBox, "Property set name")
             Me.MainErrorTextBoxValidator.SetEmptyText(Me.NameEditBox, "")
             Me.MainErrorProvider.SetError(Me.NameEditBox, "Property set name is required.")

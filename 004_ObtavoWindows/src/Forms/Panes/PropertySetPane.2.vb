@@ -254,7 +254,7 @@ Partial Public Class PropertySetPane
         ' Colour properties get the colour picker. Other types pass their type to the prompt pane.
         If currPropertyType = PropertyEntity.PropertyType.PropertyColor Then
             Dim value As New ColorEntity
-            propertyValueEditor = CType(GenericPane.CreatePane("Obtavo.Windows.Forms.Panes.ColorPickerPane", Me.ParentPane), ColorPickerPane)
+            propertyValueEditor = CType(GenericPane.CreatePane("Obtavo.Windows.Forms.Panes.ItemColorPicker", Me.ParentPane), ItemColorPicker)
             modalResult = Me.OpenModalPane(propertyValueEditor, _PropertiesValuesDataTable, currPropertyId)
         Else
             propertyValueEditor = CType(GenericPane.CreatePane("Obtavo.Windows.Forms.Panes.ValuePromptPane", Me.ParentPane), ValuePromptPane)
@@ -263,7 +263,7 @@ Partial Public Class PropertySetPane
         If modalResult = System.Windows.Forms.DialogResult.OK Then
             Dim currRvId As Integer
             If currPropertyType = PropertyEntity.PropertyType.PropertyColor Then
-                currRvId = CType(propertyValueEditor, ColorPickerPane).SelectedRow(TABLES_PROPERTIESVALUES_Id)
+                currRvId = CType(propertyValueEditor, ItemColorPicker).SelectedRow(TABLES_PROPERTIESVALUES_Id)
             Else
                 currRvId = CType(propertyValueEditor, ValuePromptPane).SelectedRow(TABLES_PROPERTIESVALUES_Id)
             End If

@@ -192,7 +192,7 @@ Namespace Forms.Panes
 
                 If propertyValueType = PropertyEntity.PropertyType.Color Then
                     Dim newColorEntity As New ColorEntity
-                    Dim pickerPane As ColorPickerPane = CreatePane("Obtavo.Windows.Forms.Panes.ColorPickerPane", ParentPane)
+                    Dim pickerPane As ItemColorPicker = CreatePane("Obtavo.Windows.Forms.Panes.ItemColorPicker", ParentPane)
                     choice = Me.OpenModalPane(pickerPane, _PropertiesValuesDataTable, selectedRow)
                 Else
                     Dim promptPane As ValuePromptPane = CreatePane("Obtavo.Windows.Forms.Panes.ValuePromptPane", ParentPane)

@@ -17,7 +17,7 @@ Partial Public Class PurchaseOrderAddPane
     Friend WithEvents CommandPostWithPrint1 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandPrintGrid As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandPrintGrid1 As Janus.Windows.UI.CommandBars.UICommand
-    Friend WithEvents GridServicePrice As System.Windows.Forms.DataGrid
+    Friend WithEvents GridServicePrice As Obtavo.Windows.Forms.DataGrid
     
     Friend WithEvents WorkOrderTypeUiGroupBox As Janus.Windows.EditControls.UIGroupBox
     Friend WithEvents AddWorkOrderInUiButton As Janus.Windows.EditControls.UIButton
@@ -40,10 +40,10 @@ Partial Public Class PurchaseOrderAddPane
     Friend WithEvents CommandWOReference1 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandRefersh1 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CalendarComboCompletedDate As Janus.Windows.CalendarCombo.CalendarCombo
-    Friend WithEvents EditBoxOwner As Obtavo.WinControls.EditBoxControl
-    Friend WithEvents EditBoxRemarks As Obtavo.WinControls.EditBoxControl
-    Friend WithEvents EditBoxEnteredBy As Obtavo.WinControls.EditBoxControl
-    Friend WithEvents EditBoxOrderNumber As Obtavo.WinControls.EditBoxControl
+    Friend WithEvents EditBoxOwner As Obtavo.Windows.Forms.EditBoxControl
+    Friend WithEvents EditBoxRemarks As Obtavo.Windows.Forms.EditBoxControl
+    Friend WithEvents EditBoxEnteredBy As Obtavo.Windows.Forms.EditBoxControl
+    Friend WithEvents EditBoxOrderNumber As Obtavo.Windows.Forms.EditBoxControl
     Friend WithEvents WODetailsPanel As System.Windows.Forms.Panel
     Friend WithEvents WorkOrderCommandBar As Janus.Windows.UI.CommandBars.UICommandBar
     Friend WithEvents CommandCollapse As Janus.Windows.UI.CommandBars.UICommand
@@ -60,12 +60,12 @@ Partial Public Class PurchaseOrderAddPane
     Friend WithEvents UiButtonDeleteReference As Janus.Windows.EditControls.UIButton
     Friend WithEvents UiButtonEditReference As Janus.Windows.EditControls.UIButton
     Friend WithEvents UiButtonAddReference As Janus.Windows.EditControls.UIButton
-    Friend WithEvents DataGridReferences As System.Windows.Forms.DataGrid
+    Friend WithEvents DataGridReferences As Obtavo.Windows.Forms.DataGrid
     Friend WithEvents UiGroupBox2 As Janus.Windows.EditControls.UIGroupBox
     Friend WithEvents UiButtonRemoveShippingReference As Janus.Windows.EditControls.UIButton
     Friend WithEvents UiButtonEditShippingReference As Janus.Windows.EditControls.UIButton
     Friend WithEvents UiButtonAddShippingReference As Janus.Windows.EditControls.UIButton
-    Friend WithEvents DataGridShippingReferences As System.Windows.Forms.DataGrid
+    Friend WithEvents DataGridShippingReferences As Obtavo.Windows.Forms.DataGrid
     Friend WithEvents ShippingInfoGroupBox As Janus.Windows.EditControls.UIGroupBox
     Friend WithEvents LabelShipFrom As System.Windows.Forms.Label
     Friend WithEvents LabelShipTo As System.Windows.Forms.Label

@@ -63,7 +63,7 @@ Namespace Forms.Panes
             Me.BillToEditBox.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
             Me.MainErrorTextBoxValidator.SetConstrainToList(Me.BillToEditBox, False)
             Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.BillToEditBox, True)
-            Me.MainErrorTextBoxValidator.SetDataType(Me.BillToEditBox, Obtavo.Common.DataTypeConstants.Text)
+            Me.MainErrorTextBoxValidator.SetDataType(Me.BillToEditBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
             Me.MainErrorTextBoxValidator.SetDisplayName(Me.BillToEditBox, "")
             Me.MainErrorTextBoxValidator.SetEmptyText(Me.BillToEditBox, "")
             Me.BillToEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -87,7 +87,7 @@ Namespace Forms.Panes
             Me.ShipToEditBox.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
             Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ShipToEditBox, False)
             Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ShipToEditBox, True)
-            Me.MainErrorTextBoxValidator.SetDataType(Me.ShipToEditBox, Obtavo.Common.DataTypeConstants.Text)
+            Me.MainErrorTextBoxValidator.SetDataType(Me.ShipToEditBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
             Me.MainErrorTextBoxValidator.SetDisplayName(Me.ShipToEditBox, "")
             Me.MainErrorTextBoxValidator.SetEmptyText(Me.ShipToEditBox, "")
             Me.ShipToEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -350,7 +350,7 @@ Namespace Forms.Panes
             Me.TotalComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
             Me.MainErrorTextBoxValidator.SetConstrainToList(Me.TotalComboBox, True)
             Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.TotalComboBox, True)
-            Me.MainErrorTextBoxValidator.SetDataType(Me.TotalComboBox, Obtavo.Common.DataTypeConstants.Text)
+            Me.MainErrorTextBoxValidator.SetDataType(Me.TotalComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
             GridEXLayout3.LayoutString = resources.GetString("GridEXLayout7.LayoutString")
             Me.TotalComboBox.DesignTimeLayout = GridEXLayout3
             Me.TotalComboBox.DisplayMember = "Name"
@@ -379,7 +379,7 @@ Namespace Forms.Panes
             Me.PaymentTermsComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
             Me.MainErrorTextBoxValidator.SetConstrainToList(Me.PaymentTermsComboBox, True)
             Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.PaymentTermsComboBox, True)
-            Me.MainErrorTextBoxValidator.SetDataType(Me.PaymentTermsComboBox, Obtavo.Common.DataTypeConstants.Text)
+            Me.MainErrorTextBoxValidator.SetDataType(Me.PaymentTermsComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
             GridEXLayout4.LayoutString = resources.GetString("GridEXLayout8.LayoutString")
             Me.PaymentTermsComboBox.DesignTimeLayout = GridEXLayout4
             Me.PaymentTermsComboBox.DisplayMember = "Name"
@@ -408,7 +408,7 @@ Namespace Forms.Panes
             Me.AuthorizedByComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
             Me.MainErrorTextBoxValidator.SetConstrainToList(Me.AuthorizedByComboBox, True)
             Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.AuthorizedByComboBox, True)
-            Me.MainErrorTextBoxValidator.SetDataType(Me.AuthorizedByComboBox, Obtavo.Common.DataTypeConstants.Text)
+            Me.MainErrorTextBoxValidator.SetDataType(Me.AuthorizedByComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
             GridEXLayout5.LayoutString = resources.GetString("GridEXLayout9.LayoutString")
             Me.AuthorizedByComboBox.DesignTimeLayout = GridEXLayout5
             Me.AuthorizedByComboBox.DisplayMember = "Name"
@@ -437,7 +437,7 @@ Namespace Forms.Panes
             Me.ComboBoxRequestor.AutoScrollMinSize = New System.Drawing.Size(0, 0)
             Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ComboBoxRequestor, True)
             Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ComboBoxRequestor, True)
-            Me.MainErrorTextBoxValidator.SetDataType(Me.ComboBoxRequestor, Obtavo.Common.DataTypeConstants.Text)
+            Me.MainErrorTextBoxValidator.SetDataType(Me.ComboBoxRequestor, Obtavo.Windows.Forms.DataTypeConstants.Text)
             GridEXLayout6.LayoutString = resources.GetString("GridEXLayout10.LayoutString")
             Me.ComboBoxRequestor.DesignTimeLayout = GridEXLayout6
             Me.ComboBoxRequestor.DisplayMember = "Name"
@@ -466,7 +466,7 @@ Namespace Forms.Panes
             Me.POStatusComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
             Me.MainErrorTextBoxValidator.SetConstrainToList(Me.POStatusComboBox, True)
             Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.POStatusComboBox, True)
-            Me.MainErrorTextBoxValidator.SetDataType(Me.POStatusComboBox, Obtavo.Common.DataTypeConstants.Text)
+            Me.MainErrorTextBoxValidator.SetDataType(Me.POStatusComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
             GridEXLayout7.LayoutString = resources.GetString("GridEXLayout11.LayoutString")
             Me.POStatusComboBox.DesignTimeLayout = GridEXLayout7
             Me.POStatusComboBox.DisplayMember = "Name"
@@ -495,7 +495,7 @@ Namespace Forms.Panes
             Me.HandlingComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
             Me.MainErrorTextBoxValidator.SetConstrainToList(Me.HandlingComboBox, True)
             Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.HandlingComboBox, True)
-            Me.MainErrorTextBoxValidator.SetDataType(Me.HandlingComboBox, Obtavo.Common.DataTypeConstants.Text)
+            Me.MainErrorTextBoxValidator.SetDataType(Me.HandlingComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
             GridEXLayout8.LayoutString = resources.GetString("GridEXLayout12.LayoutString")
             Me.HandlingComboBox.DesignTimeLayout = GridEXLayout8
             Me.HandlingComboBox.DisplayMember = "Name"
@@ -524,7 +524,7 @@ Namespace Forms.Panes
             Me.FreightComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
             Me.MainErrorTextBoxValidator.SetConstrainToList(Me.FreightComboBox, True)
             Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.FreightComboBox, True)
-            Me.MainErrorTextBoxValidator.SetDataType(Me.FreightComboBox, Obtavo.Common.DataTypeConstants.Text)
+            Me.MainErrorTextBoxValidator.SetDataType(Me.FreightComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
             GridEXLayout9.LayoutString = resources.GetString("GridEXLayout13.LayoutString")
             Me.FreightComboBox.DesignTimeLayout = GridEXLayout9
             Me.FreightComboBox.DisplayMember = "Name"
@@ -553,7 +553,7 @@ Namespace Forms.Panes
             Me.TaxComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
             Me.MainErrorTextBoxValidator.SetConstrainToList(Me.TaxComboBox, True)
             Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.TaxComboBox, True)
-            Me.MainErrorTextBoxValidator.SetDataType(Me.TaxComboBox, Obtavo.Common.DataTypeConstants.Text)
+            Me.MainErrorTextBoxValidator.SetDataType(Me.TaxComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
             GridEXLayout10.LayoutString = resources.GetString("GridEXLayout14.LayoutString")
             Me.TaxComboBox.DesignTimeLayout = GridEXLayout10
             Me.TaxComboBox.DisplayMember = "Name"
@@ -582,7 +582,7 @@ Namespace Forms.Panes
             Me.SubtotalComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
             Me.MainErrorTextBoxValidator.SetConstrainToList(Me.SubtotalComboBox, True)
             Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.SubtotalComboBox, True)
-            Me.MainErrorTextBoxValidator.SetDataType(Me.SubtotalComboBox, Obtavo.Common.DataTypeConstants.Text)
+            Me.MainErrorTextBoxValidator.SetDataType(Me.SubtotalComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
             GridEXLayout11.LayoutString = resources.GetString("GridEXLayout15.LayoutString")
             Me.SubtotalComboBox.DesignTimeLayout = GridEXLayout11
             Me.SubtotalComboBox.DisplayMember = "Name"
@@ -611,7 +611,7 @@ Namespace Forms.Panes
             Me.SalesPersonComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
             Me.MainErrorTextBoxValidator.SetConstrainToList(Me.SalesPersonComboBox, True)
             Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.SalesPersonComboBox, True)
-            Me.MainErrorTextBoxValidator.SetDataType(Me.SalesPersonComboBox, Obtavo.Common.DataTypeConstants.Text)
+            Me.MainErrorTextBoxValidator.SetDataType(Me.SalesPersonComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
             GridEXLayout12.LayoutString = resources.GetString("GridEXLayout16.LayoutString")
             Me.SalesPersonComboBox.DesignTimeLayout = GridEXLayout12
             Me.SalesPersonComboBox.DisplayMember = "Name"

@@ -28,12 +28,12 @@ Partial Class PurchaseOrderAddPane
         Me.AttentionLabel3 = New System.Windows.Forms.Label
         Me.CollapseButton4 = New Janus.Windows.EditControls.UIButton
         Me.ExpandButton4 = New Janus.Windows.EditControls.UIButton
-        Me.VendorComboBox = New Obtavo.Windows.Controls.ComboBox
+        Me.VendorComboBox = New Obtavo.Windows.Forms.ComboBox
         Me.VendorEditBox = New Janus.Windows.GridEX.EditControls.EditBox
         Me.Label12 = New System.Windows.Forms.Label
-        Me.ShipToComboBox = New Obtavo.Windows.Controls.ComboBox
-        Me.BillToComboBox = New Obtavo.Windows.Controls.ComboBox
-        Me.ShipFromComboBox = New Obtavo.Windows.Controls.ComboBox
+        Me.ShipToComboBox = New Obtavo.Windows.Forms.ComboBox
+        Me.BillToComboBox = New Obtavo.Windows.Forms.ComboBox
+        Me.ShipFromComboBox = New Obtavo.Windows.Forms.ComboBox
         Me.ShipFromEditBox = New Janus.Windows.GridEX.EditControls.EditBox
         Me.LabelShipFrom = New System.Windows.Forms.Label
         Me.BillToEditBox = New Janus.Windows.GridEX.EditControls.EditBox
@@ -46,24 +46,24 @@ Partial Class PurchaseOrderAddPane
         Me.UiButtonDeleteReference = New Janus.Windows.EditControls.UIButton
         Me.UiButtonEditReference = New Janus.Windows.EditControls.UIButton
         Me.UiButtonAddReference = New Janus.Windows.EditControls.UIButton
-        Me.DataGridReferences = New System.Windows.Forms.DataGrid
+        Me.DataGridReferences = New Obtavo.Windows.Forms.DataGrid
         Me.UiGroupBox2 = New Janus.Windows.EditControls.UIGroupBox
         Me.UiButtonRemoveShippingReference = New Janus.Windows.EditControls.UIButton
         Me.UiButtonEditShippingReference = New Janus.Windows.EditControls.UIButton
         Me.UiButtonAddShippingReference = New Janus.Windows.EditControls.UIButton
-        Me.DataGridShippingReferences = New System.Windows.Forms.DataGrid
+        Me.DataGridShippingReferences = New Obtavo.Windows.Forms.DataGrid
         Me.ExpandButton3 = New Janus.Windows.EditControls.UIButton
         Me.PurchaseOrderInfoGroupBox = New Janus.Windows.EditControls.UIGroupBox
-        Me.TotalComboBox = New Obtavo.Windows.Controls.ComboBox
-        Me.PaymentTermsComboBox = New Obtavo.Windows.Controls.ComboBox
-        Me.AuthorizedByComboBox = New Obtavo.Windows.Controls.ComboBox
-        Me.ComboBoxRequestor = New Obtavo.Windows.Controls.ComboBox
-        Me.POStatusComboBox = New Obtavo.Windows.Controls.ComboBox
-        Me.HandlingComboBox = New Obtavo.Windows.Controls.ComboBox
-        Me.FreightComboBox = New Obtavo.Windows.Controls.ComboBox
-        Me.TaxComboBox = New Obtavo.Windows.Controls.ComboBox
-        Me.SubtotalComboBox = New Obtavo.Windows.Controls.ComboBox
-        Me.SalesPersonComboBox = New Obtavo.Windows.Controls.ComboBox
+        Me.TotalComboBox = New Obtavo.Windows.Forms.ComboBox
+        Me.PaymentTermsComboBox = New Obtavo.Windows.Forms.ComboBox
+        Me.AuthorizedByComboBox = New Obtavo.Windows.Forms.ComboBox
+        Me.ComboBoxRequestor = New Obtavo.Windows.Forms.ComboBox
+        Me.POStatusComboBox = New Obtavo.Windows.Forms.ComboBox
+        Me.HandlingComboBox = New Obtavo.Windows.Forms.ComboBox
+        Me.FreightComboBox = New Obtavo.Windows.Forms.ComboBox
+        Me.TaxComboBox = New Obtavo.Windows.Forms.ComboBox
+        Me.SubtotalComboBox = New Obtavo.Windows.Forms.ComboBox
+        Me.SalesPersonComboBox = New Obtavo.Windows.Forms.ComboBox
         Me.TotalLabel = New System.Windows.Forms.Label
         Me.PaymentTermsLabel = New System.Windows.Forms.Label
         Me.TaxLabel = New System.Windows.Forms.Label
@@ -77,16 +77,16 @@ Partial Class PurchaseOrderAddPane
         Me.CollapseButton2 = New Janus.Windows.EditControls.UIButton
         Me.ExpandButton2 = New Janus.Windows.EditControls.UIButton
         Me.GeneralInfoGroupBox = New Janus.Windows.EditControls.UIGroupBox
-        Me.EditBoxOrderNumber = New Obtavo.Windows.Controls.EditBoxControl
-        Me.EditBoxEnteredBy = New Obtavo.Windows.Controls.EditBoxControl
+        Me.EditBoxOrderNumber = New Obtavo.Windows.Forms.EditBoxControl
+        Me.EditBoxEnteredBy = New Obtavo.Windows.Forms.EditBoxControl
         Me.CalendarComboCompletedDate = New Janus.Windows.CalendarCombo.CalendarCombo
         Me.CalendarComboWorkOrderDate = New Janus.Windows.CalendarCombo.CalendarCombo
         Me.LabelWorkOrderdate = New System.Windows.Forms.Label
         Me.LabelOrderNumber = New System.Windows.Forms.Label
         Me.LabelEnteredBy = New System.Windows.Forms.Label
         Me.LabelCompletedDate = New System.Windows.Forms.Label
-        Me.EditBoxRemarks = New Obtavo.Windows.Controls.EditBoxControl
-        Me.EditBoxOwner = New Obtavo.Windows.Controls.EditBoxControl
+        Me.EditBoxRemarks = New Obtavo.Windows.Forms.EditBoxControl
+        Me.EditBoxOwner = New Obtavo.Windows.Forms.EditBoxControl
         Me.Label1 = New System.Windows.Forms.Label
         Me.LabelOwner = New System.Windows.Forms.Label
         Me.CollapseButton1 = New Janus.Windows.EditControls.UIButton
@@ -105,15 +105,15 @@ Partial Class PurchaseOrderAddPane
         Me.Label6 = New System.Windows.Forms.Label
         Me.NumericEditBox2 = New Janus.Windows.GridEX.EditControls.NumericEditBox
         Me.AddItemGroupBox = New Janus.Windows.EditControls.UIGroupBox
-        Me.POEntriesDataGrid = New System.Windows.Forms.DataGrid
+        Me.POEntriesDataGrid = New Obtavo.Windows.Forms.DataGrid
         Me.SelectItemGroupBox4 = New Janus.Windows.EditControls.UIGroupBox
-        Me.ItemsMultiColumnCombo = New Obtavo.Windows.Controls.ComboBox
+        Me.ItemsMultiColumnCombo = New Obtavo.Windows.Forms.ComboBox
         Me.Label13 = New System.Windows.Forms.Label
-        Me.SearchByComboBox = New Obtavo.Windows.Controls.ComboBox
+        Me.SearchByComboBox = New Obtavo.Windows.Forms.ComboBox
         Me.Label14 = New System.Windows.Forms.Label
         Me.SelectPIGroupBox = New Janus.Windows.EditControls.UIGroupBox
-        Me.PriceListComboBox = New Obtavo.Windows.Controls.ComboBox
-        Me.CurrencyComboBox = New Obtavo.Windows.Controls.ComboBox
+        Me.PriceListComboBox = New Obtavo.Windows.Forms.ComboBox
+        Me.CurrencyComboBox = New Obtavo.Windows.Forms.ComboBox
         Me.Label15 = New System.Windows.Forms.Label
         Me.Label16 = New System.Windows.Forms.Label
         Me.UiTabPageReferenceAndShippingInfo = New Janus.Windows.UI.Tab.UITabPage
@@ -121,7 +121,7 @@ Partial Class PurchaseOrderAddPane
         Me.PanelShippingInfo = New System.Windows.Forms.Panel
         Me.UiTabPagePricing = New Janus.Windows.UI.Tab.UITabPage
         Me.DeleteServiceButton = New Janus.Windows.EditControls.UIButton
-        Me.GridServicePrice = New System.Windows.Forms.DataGrid
+        Me.GridServicePrice = New Obtavo.Windows.Forms.DataGrid
         Me.EditServiceButton = New Janus.Windows.EditControls.UIButton
         Me.AddServiceButton = New Janus.Windows.EditControls.UIButton
         Me.TopRebar1 = New Janus.Windows.UI.CommandBars.UIRebar
@@ -175,7 +175,7 @@ Partial Class PurchaseOrderAddPane
         Me.AddWorkOrderOutUiButton = New Janus.Windows.EditControls.UIButton
         Me.AddWorkOrderInUiButton = New Janus.Windows.EditControls.UIButton
         Me.MainErrorSplitter = New System.Windows.Forms.Splitter
-        Me.MainErrorBox = New Obtavo.Common.Messages.MessageSummary
+        Me.MainErrorBox = New Obtavo.Windows.Forms.MessageSummary
         Me.TopRebar14 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.LeftRebar14 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.RightRebar14 = New Janus.Windows.UI.CommandBars.UIRebar
@@ -223,7 +223,7 @@ Partial Class PurchaseOrderAddPane
         Me.Separator2 = New Janus.Windows.UI.CommandBars.UICommand("Separator")
         Me.Separator3 = New Janus.Windows.UI.CommandBars.UICommand("Separator")
         Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
-        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Controls.TextBoxValidator(Me.components)
+        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.TextBoxValidator(Me.components)
         Me.GridEXPrintDocument1 = New Janus.Windows.GridEX.GridEXPrintDocument
         CType(Me.UiTabGeneral, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.UiTabGeneral.SuspendLayout()
@@ -390,7 +390,7 @@ Partial Class PurchaseOrderAddPane
         Me.EditBox4.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.EditBox4, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EditBox4, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBox4, Obtavo.Windows.Controls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBox4, Obtavo.Windows.Forms.DataTypeConstants.Text)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.EditBox4, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.EditBox4, "")
         Me.EditBox4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -421,7 +421,7 @@ Partial Class PurchaseOrderAddPane
         Me.AttentionBillingInfoEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.AttentionBillingInfoEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.AttentionBillingInfoEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.AttentionBillingInfoEditBox, Obtavo.Windows.Controls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.AttentionBillingInfoEditBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.AttentionBillingInfoEditBox, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.AttentionBillingInfoEditBox, "")
         Me.AttentionBillingInfoEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -441,7 +441,7 @@ Partial Class PurchaseOrderAddPane
         Me.AttentionShippedFromEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.AttentionShippedFromEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.AttentionShippedFromEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.AttentionShippedFromEditBox, Obtavo.Windows.Controls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.AttentionShippedFromEditBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.AttentionShippedFromEditBox, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.AttentionShippedFromEditBox, "")
         Me.AttentionShippedFromEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -461,7 +461,7 @@ Partial Class PurchaseOrderAddPane
         Me.AttentionShipToEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.AttentionShipToEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.AttentionShipToEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.AttentionShipToEditBox, Obtavo.Windows.Controls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.AttentionShipToEditBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.AttentionShipToEditBox, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.AttentionShipToEditBox, "")
         Me.AttentionShipToEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -537,7 +537,7 @@ Partial Class PurchaseOrderAddPane
         Me.VendorComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.VendorComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.VendorComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.VendorComboBox, Obtavo.Windows.Controls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.VendorComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
         GridEXLayout1.LayoutString = resources.GetString("GridEXLayout1.LayoutString")
         Me.VendorComboBox.DesignTimeLayout = GridEXLayout1
         Me.VendorComboBox.DisplayMember = "Name"
@@ -566,7 +566,7 @@ Partial Class PurchaseOrderAddPane
         Me.VendorEditBox.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.VendorEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.VendorEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.VendorEditBox, Obtavo.Windows.Controls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.VendorEditBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.VendorEditBox, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.VendorEditBox, "")
         Me.VendorEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -601,7 +601,7 @@ Partial Class PurchaseOrderAddPane
         Me.ShipToComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ShipToComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ShipToComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ShipToComboBox, Obtavo.Windows.Controls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ShipToComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
         GridEXLayout2.LayoutString = resources.GetString("GridEXLayout2.LayoutString")
         Me.ShipToComboBox.DesignTimeLayout = GridEXLayout2
         Me.ShipToComboBox.DisplayMember = "Name"
@@ -630,7 +630,7 @@ Partial Class PurchaseOrderAddPane
         Me.BillToComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.BillToComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.BillToComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.BillToComboBox, Obtavo.Windows.Controls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.BillToComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
         GridEXLayout3.LayoutString = resources.GetString("GridEXLayout3.LayoutString")
         Me.BillToComboBox.DesignTimeLayout = GridEXLayout3
         Me.BillToComboBox.DisplayMember = "Name"
@@ -659,7 +659,7 @@ Partial Class PurchaseOrderAddPane
         Me.ShipFromComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ShipFromComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ShipFromComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ShipFromComboBox, Obtavo.Windows.Controls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ShipFromComboBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
         GridEXLayout4.LayoutString = resources.GetString("GridEXLayout4.LayoutString")
         Me.ShipFromComboBox.DesignTimeLayout = GridEXLayout4
         Me.ShipFromComboBox.DisplayMember = "Name"
@@ -688,7 +688,7 @@ Partial Class PurchaseOrderAddPane
         Me.ShipFromEditBox.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ShipFromEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ShipFromEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ShipFromEditBox, Obtavo.Windows.Controls.DataTypeConstants.Text)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ShipFromEditBox, Obtavo.Windows.Forms.DataTypeConstants.Text)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.ShipFromEditBox, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.ShipFromEditBox, "")
         Me.ShipFromEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))

@@ -36,7 +36,7 @@ Partial Public Class PurchaseOrderAddPane
         Me.SearchByComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.SearchByComboBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.SearchByComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.SearchByComboBox, Obtavo.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.SearchByComboBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         GridEXLayout19.LayoutString = resources.GetString("GridEXLayout19.LayoutString")
         Me.SearchByComboBox.DesignTimeLayout = GridEXLayout19
         Me.SearchByComboBox.DisplayMember = "SearchType"
@@ -90,7 +90,7 @@ Partial Public Class PurchaseOrderAddPane
         Me.PriceListComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.PriceListComboBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.PriceListComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.PriceListComboBox, Obtavo.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.PriceListComboBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         GridEXLayout20.LayoutString = resources.GetString("GridEXLayout20.LayoutString")
         Me.PriceListComboBox.DesignTimeLayout = GridEXLayout20
         Me.PriceListComboBox.DisplayMember = "SearchType"
@@ -118,7 +118,7 @@ Partial Public Class PurchaseOrderAddPane
         Me.CurrencyComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.CurrencyComboBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.CurrencyComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.CurrencyComboBox, Obtavo.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.CurrencyComboBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         GridEXLayout21.LayoutString = resources.GetString("GridEXLayout21.LayoutString")
         Me.CurrencyComboBox.DesignTimeLayout = GridEXLayout21
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.CurrencyComboBox, "Purchase Order Items==>Currency")

@@ -86,9 +86,9 @@ Partial Public Class PurchaseOrderAddPane
     Friend WithEvents MainPanel As System.Windows.Forms.Panel
     Friend WithEvents ContentPanel As System.Windows.Forms.Panel
     Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
-    Friend WithEvents MainErrorBox As Obtavo.WinControls.MessageSummary
+    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
-    Friend WithEvents MainErrorTextBoxValidator As Obtavo.WinControls.TextBoxValidator
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
     Friend WithEvents TopRebar13 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents LeftRebar13 As Janus.Windows.UI.CommandBars.UIRebar
 #End Region

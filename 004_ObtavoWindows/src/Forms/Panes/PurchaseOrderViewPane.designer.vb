@@ -124,7 +124,7 @@ Partial Class PurchaseOrderViewPane
         Me.RightRebar2 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.CommandSearchInList1 = New Janus.Windows.UI.CommandBars.UICommand("CommandSearchInList")
         Me.ContentPanel1 = New System.Windows.Forms.Panel
-        Me.PurchaseOrdersDataGrid = New Obtavo.WinControls.DataGrid
+        Me.PurchaseOrdersDataGrid = New Obtavo.Windows.Forms.DataGrid
         Me.EditBoxCompletedDate = New Janus.Windows.GridEX.EditControls.EditBox
         Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.MainErrorTextBoxValidator = New TextBoxValidator(Me.components)
@@ -1270,6 +1270,6 @@ Partial Class PurchaseOrderViewPane
     Friend WithEvents CommandConsolidatePurchaseOrders As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandConsolidatePurchaseOrders1 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents FocusTimer As System.Windows.Forms.Timer
-    Friend WithEvents PurchaseOrdersDataGrid As Obtavo.WinControls.DataGrid
+    Friend WithEvents PurchaseOrdersDataGrid As Obtavo.Windows.Forms.DataGrid
 End Class
 End Namespace

@@ -26,7 +26,7 @@ Partial Class ReferencePane
         Me.LabelReferenceNumber = New System.Windows.Forms.Label
         Me.LabelType = New System.Windows.Forms.Label
         Me.MainErrorSplitter = New System.Windows.Forms.Splitter
-        Me.MainErrorBox = New Obtavo.Windows.MessageSummary
+        Me.MainErrorBox = New Obtavo.Windows.Forms.MessageSummary
         Me.TopRebar1 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.UiCommandBar1 = New Janus.Windows.UI.CommandBars.UICommandBar
         Me.MainCommandManager = New Janus.Windows.UI.CommandBars.UICommandManager(Me.components)
@@ -81,7 +81,7 @@ Partial Class ReferencePane
         Me.Separator1 = New Janus.Windows.UI.CommandBars.UICommand("Separator")
         Me.CommandClose1 = New Janus.Windows.UI.CommandBars.UICommand(COMMAND_Close)
         Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
-        Me.MainErrorTextBoxValidator = New Obtavo.Windows.TextBoxValidator(Me.components)
+        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.TextBoxValidator(Me.components)
         Me.MainPanel.SuspendLayout()
         Me.ContentPanel.SuspendLayout()
         CType(Me.TopRebar1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -852,7 +852,7 @@ Partial Class ReferencePane
     Friend WithEvents RightRebar12 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
     Friend WithEvents MainPanel As System.Windows.Forms.Panel
-    Friend WithEvents MainErrorBox As Obtavo.Windows.MessageSummary
+    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
     Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
     Friend WithEvents TopRebar13 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents LeftRebar13 As Janus.Windows.UI.CommandBars.UIRebar
@@ -860,7 +860,7 @@ Partial Class ReferencePane
     Friend WithEvents TopRebar14 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents LeftRebar14 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents RightRebar14 As Janus.Windows.UI.CommandBars.UIRebar
-    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.TextBoxValidator
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
     Friend WithEvents CommandSave2 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandClose2 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents LabelType As System.Windows.Forms.Label

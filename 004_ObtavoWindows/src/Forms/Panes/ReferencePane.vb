@@ -45,7 +45,7 @@ Namespace Forms.Panes
                 ReferenceNumberEditBox.Text = _Reference.ReferenceNumber
 
             End If
-            InitMultiColumnCombo(RefTypeMultiComboBox, ComboBox.ComboTypeEnum.ctValueList)
+            InitMultiColumnCombo(RefTypeMultiComboBox, ViewComboState.CountryView)
             RefTypeMultiComboBox.DataSource = refTypes
             RefTypeMultiComboBox.DisplayMember = "Description"
             RefTypeMultiComboBox.ValueMember = "Id"

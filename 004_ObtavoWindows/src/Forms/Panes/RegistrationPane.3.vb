@@ -793,7 +793,7 @@ Namespace Forms.Panes
             ' For example, the country AlphaCode "CA" gives "AlphaCode LIKE 'CA-%'", which keeps
             ' region codes such as "CA-ON". Single quotes are doubled so the value stays inside
             ' the filter literal.
-            regionsData.RowFilter = "AlphaCode LIKE '" & Replace(value, "'", "''") & "-%'"
+            regionsData.RowFilter = "AlphaCode LIKE '" & Strings.Replace(value, "'", "''") & "-%'"
             RegionComboBox.DataSource = regionsData
 
         End Sub

@@ -11,7 +11,7 @@ Partial Public Class RegistrationPane
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
     Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
     Friend WithEvents MainPanel As System.Windows.Forms.Panel
-    Friend WithEvents MainErrorBox As Obtavo.Common.Windows.Forms.MessageSummary
+    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
     Friend WithEvents TopRebar10 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents LeftRebar10 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents RightRebar10 As Janus.Windows.UI.CommandBars.UIRebar

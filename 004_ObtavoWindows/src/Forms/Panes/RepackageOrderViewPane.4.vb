@@ -178,7 +178,7 @@ Namespace Forms.Panes
                 _reportTypeEntity.SetParameterValue("WorkOrderTypeId", Me._CurrentRepackageOrder.WorkOrderTypeId)
                 _reportTypeEntity.SetParameterValue("WorkOrderFilter", Nothing)
                 ' The two directions are passed as one comma-separated value.
-                _reportTypeEntity.SetParameterValue("Direction", ReportParameterPair.Direction.Out & "," & ReportParameterPair.Direction.InOut)
+                _reportTypeEntity.SetParameterValue("Direction", WorkOrderEntryEntity.Direction.DirectionOut & "," & WorkOrderEntryEntity.Direction.DirectionIn)
                 _reportTypeEntity.SetParameterValue("AlternativeTitie", Nothing)
                 _reportTypeEntity.SetParameterValue("ItemId", itemId)
 

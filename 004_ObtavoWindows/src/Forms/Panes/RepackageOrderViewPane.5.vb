@@ -7,9 +7,9 @@ Partial Public Class RepackageOrderViewPane
 
     Private Sub DataGridWorkOrders_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridWorkOrders.MouseDown
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
-            If CType(sender, Obtavo.WinControls.DataGrid).GetRow IsNot Nothing Then
+            If CType(sender, Obtavo.Windows.Forms.DataGrid).GetRow IsNot Nothing Then
                 ' Group headers and other non-record rows return here without setting the flag.
-                If CType(sender, Obtavo.WinControls.DataGrid).GetRow.RowType <> Janus.Windows.GridEX.RowType.Record Then Return
+                If CType(sender, Obtavo.Windows.Forms.DataGrid).GetRow.RowType <> Janus.Windows.GridEX.RowType.Record Then Return
                 ' Only a left double-click below the first 24 pixels sets the flag.
                 If e.Clicks = 2 And e.Y > 24 Then
                     _IsRowSelected = True
@@ -58,7 +58,7 @@ Partial Public Class RepackageOrderViewPane
                 ' The send runs on a worker thread with the viewer as its argument. The info
                 ' message below appears as soon as the send starts, not when it completes.
                 ThreadManager.ThreadStart(Me, AppForm, handler, handlerCallback, parameters)
-                MessageForm.ShowMessage(Me.ParentForm, Obtavo.Common.TaskBroadcaster.MessageType.Info _
+                MessageForm.ShowMessage(Me.ParentForm, Obtavo.Windows.Forms.TaskBroadcaster.MessageType.Info _
                                         , System.Windows.Forms.MessageBoxButtons.OK _
                                         , System.Windows.Forms.MessageBoxDefaultButton.Button1 _
                                         , System.Windows.Forms.MessageBoxDefaultButton.Button1 _

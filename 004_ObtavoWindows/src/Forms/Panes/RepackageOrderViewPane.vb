@@ -106,7 +106,7 @@ Partial Public Class RepackageOrderViewPane
     ''' reset.
     ''' </summary>
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
-    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.Panes.TextBoxValidator
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
     ''' <summary>
     ''' Commands and rebars depend on this manager. Replacing it at run time leaves the existing
     ''' command fields attached to the old instance.

@@ -91,8 +91,8 @@ Namespace Forms.Panes
             ' If check uniqueness for service name is TRUE, display error
             If Me._Service.CheckUniqueness() Then
 
-                MessageForm.ShowMessage(Me.ParentForm, TaskBroadcaster.MessageType.Error, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1, MessageBoxDefaultButton.Button1, False, "Save Service", _
-                                         "The service cannot be saved", "A service with the same name already exists.", New String() {"Please enter a unique name for this service."})
+                MessageForm.ShowMessage(Me.ParentForm, TaskBroadcaster.MessageType.Error, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1, MessageBoxDefaultButton.Button1, False, 0, "Save Service", _
+                                         "The service cannot be saved", "A service with the same name already exists.", "Please enter a unique name for this service.")
                 Return False
             End If
 

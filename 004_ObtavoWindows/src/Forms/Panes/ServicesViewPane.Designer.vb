@@ -12,7 +12,7 @@ Partial Class ServicesViewPane
         Me.ContentPanel = New System.Windows.Forms.Panel
         Me.DataGridServices = New Obtavo.Windows.Forms.DataGrid
         Me.MainErrorSplitter = New System.Windows.Forms.Splitter
-        Me.MainErrorBox = New Obtavo.Common.MessageSummary
+        Me.MainErrorBox = New Obtavo.Windows.Forms.MessageSummary
         Me.TopRebar1 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.CollapseExpandCommandBar = New Janus.Windows.UI.CommandBars.UICommandBar
         Me.MainCommandManager = New Janus.Windows.UI.CommandBars.UICommandManager(Me.components)
@@ -828,7 +828,7 @@ Partial Class ServicesViewPane
     Friend WithEvents CommandPrintGrid As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandPrintGrid1 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandRefresh As Janus.Windows.UI.CommandBars.UICommand
-    Friend WithEvents MainErrorBox As Obtavo.Common.MessageSummary
+    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
     Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
     Friend WithEvents ContentPanel As System.Windows.Forms.Panel
     Friend WithEvents DataGridServices As Obtavo.Windows.Forms.DataGrid

@@ -2,7 +2,7 @@ Imports Obtavo.BusinessLogic.FileImporter
 
 Imports Obtavo.BusinessLogic
 Imports System.Data.Odbc
-Imports TaskBroadcaster
+Imports Obtavo.Windows.Forms.TaskBroadcaster
 Imports System.ComponentModel
 Imports Janus.Windows.GridEX
 

@@ -25,14 +25,14 @@ Partial Class ShippingReferencePane
         Me.ContentPanel = New System.Windows.Forms.Panel
         Me.RemarksEditBox = New Janus.Windows.GridEX.EditControls.EditBox
         Me.Label3 = New System.Windows.Forms.Label
-        Me.ShippingMethodComboBox = New Obtavo.Windows.Forms.Panes.ComboBox
-        Me.PaymentMethodComboBox = New Obtavo.Windows.Forms.Panes.ComboBox
+        Me.ShippingMethodComboBox = New Obtavo.Windows.Forms.ComboBox
+        Me.PaymentMethodComboBox = New Obtavo.Windows.Forms.ComboBox
         Me.EditBoxShipTo = New Janus.Windows.GridEX.EditControls.EditBox
         Me.Label2 = New System.Windows.Forms.Label
         Me.CarrierInitialsEditBox = New Janus.Windows.GridEX.EditControls.EditBox
         Me.Label1 = New System.Windows.Forms.Label
-        Me.CarrierMultiColumnCombo = New Obtavo.Windows.Forms.Panes.ComboBox
-        Me.CarrierBillOfLadingEditBox = New Obtavo.WinControls.EditBoxControl
+        Me.CarrierMultiColumnCombo = New Obtavo.Windows.Forms.ComboBox
+        Me.CarrierBillOfLadingEditBox = New Obtavo.Windows.Forms.EditBoxControl
         Me.DriverNameEditBox = New Janus.Windows.GridEX.EditControls.EditBox
         Me.TrailerNumberEditBox = New Janus.Windows.GridEX.EditControls.EditBox
         Me.SealNumberEditBox = New Janus.Windows.GridEX.EditControls.EditBox
@@ -1022,8 +1022,8 @@ Partial Class ShippingReferencePane
     Friend WithEvents RightRebar9 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents CarrierMultiColumnCombo As Obtavo.Windows.Forms.Panes.ComboBox
-    Friend WithEvents CarrierBillOfLadingEditBox As Obtavo.WinControls.EditBoxControl
+    Friend WithEvents CarrierMultiColumnCombo As Obtavo.Windows.Forms.ComboBox
+    Friend WithEvents CarrierBillOfLadingEditBox As Obtavo.Windows.Forms.EditBoxControl
     Friend WithEvents BillOfLadingInstructionsEditBox As Janus.Windows.GridEX.EditControls.EditBox
     Friend WithEvents DriverNameEditBox As Janus.Windows.GridEX.EditControls.EditBox
     Friend WithEvents TrailerNumberEditBox As Janus.Windows.GridEX.EditControls.EditBox
@@ -1037,8 +1037,8 @@ Partial Class ShippingReferencePane
     Friend WithEvents CarrierLabel As System.Windows.Forms.Label
     Friend WithEvents ContentPanel As System.Windows.Forms.Panel
     Friend WithEvents CarrierInitialsEditBox As Janus.Windows.GridEX.EditControls.EditBox
-    Friend WithEvents PaymentMethodComboBox As Obtavo.Windows.Forms.Panes.ComboBox
-    Friend WithEvents ShippingMethodComboBox As Obtavo.Windows.Forms.Panes.ComboBox
+    Friend WithEvents PaymentMethodComboBox As Obtavo.Windows.Forms.ComboBox
+    Friend WithEvents ShippingMethodComboBox As Obtavo.Windows.Forms.ComboBox
     Friend WithEvents RemarksEditBox As Janus.Windows.GridEX.EditControls.EditBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents EditBoxShipTo As Janus.Windows.GridEX.EditControls.EditBox

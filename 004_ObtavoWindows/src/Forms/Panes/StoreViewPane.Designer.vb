@@ -47,7 +47,7 @@ Partial Class StoreViewPane
     Friend WithEvents MainPanel As System.Windows.Forms.Panel
     Friend WithEvents ContentPanel As System.Windows.Forms.Panel
     Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
-    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.Validation.TextBoxValidator
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
     Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
     Friend WithEvents TopRebar7 As Janus.Windows.UI.CommandBars.UIRebar
@@ -149,7 +149,7 @@ Partial Class StoreViewPane
         Me.TopRebar2 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.LeftRebar2 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.RightRebar2 = New Janus.Windows.UI.CommandBars.UIRebar
-        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.Validation.TextBoxValidator(Me.components)
+        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.TextBoxValidator(Me.components)
         Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.MainPanel.SuspendLayout()
         Me.ContentPanel.SuspendLayout()

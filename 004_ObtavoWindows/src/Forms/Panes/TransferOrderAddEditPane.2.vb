@@ -716,7 +716,7 @@ Namespace Forms.Panes
                 reportType.SetParameterValue("WorkOrderTypeId", _TransferOrder.WorkOrderTypeId)
                 reportType.SetParameterValue("WorkOrderFilter", Nothing)
                 ' Both directions are passed as one comma-separated string.
-                reportType.SetParameterValue("Direction", WorkOrderDirection.Outbound & "," & WorkOrderDirection.Inbound)
+                reportType.SetParameterValue("Direction", WorkOrderEntryEntity.Direction.DirectionOut & "," & WorkOrderEntryEntity.Direction.DirectionIn)
                 reportType.SetParameterValue("ItemId", itemId)
 
                 ' The report is previewed when sending by mail with mail preview, or when not

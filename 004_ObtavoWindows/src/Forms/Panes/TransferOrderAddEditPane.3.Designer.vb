@@ -2,9 +2,9 @@ Namespace Forms.Panes
 Partial Public Class TransferOrderAddEditPane
     Inherits GenericPane
 
-    Friend WithEvents UiComboBoxShipTo As Obtavo.WinControls.ComboBox
-    Friend WithEvents UiComboBoxShipFrom As Obtavo.WinControls.ComboBox
-    Friend WithEvents UiComboBoxBillTo As Obtavo.WinControls.ComboBox
+    Friend WithEvents UiComboBoxShipTo As Obtavo.Windows.Forms.ComboBox
+    Friend WithEvents UiComboBoxShipFrom As Obtavo.Windows.Forms.ComboBox
+    Friend WithEvents UiComboBoxBillTo As Obtavo.Windows.Forms.ComboBox
     Friend WithEvents AddServiceButton As Janus.Windows.EditControls.UIButton
     Friend WithEvents Separator4 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandDeliveryOptions As Janus.Windows.UI.CommandBars.UICommand
@@ -27,19 +27,19 @@ Partial Public Class TransferOrderAddEditPane
     Friend WithEvents RemoveClassButton As Janus.Windows.EditControls.UIButton
     Friend WithEvents EditClassButton As Janus.Windows.EditControls.UIButton
     Friend WithEvents AddClassButton As Janus.Windows.EditControls.UIButton
-    Friend WithEvents ClassesDataGrid As Obtavo.WinControls.DataGrid
+    Friend WithEvents ClassesDataGrid As Obtavo.Windows.Forms.DataGrid
     Friend WithEvents NumberOfPalletsEditBox As Janus.Windows.GridEX.EditControls.NumericEditBox
-    Friend WithEvents ImporterExporterComboBox As Obtavo.WinControls.ComboBox
+    Friend WithEvents ImporterExporterComboBox As Obtavo.Windows.Forms.ComboBox
     Friend WithEvents NumberOfPalletsLabel As System.Windows.Forms.Label
     Friend WithEvents ImporterExporterLabel As System.Windows.Forms.Label
     Friend WithEvents UiGroupBoxWorkOrderData As Janus.Windows.EditControls.UIGroupBox
     Friend WithEvents UiButtonDeleteReference As Janus.Windows.EditControls.UIButton
     Friend WithEvents UiButtonEditReference As Janus.Windows.EditControls.UIButton
     Friend WithEvents UiButtonAddReference As Janus.Windows.EditControls.UIButton
-    Friend WithEvents DataGridReferences As Obtavo.WinControls.DataGrid
+    Friend WithEvents DataGridReferences As Obtavo.Windows.Forms.DataGrid
     Friend WithEvents CollapseButton2 As Janus.Windows.EditControls.UIButton
     Friend WithEvents ExpandButton2 As Janus.Windows.EditControls.UIButton
-    Friend WithEvents CarrierInfoDataGrid As Obtavo.WinControls.DataGrid
+    Friend WithEvents CarrierInfoDataGrid As Obtavo.Windows.Forms.DataGrid
     Friend WithEvents CollapseButton1 As Janus.Windows.EditControls.UIButton
     Friend WithEvents ExpandButton1 As Janus.Windows.EditControls.UIButton
     Friend WithEvents CollapseButton4 As Janus.Windows.EditControls.UIButton

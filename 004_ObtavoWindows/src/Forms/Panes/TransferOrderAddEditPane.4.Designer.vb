@@ -202,7 +202,7 @@ Partial Public Class TransferOrderAddEditPane
         Me.Separator2 = New Janus.Windows.UI.CommandBars.UICommand("Separator")
         Me.Separator3 = New Janus.Windows.UI.CommandBars.UICommand("Separator")
         Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
-        Me.MainErrorTextBoxValidator = New Obtavo.WinControls.TextBoxValidator(Me.components)
+        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.TextBoxValidator(Me.components)
         Me.GridEXPrintDocument1 = New Janus.Windows.GridEX.GridEXPrintDocument
         CType(Me.UiTabGeneral, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.UiTabGeneral.SuspendLayout()
@@ -358,7 +358,7 @@ Partial Public Class TransferOrderAddEditPane
         Me.AttentionBillingInfoEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.AttentionBillingInfoEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.AttentionBillingInfoEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.AttentionBillingInfoEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.AttentionBillingInfoEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.AttentionBillingInfoEditBox, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.AttentionBillingInfoEditBox, "")
         Me.AttentionBillingInfoEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -379,7 +379,7 @@ Partial Public Class TransferOrderAddEditPane
         Me.AttentionShippedFromEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.AttentionShippedFromEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.AttentionShippedFromEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.AttentionShippedFromEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.AttentionShippedFromEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.AttentionShippedFromEditBox, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.AttentionShippedFromEditBox, "")
         Me.AttentionShippedFromEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -400,7 +400,7 @@ Partial Public Class TransferOrderAddEditPane
         Me.AttentionShipToEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.AttentionShipToEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.AttentionShipToEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.AttentionShipToEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.AttentionShipToEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.AttentionShipToEditBox, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.AttentionShipToEditBox, "")
         Me.AttentionShipToEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -457,7 +457,7 @@ Partial Public Class TransferOrderAddEditPane
         Me.UiComboBoxBillTo.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.UiComboBoxBillTo, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.UiComboBoxBillTo, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.UiComboBoxBillTo, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.UiComboBoxBillTo, Obtavo.Windows.Forms.DataTypeConstants.String)
         GridEXLayout2.LayoutString = resources.GetString("GridEXLayout2.LayoutString")
         Me.UiComboBoxBillTo.DesignTimeLayout = GridEXLayout2
         Me.UiComboBoxBillTo.DisplayMember = "Name"
@@ -489,7 +489,7 @@ Partial Public Class TransferOrderAddEditPane
         Me.UiComboBoxShipFrom.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.UiComboBoxShipFrom, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.UiComboBoxShipFrom, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.UiComboBoxShipFrom, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.UiComboBoxShipFrom, Obtavo.Windows.Forms.DataTypeConstants.String)
         GridEXLayout3.LayoutString = resources.GetString("GridEXLayout3.LayoutString")
         Me.UiComboBoxShipFrom.DesignTimeLayout = GridEXLayout3
         Me.UiComboBoxShipFrom.DisplayMember = "Name"
@@ -521,7 +521,7 @@ Partial Public Class TransferOrderAddEditPane
         Me.UiComboBoxShipTo.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.UiComboBoxShipTo, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.UiComboBoxShipTo, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.UiComboBoxShipTo, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.UiComboBoxShipTo, Obtavo.Windows.Forms.DataTypeConstants.String)
         GridEXLayout4.LayoutString = resources.GetString("GridEXLayout4.LayoutString")
         Me.UiComboBoxShipTo.DesignTimeLayout = GridEXLayout4
         Me.UiComboBoxShipTo.DisplayMember = "Name"
@@ -552,7 +552,7 @@ Partial Public Class TransferOrderAddEditPane
         Me.EditBoxShipFrom.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.EditBoxShipFrom, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EditBoxShipFrom, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxShipFrom, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxShipFrom, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.EditBoxShipFrom, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.EditBoxShipFrom, "")
         Me.EditBoxShipFrom.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -576,7 +576,7 @@ Partial Public Class TransferOrderAddEditPane
         Me.EditBoxBillTo.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.EditBoxBillTo, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EditBoxBillTo, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxBillTo, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxBillTo, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.EditBoxBillTo, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.EditBoxBillTo, "")
         Me.EditBoxBillTo.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -613,7 +613,7 @@ Partial Public Class TransferOrderAddEditPane
         Me.EditBoxShipTo.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.EditBoxShipTo, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EditBoxShipTo, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxShipTo, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxShipTo, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.EditBoxShipTo, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.EditBoxShipTo, "")
         Me.EditBoxShipTo.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -879,7 +879,7 @@ Partial Public Class TransferOrderAddEditPane
         Me.NumberOfPalletsEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.NumberOfPalletsEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.NumberOfPalletsEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.NumberOfPalletsEditBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.NumberOfPalletsEditBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.NumberOfPalletsEditBox, "General==>Number of Pallets")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.NumberOfPalletsEditBox, "")
         Me.NumberOfPalletsEditBox.Location = New System.Drawing.Point(420, 112)
@@ -902,7 +902,7 @@ Partial Public Class TransferOrderAddEditPane
         Me.ImporterExporterComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ImporterExporterComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ImporterExporterComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ImporterExporterComboBox, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ImporterExporterComboBox, Obtavo.Windows.Forms.DataTypeConstants.String)
         GridEXLayout6.LayoutString = resources.GetString("GridEXLayout6.LayoutString")
         Me.ImporterExporterComboBox.DesignTimeLayout = GridEXLayout6
         Me.ImporterExporterComboBox.DisplayMember = "Name"
@@ -1085,7 +1085,7 @@ Partial Public Class TransferOrderAddEditPane
         Me.EditBoxOrderNumber.BackColor = System.Drawing.SystemColors.Window
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.EditBoxOrderNumber, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EditBoxOrderNumber, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxOrderNumber, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxOrderNumber, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.EditBoxOrderNumber, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.EditBoxOrderNumber, "")
         Me.EditBoxOrderNumber.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -1109,7 +1109,7 @@ Partial Public Class TransferOrderAddEditPane
         Me.EditBoxEnteredBy.BackColor = System.Drawing.SystemColors.Window
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.EditBoxEnteredBy, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EditBoxEnteredBy, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxEnteredBy, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxEnteredBy, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.EditBoxEnteredBy, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.EditBoxEnteredBy, "")
         Me.EditBoxEnteredBy.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -1218,7 +1218,7 @@ Partial Public Class TransferOrderAddEditPane
         Me.EditBoxRemarks.BackColor = System.Drawing.SystemColors.Window
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.EditBoxRemarks, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EditBoxRemarks, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxRemarks, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxRemarks, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.EditBoxRemarks, "General==>Remarks")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.EditBoxRemarks, "")
         Me.EditBoxRemarks.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -1241,7 +1241,7 @@ Partial Public Class TransferOrderAddEditPane
         Me.EditBoxOwner.BackColor = System.Drawing.SystemColors.Window
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.EditBoxOwner, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.EditBoxOwner, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxOwner, Obtavo.WinControls.DataTypeConstants.String)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.EditBoxOwner, Obtavo.Windows.Forms.DataTypeConstants.String)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.EditBoxOwner, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.EditBoxOwner, "")
         Me.EditBoxOwner.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))

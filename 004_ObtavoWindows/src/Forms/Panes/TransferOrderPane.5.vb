@@ -504,7 +504,7 @@ Namespace Forms.Panes
 
         Private Sub ItemCodeRadioButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
             ' Ignored until a work order item is loaded.
-            If Not Obtavo.Common.IsEmpty(Me._WorkOrderItem) Then
+            If Not Obtavo.Common.Basic.IsEmpty(Me._WorkOrderItem) Then
                 If CType(sender, UIRadioButton).Checked Then
                     Me.ItemsMultiColumnCombo.DisplayMember = "Name"
 

@@ -297,7 +297,7 @@ Namespace Forms.Panes
                 transferReport.SetParameterValue("WorkOrderFilter", Nothing)
                 ' & turns each enum member into its numeric text, so both directions travel in one
                 ' comma-separated value.
-                transferReport.SetParameterValue("Direction", ReportType.DirectionNum.Ascending & "," & ReportType.DirectionNum.Descending)
+                transferReport.SetParameterValue("Direction", WorkOrderEntryEntity.Direction.DirectionIn & "," & WorkOrderEntryEntity.Direction.DirectionOut)
                 transferReport.SetParameterValue("ItemId", itemId)
 
 
@@ -348,7 +348,7 @@ Namespace Forms.Panes
                 _reportTypeEntity.SetParameterValue("WorkOrderTypeId", workorder.WorkOrderTypeId)
 
                 _reportTypeEntity.SetParameterValue("WorkOrderFilter", Nothing)
-                _reportTypeEntity.SetParameterValue("Direction", ReportType.DirectionNum.Ascending & "," & ReportType.DirectionNum.Descending)
+                _reportTypeEntity.SetParameterValue("Direction", WorkOrderEntryEntity.Direction.DirectionIn & "," & WorkOrderEntryEntity.Direction.DirectionOut)
                 _reportTypeEntity.SetParameterValue("ItemId", itemId)
 
                 ' _IsViewReport holds the viewer's answer for this report. When it is False
@@ -592,7 +592,7 @@ Namespace Forms.Panes
 
 
                 transferReport.SetParameterValue("WorkOrderFilter", Nothing)
-                transferReport.SetParameterValue("Direction", ReportType.DirectionNum.Ascending & "," & ReportType.DirectionNum.Descending)
+                transferReport.SetParameterValue("Direction", WorkOrderEntryEntity.Direction.DirectionIn & "," & WorkOrderEntryEntity.Direction.DirectionOut)
 
                 transferReport.SetParameterValue("ItemId", itemId)
 

@@ -7,7 +7,7 @@ Imports Obtavo.Common.Console
 
 Namespace Forms.Panes
 Partial Public Class TransferOrderViewPane
-    Inherits Forms.GenericPane
+    Inherits GenericPane
 
 #Region " Private Members "
 
@@ -108,7 +108,7 @@ Partial Public Class TransferOrderViewPane
         _reportTypeEntity.SetParameterValue("Direction", _WOwnerID)
         _reportTypeEntity.SetParameterValue("AlternativeTitie", _OrderType)
 
-        _IsViewReport = viewer.View(_reportTypeEntity)
+        _IsViewReport = viewer(_reportTypeEntity)
 
         If _IsViewReport Then
 

@@ -190,7 +190,7 @@ Partial Public Class TransferOrderViewPostedPane
             _reportTypeEntity.SetParameterValue("Direction", WorkOrderType.WorkOrderTypeEnum.InBound & "," & WorkOrderType.WorkOrderTypeEnum.OutBound)
             _reportTypeEntity.SetParameterValue("ItemId", _ItemId)
 
-            _Result = viewer.LoadReport(_reportTypeEntity)
+            _Result = viewer(_reportTypeEntity)
             ' Without short-circuiting, And binds tighter than Or, so this reads as (mail And mail
             ' preview) Or (no mail And print preview). Either preview combination waits for
             ' ReportLoaded. The two branches below cover mail without preview and print without
@@ -266,7 +266,7 @@ Partial Public Class TransferOrderViewPostedPane
             reportType.SetParameterValue("AlternativeTitie", _AlternativeTitle)
             Dim _productId As String = Nothing
             reportType.SetParameterValue("ItemId", _productId)
-            _Result = viewer.LoadReport(reportType)
+            _Result = viewer(reportType)
             ' Same routing as in PrintWorkOrder. And binds tighter than Or, so only the two
             ' preview combinations reach the ReportLoaded handler. The other branches send or
             ' print straight away.

@@ -1,6 +1,6 @@
 Namespace Forms.Panes
 Partial Public Class TransferOrderViewPostedPane
-    Inherits Obtavo.Windows.Forms.GenericPane
+    Inherits Obtavo.Windows.Forms.Panes.GenericPane
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  

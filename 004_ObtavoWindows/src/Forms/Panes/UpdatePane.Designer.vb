@@ -30,7 +30,7 @@ Namespace Forms.Panes
             Me.RightRebar1 = New Janus.Windows.UI.CommandBars.UIRebar()
             Me.TopRebar1 = New Janus.Windows.UI.CommandBars.UIRebar()
             Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
-            Me.MainErrorTextBoxValidator = New Obtavo.Windows.TextBoxValidator(Me.components)
+            Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.TextBoxValidator(Me.components)
             Me.MainErrorSplitter = New System.Windows.Forms.Splitter()
             Me.ControlTab = New Janus.Windows.UI.Tab.UITab()
             Me.CheckFoUpdateTabPage = New Janus.Windows.UI.Tab.UITabPage()
@@ -378,7 +378,7 @@ Namespace Forms.Panes
         Friend WithEvents CommandClose As Janus.Windows.UI.CommandBars.UICommand
         Friend WithEvents TopRebar1 As Janus.Windows.UI.CommandBars.UIRebar
         Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
-        Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.TextBoxValidator
+        Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
         Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
         Friend WithEvents ControlTab As Janus.Windows.UI.Tab.UITab
         Friend WithEvents CheckFoUpdateTabPage As Janus.Windows.UI.Tab.UITabPage

@@ -19,6 +19,14 @@ Public Class UserManagementPane : Inherits GenericPane
     Private _RoleSelected As Boolean = False
 #End Region
 
+    ''' <summary>
+    ''' What the user edit pane is opened for; it reads the value shifted by one onto its UserAction.
+    ''' </summary>
+    Private Enum ActionState
+        Add
+        Edit
+    End Enum
+
     Public Sub New()
         InitializeComponent()
     End Sub

@@ -49,24 +49,24 @@ Partial Class UserManagementRoleEditPane
         Me.ModulesSelectionTabPage = New Janus.Windows.UI.Tab.UITabPage
         Me.AcountModulePanel = New System.Windows.Forms.Panel
         Me.AccountEditBox = New Janus.Windows.GridEX.EditControls.EditBox
-        Me.OwnerModulesDataBoundListboxes = New Obtavo.Windows.Forms.Panes.DataBoundListBoxes
+        Me.OwnerModulesDataBoundListboxes = New Obtavo.Windows.Forms.DataBoundListBoxes
         Me.UiTabPageUsersGeneral = New Janus.Windows.UI.Tab.UITabPage
         Me.GeneralActivityPanel = New System.Windows.Forms.Panel
         Me.GeneralEditBox = New Janus.Windows.GridEX.EditControls.EditBox
-        Me.GAModulesDataBoundListboxes = New Obtavo.Windows.Forms.Panes.DataBoundListBoxes
+        Me.GAModulesDataBoundListboxes = New Obtavo.Windows.Forms.DataBoundListBoxes
         Me.UiTabPage2 = New Janus.Windows.UI.Tab.UITabPage
         Me.AdministrativePanel = New System.Windows.Forms.Panel
         Me.AdminEditBox = New Janus.Windows.GridEX.EditControls.EditBox
-        Me.AdminDataBoundListboxes = New Obtavo.Windows.Forms.Panes.DataBoundListBoxes
+        Me.AdminDataBoundListboxes = New Obtavo.Windows.Forms.DataBoundListBoxes
         Me.NameDescriptionPanel = New System.Windows.Forms.Panel
-        Me.StatusComboBox = New Obtavo.Windows.Forms.Panes.ComboBox
+        Me.StatusComboBox = New Obtavo.Windows.Forms.ComboBox
         Me.LabelStatus = New System.Windows.Forms.Label
         Me.DescriptionEditBox = New Janus.Windows.GridEX.EditControls.EditBox
         Me.NameEditBox = New Janus.Windows.GridEX.EditControls.EditBox
         Me.LabelName = New System.Windows.Forms.Label
         Me.LabelDescription = New System.Windows.Forms.Label
         Me.MainErrorSplitter = New System.Windows.Forms.Splitter
-        Me.MainErrorBox = New Obtavo.Windows.Forms.Panes.MessageSummary
+        Me.MainErrorBox = New Obtavo.Windows.Forms.MessageSummary
         Me.TopRebar4 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.LeftRebar4 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.RightRebar4 = New Janus.Windows.UI.CommandBars.UIRebar
@@ -74,7 +74,7 @@ Partial Class UserManagementRoleEditPane
         Me.LeftRebar3 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.RightRebar3 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
-        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.Panes.TextBoxValidator(Me.components)
+        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.TextBoxValidator(Me.components)
         CType(Me.MainCommandManager, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.BottomRebar2, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.UiCommandBarUserManagement, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -356,7 +356,7 @@ Partial Class UserManagementRoleEditPane
         Me.AccountEditBox.ControlStyle.HoverBlendColor = System.Drawing.Color.FromArgb(CType(CType(248, Byte), Integer), CType(CType(248, Byte), Integer), CType(CType(247, Byte), Integer))
         Me.AccountEditBox.ControlStyle.WindowColor = System.Drawing.Color.FromArgb(CType(CType(248, Byte), Integer), CType(CType(248, Byte), Integer), CType(CType(247, Byte), Integer))
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.AccountEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.AccountEditBox, Obtavo.Windows.Forms.Panes.DataTypeConstants.Regular)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.AccountEditBox, Obtavo.Windows.Forms.DataTypeConstants.Regular)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.AccountEditBox, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.AccountEditBox, "")
         Me.AccountEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -425,7 +425,7 @@ Partial Class UserManagementRoleEditPane
         Me.GeneralEditBox.ControlStyle.HoverBlendColor = System.Drawing.Color.FromArgb(CType(CType(248, Byte), Integer), CType(CType(248, Byte), Integer), CType(CType(247, Byte), Integer))
         Me.GeneralEditBox.ControlStyle.WindowColor = System.Drawing.Color.FromArgb(CType(CType(248, Byte), Integer), CType(CType(248, Byte), Integer), CType(CType(247, Byte), Integer))
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.GeneralEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.GeneralEditBox, Obtavo.Windows.Forms.Panes.DataTypeConstants.Regular)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.GeneralEditBox, Obtavo.Windows.Forms.DataTypeConstants.Regular)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.GeneralEditBox, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.GeneralEditBox, "")
         Me.GeneralEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -495,7 +495,7 @@ Partial Class UserManagementRoleEditPane
         Me.AdminEditBox.ControlStyle.HoverBlendColor = System.Drawing.Color.FromArgb(CType(CType(248, Byte), Integer), CType(CType(248, Byte), Integer), CType(CType(247, Byte), Integer))
         Me.AdminEditBox.ControlStyle.WindowColor = System.Drawing.Color.FromArgb(CType(CType(248, Byte), Integer), CType(CType(248, Byte), Integer), CType(CType(247, Byte), Integer))
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.AdminEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.AdminEditBox, Obtavo.Windows.Forms.Panes.DataTypeConstants.Regular)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.AdminEditBox, Obtavo.Windows.Forms.DataTypeConstants.Regular)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.AdminEditBox, "")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.AdminEditBox, "")
         Me.AdminEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -556,7 +556,7 @@ Partial Class UserManagementRoleEditPane
         Me.StatusComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.StatusComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.StatusComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.StatusComboBox, Obtavo.Windows.Forms.Panes.DataTypeConstants.Regular)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.StatusComboBox, Obtavo.Windows.Forms.DataTypeConstants.Regular)
         GridEXLayout1.LayoutString = resources.GetString("GridEXLayout1.LayoutString")
         Me.StatusComboBox.DesignTimeLayout = GridEXLayout1
         Me.StatusComboBox.DisplayMember = "Description"
@@ -594,7 +594,7 @@ Partial Class UserManagementRoleEditPane
         Me.DescriptionEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.DescriptionEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.DescriptionEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.DescriptionEditBox, Obtavo.Windows.Forms.Panes.DataTypeConstants.Regular)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.DescriptionEditBox, Obtavo.Windows.Forms.DataTypeConstants.Regular)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.DescriptionEditBox, "Description")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.DescriptionEditBox, "")
         Me.DescriptionEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
@@ -616,7 +616,7 @@ Partial Class UserManagementRoleEditPane
         Me.NameEditBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.NameEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.NameEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.NameEditBox, Obtavo.Windows.Forms.Panes.DataTypeConstants.Regular)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.NameEditBox, Obtavo.Windows.Forms.DataTypeConstants.Regular)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.NameEditBox, "Name")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.NameEditBox, "")
         Me.MainErrorProvider.SetError(Me.NameEditBox, "Name is required.")
@@ -814,8 +814,8 @@ Partial Class UserManagementRoleEditPane
     Friend WithEvents MainPanel As System.Windows.Forms.Panel
     Friend WithEvents MainCommandManager As Janus.Windows.UI.CommandBars.UICommandManager
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
-    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.Panes.TextBoxValidator
-    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.Panes.MessageSummary
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
+    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
     Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
     Friend WithEvents TopRebar3 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents LeftRebar3 As Janus.Windows.UI.CommandBars.UIRebar
@@ -823,11 +823,11 @@ Partial Class UserManagementRoleEditPane
     Friend WithEvents TopRebar4 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents LeftRebar4 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents RightRebar4 As Janus.Windows.UI.CommandBars.UIRebar
-    Friend WithEvents OwnerModulesDataBoundListboxes As Obtavo.Windows.Forms.Panes.DataBoundListBoxes
-    Friend WithEvents GAModulesDataBoundListboxes As Obtavo.Windows.Forms.Panes.DataBoundListBoxes
+    Friend WithEvents OwnerModulesDataBoundListboxes As Obtavo.Windows.Forms.DataBoundListBoxes
+    Friend WithEvents GAModulesDataBoundListboxes As Obtavo.Windows.Forms.DataBoundListBoxes
     Friend WithEvents DescriptionEditBox As Janus.Windows.GridEX.EditControls.EditBox
     Friend WithEvents NameEditBox As Janus.Windows.GridEX.EditControls.EditBox
-    Friend WithEvents AdminDataBoundListboxes As Obtavo.Windows.Forms.Panes.DataBoundListBoxes
+    Friend WithEvents AdminDataBoundListboxes As Obtavo.Windows.Forms.DataBoundListBoxes
     Friend WithEvents LabelStatus As System.Windows.Forms.Label
     Friend WithEvents CommandSaveAndClose As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandSaveAndClose1 As Janus.Windows.UI.CommandBars.UICommand
@@ -835,7 +835,7 @@ Partial Class UserManagementRoleEditPane
     Friend WithEvents GeneralActivityPanel As System.Windows.Forms.Panel
     Friend WithEvents AdministrativePanel As System.Windows.Forms.Panel
     Friend WithEvents CommandRefresh As Janus.Windows.UI.CommandBars.UICommand
-    Friend WithEvents StatusComboBox As Obtavo.Windows.Forms.Panes.ComboBox
+    Friend WithEvents StatusComboBox As Obtavo.Windows.Forms.ComboBox
     Friend WithEvents ScrollPanel As System.Windows.Forms.Panel
     Friend WithEvents UserManagementTab As Janus.Windows.UI.Tab.UITab
     Friend WithEvents ModulesSelectionTabPage As Janus.Windows.UI.Tab.UITabPage

@@ -41,7 +41,7 @@ Partial Class ValuePromptPane
         Me.ValueEditBox = New Janus.Windows.GridEX.EditControls.EditBox()
         Me.ValuesTypesComboBox = New ComboBox
         Me.MainErrorTextBoxValidator = New TextBoxValidator(Me.components)
-        Me.MainErrorBox = New Obtavo.WinControls.MessageSummary()
+        Me.MainErrorBox = New Obtavo.Windows.Forms.MessageSummary()
         Me.MainErrorSplitter = New System.Windows.Forms.Splitter()
         Me.ContentPanel = New System.Windows.Forms.Panel()
         Me.TypeGuiderLabel = New System.Windows.Forms.Label()
@@ -166,7 +166,7 @@ Partial Class ValuePromptPane
         Me.ValueEditBox.ButtonFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ValueEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ValueEditBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ValueEditBox, Obtavo.WinControls.TextBoxValidator.DataTypeConstants.StringDataType)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ValueEditBox, Obtavo.Windows.Forms.DataTypeConstants.StringDataType)
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.ValueEditBox, "Name")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.ValueEditBox, "")
         Me.MainErrorProvider.SetError(Me.ValueEditBox, "Name is required.")
@@ -191,7 +191,7 @@ Partial Class ValuePromptPane
         Me.ValuesTypesComboBox.BackColor = System.Drawing.Color.White
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ValuesTypesComboBox, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ValuesTypesComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ValuesTypesComboBox, Obtavo.WinControls.TextBoxValidator.DataTypeConstants.StringDataType)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ValuesTypesComboBox, Obtavo.Windows.Forms.DataTypeConstants.StringDataType)
         GridEXLayout1.LayoutString = resources.GetString("GridEXLayout1.LayoutString")
         Me.ValuesTypesComboBox.DesignTimeLayout = GridEXLayout1
         Me.ValuesTypesComboBox.DisplayMember = "TypeName"

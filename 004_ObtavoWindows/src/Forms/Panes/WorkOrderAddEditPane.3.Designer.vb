@@ -1,11 +1,11 @@
 Namespace Forms.Panes
 Partial Public Class WorkOrderAddEditPane
     Inherits GenericPane
-    Friend WithEvents EditBoxEnteredBy As Obtavo.WinControls.EditBoxControl
-    Friend WithEvents EditBoxOrderNumber As Obtavo.WinControls.EditBoxControl
-    Friend WithEvents UiComboBoxShipTo As Obtavo.WinControls.ComboBox
-    Friend WithEvents UiComboBoxShipFrom As Obtavo.WinControls.ComboBox
-    Friend WithEvents UiComboBoxBillTo As Obtavo.WinControls.ComboBox
+    Friend WithEvents EditBoxEnteredBy As Obtavo.Windows.Forms.EditBoxControl
+    Friend WithEvents EditBoxOrderNumber As Obtavo.Windows.Forms.EditBoxControl
+    Friend WithEvents UiComboBoxShipTo As Obtavo.Windows.Forms.ComboBox
+    Friend WithEvents UiComboBoxShipFrom As Obtavo.Windows.Forms.ComboBox
+    Friend WithEvents UiComboBoxBillTo As Obtavo.Windows.Forms.ComboBox
     Friend WithEvents WODetailsPanel As System.Windows.Forms.Panel
     Friend WithEvents ShippingInfoGroupBox As Janus.Windows.EditControls.UIGroupBox
     Friend WithEvents WorkOrderCommandBar As Janus.Windows.UI.CommandBars.UICommandBar
@@ -44,10 +44,10 @@ Partial Public Class WorkOrderAddEditPane
     Friend WithEvents RemoveClassButton As Janus.Windows.EditControls.UIButton
     Friend WithEvents EditClassButton As Janus.Windows.EditControls.UIButton
     Friend WithEvents AddClassButton As Janus.Windows.EditControls.UIButton
-    Friend WithEvents ImporterExporterComboBox As Obtavo.WinControls.ComboBox
+    Friend WithEvents ImporterExporterComboBox As Obtavo.Windows.Forms.ComboBox
     Friend WithEvents NumberOfPalletsLabel As System.Windows.Forms.Label
     Friend WithEvents ImporterExporterLabel As System.Windows.Forms.Label
-    Friend WithEvents ClassesDataGrid As Obtavo.WinControls.DataGrid
+    Friend WithEvents ClassesDataGrid As Obtavo.Windows.Forms.DataGrid
     Friend WithEvents EditShippingReferenceButton As Janus.Windows.EditControls.UIButton
     Friend WithEvents AddShippingReferenceButton As Janus.Windows.EditControls.UIButton
     Friend WithEvents RemoveShippingReferenceButton As Janus.Windows.EditControls.UIButton

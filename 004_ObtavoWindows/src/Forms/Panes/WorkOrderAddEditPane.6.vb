@@ -55,7 +55,7 @@ Namespace Forms.Panes
                 ' And binds tighter than Or, so this reads (send by mail And mail preview) Or (not
                 ' by mail And print preview). Neither And nor Or short-circuits, so all four
                 ' option flags are always read.
-                If viewer.Item(report) AndAlso _
+                If viewer(report) AndAlso _
                     (_DeliveryOptions.IsSendByMail And _DeliveryOptions.IsSendByMailPreview Or _
                     Not _DeliveryOptions.IsSendByMail And _DeliveryOptions.IsPrintReportPreview) Then
                     ' Show the report viewer after the data is retrieved

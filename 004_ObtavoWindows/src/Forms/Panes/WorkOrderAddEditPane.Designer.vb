@@ -84,8 +84,8 @@ Partial Class WorkOrderAddEditPane
     Friend WithEvents MainPanel As System.Windows.Forms.Panel
     Friend WithEvents ContentPanel As System.Windows.Forms.Panel
     Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
-    Friend WithEvents MainErrorBox As Obtavo.WinControls.MessageSummary
+    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
-    Friend WithEvents MainErrorTextBoxValidator As Obtavo.WinControls.TextBoxValidator
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
 End Class
 End Namespace

@@ -52,21 +52,21 @@ Partial Class WorkOrderInPane
    Friend WithEvents CommandPrintInventory As Janus.Windows.UI.CommandBars.UICommand
    Friend WithEvents CommandPrintWorkOrder1 As Janus.Windows.UI.CommandBars.UICommand
    Friend WithEvents CommandPrintInventory1 As Janus.Windows.UI.CommandBars.UICommand
-   Friend WithEvents ViewInventoryDataGrid As Obtavo.Windows.Forms.Panes.DataGrid
+   Friend WithEvents ViewInventoryDataGrid As Obtavo.Windows.Forms.DataGrid
    Friend WithEvents QuickRatioButton As Janus.Windows.EditControls.UIButton
    Friend WithEvents CommandRefresh As Janus.Windows.UI.CommandBars.UICommand
    Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
-   Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.Panes.TextBoxValidator
+   Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
    Friend WithEvents MessageSummary As Obtavo.Windows.Forms.MessageSummary
    Friend WithEvents CommandSaveAndClose As Janus.Windows.UI.CommandBars.UICommand
    Friend WithEvents CommandSaveAndClose1 As Janus.Windows.UI.CommandBars.UICommand
-   Friend WithEvents DataGridWorkOrdEntries As Obtavo.Windows.Forms.Panes.DataGrid
+   Friend WithEvents DataGridWorkOrdEntries As Obtavo.Windows.Forms.DataGrid
    Friend WithEvents UiGroupBox2 As Janus.Windows.EditControls.UIGroupBox
    Friend WithEvents CurrentInventoryPanel As System.Windows.Forms.Panel
    Friend WithEvents CommandAddQuickRatio As Janus.Windows.UI.CommandBars.UICommand
    Friend WithEvents CommandAddQuickRatio1 As Janus.Windows.UI.CommandBars.UICommand
-   Friend WithEvents EditBoxInventoryItemManufacturer As Obtavo.Windows.EditBoxControl
-   Friend WithEvents EditBoxlInventoryItemName As Obtavo.Windows.EditBoxControl
+   Friend WithEvents EditBoxInventoryItemManufacturer As Obtavo.Windows.Forms.EditBoxControl
+   Friend WithEvents EditBoxlInventoryItemName As Obtavo.Windows.Forms.EditBoxControl
    Friend WithEvents CommandRefresh1 As Janus.Windows.UI.CommandBars.UICommand
    Friend WithEvents ItemMultiColumnComboBox As ComboBox
    Friend WithEvents ContentPanel As System.Windows.Forms.Panel
@@ -122,26 +122,26 @@ Partial Class WorkOrderInPane
       Me.ContentPanel = New System.Windows.Forms.Panel
       Me.CurrentInventoryPanel = New System.Windows.Forms.Panel
       Me.UiGroupBox3 = New Janus.Windows.EditControls.UIGroupBox
-      Me.ViewInventoryDataGrid = New Obtavo.Windows.Forms.Panes.DataGrid
+      Me.ViewInventoryDataGrid = New Obtavo.Windows.Forms.DataGrid
       Me.AddEntryGroupBox = New Janus.Windows.EditControls.UIGroupBox
       Me.UiButtonAddEntry = New Janus.Windows.EditControls.UIButton
       Me.QuickRatioButton = New Janus.Windows.EditControls.UIButton
       Me.UiButtonRemoveEntry = New Janus.Windows.EditControls.UIButton
-      Me.DataGridWorkOrdEntries = New Obtavo.Windows.Forms.Panes.DataGrid
+      Me.DataGridWorkOrdEntries = New Obtavo.Windows.Forms.DataGrid
       Me.UiGroupBox2 = New Janus.Windows.EditControls.UIGroupBox
       Me.Panel1 = New System.Windows.Forms.Panel
       Me.ItemCodeRadioButton = New Janus.Windows.EditControls.UIRadioButton
       Me.ItemNumberRadioButton = New Janus.Windows.EditControls.UIRadioButton
       Me.UPCNumberRadioButton = New Janus.Windows.EditControls.UIRadioButton
       Me.ItemMultiColumnComboBox = New ComboBox
-      Me.EditBoxlInventoryItemName = New Obtavo.Windows.EditBoxControl
-      Me.EditBoxInventoryItemManufacturer = New Obtavo.Windows.EditBoxControl
+      Me.EditBoxlInventoryItemName = New Obtavo.Windows.Forms.EditBoxControl
+      Me.EditBoxInventoryItemManufacturer = New Obtavo.Windows.Forms.EditBoxControl
       Me.LabelInventoryItemUPCNumber = New System.Windows.Forms.Label
       Me.LabelInventoryItemName = New System.Windows.Forms.Label
       Me.MainErrorSplitter = New System.Windows.Forms.Splitter
       Me.MessageSummary = New Obtavo.Windows.Forms.MessageSummary
       Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
-      Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.Panes.TextBoxValidator(Me.components)
+      Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.TextBoxValidator(Me.components)
       Me.ComboFocusTimer = New System.Windows.Forms.Timer(Me.components)
       CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).BeginInit()
       CType(Me.BottomRebar1, System.ComponentModel.ISupportInitialize).BeginInit()

@@ -46,11 +46,11 @@ Partial Class WorkOrderLocationPane
     Friend WithEvents MainCommandManager As Janus.Windows.UI.CommandBars.UICommandManager
     Friend WithEvents MainErrorProvider As ErrorProvider
     Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
-    Friend WithEvents MainErrorBox As Obtavo.WinControls.MessageSummary
+    Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
     Friend WithEvents TopRebar1 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents LeftRebar1 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents RightRebar1 As Janus.Windows.UI.CommandBars.UIRebar
-    Friend WithEvents MainErrorTextBoxValidator As Obtavo.WinControls.TextBoxValidator
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
     Friend WithEvents TopRebar7 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents LeftRebar7 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents RightRebar7 As Janus.Windows.UI.CommandBars.UIRebar
@@ -75,7 +75,7 @@ Partial Class WorkOrderLocationPane
         Me.ContentPanel = New System.Windows.Forms.Panel
         Me.TreeViewLocation = New TreeView(Me.components)
         Me.MainErrorSplitter = New System.Windows.Forms.Splitter
-        Me.MainErrorBox = New Obtavo.WinControls.MessageSummary
+        Me.MainErrorBox = New Obtavo.Windows.Forms.MessageSummary
         Me.TopRebar8 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.LeftRebar8 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.RightRebar8 = New Janus.Windows.UI.CommandBars.UIRebar
@@ -98,7 +98,7 @@ Partial Class WorkOrderLocationPane
         Me.LeftRebar2 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.RightRebar2 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
-        Me.MainErrorTextBoxValidator = New Obtavo.WinControls.TextBoxValidator(Me.components)
+        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.TextBoxValidator(Me.components)
         CType(Me.MainCommandManager, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.BottomRebar2, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.UiCommandBarLocation, System.ComponentModel.ISupportInitialize).BeginInit()

@@ -30,7 +30,7 @@ Partial Public Class WorkOrderOutItemsAddEditPane
     Friend WithEvents MainCommandManager As Janus.Windows.UI.CommandBars.UICommandManager
     Friend WithEvents UiGroupBox2 As Janus.Windows.EditControls.UIGroupBox
     Friend WithEvents ItemsMultiColumnCombo As ComboBox
-    Friend WithEvents MainErrorTextBoxValidator As Obtavo.WinControls.TextBoxValidator
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
     Friend WithEvents ComboFocusTimer As System.Windows.Forms.Timer
     Friend WithEvents UiGroupBox1 As Janus.Windows.EditControls.UIGroupBox
@@ -71,7 +71,7 @@ Partial Public Class WorkOrderOutItemsAddEditPane
         Me.LeftRebar1 = New Janus.Windows.UI.CommandBars.UIRebar()
         Me.RightRebar1 = New Janus.Windows.UI.CommandBars.UIRebar()
         Me.TopRebar1 = New Janus.Windows.UI.CommandBars.UIRebar()
-        Me.MessageSummary = New Obtavo.Windows.Forms.Panes.MessageSummary()
+        Me.MessageSummary = New Obtavo.Windows.Forms.MessageSummary()
         Me.MainErrorSplitter = New System.Windows.Forms.Splitter()
         Me.CommonPanel = New System.Windows.Forms.Panel()
         Me.AddEditEntriesGroupBox = New Janus.Windows.EditControls.UIGroupBox()
@@ -85,7 +85,7 @@ Partial Public Class WorkOrderOutItemsAddEditPane
         Me.SearchByComboBox = New ComboBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.ItemsMultiColumnCombo = New ComboBox()
-        Me.MainErrorTextBoxValidator = New Obtavo.WinControls.TextBoxValidator(Me.components)
+        Me.MainErrorTextBoxValidator = New Obtavo.Windows.Forms.TextBoxValidator(Me.components)
         Me.MainErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.ComboFocusTimer = New System.Windows.Forms.Timer(Me.components)
         CType(Me.MainCommandManager, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -472,7 +472,7 @@ Partial Public Class WorkOrderOutItemsAddEditPane
         Me.SearchByComboBox.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.SearchByComboBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.SearchByComboBox, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.SearchByComboBox, Obtavo.Common.DataTypeConstants.GenericType)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.SearchByComboBox, Obtavo.Windows.Forms.DataTypeConstants.GenericType)
         GridEXLayout3.LayoutString = resources.GetString("GridEXLayout3.LayoutString")
         Me.SearchByComboBox.DesignTimeLayout = GridEXLayout3
         Me.SearchByComboBox.DisplayMember = DISPLAY_KEY_SearchType
@@ -514,7 +514,7 @@ Partial Public Class WorkOrderOutItemsAddEditPane
         Me.ItemsMultiColumnCombo.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.ItemsMultiColumnCombo, True)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.ItemsMultiColumnCombo, True)
-        Me.MainErrorTextBoxValidator.SetDataType(Me.ItemsMultiColumnCombo, Obtavo.Common.DataTypeConstants.GenericType)
+        Me.MainErrorTextBoxValidator.SetDataType(Me.ItemsMultiColumnCombo, Obtavo.Windows.Forms.DataTypeConstants.GenericType)
         GridEXLayout4.LayoutString = resources.GetString("GridEXLayout4.LayoutString")
         Me.ItemsMultiColumnCombo.DesignTimeLayout = GridEXLayout4
         Me.MainErrorTextBoxValidator.SetDisplayName(Me.ItemsMultiColumnCombo, "Item")

@@ -110,7 +110,7 @@ Partial Public Class WorkOrderOutPane
 
             Me.ItemsMultiColumnCombo.Text = EMPTYCOMBO_TEXT
 
-            If _WorkOrderItem.InventoryItem.State = DataAwareState.NewState Then
+            If _WorkOrderItem.InventoryItem.State = DataAwareManager.LoadState.NewLoaded Then
                 Me.ItemsMultiColumnCombo.SelectedIndex = -1
 
             Else

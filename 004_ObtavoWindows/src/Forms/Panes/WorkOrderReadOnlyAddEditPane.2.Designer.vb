@@ -4,7 +4,7 @@ Partial Public Class WorkOrderReadOnlyAddEditPane
 
     Friend WithEvents LabelOwner As System.Windows.Forms.Label
     Friend WithEvents LabelCompletedDate As System.Windows.Forms.Label
-    Friend WithEvents DataGridWorkOrderItems As Obtavo.WinControls.DataGrid
+    Friend WithEvents DataGridWorkOrderItems As Obtavo.Windows.Forms.DataGrid
     Friend WithEvents UiTabPageWorkOrderItems As Janus.Windows.UI.Tab.UITabPage
     Friend WithEvents CommandPrintWOReferences As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandPrintSippingReferences As Janus.Windows.UI.CommandBars.UICommand
@@ -15,13 +15,13 @@ Partial Public Class WorkOrderReadOnlyAddEditPane
     Friend WithEvents CommandGroupBySippingReferences1 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandGroupByWOReferences1 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CalendarComboCompletedDate As Janus.Windows.CalendarCombo.CalendarCombo
-    Friend WithEvents EditBoxOrderNumber As Obtavo.WinControls.EditBoxControl
-    Friend WithEvents EditBoxEnteredBy As Obtavo.WinControls.EditBoxControl
-    Friend WithEvents EditBoxOwner As Obtavo.WinControls.EditBoxControl
-    Friend WithEvents EditBoxRemarks As Obtavo.WinControls.EditBoxControl
-    Friend WithEvents EditBoxShipFrom As Obtavo.WinControls.EditBoxControl
-    Friend WithEvents EditBoxBillTo As Obtavo.WinControls.EditBoxControl
-    Friend WithEvents EditBoxShipTo As Obtavo.WinControls.EditBoxControl
+    Friend WithEvents EditBoxOrderNumber As Obtavo.Windows.Forms.EditBoxControl
+    Friend WithEvents EditBoxEnteredBy As Obtavo.Windows.Forms.EditBoxControl
+    Friend WithEvents EditBoxOwner As Obtavo.Windows.Forms.EditBoxControl
+    Friend WithEvents EditBoxRemarks As Obtavo.Windows.Forms.EditBoxControl
+    Friend WithEvents EditBoxShipFrom As Obtavo.Windows.Forms.EditBoxControl
+    Friend WithEvents EditBoxBillTo As Obtavo.Windows.Forms.EditBoxControl
+    Friend WithEvents EditBoxShipTo As Obtavo.Windows.Forms.EditBoxControl
     Friend WithEvents WODetailsPanel As System.Windows.Forms.Panel
     Friend WithEvents WorkOrderCommandBar As Janus.Windows.UI.CommandBars.UICommandBar
     Friend WithEvents CommandCollapse As Janus.Windows.UI.CommandBars.UICommand
@@ -37,16 +37,16 @@ Partial Public Class WorkOrderReadOnlyAddEditPane
     Friend WithEvents CollapseButton3 As Janus.Windows.EditControls.UIButton
     Friend WithEvents NumberOfPalletsLabel As System.Windows.Forms.Label
     Friend WithEvents ImporterExporterLabel As System.Windows.Forms.Label
-    Friend WithEvents ClassesDataGrid As Obtavo.WinControls.DataGrid
-    Friend WithEvents CarrierInfoDataGrid As Obtavo.WinControls.DataGrid
+    Friend WithEvents ClassesDataGrid As Obtavo.Windows.Forms.DataGrid
+    Friend WithEvents CarrierInfoDataGrid As Obtavo.Windows.Forms.DataGrid
     Friend WithEvents CollapseButton1 As Janus.Windows.EditControls.UIButton
     Friend WithEvents ExpandButton1 As Janus.Windows.EditControls.UIButton
     Friend WithEvents ExpandButton2 As Janus.Windows.EditControls.UIButton
     Friend WithEvents CollapseButton2 As Janus.Windows.EditControls.UIButton
     Friend WithEvents ExpandButton4 As Janus.Windows.EditControls.UIButton
     Friend WithEvents CollapseButton4 As Janus.Windows.EditControls.UIButton
-    Friend WithEvents NumberOfPalletsEditBox As Obtavo.WinControls.EditBoxControl
-    Friend WithEvents CustomBrokerEditBox As Obtavo.WinControls.EditBoxControl
+    Friend WithEvents NumberOfPalletsEditBox As Obtavo.Windows.Forms.EditBoxControl
+    Friend WithEvents CustomBrokerEditBox As Obtavo.Windows.Forms.EditBoxControl
     Friend WithEvents GeneralInfoTabPage As Janus.Windows.UI.Tab.UITabPage
     Friend WithEvents GeneralInfoGroupBox As Janus.Windows.EditControls.UIGroupBox
     Friend WithEvents WOandClassPanel As System.Windows.Forms.Panel

@@ -8,7 +8,7 @@ Imports System.Resources
 
 Namespace Forms.Panes
     Partial Public Class WorkOrderReadOnlyAddEditPane
-        Inherits Obtavo.Windows.Forms.GenericPane
+        Inherits Obtavo.Windows.Forms.Panes.GenericPane
         'NOTE: The following procedure is required by the Windows Form Designer
         'It can be modified using the Windows Form Designer.  
         'Do not modify it using the code editor.

@@ -45,9 +45,9 @@ Namespace Forms.Panes
         Friend WithEvents MainPanel As System.Windows.Forms.Panel
         Friend WithEvents ContentPanel As System.Windows.Forms.Panel
         Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
-        Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.Common.MessageSummary
+        Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
         Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
-        Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.Common.TextBoxValidator
+        Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
         Friend WithEvents TopRebar13 As Janus.Windows.UI.CommandBars.UIRebar
         Friend WithEvents LeftRebar13 As Janus.Windows.UI.CommandBars.UIRebar
         Friend WithEvents RightRebar13 As Janus.Windows.UI.CommandBars.UIRebar

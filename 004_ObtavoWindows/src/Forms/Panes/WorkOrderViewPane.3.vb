@@ -167,7 +167,7 @@ Namespace Forms.Panes
                 Dim inTab As Boolean = WorkOrderInTabPage.Selected
                 ' Receiving orders use the inbound report with Direction 1. Every other type uses
                 ' the outbound report with Direction 2.
-                If _CurrentWorkOrder.WorkOrderTypeId = ReportsType.WorkOrderRecieving Then
+                If _CurrentWorkOrder.WorkOrderTypeId = WorkOrderType.OrderType.WOIn Then
                     _reportEntity.Load(REPORT_InboundWorkOrder)
                     _reportNumber = 1
                 Else
@@ -202,7 +202,7 @@ Namespace Forms.Panes
                     End If
                 End If
                 _reportEntity.SetParameterValue("ItemId", itemId)
-                If reports.ViewReport(_reportEntity) = False Then
+                If reports(_reportEntity) = False Then
 
                     ' _ActionDescription is set only after the delivery options dialog returns OK.
                     MessageForm.ShowMessage(Me.ParentForm, TaskBroadcaster.MessageType.Error, _
@@ -296,7 +296,7 @@ Namespace Forms.Panes
                             ' The result is kept in _IsViewReport. When it is False, none of the
                             ' three delivery branches match, and only the progress bar is
                             ' suspended.
-                            _IsViewReport = viewer.ViewReport(_reportTypeEntity)
+                            _IsViewReport = viewer(_reportTypeEntity)
                             If (_IsViewReport = True And _DeliveryOptions.IsSendByMail = True And _DeliveryOptions.IsSendByMailPreview = True) _
                                 Or (_IsViewReport = True And _DeliveryOptions.IsSendByMail = False And _DeliveryOptions.IsPrintReportPreview = True) Then
 

@@ -33,14 +33,14 @@ Namespace Forms.Panes
                 ' differ only in the order type passed.
                 Case COMMAND_AddIn
                     If LicenseManager.CurrentLicense.IsLegal("AddOrder") Then
-                        OpenPane("Obtavo.Windows.Forms.Panes.WorkOrderAddEditPane", ParentPane, , True, -1, WORK_ORDER_IN)
+                        OpenPane("Obtavo.Windows.Forms.Panes.WorkOrderAddEditPane", ParentPane, Nothing, True, -1, WORK_ORDER_IN)
                     Else
                         MessageForm.ShowMessage(Me.ParentForm, , , , , , , "Adding Work Order", "You are not premitted to add another work order", "to add another work order you will have to upgrade your license.")
                     End If
 
                 Case COMMAND_AddOut
                     If LicenseManager.CurrentLicense.IsLegal("AddOrder") Then
-                        OpenPane("Obtavo.Windows.Forms.Panes.WorkOrderAddEditPane", ParentPane, , True, -1, WORK_ORDER_OUT)
+                        OpenPane("Obtavo.Windows.Forms.Panes.WorkOrderAddEditPane", ParentPane, Nothing, True, -1, WORK_ORDER_OUT)
                     Else
                         MessageForm.ShowMessage(Me.ParentForm, , , , , , , "Adding Work Order", "You are not premitted to add another work order", "to add another work order you will have to upgrade your license.")
                     End If
@@ -196,14 +196,14 @@ Namespace Forms.Panes
             Select Case e.Command.Key
                 Case COMMAND_AddIn
                     If LicenseManager.CurrentLicense.IsLegal("AddOrder") Then
-                        OpenPane("Obtavo.Windows.Forms.Panes.WorkOrderAddEditPane", ParentPane, , True, -1, WORK_ORDER_IN)
+                        OpenPane("Obtavo.Windows.Forms.Panes.WorkOrderAddEditPane", ParentPane, Nothing, True, -1, WORK_ORDER_IN)
                     Else
                         MessageForm.ShowMessage(Me.ParentForm, , , , , , , "Adding Work Order", "You are not premitted to add another work order", "to add another work order you will have to upgrade your license.")
                     End If
 
                 Case COMMAND_AddOut
                     If LicenseManager.CurrentLicense.IsLegal("AddOrder") Then
-                        OpenPane("Obtavo.Windows.Forms.Panes.WorkOrderAddEditPane", ParentPane, , True, -1, WORK_ORDER_OUT)
+                        OpenPane("Obtavo.Windows.Forms.Panes.WorkOrderAddEditPane", ParentPane, Nothing, True, -1, WORK_ORDER_OUT)
                     Else
                         MessageForm.ShowMessage(Me.ParentForm, , , , , , , "Adding Work Order", "You are not premitted to add another work order", "to add another work order you will have to upgrade your license.")
                     End If

@@ -52,7 +52,7 @@ Partial Class WorkOrderViewPane
     Friend WithEvents LeftRebar12 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents RightRebar12 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents MainErrorProvider As System.Windows.Forms.ErrorProvider
-    Friend WithEvents MainErrorTextBoxValidator As Obtavo.WinControls.TextBoxValidator
+    Friend WithEvents MainErrorTextBoxValidator As Obtavo.Windows.Forms.TextBoxValidator
     Friend WithEvents MainCommandManager As Janus.Windows.UI.CommandBars.UICommandManager
     Friend WithEvents TopRebar13 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents LeftRebar13 As Janus.Windows.UI.CommandBars.UIRebar
@@ -107,7 +107,7 @@ Partial Class WorkOrderViewPane
     Friend WithEvents CommandExpand1 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandCollapse1 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandViewGroupBy1 As Janus.Windows.UI.CommandBars.UICommand
-    Friend WithEvents WorkOrdersInDataGrid As Obtavo.WinControls.DataGrid
+    Friend WithEvents WorkOrdersInDataGrid As Obtavo.Windows.Forms.DataGrid
     Friend WithEvents Separator2 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandDeliveryOptions As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandDeliveryOptions1 As Janus.Windows.UI.CommandBars.UICommand
@@ -117,8 +117,8 @@ Partial Class WorkOrderViewPane
     Friend WithEvents WorkOrdersTab As Janus.Windows.UI.Tab.UITab
     Friend WithEvents WorkOrderInTabPage As Janus.Windows.UI.Tab.UITabPage
     Friend WithEvents WorkOrderOutTabPage As Janus.Windows.UI.Tab.UITabPage
-    Friend WithEvents WorkOrdersOutDataGrid As Obtavo.WinControls.DataGrid
-    Friend WithEvents DataGrid1 As Obtavo.WinControls.DataGrid
+    Friend WithEvents WorkOrdersOutDataGrid As Obtavo.Windows.Forms.DataGrid
+    Friend WithEvents DataGrid1 As Obtavo.Windows.Forms.DataGrid
     Friend WithEvents FocusTimer As System.Windows.Forms.Timer
     Friend WithEvents CommandConsolidateWorkOrders1 As Janus.Windows.UI.CommandBars.UICommand
 
@@ -146,6 +146,7 @@ Partial Class WorkOrderViewPane
     Private Const REPOR_Argument As Integer = 2
     Private Const BY_WHICH_COLUMN_TO_SORT As String = "Number"
     Private Const COLUMN_TO_SORT As String = "CounterText"
+    Private Const TITLE_PrintWorkOrder As String = "Print Work Order"
 
     Public Sub New()
         InitializeComponent()

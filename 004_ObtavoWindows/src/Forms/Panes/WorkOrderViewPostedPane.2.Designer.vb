@@ -23,7 +23,7 @@ Partial Public Class WorkOrderViewPostedPane
     Friend WithEvents RightRebar22 As Janus.Windows.UI.CommandBars.UIRebar
     Friend WithEvents CommandBillOfLading As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandPrintGrid As Janus.Windows.UI.CommandBars.UICommand
-    Friend WithEvents WorkOrdersInDataGrid As Obtavo.WinControls.DataGrid
+    Friend WithEvents WorkOrdersInDataGrid As Obtavo.Windows.Forms.DataGrid
     Friend WithEvents CommandLookForTxt As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CommandSearch As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents MainPanel As System.Windows.Forms.Panel

@@ -1,11 +1,11 @@
 Namespace Forms.Panes
 Partial Public Class WorkOrderViewPostedPane
-     Inherits Obtavo.Windows.Forms.GenericPane
+     Inherits Obtavo.Windows.Forms.Panes.GenericPane
 
     Friend WithEvents WorkOrdersTab As Janus.Windows.UI.Tab.UITab
     Friend WithEvents WorkOrderInTabPage As Janus.Windows.UI.Tab.UITabPage
     Friend WithEvents WorkOrderOutTabPage As Janus.Windows.UI.Tab.UITabPage
-    Friend WithEvents WorkOrdersOutDataGrid As Obtavo.WinControls.DataGrid
+    Friend WithEvents WorkOrdersOutDataGrid As Obtavo.Windows.Forms.DataGrid
 
     Public Sub New()
         MyBase.New()
