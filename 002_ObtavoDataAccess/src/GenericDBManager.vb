@@ -178,6 +178,7 @@ Public MustInherit Class GenericDBManager
         CounterEntity = 71
         CounterTypeEntity = 72
         DescriptionEntity = 73
+        Contact_System = 74
     End Enum
 
     ''' <summary>

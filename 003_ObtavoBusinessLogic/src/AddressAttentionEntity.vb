@@ -38,7 +38,7 @@ Public Class AddressAttentionEntity
 
   Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
     Get
-      Return GenericDBManager.EntityType.AddressAttention
+      Return GenericDBManager.EntityType.AddressAttentionEntity
     End Get
   End Property
 

@@ -26,7 +26,7 @@ Public Class AddressAttentionEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.AddressAttention
+            Return GenericDBManager.EntityType.AddressAttentionEntity
         End Get
     End Property
 

@@ -141,7 +141,7 @@ Public Class AddressEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As EntityType
         Get
-            Return EntityType.aci_Addresses
+            Return EntityType.AddressEntity
         End Get
     End Property
 

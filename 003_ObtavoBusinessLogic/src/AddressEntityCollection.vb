@@ -26,7 +26,7 @@ Public Class AddressEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Address
+            Return GenericDBManager.EntityType.AddressEntity
         End Get
     End Property
 

@@ -124,7 +124,7 @@ Public Class AssetEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As EntityType
         Get
-            Return EntityType.asst_Assets
+            Return EntityType.AssetEntity
         End Get
     End Property
 
@@ -240,11 +240,11 @@ Public Class AssetEntity
         ' Any other entity type returns Nothing. Contacts are scoped to the current user's
         ' current owner; owners and managers are not.
         Select Case actorEntityType
-            Case EntityType.cnct_Contacts
+            Case EntityType.ContactEntity
                 output = New ContactEntity(actorId, user_owner)
-            Case EntityType.ownr_Owners
+            Case EntityType.OwnerEntity
                 output = New OwnerEntity(actorId)
-            Case EntityType.mngr_Managers
+            Case EntityType.ManagerEntity
                 output = New ManagerEntity(actorId)
         End Select
 

@@ -26,7 +26,7 @@ Public Class AssetEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Asset
+            Return GenericDBManager.EntityType.AssetEntity
         End Get
     End Property
 
@@ -69,7 +69,7 @@ Public Class AssetEntityCollection
         MyBase.Add(value)
     End Sub
 
-    Public Function Contains(ByVal value As AssetEntity) As Boolean
+    Public Overloads Function Contains(ByVal value As AssetEntity) As Boolean
         Return MyBase.Contains(value)
     End Function
 

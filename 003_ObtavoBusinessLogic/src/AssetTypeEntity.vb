@@ -30,7 +30,7 @@ Public Class AssetTypeEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As EntityType
         Get
-            Return EntityType.asst_Types
+            Return EntityType.AssetTypeEntity
         End Get
     End Property
 

@@ -26,7 +26,7 @@ Public Class AssetTypeEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.AssetType
+            Return GenericDBManager.EntityType.AssetTypeEntity
         End Get
     End Property
 

@@ -18,6 +18,29 @@ Public Class CategoryEntity
         Uncategorized = 2
         SystemDefined = 3
         UserDefined = 4
+        ' Other names the panes use for the same types.
+        Root = All
+        RootCategory = All
+        AllItems = All
+        All_Contact = All
+        Unclassified = Uncategorized
+        Unassigned = Uncategorized
+        InConacts = Uncategorized
+        General_Contact = Uncategorized
+        Contact = Uncategorized
+        CustomCategory = UserDefined
+        User_Defined_Contact = UserDefined
+        ' Built-in categories the panes name that no type above stands for.
+        Generic = 5
+        Unknown = 6
+        PartnerOrganization = 7
+        Employee = 8
+        Contacts_to_be_deleted = 9
+        Brand = 10
+        Category = 11
+        Bestsellers = 12
+        Searched = 13
+        VBFile = 14
     End Enum
 
     Public Enum BuiltinCategorySubType
@@ -246,7 +269,7 @@ Public Class CategoryEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Category
+            Return GenericDBManager.EntityType.CategoryEntity
         End Get
     End Property
 
@@ -516,19 +539,19 @@ Public Class CategoryEntity
 
     Public Shared Function CreateContactCategory(ByVal owner As OwnerEntity) As CategoryEntity
         Dim retObj As CategoryEntity = CreateGeneralCategory(owner)
-        retObj.SupportedEntityType = GenericDBManager.EntityType.Contact
+        retObj.SupportedEntityType = GenericDBManager.EntityType.ContactEntity
         Return retObj
     End Function
 
     Public Shared Function CreateItemCategory(ByVal owner As OwnerEntity) As CategoryEntity
         Dim retObj As CategoryEntity = CreateGeneralCategory(owner)
-        retObj.SupportedEntityType = GenericDBManager.EntityType.Item
+        retObj.SupportedEntityType = GenericDBManager.EntityType.ItemEntity
         Return retObj
     End Function
 
     Public Shared Function CreatePriceListCategory(ByVal owner As OwnerEntity) As CategoryEntity
         Dim retObj As CategoryEntity = CreateGeneralCategory(owner)
-        retObj.SupportedEntityType = GenericDBManager.EntityType.PriceList
+        retObj.SupportedEntityType = GenericDBManager.EntityType.PriceListEntity
         Return retObj
     End Function
 

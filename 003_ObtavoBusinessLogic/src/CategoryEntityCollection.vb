@@ -47,7 +47,7 @@ Public Class CategoryEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Category
+            Return GenericDBManager.EntityType.CategoryEntity
         End Get
     End Property
 
@@ -89,11 +89,11 @@ Public Class CategoryEntityCollection
         MyBase.Add(value)
     End Sub
 
-    Public Function Contains(ByVal value As CategoryEntity) As Boolean
+    Public Overloads Function Contains(ByVal value As CategoryEntity) As Boolean
         Return MyBase.Contains(value)
     End Function
 
-    Public Function IndexOf(ByVal value As CategoryEntity) As Integer
+    Public Overloads Function IndexOf(ByVal value As CategoryEntity) As Integer
         Return MyBase.IndexOf(value)
     End Function
 

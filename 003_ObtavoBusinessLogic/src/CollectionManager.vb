@@ -23,7 +23,7 @@ Public Class CollectionManager
     End Sub
 
     Public Sub Interpreter_Message(ByVal sender As Object, ByVal e As MessageEventArgs)
-        If e.Message.MessageTypeId = MessageType.CollectionModified Then
+        If e.Message.MessageTypeId = GenericMessage.Messages.CollectionModified Then
             HandleCollectionModified(e.Message.Args)
         End If
     End Sub

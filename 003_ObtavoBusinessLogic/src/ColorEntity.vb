@@ -58,7 +58,7 @@ Public Class ColorEntity
 #Region " Overridable Properties "
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.ColorName
+            Return GenericDBManager.EntityType.ColorEntity
         End Get
     End Property 'EntityTypeId
 

@@ -26,7 +26,7 @@ Public Class ColorEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Color
+            Return GenericDBManager.EntityType.ColorEntity
         End Get
     End Property
 
@@ -93,7 +93,7 @@ Public Class ColorEntityCollection
     ''' The new collection keeps this one's parent, properties, command, parameter names and Id, so
     ''' only its filter differs.
     ''' </summary>
-    Public Shadows Function [Select](ByVal filter As FilterCondition) As ColorEntityCollection
+    Public Shadows Function [Select](Optional ByVal filter As FilterCondition = Nothing) As ColorEntityCollection
         Dim compCon As FilterCondition = CreateCompositeFilter(filter)
         Return New ColorEntityCollection( _
             Parent, Properties, compCon, CommandName, ParentParameterName, _

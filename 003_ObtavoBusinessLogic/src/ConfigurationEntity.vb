@@ -17,7 +17,7 @@ Public Class ConfigurationEntity
 
     Protected Friend Overloads Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Configuration
+            Return GenericDBManager.EntityType.ConfigurationEntity
         End Get
     End Property
 

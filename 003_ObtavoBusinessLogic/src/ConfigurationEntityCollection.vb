@@ -25,7 +25,7 @@ Public Class ConfigurationEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Configuration
+            Return GenericDBManager.EntityType.ConfigurationEntity
         End Get
     End Property
 

@@ -444,6 +444,7 @@ Public Class ContactEntity
     ''' Loaded once. PostUpdateInternal saves it through stp_Contacts_SetPriceLists, and
     ''' FillLockListforUpdateInternal locks it.
     ''' </summary>
+    Private _PriceLists As PriceListEntityCollection
     Public ReadOnly Property PriceLists() As PriceListEntityCollection
         Get
             If IsEmpty(_PriceLists) Then
@@ -470,9 +471,9 @@ Public Class ContactEntity
             Dim output As PriceListEntity = _DefaultBuyPriceList
 
             If IsEmpty(output) Then
-                ' Falls back to the owner's CurrentZeroPriceList when no id is stored. The
+                ' Falls back to the owner's GenericBuyPriceList when no id is stored. The
                 ' fallback is not written back to the property.
-                Dim priceListId As Integer = AsInteger(GetPropertyValue(PROPERTIES_ENTITY_DefaultBuyPriceListId), Me.Owner.CurrentZeroPriceList.Id)
+                Dim priceListId As Integer = AsInteger(GetPropertyValue(PROPERTIES_ENTITY_DefaultBuyPriceListId), Me.Owner.GenericBuyPriceList.Id)
                 output = New PriceListEntity(priceListId)
 
                 _DefaultBuyPriceList = output
@@ -533,7 +534,7 @@ Public Class ContactEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Contact
+            Return GenericDBManager.EntityType.ContactEntity
         End Get
     End Property
 

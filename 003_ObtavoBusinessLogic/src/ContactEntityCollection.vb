@@ -25,7 +25,7 @@ Public Class ContactEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Contact
+            Return GenericDBManager.EntityType.ContactEntity
         End Get
     End Property
 
@@ -67,7 +67,7 @@ Public Class ContactEntityCollection
         MyBase.Add(value)
     End Sub
 
-    Public Function Contains(ByVal value As ContactEntity) As Boolean
+    Public Overloads Function Contains(ByVal value As ContactEntity) As Boolean
         Return MyBase.Contains(value)
     End Function
 

@@ -179,7 +179,7 @@ Public Class CounterEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Counters
+            Return GenericDBManager.EntityType.CounterEntity
         End Get
     End Property
 

@@ -29,7 +29,7 @@ Public Class CounterEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Counter
+            Return GenericDBManager.EntityType.CounterEntity
         End Get
     End Property
 

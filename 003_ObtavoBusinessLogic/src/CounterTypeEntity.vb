@@ -16,7 +16,7 @@ Public Class CounterTypeEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.CounterType
+            Return GenericDBManager.EntityType.CounterTypeEntity
         End Get
     End Property
 

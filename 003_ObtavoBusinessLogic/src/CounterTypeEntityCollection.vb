@@ -29,7 +29,7 @@ Public Class CounterTypeEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.CounterType
+            Return GenericDBManager.EntityType.CounterTypeEntity
         End Get
     End Property
 

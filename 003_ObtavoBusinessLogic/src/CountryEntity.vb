@@ -78,7 +78,7 @@ Public Class CountryEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Countries
+            Return GenericDBManager.EntityType.CountryEntity
         End Get
     End Property
 

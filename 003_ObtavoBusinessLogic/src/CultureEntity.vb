@@ -30,7 +30,7 @@ Public Class CultureEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Cultures
+            Return GenericDBManager.EntityType.CultureEntity
         End Get
     End Property
 #End Region

@@ -63,7 +63,7 @@ Public Class CurrencyEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Currency
+            Return GenericDBManager.EntityType.CurrencyEntity
         End Get
     End Property
 

@@ -155,7 +155,7 @@ Public Class CycleCountingEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.CycleCounting
+            Return GenericDBManager.EntityType.CycleCountingEntity
         End Get
     End Property
 

@@ -22,7 +22,7 @@ Public Class CycleCountingStatusEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As EntityType
         Get
-            Return EntityType.CycleCountingStatus
+            Return EntityType.CycleCountingStatusEntity
         End Get
     End Property
 

@@ -29,6 +29,30 @@ Partial Public MustInherit Class DataAwareManager
     OnlyIdLoaded = 0
     CompletelyLoaded = 1
     LogicallyLoaded = 2
+    ' Other names the panes use: a read from the database, and a placeholder with id -1.
+    Load = CompletelyLoaded
+    Reload = CompletelyLoaded
+    All = NewLoaded
+    Empty = NewLoaded
+    Full = NewLoaded
+    Loaded = NewLoaded
+    NewItem = NewLoaded
+  End Enum
+
+  ' Another name the panes give LoadState.
+  Public Enum ObjectState As Integer
+    Logical = LoadState.LogicallyLoaded
+  End Enum
+
+  ''' <summary>
+  ''' Balance filter of the inventory reports, sent as their Balance parameter with the values of
+  ''' OwnerEntity.InventoryBalance.
+  ''' </summary>
+  Public Enum BalanceStatus As Integer
+    [New] = OwnerEntity.InventoryBalance.None
+    Zero = OwnerEntity.InventoryBalance.ZeroBalanced
+    NegativeAndPositive = OwnerEntity.InventoryBalance.Balanced
+    All = OwnerEntity.InventoryBalance.WithHistory
   End Enum
 
   Public Enum Source As Integer
@@ -82,13 +106,13 @@ Partial Public MustInherit Class DataAwareManager
 #End Region
 
 #Region "Public Properties"
-  Public Overridable ReadOnly Property Id() As Integer
+  Public Overridable ReadOnly Property Id() As Integer Implements IBindableNode.Id
     Get
       Return _Id
     End Get
   End Property
 
-  Public Overridable Property Name() As String
+  Public Overridable Property Name() As String Implements IBindableNode.Name
     Get
       Return _Name
     End Get
@@ -106,6 +130,7 @@ Partial Public MustInherit Class DataAwareManager
     End Set
   End Property
 
+  Private _Parent As GenericCollection
   Public ReadOnly Property Parent() As GenericCollection
     Get
       Return _Parent
@@ -192,13 +217,13 @@ Partial Public MustInherit Class DataAwareManager
     End Get
   End Property
 
-  Public ReadOnly Property ObjectType() As Type
+  Public ReadOnly Property ObjectType() As Type Implements IBindableNode.ObjectType
     Get
       Return Me.GetType
     End Get
   End Property
 
-  Public ReadOnly Property ObjectTypeName() As String
+  Public ReadOnly Property ObjectTypeName() As String Implements IBindableNode.ObjectTypeName
     Get
       ' The namespace is fixed text, so the result is correct only for classes declared in
       ' Obtavo.BusinessLogic.
@@ -380,7 +405,7 @@ Partial Public MustInherit Class DataAwareManager
     Me._Description = description
   End Sub
 
-  Public Function Load(ByVal name As String) As Boolean
+  Public Overridable Function Load(ByVal name As String) As Boolean Implements IBindableNode.Load
 
   End Function
 
@@ -402,6 +427,18 @@ Partial Public MustInherit Class DataAwareManager
   ''' <param name="requestedState"> The loading state that is applied to the initial loading of this Manager. </param>
   ''' <returns> Boolean True if load was successful, False otherwise </returns>
   ''' ------
+  Public Function Load(ByVal id As Integer) As Boolean Implements IBindableNode.Load
+    Return Load(id, False)
+  End Function
+
+  Public Function Load(ByVal id As Integer, ByVal forceDb As Boolean) As Boolean
+    Return Load(id, LoadState.CompletelyLoaded, forceDb)
+  End Function
+
+  Public Function Load(ByVal id As Integer, ByVal requestedState As LoadState) As Boolean
+    Return Load(id, requestedState, False)
+  End Function
+
   Public Overridable Function Load(ByVal id As Integer, _
                                    ByVal requestedState As LoadState, _
                                    ByVal forceDb As Boolean) As Boolean
@@ -1064,7 +1101,7 @@ Partial Public MustInherit Class DataAwareManager
     End Set
   End Property
 
-  Public Sub BeginEdit() Implements IEditableObject.BeginEdit, IBindableNode.BeginEdit
+  Public Sub BeginEdit() Implements IEditableObject.BeginEdit
     ' Nested BeginEdit calls are ignored, so BeginEditInternal runs once per edit session.
     If IsBeingEdited = True Then Exit Sub
     BeginEditInternal()
@@ -1077,7 +1114,7 @@ Partial Public MustInherit Class DataAwareManager
   End Sub
 
 
-  Public Sub CancelEdit() Implements IEditableObject.CancelEdit, IBindableNode.CancelEdit
+  Public Sub CancelEdit() Implements IEditableObject.CancelEdit
 
     ' Without an open edit session, no event is raised.
     If IsBeingEdited = False Then Exit Sub
@@ -1101,7 +1138,7 @@ Partial Public MustInherit Class DataAwareManager
 
   End Sub
 
-  Public Sub EndEdit() Implements IEditableObject.EndEdit, IBindableNode.EndEdit
+  Public Sub EndEdit() Implements IEditableObject.EndEdit
 
     If IsBeingEdited = False Then Exit Sub
 

@@ -43,6 +43,12 @@ Public Class DateRangeEntity
         Years
         Custom
         All = 11
+        ToCustomDate = Custom
+    End Enum
+
+    ' Another name the panes give RangeScope.
+    Public Enum DateRangeScope
+        CustomSelection = RangeScope.Custom
     End Enum
     Public Property Scope() As RangeScope
         Get
@@ -69,7 +75,7 @@ Public Class DateRangeEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.DateRange
+            Return GenericDBManager.EntityType.DateRangeEntity
         End Get
     End Property
     Protected Overrides ReadOnly Property CommonLoadCommandName() As String

@@ -100,7 +100,7 @@ Public Class DateRangeEntityCollection
 
 #Region " Methods "
 
-    Public Function [Select](ByVal filter As Common.FilterCondition) As DateRangeEntityCollection
+    Public Function [Select](Optional ByVal filter As Common.FilterCondition = Nothing) As DateRangeEntityCollection
         Dim compFilter As Common.FilterCondition = CreateCompositeFilter(filter)
         ' Owner travels with Parent, Properties, names and Id, so the filtered collection belongs
         ' to the same owner. Its condition comes from CreateCompositeFilter.

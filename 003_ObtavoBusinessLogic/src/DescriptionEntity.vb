@@ -41,7 +41,7 @@ Public Class DescriptionEntity
     End Property
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return EntityType.Description
+            Return EntityType.DescriptionEntity
         End Get
     End Property
 
@@ -96,8 +96,8 @@ Public Class DescriptionEntity
 
     Protected Overrides Function PreUpdateInternal() As Boolean
         ' A description saved without a type is stored as an Item description.
-        If _DescriptionEntityType = EntityType.Unknown Then
-            DescriptionEntityType = EntityType.Item
+        If _DescriptionEntityType = EntityType.None Then
+            DescriptionEntityType = EntityType.ItemEntity
         End If
 
     End Function
@@ -117,7 +117,7 @@ Public Class DescriptionEntity
         ' two items have DescriptionId 7, Select returns two rows and description 7 cannot be
         ' deleted.
         Dim FC As New FilterCondition("DescriptionId", FilterCondition.EqualityCondition.Equal, Id)
-        Dim descriptions As DataTable = GenericEntity.GetPropertyTable(EntityType.Item)
+        Dim descriptions As DataTable = GenericEntity.GetPropertyTable(EntityType.ItemEntity)
         canDelete = (descriptions.Select(AsString(FC)).Length = 0)
 
         Return canDelete

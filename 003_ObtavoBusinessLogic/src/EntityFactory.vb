@@ -56,74 +56,74 @@ Public Class EntityFactory
         Dim newEntity As GenericEntity = Nothing
 
         Select Case entityType
-            Case GenericDBManager.EntityType.Address
+            Case GenericDBManager.EntityType.AddressEntity
                 newEntity = New AddressEntity(id)
 
-            Case GenericDBManager.EntityType.Asset
+            Case GenericDBManager.EntityType.AssetEntity
                 newEntity = New AssetEntity(id)
 
-            Case GenericDBManager.EntityType.AssetType
+            Case GenericDBManager.EntityType.AssetTypeEntity
                 newEntity = New AssetTypeEntity(id)
 
-            Case GenericDBManager.EntityType.Category
+            Case GenericDBManager.EntityType.CategoryEntity
                 newEntity = New CategoryEntity(id)
 
-            Case GenericDBManager.EntityType.Color
+            Case GenericDBManager.EntityType.ColorEntity
                 newEntity = New ColorEntity(id)
 
-            Case GenericDBManager.EntityType.Configuration
+            Case GenericDBManager.EntityType.ConfigurationEntity
                 ' Configuration is the only entity built with an explicit Nothing second
                 ' argument.
                 newEntity = New ConfigurationEntity(id, Nothing)
 
-            Case GenericDBManager.EntityType.Contact
+            Case GenericDBManager.EntityType.ContactEntity
                 newEntity = New ContactEntity(id)
 
-            Case GenericDBManager.EntityType.Country
+            Case GenericDBManager.EntityType.CountryEntity
                 newEntity = New CountryEntity(id)
 
-            Case GenericDBManager.EntityType.Culture
+            Case GenericDBManager.EntityType.CultureEntity
                 newEntity = New CultureEntity(id)
 
-            Case GenericDBManager.EntityType.CycleCounting
+            Case GenericDBManager.EntityType.CycleCountingEntity
                 newEntity = New CycleCountingEntity(id)
 
-            Case GenericDBManager.EntityType.CycleCountingStatus
+            Case GenericDBManager.EntityType.CycleCountingStatusEntity
                 newEntity = New CycleCountingStatusEntity(id)
 
-            Case GenericDBManager.EntityType.DateRange
+            Case GenericDBManager.EntityType.DateRangeEntity
                 newEntity = New DateRangeEntity(id)
 
-            Case GenericDBManager.EntityType.Description
+            Case GenericDBManager.EntityType.DescriptionEntity
                 ' Built with the current owner as its holder, so the description's HolderId
                 ' property is set to that owner's Id.
                 newEntity = New DescriptionEntity(id, OwnerEntity.CurrentOwner)
 
-            Case GenericDBManager.EntityType.Identity
+            Case GenericDBManager.EntityType.IdentityEntity
                 newEntity = New IdentityEntity(id)
 
-            Case GenericDBManager.EntityType.Item
+            Case GenericDBManager.EntityType.ItemEntity
                 newEntity = New ItemEntity(id)
 
-            Case GenericDBManager.EntityType.LengthUnit
+            Case GenericDBManager.EntityType.LengthUnitEntity
                 newEntity = New LengthUnitEntity(id)
 
-            Case GenericDBManager.EntityType.Location
+            Case GenericDBManager.EntityType.LocationEntity
                 newEntity = New LocationEntity(id)
 
-            Case GenericDBManager.EntityType.LocationType
+            Case GenericDBManager.EntityType.LocationTypeEntity
                 newEntity = New LocationTypeEntity(id)
 
-            Case GenericDBManager.EntityType.Manager
+            Case GenericDBManager.EntityType.ManagerEntity
                 newEntity = New ManagerEntity(id)
 
-            Case GenericDBManager.EntityType.Manufacturer
+            Case GenericDBManager.EntityType.ManufacturerEntity
                 newEntity = New ManufacturerEntity(id)
 
-            Case GenericDBManager.EntityType.Module
+            Case GenericDBManager.EntityType.ModuleEntity
                 newEntity = New ModuleEntity(id)
 
-            Case GenericDBManager.EntityType.Owner
+            Case GenericDBManager.EntityType.OwnerEntity
                 Dim currentOwner As OwnerEntity = OwnerEntity.CurrentOwner  ' This prevents a stack overflow when locking the current owner
                 ' With no current owner, or when the id differs, a new OwnerEntity is built.
                 ' Otherwise the caller gets the CurrentOwner instance itself, so changes made
@@ -134,92 +134,92 @@ Public Class EntityFactory
                     newEntity = New OwnerEntity(id)
                 End If
 
-            Case GenericDBManager.EntityType.PackageType
+            Case GenericDBManager.EntityType.PackageTypeEntity
                 newEntity = New PackageTypeEntity(id)
 
-            Case GenericDBManager.EntityType.PaymentMethod
+            Case GenericDBManager.EntityType.PaymentMethodEntity
                 newEntity = New PaymentMethodEntity(id)
 
-            Case GenericDBManager.EntityType.PriceList
+            Case GenericDBManager.EntityType.PriceListEntity
                 newEntity = New PriceListEntity(id)
 
-            Case GenericDBManager.EntityType.Property
+            Case GenericDBManager.EntityType.PropertyEntity
                 newEntity = New PropertyEntity(id)
 
-            Case GenericDBManager.EntityType.PropertySet
+            Case GenericDBManager.EntityType.PropertySetEntity
                 newEntity = New PropertySetEntity(id)
 
-            Case GenericDBManager.EntityType.PropertyValue
+            Case GenericDBManager.EntityType.PropertyValueEntity
                 newEntity = New PropertyValueEntity(id)
 
-            Case GenericDBManager.EntityType.Ratio
+            Case GenericDBManager.EntityType.RatioEntity
                 newEntity = New RatioEntity(id)
 
-            Case GenericDBManager.EntityType.Reference
+            Case GenericDBManager.EntityType.ReferenceEntity
                 newEntity = New ReferenceEntity(id)
 
-            Case GenericDBManager.EntityType.ReferenceType
+            Case GenericDBManager.EntityType.ReferenceTypeEntity
                 newEntity = New ReferenceTypeEntity(id)
 
-            Case GenericDBManager.EntityType.ReportType
+            Case GenericDBManager.EntityType.ReportTypeEntity
                 newEntity = New ReportTypeEntity(id)
 
-            Case GenericDBManager.EntityType.Role
+            Case GenericDBManager.EntityType.RoleEntity
                 newEntity = New RoleEntity(id)
 
-            Case GenericDBManager.EntityType.Service
+            Case GenericDBManager.EntityType.ServiceEntity
                 newEntity = New ServiceEntity(id)
 
 
-            Case GenericDBManager.EntityType.ShipmentClass
+            Case GenericDBManager.EntityType.ShipmentClassEntity
                 newEntity = New ShipmentClassEntity(id)
 
-            Case GenericDBManager.EntityType.ShippingMethod
+            Case GenericDBManager.EntityType.ShippingMethodEntity
                 newEntity = New ShippingMethodEntity(id)
 
-            Case GenericDBManager.EntityType.ShippingReference
+            Case GenericDBManager.EntityType.ShippingReferenceEntity
                 newEntity = New ShippingReferenceEntity(id)
 
-            Case GenericDBManager.EntityType.User
+            Case GenericDBManager.EntityType.UserEntity
                 newEntity = New UserEntity(id)
 
-            Case GenericDBManager.EntityType.Warehouse
+            Case GenericDBManager.EntityType.WarehouseEntity
                 newEntity = New WarehouseEntity(id)
 
-            Case GenericDBManager.EntityType.WeightUnit
+            Case GenericDBManager.EntityType.WeightUnitEntity
                 newEntity = New WeightUnitEntity(id)
 
-            Case GenericDBManager.EntityType.WizardChoice
+            Case GenericDBManager.EntityType.WizardChoiceEntity
                 newEntity = New WizardChoiceEntity(id)
 
-            Case GenericDBManager.EntityType.WizardChoiceOption
+            Case GenericDBManager.EntityType.WizardChoiceOptionEntity
                 newEntity = New WizardChoiceOptionEntity(id)
 
-            Case GenericDBManager.EntityType.Wizard
+            Case GenericDBManager.EntityType.WizardEntity
                 newEntity = New WizardEntity(id)
 
-            Case GenericDBManager.EntityType.WizardState
+            Case GenericDBManager.EntityType.WizardStateEntity
                 newEntity = New WizardStateEntity(id)
 
-            Case GenericDBManager.EntityType.WizardStateType
+            Case GenericDBManager.EntityType.WizardStateTypeEntity
                 newEntity = New WizardStateTypeEntity(id)
 
-            Case GenericDBManager.EntityType.WizardStep
+            Case GenericDBManager.EntityType.WizardStepEntity
                 newEntity = New WizardStepEntity(id)
 
-            Case GenericDBManager.EntityType.WorkOrder
+            Case GenericDBManager.EntityType.WorkOrderEntity
                 newEntity = New WorkOrderEntity(id)
 
-            Case GenericDBManager.EntityType.WorkOrderEntry
+            Case GenericDBManager.EntityType.WorkOrderEntryEntity
                 newEntity = New WorkOrderEntryEntity(id)
 
-            Case GenericDBManager.EntityType.WorkOrderItem
+            Case GenericDBManager.EntityType.WorkOrderItemEntity
                 newEntity = New WorkOrderItemEntity(id)
 
-            Case GenericDBManager.EntityType.Price
+            Case GenericDBManager.EntityType.PriceEntity
                 newEntity = New PriceEntity(id)
 
-            Case GenericDBManager.EntityType.PriceListItem
+            Case GenericDBManager.EntityType.PriceListItemEntity
                 newEntity = New PriceListItemEntity(id)
 
 
@@ -265,146 +265,146 @@ Public Class EntityFactory
         Dim newEntityCollection As GenericEntityCollection = Nothing
 
         Select Case entityType
-            Case GenericDBManager.EntityType.Address
+            Case GenericDBManager.EntityType.AddressEntity
                 newEntityCollection = New AddressEntityCollection()
 
-            Case GenericDBManager.EntityType.Asset
+            Case GenericDBManager.EntityType.AssetEntity
                 newEntityCollection = New AssetEntityCollection()
 
-            Case GenericDBManager.EntityType.AssetType
+            Case GenericDBManager.EntityType.AssetTypeEntity
                 newEntityCollection = New AssetTypeEntityCollection(manager)
 
-            Case GenericDBManager.EntityType.Category
+            Case GenericDBManager.EntityType.CategoryEntity
                 newEntityCollection = New CategoryEntityCollection(owner)
 
-            Case GenericDBManager.EntityType.Color
+            Case GenericDBManager.EntityType.ColorEntity
                 newEntityCollection = New ColorEntityCollection()
 
-            Case GenericDBManager.EntityType.Configuration
+            Case GenericDBManager.EntityType.ConfigurationEntity
                 newEntityCollection = New ConfigurationEntityCollection()
 
-            Case GenericDBManager.EntityType.Contact
+            Case GenericDBManager.EntityType.ContactEntity
                 newEntityCollection = New ContactEntityCollection(owner)
 
-            Case GenericDBManager.EntityType.Country
+            Case GenericDBManager.EntityType.CountryEntity
                 newEntityCollection = New CountryEntityCollection()
 
-            Case GenericDBManager.EntityType.Culture
+            Case GenericDBManager.EntityType.CultureEntity
                 newEntityCollection = New CultureEntityCollection()
 
-            Case GenericDBManager.EntityType.CycleCounting
+            Case GenericDBManager.EntityType.CycleCountingEntity
                 newEntityCollection = New CycleCountingEntityCollection()
 
-            Case GenericDBManager.EntityType.CycleCountingStatus
+            Case GenericDBManager.EntityType.CycleCountingStatusEntity
                 ' Scoped by manager, matching GetCycleCountingStatusTypes, which loads by
                 ' ManagerId.
                 newEntityCollection = New CycleCountingStatusEntityCollection(manager)
 
-            Case GenericDBManager.EntityType.DateRange
+            Case GenericDBManager.EntityType.DateRangeEntity
                 ' Scoped by owner, matching GetDateRanges, which loads by OwnerId.
                 newEntityCollection = New DateRangeEntityCollection(owner)
 
 
-            Case GenericDBManager.EntityType.Identity
+            Case GenericDBManager.EntityType.IdentityEntity
                 newEntityCollection = New IdentityEntityCollection(holder)
 
-            Case GenericDBManager.EntityType.Item
+            Case GenericDBManager.EntityType.ItemEntity
                 newEntityCollection = New ItemEntityCollection(owner)
 
-            Case GenericDBManager.EntityType.LengthUnit
+            Case GenericDBManager.EntityType.LengthUnitEntity
                 newEntityCollection = New LengthUnitEntityCollection(owner)
 
-            Case GenericDBManager.EntityType.Location
+            Case GenericDBManager.EntityType.LocationEntity
                 newEntityCollection = New LocationEntityCollection()
 
-            Case GenericDBManager.EntityType.LocationType
+            Case GenericDBManager.EntityType.LocationTypeEntity
                 newEntityCollection = New LocationTypeEntityCollection()
 
-            Case GenericDBManager.EntityType.Manager
+            Case GenericDBManager.EntityType.ManagerEntity
                 newEntityCollection = New ManagerEntityCollection()
 
-            Case GenericDBManager.EntityType.Manufacturer
+            Case GenericDBManager.EntityType.ManufacturerEntity
                 newEntityCollection = New ManufacturerEntityCollection(owner)
 
-            Case GenericDBManager.EntityType.Module
+            Case GenericDBManager.EntityType.ModuleEntity
                 newEntityCollection = New ModuleEntityCollection()
 
-            Case GenericDBManager.EntityType.Owner
+            Case GenericDBManager.EntityType.OwnerEntity
                 newEntityCollection = New OwnerEntityCollection(manager)
 
-            Case GenericDBManager.EntityType.PackageType
+            Case GenericDBManager.EntityType.PackageTypeEntity
                 newEntityCollection = New PackageTypeEntityCollection(owner)
 
 
-            Case GenericDBManager.EntityType.Ratio
+            Case GenericDBManager.EntityType.RatioEntity
                 newEntityCollection = New RatioEntityCollection(owner)
 
-            Case GenericDBManager.EntityType.Reference
+            Case GenericDBManager.EntityType.ReferenceEntity
                 newEntityCollection = New ReferenceEntityCollection(owner)
 
-            Case GenericDBManager.EntityType.ReferenceType
+            Case GenericDBManager.EntityType.ReferenceTypeEntity
                 newEntityCollection = New ReferenceTypeEntityCollection(owner)
 
-            Case GenericDBManager.EntityType.Role
+            Case GenericDBManager.EntityType.RoleEntity
                 newEntityCollection = New RoleEntityCollection()
 
 
-            Case GenericDBManager.EntityType.Service
+            Case GenericDBManager.EntityType.ServiceEntity
                 newEntityCollection = New ServiceEntityCollection()
 
-            Case GenericDBManager.EntityType.ShipmentClass
+            Case GenericDBManager.EntityType.ShipmentClassEntity
                 newEntityCollection = New ShipmentClassEntityCollection(owner)
 
-            Case GenericDBManager.EntityType.ShippingMethod
+            Case GenericDBManager.EntityType.ShippingMethodEntity
                 newEntityCollection = New ShippingMethodEntityCollection(owner)
 
-            Case GenericDBManager.EntityType.ShippingReference
+            Case GenericDBManager.EntityType.ShippingReferenceEntity
                 newEntityCollection = New ShippingReferenceEntityCollection(owner)
 
-            Case GenericDBManager.EntityType.User
+            Case GenericDBManager.EntityType.UserEntity
                 newEntityCollection = New UserEntityCollection()
 
 
-            Case GenericDBManager.EntityType.Warehouse
+            Case GenericDBManager.EntityType.WarehouseEntity
                 newEntityCollection = New WarehouseEntityCollection()
 
-            Case GenericDBManager.EntityType.WeightUnit
+            Case GenericDBManager.EntityType.WeightUnitEntity
                 newEntityCollection = New WeightUnitEntityCollection(owner)
 
-            Case GenericDBManager.EntityType.WizardChoice
+            Case GenericDBManager.EntityType.WizardChoiceEntity
                 newEntityCollection = New WizardChoiceEntityCollection()
 
-            Case GenericDBManager.EntityType.WizardChoiceOption
+            Case GenericDBManager.EntityType.WizardChoiceOptionEntity
                 newEntityCollection = New WizardChoiceOptionEntityCollection()
 
-            Case GenericDBManager.EntityType.Wizard
+            Case GenericDBManager.EntityType.WizardEntity
                 newEntityCollection = New WizardEntityCollection()
 
-            Case GenericDBManager.EntityType.WizardState
+            Case GenericDBManager.EntityType.WizardStateEntity
                 newEntityCollection = New WizardStateEntityCollection()
 
-            Case GenericDBManager.EntityType.WizardStateType
+            Case GenericDBManager.EntityType.WizardStateTypeEntity
                 newEntityCollection = New WizardStateTypeEntityCollection()
 
-            Case GenericDBManager.EntityType.WizardStep
+            Case GenericDBManager.EntityType.WizardStepEntity
                 newEntityCollection = New WizardStepEntityCollection()
 
-            Case GenericDBManager.EntityType.WorkOrder
+            Case GenericDBManager.EntityType.WorkOrderEntity
                 newEntityCollection = New WorkOrderEntityCollection(owner)
 
-            Case GenericDBManager.EntityType.WorkOrderEntry
+            Case GenericDBManager.EntityType.WorkOrderEntryEntity
                 newEntityCollection = New WorkOrderEntryEntityCollection(owner)
 
-            Case GenericDBManager.EntityType.WorkOrderItem
+            Case GenericDBManager.EntityType.WorkOrderItemEntity
                 newEntityCollection = New WorkOrderItemEntityCollection(owner)
 
-            Case GenericDBManager.EntityType.Price
+            Case GenericDBManager.EntityType.PriceEntity
                 newEntityCollection = New PriceEntityCollection(owner)
 
-            Case GenericDBManager.EntityType.PriceList
+            Case GenericDBManager.EntityType.PriceListEntity
                 newEntityCollection = New PriceListEntityCollection(owner)
 
-            Case GenericDBManager.EntityType.PriceListItem
+            Case GenericDBManager.EntityType.PriceListItemEntity
                 newEntityCollection = New PriceListItemEntityCollection(owner)
 
         End Select

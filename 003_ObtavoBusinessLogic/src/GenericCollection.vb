@@ -39,6 +39,9 @@ Partial Public MustInherit Class GenericCollection
 		End Get
 	End Property
 
+	Private _AddedIds As ArrayList
+	Private _RemovedIds As ArrayList
+
 	''' <summary>
 	''' These are the ids pending since the last AcceptChanges.
 	''' </summary>
@@ -376,6 +379,10 @@ Partial Public MustInherit Class GenericCollection
 		Loop
 	End Sub
 
+	Public Overridable Function Update() As Boolean
+		Return Update(True)
+	End Function
+
 	Protected Friend Overridable Function Update(ByVal withGathering As Boolean) As Boolean
 	End Function
 
@@ -496,6 +503,8 @@ Partial Public MustInherit Class GenericCollection
 	''' Each read decrements the shared counter, so every call returns a value below the
 	''' previous one, across all instances.
 	''' </summary>
+	Private Shared _NextNewId As Integer
+
 	Private Shared ReadOnly Property NextNewId() As Integer
 		Get
 			_NextNewId -= 1

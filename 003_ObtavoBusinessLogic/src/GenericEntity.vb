@@ -487,7 +487,7 @@ Public MustInherit Class GenericEntity
         Return success
     End Function
 
-    Public Overridable Overloads Function [Load](ByVal name As String) As Boolean
+    Public Overrides Function [Load](ByVal name As String) As Boolean
         Dim success As Boolean = True
 
         'try to load new entities
@@ -1356,7 +1356,7 @@ Public MustInherit Class GenericEntity
     ''' collectionName is removed, whatever its owner.
     ''' </summary>
     Protected Sub ClearCollection(ByVal collectionName As String, _
-        ByVal clearAllInstances As Boolean)
+        Optional ByVal clearAllInstances As Boolean = False)
         Dim instance As GenericEntity = Nothing
         If Not clearAllInstances Then
             instance = Me
@@ -1366,7 +1366,7 @@ Public MustInherit Class GenericEntity
     End Sub
 
 
-    Protected Function UpdateCollection(ByVal collectionName As String) As Boolean
+    Protected Overloads Function UpdateCollection(ByVal collectionName As String) As Boolean
         Dim collection As GenericEntityCollection = _
             Me.GetCollection(collectionName)
 
@@ -2001,7 +2001,7 @@ Public MustInherit Class GenericEntity
         Return rows
     End Function
 
-    Friend Shared Function GetEntityCollection(ByVal collectionName As String, ByVal instance As GenericEntity) As GenericEntityCollection
+    Friend Shared Function GetEntityCollection(ByVal collectionName As String, Optional ByVal instance As GenericEntity = Nothing) As GenericEntityCollection
         Dim collection As GenericEntityCollection = Nothing
         Dim rows() As DataRow = FindEntityCollectionRows(collectionName, instance)
 
@@ -2017,7 +2017,7 @@ Public MustInherit Class GenericEntity
     ''' Passing Nothing as collection removes registrations; any other value updates or adds
     ''' one.
     ''' </summary>
-    Friend Shared Sub SetEntityCollection(ByVal collectionName As String, ByVal collection As GenericEntityCollection, ByVal instance As GenericEntity)
+    Friend Shared Sub SetEntityCollection(ByVal collectionName As String, ByVal collection As GenericEntityCollection, Optional ByVal instance As GenericEntity = Nothing)
         Dim hasInstance As Boolean = Not IsNull(instance)
         Dim instanceIdValue As Object = DBNull.Value
 

@@ -92,6 +92,9 @@ Partial Public MustInherit Class GenericEntityCollection
         End Get
     End Property
 
+    Protected MustOverride ReadOnly Property EntityTypeId() As EntityType
+
+    Private _Filter As FilterCondition
     Protected ReadOnly Property Filter() As FilterCondition
         Get
             Return _Filter
@@ -493,7 +496,7 @@ Partial Public MustInherit Class GenericEntityCollection
         Return retval
     End Function
 
-    Protected Overrides Function CreateTypedManager(ByVal id As Integer) As DataAwareManager
+    Protected Overridable Function CreateTypedManager(ByVal id As Integer) As DataAwareManager
         Return Nothing
     End Function
 
@@ -633,7 +636,7 @@ Partial Public MustInherit Class GenericEntityCollection
 
     ''' <summary>
     ''' The EntityTypeId test is placed ahead of any caller condition. For example, with
-    ''' EntityType.Location and a condition on Name, the result is the type test followed by the
+    ''' EntityType.LocationEntity and a condition on Name, the result is the type test followed by the
     ''' Name test.
     ''' </summary>
     Protected Friend Overloads Shared Function CreateTypedFilterCondition(ByVal entityType As EntityType, ByVal condition As FilterCondition) As FilterCondition

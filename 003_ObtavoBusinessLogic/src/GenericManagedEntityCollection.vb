@@ -17,6 +17,7 @@ Partial Public MustInherit Class GenericManagedEntityCollection
     ''' has one or more instances of this collection.
     ''' </summary>
     '''--------------------------------------------------------------------------------------
+    Private _Manager As ManagerEntity
     Public ReadOnly Property Manager() As ManagerEntity
         Get
             ' This is the manager passed at construction. For owned collections, it is the

@@ -17,6 +17,7 @@ Partial Public MustInherit Class GenericOwnedEntityCollection
     ''' owns this collection.
     ''' </summary>
     '''--------------------------------------------------------------------------------------
+    Private _Owner As OwnerEntity
     Public ReadOnly Property Owner() As OwnerEntity
         Get
             ' The owner is fixed at construction and is passed to every owned entity that

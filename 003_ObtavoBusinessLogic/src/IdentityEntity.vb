@@ -301,7 +301,7 @@ Public Class IdentityEntity
 	''' <inheritdoc/>
 	Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
 		Get
-			Return GenericDBManager.EntityType.Identity
+			Return GenericDBManager.EntityType.IdentityEntity
 		End Get
 	End Property
 
@@ -546,9 +546,9 @@ Public Class IdentityEntity
 		Dim CurrentOwner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
            Select Case actorEntityType
                ' Only contacts are bound to an owner, namely the current user's current owner.
-               Case GenericDBManager.EntityType.Contact : actor = New ContactEntity(actorId, CurrentOwner)
-               Case GenericDBManager.EntityType.Owner : actor = New OwnerEntity(actorId)
-               Case GenericDBManager.EntityType.Manager : actor = New ManagerEntity(actorId)
+               Case GenericDBManager.EntityType.ContactEntity : actor = New ContactEntity(actorId, CurrentOwner)
+               Case GenericDBManager.EntityType.OwnerEntity : actor = New OwnerEntity(actorId)
+               Case GenericDBManager.EntityType.ManagerEntity : actor = New ManagerEntity(actorId)
            End Select
 		Return actor
 	End Function

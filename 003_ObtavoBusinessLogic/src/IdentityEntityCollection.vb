@@ -25,13 +25,14 @@ Partial Public Class IdentityEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As EntityType
         Get
-            Return EntityType.Identity
+            Return EntityType.IdentityEntity
         End Get
     End Property
 
     ''' <summary>
     ''' This holder is passed to every IdentityEntity that the collection creates from a row.
     ''' </summary>
+    Private _Holder As GenericEntity
     Protected ReadOnly Property IdentityHolder() As GenericEntity
         Get
             Return _Holder

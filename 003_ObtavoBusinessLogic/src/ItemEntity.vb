@@ -635,7 +635,7 @@ Public Class ItemEntity
 #Region "Required Members of the Base Class"
     Protected Friend Overrides ReadOnly Property EntityTypeId() As EntityType
         Get
-            Return EntityType.Item
+            Return EntityType.ItemEntity
         End Get
     End Property
 

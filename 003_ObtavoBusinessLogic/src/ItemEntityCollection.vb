@@ -23,7 +23,7 @@ Public Class ItemEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As EntityType
         Get
-            Return EntityType.Item
+            Return EntityType.ItemEntity
         End Get
     End Property
 
@@ -65,7 +65,7 @@ Public Class ItemEntityCollection
         MyBase.CopyTo(Array, Index)
     End Sub
 
-    Public Function [Select](ByVal filter As FilterCondition) As ItemEntityCollection
+    Public Function [Select](Optional ByVal filter As FilterCondition = Nothing) As ItemEntityCollection
         Dim condition As FilterCondition = Me.CreateCompositeFilter(filter)
         ' The owner and Id are passed to the filtered copy, so it builds items for the same
         ' owner and refers to the same Groups row.

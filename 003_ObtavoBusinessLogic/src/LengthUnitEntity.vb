@@ -28,7 +28,7 @@ Public Class LengthUnitEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.LengthUnits
+            Return GenericDBManager.EntityType.LengthUnitEntity
         End Get
     End Property
 

@@ -32,7 +32,7 @@ Public Class LengthUnitEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return EntityType.LengthUnit
+            Return EntityType.LengthUnitEntity
         End Get
     End Property
 

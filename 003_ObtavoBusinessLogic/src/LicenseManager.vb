@@ -326,7 +326,7 @@ Public Class LicenseManager : Inherits Obtavo.Common.GenericLicenseManager
                         workOrderDuration = TimeSpan.FromDays(365 * 100)
                     End If
                     If amount > WorkOrderEntity.GetWorkOrdersCountByTimeSpan(OwnerEntity.CurrentOwner,
-                                                                             WorkOrderState.Allocated,
+                                                                             WorkOrderEntity.PostType.Posted,
                                                                              workOrderDuration) Then
                         legalCase = True
                         Exit For

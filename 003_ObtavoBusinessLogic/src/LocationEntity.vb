@@ -273,7 +273,7 @@ Public Class LocationEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Location
+            Return GenericDBManager.EntityType.LocationEntity
         End Get
     End Property
 

@@ -24,7 +24,7 @@ Public Class LocationEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As EntityType
         Get
-            Return EntityType.Location
+            Return EntityType.LocationEntity
         End Get
     End Property
 

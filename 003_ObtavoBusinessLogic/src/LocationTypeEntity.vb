@@ -46,7 +46,7 @@ Public Class LocationTypeEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.LocationType
+            Return GenericDBManager.EntityType.LocationTypeEntity
         End Get
     End Property
 
@@ -123,7 +123,7 @@ Public Class LocationTypeEntity
         Dim fc As New FilterCondition("StorageLocationTypeId", FilterCondition.EqualityCondition.EqualTo, Id)
         ' Lots are filtered in memory with DataTable.Select, using the string form of the
         ' condition as the row filter.
-        Dim inventoryLots As DataTable = GetPropertyTable(GenericDBManager.EntityType.InventoryLot)
+        Dim inventoryLots As DataTable = GetPropertyTable("InventoryLot")
         Dim lotsIsAttachedToLocationType As Integer = Basic.AsInteger(inventoryLots.Select(Basic.AsString(fc)).Length)
         If lotsIsAttachedToLocationType > 0 Then
             Return False
@@ -204,6 +204,8 @@ Public Class LocationTypeEntity
         Warehouse = 1
         Store = 2
         Hierarchical = 3
+        Zone = Warehouse
+        NotWarehouseZone = Hierarchical
     End Enum
 
 #End Region

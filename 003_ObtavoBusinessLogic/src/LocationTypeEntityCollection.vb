@@ -21,7 +21,7 @@ Public Class LocationTypeEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As EntityType
         Get
-            Return EntityType.LocationType
+            Return EntityType.LocationTypeEntity
         End Get
     End Property
 

@@ -40,14 +40,14 @@ Public Class LogManager
 
 #Region "Constructors and Initializers"
     Public Sub New()
-        Me._DB = DataAccess.GenericDBManager.CreateDBManager(Common.UserEntity.CurrentUser.Name, Common.UserEntity.CurrentUser.Password)
+        Me._DB = DataAccess.GenericDBManager.CreateDBManager(UserEntity.CurrentUser.Name, UserEntity.CurrentUser.Password)
     End Sub
 #End Region
 
 #Region "Methods"
 
-	Public Function RegisterAction(ByVal owner As Common.OwnerEntity, ByVal user As Common.UserEntity, ByVal action As LogActions) As DataTable
-		Dim newDB As DataAccess.GenericDBManager = DataAccess.GenericDBManager.CreateDBManager(Common.UserEntity.CurrentUser.Name, Common.UserEntity.CurrentUser.Password)
+	Public Function RegisterAction(ByVal owner As OwnerEntity, ByVal user As UserEntity, ByVal action As LogActions) As DataTable
+		Dim newDB As DataAccess.GenericDBManager = DataAccess.GenericDBManager.CreateDBManager(UserEntity.CurrentUser.Name, UserEntity.CurrentUser.Password)
 		Dim ownerId As Object
 		If owner Is Nothing Then
 			ownerId = Nothing
@@ -76,7 +76,7 @@ Public Class LogManager
 	End Function
 
 	Public Function RetrieveAction(ByVal OwnerId As Integer, ByVal UserId As Integer) As Boolean
-		Dim newDB As DataAccess.GenericDBManager = DataAccess.GenericDBManager.CreateDBManager(Common.UserEntity.CurrentUser.Name, Common.UserEntity.CurrentUser.Password)
+		Dim newDB As DataAccess.GenericDBManager = DataAccess.GenericDBManager.CreateDBManager(UserEntity.CurrentUser.Name, UserEntity.CurrentUser.Password)
 		Dim hostName As String = Environment.MachineName
 
 		'create procedure command

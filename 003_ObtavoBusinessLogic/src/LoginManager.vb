@@ -139,6 +139,11 @@ Public Class LoginManager
 		''' User is logged in and selected an account to work with.
 		''' </summary>
 		OwnerSelected = 2
+		' Results of AutomaticLogin under the names the forms use.
+		AutoLoginSuccess = OwnerSelected
+		LoggedInCompleted = OwnerSelected
+		OwnerChanged = OwnerSelected
+		AutoLoginFailure_SingleOwner = Authenticated
 	End Enum
 
     ''' <summary>
@@ -418,7 +423,7 @@ Public Class LoginManager
             Me.SetLastUserUsername(user.Name)
 
             'log last user password encrypted
-            If FeatureManager.IsEnabled(AppConfig, FeatureManager.FeatureState.AutomaticLogin) Then
+            If FeatureManager.IsEnabled(AppConfig, FeatureManager.FeatureState.AutoLogin) Then
                 Dim encryptedPassword As String = Me.Encryptor.Encrypt(password)
 
                 Me.SetLastUserEncryptedPassword(encryptedPassword)

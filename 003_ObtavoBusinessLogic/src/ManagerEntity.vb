@@ -563,7 +563,7 @@ Partial Public Class ManagerEntity
     ''' </summary>
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.ManagerEntityType
+            Return GenericDBManager.EntityType.ManagerEntity
         End Get
     End Property
 

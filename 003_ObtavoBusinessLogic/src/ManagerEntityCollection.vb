@@ -69,7 +69,7 @@ Public Class ManagerEntityCollection
     ''' </summary>
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Manager
+            Return GenericDBManager.EntityType.ManagerEntity
         End Get
     End Property
 #End Region

@@ -68,7 +68,7 @@ Public Class ManufacturerEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.ManufacturerEntityType
+            Return GenericDBManager.EntityType.ManufacturerEntity
         End Get
     End Property
 
@@ -171,11 +171,11 @@ Public Class ManufacturerEntity
         ' lets deletion go ahead.
         objFilter = New FilterCondition("ManufacturerId", FilterCondition.EqualityCondition.Equals, Id)
 
-        objData = GetPropertyTable(GenericDBManager.EntityType.AssetEntityType)
+        objData = GetPropertyTable(GenericDBManager.EntityType.AssetEntity)
         ' OriginalRows covers unchanged rows, deleted rows and the original values of modified
         ' rows, but not added rows. So an asset added but not yet saved does not block deletion,
         ' while one deleted but not yet saved still does.
-        dv = New DataView(objData, DBSql.PreFilter(objFilter), Nothing, DataViewRowState.OriginalRows)
+        dv = New DataView(objData, AsString(objFilter), Nothing, DataViewRowState.OriginalRows)
         If dv.Count > 0 Then
             Return False
         End If

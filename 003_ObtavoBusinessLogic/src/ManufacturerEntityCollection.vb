@@ -70,7 +70,7 @@ Public Class ManufacturerEntityCollection
     ''' </summary>
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Manufacturer
+            Return GenericDBManager.EntityType.ManufacturerEntity
         End Get
     End Property
 #End Region

@@ -52,6 +52,7 @@ Public Class MasterCartonRatioType
     None
     Permanent
     OneTime
+    MasterCartonRatio = Permanent
   End Enum
 
 #Region " Enumeration methods "

@@ -48,6 +48,12 @@ Public Class ModuleEntity
         OwnerScope
         AdminScope
         None
+        ' Other names the panes use for the same scopes.
+        General = GlobalScope
+        Account = OwnerScope
+        Operational = OwnerScope
+        Administration = AdminScope
+        Administrative = AdminScope
     End Enum
 
 #End Region
@@ -176,7 +182,7 @@ Public Class ModuleEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Module
+            Return GenericDBManager.EntityType.ModuleEntity
         End Get
     End Property
 

@@ -69,7 +69,7 @@ Public Class ModuleEntityCollection
     ''' </summary>
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Module
+            Return GenericDBManager.EntityType.ModuleEntity
         End Get
     End Property
 #End Region

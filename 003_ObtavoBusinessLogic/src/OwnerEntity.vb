@@ -134,7 +134,7 @@ Public Class OwnerEntity
                 db.CreateCommand("stp_Owner_GetProperties")
                 db.AddParameter("OwnerId", Id)
                 ds = db.ExecuteDataSet
-                ids = db.RetrieveGroupGuids()
+                ids = db.RetrieveGroupGuids(0)
                 ' No save command is passed, so this collection is only loaded here and never
                 ' written back through this entity.
                 coll = New PropertyEntityCollection(Me, ds, Nothing, Nothing, "EntityId", "AddIds", _
@@ -164,7 +164,7 @@ Public Class OwnerEntity
                 ' cached under its own key.
                 db.AddParameter("OnlyDefaultProperties", True)
                 ds = db.ExecuteDataSet
-                ids = db.RetrieveGroupGuids()
+                ids = db.RetrieveGroupGuids(0)
                 coll = New PropertyEntityCollection(Me, ds, Nothing, Nothing, "EntityId", _
                     "AddIds", "DeleteIds", ids)
                 SetCollection(CollectionName, coll)
@@ -205,7 +205,7 @@ Public Class OwnerEntity
                 db.CreateCommand("stp_WarehouseManagers_GetWarehouses")
                 db.AddParameter("Id", Id)
                 ds = db.ExecuteDataSet(GenericDBManager.ExecuteState.ForPreLoad)
-                ids = db.RetrieveGroupGuids
+                ids = db.RetrieveGroupGuids(0)
                 coll = New WarehouseEntityCollection(Me, ds, Nothing, "stp_WarehouseManagers_SetWarehouses", _
                             "EntityId", "AddIds", "DeleteIds", ids)
                 SetCollection(collectionName, coll)
@@ -245,9 +245,9 @@ Public Class OwnerEntity
                 ' A Levels value of 0 is sent, while AllCategoriesForPreLoad sends Nothing for
                 ' it. The two collections are cached separately.
                 db.AddParameter("Levels", 0)
-                db.AddParameter("SupportedEntityTypeId", GenericDBManager.EntityType.ItemCategory)
+                db.AddParameter("SupportedEntityTypeId", GenericDBManager.EntityType.ItemEntity)
                 ds = db.ExecuteDataSet(GenericDBManager.ExecuteState.ForPreLoad)
-                ids = db.RetrieveGroupGuids()
+                ids = db.RetrieveGroupGuids(0)
 
                 ' Passing stp_Categories_SetCategories makes this collection savable.
                 ' PostUpdateInternal writes it back.
@@ -277,7 +277,7 @@ Public Class OwnerEntity
                 ' and never written back.
                 db.AddParameter("Levels", Nothing)
                 ds = db.ExecuteDataSet
-                ids = db.RetrieveGroupGuids
+                ids = db.RetrieveGroupGuids(0)
                 coll = New CategoryEntityCollection(Me, ds, Nothing, Me, Nothing, _
                              Nothing, Nothing, _
                              Nothing, ids)
@@ -303,9 +303,9 @@ Public Class OwnerEntity
                 db.CreateCommand("stp_Owners_GetCategories")
                 db.AddParameter("OwnerId", Id)
                 db.AddParameter("Levels", 0)
-                db.AddParameter("SupportedEntityTypeId", GenericDBManager.EntityType.ContactCategory)
+                db.AddParameter("SupportedEntityTypeId", GenericDBManager.EntityType.ContactEntity)
                 ds = db.ExecuteDataSet
-                ids = db.RetrieveGroupGuids
+                ids = db.RetrieveGroupGuids(0)
                 ' Savable like ItemCategories and written back by PostUpdateInternal.
                 coll = New CategoryEntityCollection(Me, ds, Nothing, Me, "stp_Categories_SetCategories", _
                             "EntityId", "AddIds", "DeleteIds", ids)
@@ -376,7 +376,7 @@ Public Class OwnerEntity
         Get
             Dim Carriers As CategoryEntity
             Dim filter As New FilterCondition("SystemCategoryTypeId", FilterCondition.EqualityCondition.Equal, CategoryEntity.BuiltinCategorySubType.Carriers)
-            Dim coll As New CategoryEntityCollection(Me, Properties, filter, Me)
+            Dim coll As New CategoryEntityCollection(Me, Properties, filter, Me, Nothing, Nothing, Nothing, Nothing, Nothing)
 
 
             '' If there is more than one, then something is wrong
@@ -421,7 +421,7 @@ Public Class OwnerEntity
         Get
             Dim CustomBrokers As CategoryEntity
             Dim filter As New FilterCondition("SystemCategoryTypeId", FilterCondition.EqualityCondition.Equal, CategoryEntity.BuiltinCategorySubType.CustomBrokers)
-            Dim coll As New CategoryEntityCollection(Me, Properties, filter, Me)
+            Dim coll As New CategoryEntityCollection(Me, Properties, filter, Me, Nothing, Nothing, Nothing, Nothing, Nothing)
 
             '' If there is more than one, then something is wrong
             If coll.Count > 0 Then
@@ -462,7 +462,7 @@ Public Class OwnerEntity
             If Basic.IsEmpty(WorkOrders) Then
                 ' The enum's numeric value is sent as a string, because the procedure takes a
                 ' comma-separated list of type ids.
-                WorkOrderTypeId = CType(WorkOrderEntity.WorkOrderTypeValue.Repackaging, String)
+                WorkOrderTypeId = CType(WorkOrderType.OrderType.RPKG, String)
                 WorkOrders = GetUnpostedOrders(WorkOrderTypeId)
                 SetCollection(collectionName, WorkOrders)
             End If
@@ -480,7 +480,7 @@ Public Class OwnerEntity
             collectionName = GetCollectionName(PROPERTIES_COLLECTION_PostedRepackageOrders)
             WorkOrders = GetCollection(collectionName)
             If Basic.IsEmpty(WorkOrders) Then
-                WorkOrderTypeId = CType(WorkOrderEntity.WorkOrderTypeValue.Repackaging, String)
+                WorkOrderTypeId = CType(WorkOrderType.OrderType.RPKG, String)
                 WorkOrders = GetPostedOrders(WorkOrderTypeId)
                 SetCollection(collectionName, WorkOrders)
             End If
@@ -498,7 +498,7 @@ Public Class OwnerEntity
             collectionName = GetCollectionName(PROPERTIES_COLLECTION_UnPostedTransferOrders)
             WorkOrders = GetCollection(collectionName)
             If Basic.IsEmpty(WorkOrders) Then
-                WorkOrderTypeId = CType(WorkOrderEntity.WorkOrderTypeValue.Transfer, String)
+                WorkOrderTypeId = CType(WorkOrderType.OrderType.TOR, String)
                 WorkOrders = GetUnpostedOrders(WorkOrderTypeId)
                 SetCollection(collectionName, WorkOrders)
             End If
@@ -516,7 +516,7 @@ Public Class OwnerEntity
             collectionName = GetCollectionName(PROPERTIES_COLLECTION_PostedTransferOrders)
             WorkOrders = GetCollection(collectionName)
             If Basic.IsEmpty(WorkOrders) Then
-                WorkOrderTypeId = CType(WorkOrderEntity.WorkOrderTypeValue.Transfer, String)
+                WorkOrderTypeId = CType(WorkOrderType.OrderType.TOR, String)
                 WorkOrders = GetPostedOrders(WorkOrderTypeId)
                 SetCollection(collectionName, WorkOrders)
             End If
@@ -537,8 +537,8 @@ Public Class OwnerEntity
                 ' Both work types are sent as one comma-separated string of their numeric
                 ' values, with no spaces, so the procedure returns in and out orders together.
                 WorkOrderTypeId = String.Concat( _
-                    CType(WorkOrderEntity.WorkOrderTypeValue.WorkIn, String), ",", _
-                    CType(WorkOrderEntity.WorkOrderTypeValue.WorkOut, String))
+                    CType(WorkOrderType.OrderType.WOIn, String), ",", _
+                    CType(WorkOrderType.OrderType.WOOut, String))
                 WorkOrders = GetUnpostedOrders(WorkOrderTypeId)
                 SetCollection(collectionName, WorkOrders)
             End If
@@ -559,8 +559,8 @@ Public Class OwnerEntity
                 ' Both work types are sent as one comma-separated string of their numeric
                 ' values, with no spaces, so the procedure returns in and out orders together.
                 WorkOrderTypeId = String.Concat( _
-                    CType(WorkOrderEntity.WorkOrderTypeValue.WorkIn, String), ",", _
-                    CType(WorkOrderEntity.WorkOrderTypeValue.WorkOut, String))
+                    CType(WorkOrderType.OrderType.WOIn, String), ",", _
+                    CType(WorkOrderType.OrderType.WOOut, String))
                 WorkOrders = GetPostedOrders(WorkOrderTypeId)
                 SetCollection(collectionName, WorkOrders)
             End If
@@ -584,7 +584,7 @@ Public Class OwnerEntity
                 db.CreateCommand("stp_Owners_GetAllPostedEntries")
                 db.AddParameter("Id", Id)
                 ds = db.ExecuteDataSet()
-                ids = db.RetrieveGroupGuids
+                ids = db.RetrieveGroupGuids(0)
                 entryColl = New WorkOrderEntryEntityCollection(Me, ds, Nothing, Me, Nothing, _
                  Nothing, Nothing, Nothing, ids)
                 SetCollection(collectionName, entryColl)
@@ -607,7 +607,7 @@ Public Class OwnerEntity
             db.CreateCommand("stp_MasterCartonRatio_LoadById")
             db.AddParameter("OwnerId", Id)
             ds = db.ExecuteDataSet(GenericDBManager.ExecuteState.Load)
-            ids = db.RetrieveGroupGuids()
+            ids = db.RetrieveGroupGuids(0)
             Return New RatioEntityCollection(Me, ds, Nothing, Me, Nothing, Nothing, Nothing, _
                  Nothing, ids)
         End Get
@@ -626,7 +626,7 @@ Public Class OwnerEntity
             db.CreateCommand("stp_Configuration_LoadById")
             db.AddParameter("OwnerId", Id)
             ds = db.ExecuteDataSet()
-            ids = db.RetrieveGroupGuids()
+            ids = db.RetrieveGroupGuids(0)
 
             Return New ConfigurationEntityCollection(Me, ds, Nothing, Nothing, Nothing, _
                 Nothing, Nothing, ids)
@@ -647,7 +647,7 @@ Public Class OwnerEntity
             db.CreateCommand("stp_Owners_GetLocations")
             db.AddParameter("Id", Id)
             ds = db.ExecuteDataSet()
-            ids = db.RetrieveGroupGuids()
+            ids = db.RetrieveGroupGuids(0)
             Return New LocationEntityCollection(Me, ds, Nothing, Nothing, _
              Nothing, Nothing, Nothing, ids, Nothing)
         End Get
@@ -675,7 +675,7 @@ Public Class OwnerEntity
                 db.CreateCommand("stp_Descriptions_LoadById")
                 db.AddParameter("HolderId", Id)
                 ds = db.ExecuteDataSet
-                ids = db.RetrieveGroupGuids()
+                ids = db.RetrieveGroupGuids(0)
                 coll = New DescriptionEntityCollection(Nothing, ds, Nothing, Nothing, Nothing, _
                         Nothing, Nothing, ids)
                 SetEntityCollection(collectionName, coll, Me)
@@ -701,7 +701,7 @@ Public Class OwnerEntity
         If Not Basic.IsEmpty(prsName) Then db.AddParameter("prsName", prsName)
         ds = db.ExecuteDataSet
         Dim ids As String
-        ids = db.RetrieveGroupGuids()
+        ids = db.RetrieveGroupGuids(0)
         Dim PriceLists As New PriceListEntityCollection(Me, ds, Nothing, Me, "stp_Owners_SearchPriceLists", Nothing, Nothing, Nothing, ids)
         Return PriceLists
     End Function
@@ -721,7 +721,7 @@ Public Class OwnerEntity
                 db.CreateCommand("stp_Manufacturers_Load")
                 db.AddParameter("OwnerId", Id)
                 ds = db.ExecuteDataSet(GenericDBManager.ExecuteState.ForPreLoad)
-                ids = db.RetrieveGroupGuids()
+                ids = db.RetrieveGroupGuids(0)
                 coll = New ManufacturerEntityCollection(Nothing, ds, Nothing, Me, Nothing, _
                       Nothing, Nothing, Nothing, ids)
                 SetCollection(collectionName, coll)
@@ -745,7 +745,7 @@ Public Class OwnerEntity
                 db.CreateCommand("stp_Owners_GetAllLocations")
                 db.AddParameter("OwnerId", Id)
                 ds = db.ExecuteDataSet()
-                ids = db.RetrieveGroupGuids()
+                ids = db.RetrieveGroupGuids(0)
                 coll = New LocationEntityCollection(Nothing, ds, Nothing, Nothing, _
                       Nothing, Nothing, Nothing, ids)
                 SetCollection(collectionName, coll)
@@ -1286,7 +1286,7 @@ Public Class OwnerEntity
                 db.CreateCommand("stp_Owner_GetIdentities")
                 db.AddParameter("Id", Id)
                 ds = db.ExecuteDataSet()
-                ids = db.RetrieveGroupGuids()
+                ids = db.RetrieveGroupGuids(0)
                 ' Savable through the identities command, and written back by
                 ' PostUpdateInternal.
                 coll = New IdentityEntityCollection(Me, ds, Nothing, Me, "stp_WarehousManager_SetIdentities", _
@@ -1490,10 +1490,10 @@ Public Class OwnerEntity
                 db = Database
                 db.CreateCommand("stp_Owners_GetCategories")
                 db.AddParameter("OwnerId", Id)
-                db.AddParameter("SupportedEntityTypeId", GenericDBManager.EntityType.PriceList)
+                db.AddParameter("SupportedEntityTypeId", GenericDBManager.EntityType.PriceListEntity)
                 db.AddParameter("Levels", 0)
                 ds = db.ExecuteDataSet
-                ids = db.RetrieveGroupGuids
+                ids = db.RetrieveGroupGuids(0)
                 ' The load command is passed in the save-command position.
                 coll = New CategoryEntityCollection(Me, ds, Nothing, Me, "stp_Owners_GetCategories", Nothing, Nothing, Nothing, ids)
                 SetCollection(collectionName, coll)
@@ -1588,7 +1588,7 @@ Public Class OwnerEntity
                 db.CreateCommand("stp_Owners_SearchPriceLists")
                 db.AddParameter("OwnerId", Id)
                 db.AddParameter("Levels", -1)
-                db.AddParameter("PriceListTypeId", PriceListEntity.PriceListTypes.Buy)
+                db.AddParameter("PriceListTypeId", PriceListType.CategoryType.Buy)
                 db.AddParameter("IsGeneric", 1)
 
                 idPriceList = Basic.AsInteger(db.ExecuteScalar())
@@ -1629,7 +1629,7 @@ Public Class OwnerEntity
                 db.CreateCommand("stp_Owners_SearchPriceLists")
                 db.AddParameter("OwnerId", Id)
                 db.AddParameter("Levels", -1)
-                db.AddParameter("PriceListTypeId", PriceListEntity.PriceListTypes.Sell)
+                db.AddParameter("PriceListTypeId", PriceListType.CategoryType.Sell)
                 db.AddParameter("IsGeneric", 1)
 
                 idPriceList = Basic.AsInteger(db.ExecuteScalar())
@@ -1676,7 +1676,7 @@ Public Class OwnerEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Owner
+            Return GenericDBManager.EntityType.OwnerEntity
         End Get
     End Property
 
@@ -1768,7 +1768,7 @@ Public Class OwnerEntity
         db.AddParameter("WorkOrderTypeIds", WorkOrderTypeIds)
 
         ds = db.ExecuteDataSet(GenericDBManager.ExecuteState.ForPreLoad)
-        ids = db.RetrieveGroupGuids()
+        ids = db.RetrieveGroupGuids(0)
         _workOrders = New WorkOrderEntityCollection(Me, ds, Nothing, Me, "stp_Owner_SetWorkOrders", _
                           "EntityId", "AddIds", "DeleteIds", ids)
 
@@ -1791,7 +1791,7 @@ Public Class OwnerEntity
         db.AddParameter("WorkOrderTypeIds", workOrderTypeIds)
 
         ds = db.ExecuteDataSet(GenericDBManager.ExecuteState.ForPreLoad)
-        ids = db.RetrieveGroupGuids()
+        ids = db.RetrieveGroupGuids(0)
         _workOrders = New WorkOrderEntityCollection(Me, ds, Nothing, Me, "stp_Owner_SetWorkOrders", _
                           "EntityId", "AddIds", "DeleteIds", ids)
 
@@ -1918,7 +1918,7 @@ Public Class OwnerEntity
 
         If Not Basic.IsEmpty(contactName) Then db.AddParameter(PROPERTIES_ENTITY_ContactName, contactName)
         ds = db.ExecuteDataSet(GenericDBManager.ExecuteState.ForPreLoad)
-        ids = db.RetrieveGroupGuids()
+        ids = db.RetrieveGroupGuids(0)
         contacts = New ContactEntityCollection(Me, ds, Nothing, Me, Nothing, _
              Nothing, Nothing, Nothing, ids)
         Return contacts
@@ -1943,7 +1943,7 @@ Public Class OwnerEntity
         If Not Basic.IsEmpty(itemName) Then db.AddParameter("ItemName", itemName)
         If Not Basic.IsEmpty(itemUpcNumber) Then db.AddParameter("ItemUpcNumber", itemUpcNumber)
         ds = db.ExecuteDataSet(GenericDBManager.ExecuteState.ForPreLoad)
-        ids = db.RetrieveGroupGuids
+        ids = db.RetrieveGroupGuids(0)
         Items = New ItemEntityCollection(Me, ds, Nothing, Me, Nothing, Nothing, _
                                 Nothing, Nothing, ids)
         Return Items
@@ -1967,7 +1967,7 @@ Public Class OwnerEntity
         If Not Basic.IsEmpty(Levels) Then db.AddParameter("Levels", Levels)
         ds = db.ExecuteDataSet(GenericDBManager.ExecuteState.ForPreLoad)
         Dim ids As String
-        ids = db.RetrieveGroupGuids
+        ids = db.RetrieveGroupGuids(0)
         Dim PriceLists As New PriceListEntityCollection(Me, ds, Nothing, Me, Nothing, Nothing, Nothing, Nothing, ids)
         Return PriceLists
     End Function
@@ -2120,7 +2120,7 @@ Public Class OwnerEntity
         db.AddParameter("OwnerId", Id)
         db.AddParameter("Balance", balance)
         ds = db.ExecuteDataSet(GenericDBManager.ExecuteState.Search)
-        ids = db.RetrieveGroupGuids()
+        ids = db.RetrieveGroupGuids(0)
         items = New ItemEntityCollection(Me, ds, Nothing, Me, Nothing, _
                Nothing, Nothing, Nothing, ids)
         Return items
@@ -2363,7 +2363,7 @@ Public Class OwnerEntity
         db.CreateCommand("stp_WorkOrder_GetShippingClasses")
         db.AddParameter("OwnerId", CurrentOwner.Id)
         ds = db.ExecuteDataSet
-        ids = db.RetrieveGroupGuids()
+        ids = db.RetrieveGroupGuids(0)
         coll = New ShipmentClassEntityCollection(Nothing, ds, Nothing, CurrentOwner, _
             Nothing, Nothing, Nothing, Nothing, ids)
         Return coll

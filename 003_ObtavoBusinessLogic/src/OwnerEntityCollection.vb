@@ -72,7 +72,7 @@ Public Class OwnerEntityCollection
     ''' </summary>
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Owner
+            Return GenericDBManager.EntityType.OwnerEntity
         End Get
     End Property
 #End Region

@@ -35,7 +35,7 @@ Public Class PackageTypeEntity
     End Property
     Protected Friend Overrides ReadOnly Property EntityTypeId() As DataAccess.GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.PackageTypes
+            Return GenericDBManager.EntityType.PackageTypeEntity
         End Get
     End Property
     Protected Overrides ReadOnly Property CommonLoadCommandName() As String
@@ -120,18 +120,18 @@ Public Class PackageTypeEntity
 
         cond = New FilterCondition("DefaultPackageTypeId", FilterCondition.EqualityCondition.Equal, Me.Id)
         ' Any matching row means a manufacturer uses this as its default package type.
-        dtbl = PackageTypeEntity.GetPropertyTable(GenericDBManager.EntityType.Manufacturers)
+        dtbl = PackageTypeEntity.GetPropertyTable(GenericDBManager.EntityType.ManufacturerEntity)
         canDelete = dtbl.Select(cond.AsString).Length = 0
 
         If canDelete Then
             cond = New FilterCondition("PackageTypeId", FilterCondition.EqualityCondition.Equal, Me.Id)
-            dtbl = PackageTypeEntity.GetPropertyTable(GenericDBManager.EntityType.Items)
+            dtbl = PackageTypeEntity.GetPropertyTable(GenericDBManager.EntityType.ItemEntity)
             canDelete = dtbl.Select(cond.AsString).Length = 0
         End If
 
         If canDelete Then
             cond = New FilterCondition("PackageTypeId", FilterCondition.EqualityCondition.Equal, Me.Id)
-            dtbl = PackageTypeEntity.GetPropertyTable(GenericDBManager.EntityType.Ratios)
+            dtbl = PackageTypeEntity.GetPropertyTable(GenericDBManager.EntityType.RatioEntity)
             canDelete = dtbl.Select(cond.AsString).Length = 0
         End If
 

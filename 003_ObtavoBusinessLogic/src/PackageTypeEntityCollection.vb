@@ -70,7 +70,7 @@ Public Class PackageTypeEntityCollection
     ''' </summary>
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.PackageType
+            Return GenericDBManager.EntityType.PackageTypeEntity
         End Get
     End Property
 
@@ -109,7 +109,7 @@ Public Class PackageTypeEntityCollection
     End Sub
 
 
-    Public Overloads Function [Select](ByVal filter As FilterCondition) As PackageTypeEntityCollection
+    Public Overloads Function [Select](Optional ByVal filter As FilterCondition = Nothing) As PackageTypeEntityCollection
         Dim subset As PackageTypeEntityCollection
 
         ' The given filter is combined with the filter this collection was populated from.

@@ -47,7 +47,7 @@ Public Class PaymentMethodEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As DataAccess.GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.PaymentMethods
+            Return GenericDBManager.EntityType.PaymentMethodEntity
         End Get
     End Property
 
@@ -119,7 +119,7 @@ Public Class PaymentMethodEntity
 
         'payment methods
         cond = New FilterCondition("PaymentMethodId", FilterCondition.EqualityCondition.Equal, Me.Id)
-        dtbl = PaymentMethodEntity.GetPropertyTable(GenericDBManager.EntityType.SalesInvoices)
+        dtbl = PaymentMethodEntity.GetPropertyTable("SalesInvoices")
         canDelete = dtbl.Select(cond.AsString).Length = 0
 
         Return canDelete
@@ -137,9 +137,9 @@ Public Class PaymentMethodEntity
         db.AddParameter("OwnerId", owner.Id)
 
         Dim c As CommonDataSet = db.ExecuteDataSet()
-        ' The group guid is taken by parameter grouping and passed to the collection with the
+        ' The group guid of the first result table is passed to the collection with the
         ' data set.
-        Dim retGuid As String = db.RetrieveGroupGuids(GenericDBManager.GroupType.GroupByParameter)
+        Dim retGuid As String = db.RetrieveGroupGuids(0)
         Dim paymentMethods As PaymentMethodEntityCollection = _
                 New PaymentMethodEntityCollection(Nothing, c, Nothing, owner, _
                     Nothing, Nothing, Nothing, Nothing, retGuid)

@@ -70,7 +70,7 @@ Public Class PaymentMethodEntityCollection
     ''' </summary>
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.PaymentMethod
+            Return GenericDBManager.EntityType.PaymentMethodEntity
         End Get
     End Property
 

@@ -182,7 +182,7 @@ Public Class PriceEntity
 #Region "Basic Load/Update"
     Protected Friend Overrides ReadOnly Property EntityTypeId() As Obtavo.DataAccess.GenericDBManager.EntityType
         Get
-            Return DataAccess.GenericDBManager.EntityType.Prices
+            Return DataAccess.GenericDBManager.EntityType.PriceEntity
         End Get
     End Property
     Protected Overrides ReadOnly Property CommonLoadCommandName() As String

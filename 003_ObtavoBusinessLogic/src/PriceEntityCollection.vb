@@ -71,7 +71,7 @@ Public Class PriceEntityCollection
     ''' </summary>
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Price
+            Return GenericDBManager.EntityType.PriceEntity
         End Get
     End Property
 

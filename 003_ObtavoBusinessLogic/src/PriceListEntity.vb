@@ -48,7 +48,7 @@ Public Class PriceListEntity
 #Region "Properties"
     Protected Friend Overrides ReadOnly Property EntityTypeId() As DataAccess.GenericDBManager.EntityType
         Get
-            Return DataAccess.GenericDBManager.EntityType.PriceLists
+            Return DataAccess.GenericDBManager.EntityType.PriceListEntity
         End Get
     End Property
 
@@ -233,7 +233,7 @@ Public Class PriceListEntity
                 db.CreateCommand("stp_PriceList_GetPriceListItems")
                 db.AddParameter("PriceListId", Me.Id)
                 Dim ds As CommonDataSet = db.ExecuteDataSet()
-                Dim retGuid As String = db.RetrieveGroupGuids(DataAccess.GenericDBManager.GroupType.GroupByParameter)
+                Dim retGuid As String = db.RetrieveGroupGuids(0)
                 ' The column names EntityId, AddIds and DeleteIds and the group guid are passed
                 ' through to the collection.
                 coll = New PriceListItemEntityCollection(Me, ds, Nothing, Me.Owner, Nothing, "EntityId", "AddIds", _
@@ -246,6 +246,7 @@ Public Class PriceListEntity
     ''' <summary>
     ''' Contacts are loaded once by price list Id and kept in _Contacts for later reads.
     ''' </summary>
+    Private _Contacts As ContactEntityCollection
     Public ReadOnly Property Contacts() As ContactEntityCollection
         Get
             If Common.Basic.IsEmpty(Me._Contacts) Then
@@ -253,7 +254,7 @@ Public Class PriceListEntity
                 db.CreateCommand("stp_PriceLists_GetContacts")
                 db.AddParameter("Id", Me.Id)
                 Dim ds As CommonDataSet = db.ExecuteDataSet()
-                Dim retGuid As String = db.RetrieveGroupGuids(DataAccess.GenericDBManager.GroupType.GroupByParameter)
+                Dim retGuid As String = db.RetrieveGroupGuids(0)
                 Me._Contacts = New ContactEntityCollection(Me, ds, Nothing, Me.Owner, Nothing, _
                 "EntityId", "AddIds", "DeleteIds", retGuid)
             End If

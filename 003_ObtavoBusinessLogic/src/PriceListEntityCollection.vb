@@ -71,7 +71,7 @@ Public Class PriceListEntityCollection
     ''' </summary>
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.PriceList
+            Return GenericDBManager.EntityType.PriceListEntity
         End Get
     End Property
 

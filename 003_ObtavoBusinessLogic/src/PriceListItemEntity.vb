@@ -56,8 +56,8 @@ Public Class PriceListItemEntity
       If IsEmpty(_InventoryItem) Then
         ' Load the itemId from the database only if itemId is not set
         Dim itemId As Integer = AsInteger(GetPropertyValue(PROPERTIES_ENTITY_ItemId))
-        Dim inventoryItem As New ItemEntity(itemId)
-        _InventoryItem = inventoryItem
+        Dim newInventoryItem As New ItemEntity(itemId)
+        _InventoryItem = newInventoryItem
       End If
       Return _InventoryItem
     End Get
@@ -77,8 +77,8 @@ Public Class PriceListItemEntity
       If IsEmpty(_PriceList) Then
         ' Load the priceListId from the database only if priceListId is not set
         Dim priceListId As Integer = AsInteger(GetPropertyValue(PROPERTIES_ENTITY_PriceListId))
-        Dim priceList As New PriceListEntity(priceListId)
-        _PriceList = priceList
+        Dim newPriceList As New PriceListEntity(priceListId)
+        _PriceList = newPriceList
       End If
       Return _PriceList
     End Get
@@ -172,7 +172,7 @@ Public Class PriceListItemEntity
 
   Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
     Get
-      Return GenericDBManager.EntityType.PriceListItem
+      Return GenericDBManager.EntityType.PriceListItemEntity
     End Get
   End Property
 

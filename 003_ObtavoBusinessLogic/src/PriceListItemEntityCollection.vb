@@ -71,7 +71,7 @@ Public Class PriceListItemEntityCollection
     ''' </summary>
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.PriceListItem
+            Return GenericDBManager.EntityType.PriceListItemEntity
         End Get
     End Property
 

@@ -26,6 +26,10 @@ Public Class PropertyEntity
     General = 1
     Number
     Color
+    GeneralValue = General
+    NumberValue = Number
+    ColorValue = Color
+    PropertyColor = Color
   End Enum
 
 #End Region ' Enumerations
@@ -142,7 +146,7 @@ Public Class PropertyEntity
 
   Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
     Get
-      Return GenericDBManager.EntityType.Property
+      Return GenericDBManager.EntityType.PropertyEntity
     End Get
   End Property
   Protected Overrides ReadOnly Property CommonLoadCommandName() As String

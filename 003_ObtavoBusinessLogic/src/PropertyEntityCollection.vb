@@ -72,7 +72,7 @@ Public Class PropertyEntityCollection
     ''' </summary>
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Property
+            Return GenericDBManager.EntityType.PropertyEntity
         End Get
     End Property
 

@@ -140,7 +140,7 @@ Public Class PropertySetEntity
 
   Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
     Get
-      Return GenericDBManager.EntityType.PropertySet
+      Return GenericDBManager.EntityType.PropertySetEntity
     End Get
   End Property
 

@@ -69,7 +69,7 @@ Public Class PropertySetEntityCollection
     ''' </summary>
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.PropertySet
+            Return GenericDBManager.EntityType.PropertySetEntity
         End Get
     End Property
 #End Region

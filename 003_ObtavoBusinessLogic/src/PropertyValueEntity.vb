@@ -122,7 +122,7 @@ Public Class PropertyValueEntity
 
   Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
     Get
-      Return GenericDBManager.EntityType.PropertyValue
+      Return GenericDBManager.EntityType.PropertyValueEntity
     End Get
   End Property
   Protected Overrides ReadOnly Property CommonLoadCommandName() As String

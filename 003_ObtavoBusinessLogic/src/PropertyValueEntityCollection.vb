@@ -70,7 +70,7 @@ Public Class PropertyValueEntityCollection
     ''' </summary>
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.PropertyValue
+            Return GenericDBManager.EntityType.PropertyValueEntity
         End Get
     End Property
 

@@ -480,7 +480,7 @@ Public Class RatioEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Ratio
+            Return GenericDBManager.EntityType.RatioEntity
         End Get
     End Property
 

@@ -70,7 +70,7 @@ Public Class RatioEntityCollection
     ''' </summary>
     Protected Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Ratio
+            Return GenericDBManager.EntityType.RatioEntity
         End Get
     End Property
 

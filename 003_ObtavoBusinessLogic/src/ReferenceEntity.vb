@@ -29,7 +29,7 @@ Public Class ReferenceEntity
     'Start of generic property overrides -----------------------------------------------------------
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Reference
+            Return GenericDBManager.EntityType.ReferenceEntity
         End Get
     End Property
     Protected Overrides ReadOnly Property CommonLoadCommandName() As String

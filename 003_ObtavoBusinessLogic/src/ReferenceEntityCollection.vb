@@ -22,7 +22,7 @@ Public Class ReferenceEntityCollection
     End Property
     Protected Overrides ReadOnly Property EntityTypeId() As Obtavo.DataAccess.GenericDBManager.EntityType
         Get
-            Return DataAccess.GenericDBManager.EntityType.References
+            Return DataAccess.GenericDBManager.EntityType.ReferenceEntity
         End Get
     End Property
     ''' <summary>

@@ -50,7 +50,7 @@ Public Class ReferenceTypeEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.ReferenceType
+            Return GenericDBManager.EntityType.ReferenceTypeEntity
         End Get
     End Property
 
@@ -139,7 +139,7 @@ Public Class ReferenceTypeEntity
     ''' </summary>
     Protected Overrides Function CanDeleteInternal(ByVal ParamArray args() As Object) As Boolean
         Dim fcTest As New FilterCondition("ReferenceTypeId", FilterCondition.EqualityCondition.Equals, Id)
-        Dim dt As DataTable = GetPropertyTable(GenericDBManager.EntityType.Reference)
+        Dim dt As DataTable = GetPropertyTable(GenericDBManager.EntityType.ReferenceEntity)
         Return dt.Select(AsString(fcTest)).Length = 0
     End Function
 

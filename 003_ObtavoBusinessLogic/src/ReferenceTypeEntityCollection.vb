@@ -22,7 +22,7 @@ Public Class ReferenceTypeEntityCollection
     End Property
     Protected Overrides ReadOnly Property EntityTypeId() As Obtavo.DataAccess.GenericDBManager.EntityType
         Get
-            Return DataAccess.GenericDBManager.EntityType.ReferenceType
+            Return DataAccess.GenericDBManager.EntityType.ReferenceTypeEntity
         End Get
     End Property
     ''' <summary>

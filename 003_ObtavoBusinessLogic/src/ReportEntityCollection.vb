@@ -22,7 +22,7 @@ Public Class ReportEntityCollection
     End Property
     Protected Overrides ReadOnly Property EntityTypeId() As Obtavo.DataAccess.GenericDBManager.EntityType
         Get
-            Return DataAccess.GenericDBManager.EntityType.Report
+            Return DataAccess.GenericDBManager.EntityType.ReportTypeEntity
         End Get
     End Property
     ''' <summary>

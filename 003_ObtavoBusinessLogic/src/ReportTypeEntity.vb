@@ -27,7 +27,7 @@ Public Class ReportTypeEntity
     Private Const PROPERTIES_ENTITIES_ReportType As String = "ReportTypeEntity"
     Private Const DEFAULT_TIME_OUT As Integer = 120
     Private _Parameters As DataTable
-    Private _ReportTemplate As ReportsTemplatesEntity
+    Private _ReportTemplate As ReportTemplateEntity
     Private _ConsolidatedWorkOrderDS As CommonDataSet
     Private Const COLUMN_DATASET_Index As String = "DataSetTableIndex"
     Private Const COLUMN_COUNTER_Id As String = "CounterId"
@@ -128,11 +128,11 @@ Public Class ReportTypeEntity
         db = Database
         db.CreateCommand(Command)
         For Each param As DataRow In Parameters.Rows
-            paramName = CommonBasic.AsString(param(PROPERTIES_COMMON_Name))
+            paramName = Basic.AsString(param(PROPERTIES_COMMON_Name))
             paramValue = param("Value")
             ' DataType must name a DbType member exactly (Enum.Parse is case-sensitive here),
             ' otherwise this throws.
-            paramType = [Enum].Parse(GetType(DbType), CommonBasic.AsString(param("DataType")))
+            paramType = [Enum].Parse(GetType(DbType), Basic.AsString(param("DataType")))
             db.AddParameter(paramName, paramValue, paramType)
         Next
 
@@ -174,7 +174,7 @@ Public Class ReportTypeEntity
     ''' Queried once, then cached. An id of 0 yields an unloaded, empty template, which is kept,
     ''' so the query is not repeated.
     ''' </summary>
-    Public Property Template() As ReportsTemplatesEntity
+    Public Property Template() As ReportTemplateEntity
         Get
             If IsEmpty(_ReportTemplate) Then
                 Dim db As GenericDBManager
@@ -183,14 +183,14 @@ Public Class ReportTypeEntity
                 db.CreateCommand("stp_Reports_GetType")
                 db.AddParameter("Id", MyBase.Id)
                 templateId = db.ExecuteScalar
-                _ReportTemplate = New ReportsTemplatesEntity
+                _ReportTemplate = New ReportTemplateEntity
                 If templateId <> 0 Then
                     _ReportTemplate.Load(templateId)
                 End If
             End If
             Return _ReportTemplate
         End Get
-        Set(ByVal Value As ReportsTemplatesEntity)
+        Set(ByVal Value As ReportTemplateEntity)
             _ReportTemplate = Value
         End Set
     End Property
@@ -301,7 +301,7 @@ Public Class ReportTypeEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As EntityType
         Get
-            Return EntityType.ReportTypes
+            Return EntityType.ReportTypeEntity
         End Get
     End Property
 

@@ -5,7 +5,7 @@ Imports Obtavo.DataAccess
 ''' A report template that is loaded by id only. No update procedure is named, so it is not
 ''' saved through the common update.
 ''' </summary>
-Public Class ReportsTemplatesEntity
+Public Class ReportTemplateEntity
     Inherits GenericEntity
 
     'Start of constant definitions -----------------------------------------------------------------
@@ -41,7 +41,7 @@ Public Class ReportsTemplatesEntity
     End Property
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.ReportsTemplates
+            Return GenericDBManager.EntityType.ReportTemplateEntity
         End Get
     End Property
     'End of generic property overrides -------------------------------------------------------------
@@ -49,7 +49,7 @@ Public Class ReportsTemplatesEntity
     'Start of constructor definitions --------------------------------------------------------------
 
     Public Sub New()
-        ' This sub-system initializes a new instance of the ReportsTemplatesEntity class.
+        ' This sub-system initializes a new instance of the ReportTemplateEntity class.
         MyBase.New()
     End Sub
 
@@ -57,7 +57,7 @@ Public Class ReportsTemplatesEntity
     ''' Loading by id is limited to this assembly and derived classes.
     ''' </summary>
     Protected Friend Sub New(ByVal id As Integer)
-        ' This sub-system initializes a new instance of the ReportsTemplatesEntity class based on the record 
+        ' This sub-system initializes a new instance of the ReportTemplateEntity class based on the record 
         ' identifier.
         MyBase.New(id)
     End Sub
@@ -66,7 +66,7 @@ Public Class ReportsTemplatesEntity
 
     Protected Overrides Function InitializeEntityInternal(ByVal id As Integer) As Boolean
         ' Summary:
-        '   This sub-system initializes the variables contained within the ReportsTemplatesEntity
+        '   This sub-system initializes the variables contained within the ReportTemplateEntity
         '   record.
 
         ' Returns:

@@ -123,7 +123,7 @@ Public Class RoleEntity
 #Region "Overridden Functions"
     Protected Friend Overrides ReadOnly Property EntityTypeId() As EntityType
         Get
-            Return EntityType.Roles
+            Return EntityType.RoleEntity
         End Get
     End Property
 

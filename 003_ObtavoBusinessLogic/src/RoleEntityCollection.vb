@@ -24,7 +24,7 @@ Public Class RoleEntityCollection
     End Property
     Protected Overrides ReadOnly Property EntityTypeId() As Obtavo.DataAccess.GenericDBManager.EntityType
         Get
-            Return EntityType.Role
+            Return EntityType.RoleEntity
         End Get
     End Property
     ''' <summary>

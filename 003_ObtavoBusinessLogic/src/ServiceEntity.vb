@@ -145,7 +145,7 @@ Public Class ServiceEntity
 #Region "Overridden Functions"
     Protected Friend Overrides ReadOnly Property EntityTypeId() As EntityType
         Get
-            Return EntityType.Services
+            Return EntityType.ServiceEntity
         End Get
     End Property
 

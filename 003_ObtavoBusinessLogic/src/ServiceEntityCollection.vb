@@ -22,7 +22,7 @@ Public Class ServiceEntityCollection
     End Property
     Protected Overrides ReadOnly Property EntityTypeId() As Obtavo.DataAccess.GenericDBManager.EntityType
         Get
-            Return DataAccess.GenericDBManager.EntityType.Service
+            Return DataAccess.GenericDBManager.EntityType.ServiceEntity
         End Get
     End Property
     ''' <summary>

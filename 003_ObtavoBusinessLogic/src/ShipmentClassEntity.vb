@@ -34,7 +34,7 @@ Public Class ShipmentClassEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As EntityType
         Get
-            Return EntityType.ShipmentClass
+            Return EntityType.ShipmentClassEntity
         End Get
     End Property
 
@@ -147,7 +147,7 @@ Public Class ShipmentClassEntity
         Dim table As DataTable
 
         condition = New FilterCondition("ShipmentClassTypeId", FilterCondition.EqualityCondition.Equals, Me.Id)
-        table = GetPropertyTable(GenericDBManager.EntityType.PurchaseShipment)
+        table = GetPropertyTable("PurchaseShipment")
         Return table.Select(AsString(condition)).Length = 0
     End Function
 #End Region

@@ -22,7 +22,7 @@ Public Class ShipmentClassEntityCollection
     End Property
     Protected Overrides ReadOnly Property EntityTypeId() As Obtavo.DataAccess.GenericDBManager.EntityType
         Get
-            Return DataAccess.GenericDBManager.EntityType.ShipmentClassification
+            Return DataAccess.GenericDBManager.EntityType.ShipmentClassEntity
         End Get
     End Property
     ''' <summary>

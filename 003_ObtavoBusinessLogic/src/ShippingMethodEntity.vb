@@ -26,7 +26,7 @@ Public Class ShippingMethodEntity
 #Region "OVERRIDABLE PROPERTIES AND METHODS IMPLEMENTATION"
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.ShippingMethod
+            Return GenericDBManager.EntityType.ShippingMethodEntity
         End Get
     End Property
 
@@ -104,7 +104,7 @@ Public Class ShippingMethodEntity
     ''' </summary>
     Protected Overrides Function CanDeleteInternal(ByVal ParamArray args() As Object) As Boolean
         Dim searchCondition As New FilterCondition(ShippingReferenceEntity.PROPERTIES_ENTITY_ShippingMethodId, FilterCondition.EqualityCondition.Equal, MyBase.Id)
-        Dim shipmentClassRows As DataTable = GetPropertyTable(GenericDBManager.EntityType.ShippingReference)
+        Dim shipmentClassRows As DataTable = GetPropertyTable(GenericDBManager.EntityType.ShippingReferenceEntity)
 
         Return shipmentClassRows.Select(AsString(searchCondition)).Length = 0
     End Function

@@ -24,7 +24,7 @@ Public Class ShippingMethodEntityCollection
     End Property
     Protected Overrides ReadOnly Property EntityTypeId() As Obtavo.DataAccess.GenericDBManager.EntityType
         Get
-            Return EntityType.ShippingMethod
+            Return EntityType.ShippingMethodEntity
         End Get
     End Property
     ''' <summary>

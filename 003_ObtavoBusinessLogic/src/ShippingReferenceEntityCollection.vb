@@ -24,7 +24,7 @@ Public Class ShippingReferenceEntityCollection
     End Property
     Protected Overrides ReadOnly Property EntityTypeId() As Obtavo.DataAccess.GenericDBManager.EntityType
         Get
-            Return EntityType.ShippingReferences
+            Return EntityType.ShippingReferenceEntity
         End Get
     End Property
     ''' <summary>

@@ -23,7 +23,7 @@ Public Class StateEntityCollection
     Protected Overrides ReadOnly Property EntityTypeId() As Obtavo.DataAccess.GenericDBManager.EntityType
         'Inheritance is a pain, because we still need to dimension the readonly property here.
         Get
-            Return DataAccess.GenericDBManager.EntityType.State
+            Return DataAccess.GenericDBManager.EntityType.StateEntity
         End Get
     End Property
     ''' <summary>

@@ -97,7 +97,7 @@ Public Class UserEntity
                     .AddParameter("Id", Id)
 
                     Dim data As CommonDataSet = .ExecuteDataSet()
-                    Dim groups As String = .RetrieveGroupGuids()
+                    Dim groups As String = .RetrieveGroupGuids(0)
 
                     ' CurrentOwner is captured when the list is first built. Changing
                     ' CurrentOwner later does not rebuild it until the collection is cleared.
@@ -131,7 +131,7 @@ Public Class UserEntity
                     .AddParameter("UserId", Id)
 
                     Dim data As CommonDataSet = .ExecuteDataSet(GenericDBManager.ExecuteState.Masterdata)
-                    Dim groups As String = .RetrieveGroupGuids()
+                    Dim groups As String = .RetrieveGroupGuids(0)
 
                     ownerList = New OwnerEntityCollection(Me, data, _
                                                             Nothing, _
@@ -179,7 +179,7 @@ Public Class UserEntity
                     .AddParameter(PROPERTIES_COMMON_Status, DBNull.Value)
 
                     Dim data As CommonDataSet = .ExecuteDataSet(GenericDBManager.ExecuteState.Config)
-                    Dim groups As String = .RetrieveGroupGuids()
+                    Dim groups As String = .RetrieveGroupGuids(0)
 
                     Collection = New RoleEntityCollection(Me, data, _
                                                             Nothing, _
@@ -271,7 +271,7 @@ Public Class UserEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.User
+            Return GenericDBManager.EntityType.UserEntity
         End Get
     End Property
 
@@ -453,7 +453,7 @@ Public Class UserEntity
             .AddParameter(PROPERTIES_COMMON_Status, DBNull.Value)
 
             Dim data As CommonDataSet = .ExecuteDataSet(GenericDBManager.ExecuteState.Config)
-            Dim groups As String = .RetrieveGroupGuids()
+            Dim groups As String = .RetrieveGroupGuids(0)
             Dim users As New UserEntityCollection(Me, data, _
                                                   Nothing, _
                                                   Nothing, _
@@ -477,7 +477,7 @@ Public Class UserEntity
             userDB.AddParameter(PROPERTIES_COMMON_Status, DBNull.Value)
 
             Dim data As CommonDataSet = userDB.ExecuteDataSet(GenericDBManager.ExecuteState.Config)
-            Dim groups As String = userDB.RetrieveGroupGuids
+            Dim groups As String = userDB.RetrieveGroupGuids(0)
 
             Return New RoleEntityCollection(Nothing, _
                                             data, _
@@ -501,7 +501,7 @@ Public Class UserEntity
             userDB.CreateCommand("stp_Owners_GetAllOwners")
 
             Dim data As CommonDataSet = userDB.ExecuteDataSet(GenericDBManager.ExecuteState.Config)
-            Dim groups As String = userDB.RetrieveGroupGuids
+            Dim groups As String = userDB.RetrieveGroupGuids(0)
 
             Return New OwnerEntityCollection(Nothing, _
                                              data, _
@@ -518,7 +518,7 @@ Public Class UserEntity
             .AddParameter("ScopeID", scope)
 
             Dim data As CommonDataSet = .ExecuteDataSet()
-            Dim groups As String = .RetrieveGroupGuids
+            Dim groups As String = .RetrieveGroupGuids(0)
             Dim FatherModules As ModuleEntityCollection = New ModuleEntityCollection(Me, _
                                                                                      data, _
                                                                                      Nothing, _
@@ -582,12 +582,12 @@ Public Class UserEntity
         Dim find As String
         Dim newRow As DataRow
 
-        Dim masterData As DataTable = GetPropertyTable(GenericDBManager.EntityType.Role)
+        Dim masterData As DataTable = GetPropertyTable(GenericDBManager.EntityType.RoleEntity)
         Dim currentId As Integer = Id
         Dim currentFilter As FilterCondition = New FilterCondition("UserId", FilterCondition.EqualityCondition.Equal, currentId)
 
         'Check if we are retrieving values directly into the Data Source(masterData), it can cause a null exception and the values retrieved wont be put in the Collection.
-        Dim groups As String = Database.RetrieveGroupGuids(GenericDBManager.RetrieveState.NotInForCollection)
+        Dim groups As String = Database.RetrieveGroupGuids(0)
         Dim roleList As New RoleEntityCollection(Me, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, groups)
 
         find = currentFilter.ToString

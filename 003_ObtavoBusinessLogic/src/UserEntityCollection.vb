@@ -24,7 +24,7 @@ Public Class UserEntityCollection
     End Property
     Protected Overrides ReadOnly Property EntityTypeId() As Obtavo.DataAccess.GenericDBManager.EntityType
         Get
-            Return EntityType.User
+            Return EntityType.UserEntity
         End Get
     End Property
     ''' <summary>

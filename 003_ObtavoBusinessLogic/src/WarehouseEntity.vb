@@ -69,6 +69,8 @@ Partial Public Class WarehouseEntity
     End Property
 
     Private _RootLocation As LocationEntity
+    Private _Addresses As AddressEntityCollection
+    Private _Assets As AssetEntityCollection
     ''' <summary>
     ''' root inventory location system
     ''' </summary>
@@ -489,7 +491,7 @@ Partial Public Class WarehouseEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Warehouse
+            Return GenericDBManager.EntityType.WarehouseEntity
         End Get
     End Property
 

@@ -24,7 +24,7 @@ Public Class WarehouseEntityCollection
     End Property
     Protected Overrides ReadOnly Property EntityTypeId() As Obtavo.DataAccess.GenericDBManager.EntityType
         Get
-            Return EntityType.Warehouse
+            Return EntityType.WarehouseEntity
         End Get
     End Property
     ''' <summary>
@@ -62,7 +62,7 @@ Public Class WarehouseEntityCollection
     ''' <summary>
     ''' Shadows hides the base Select. A base-typed reference still gets the untyped version.
     ''' </summary>
-    Public Shadows Function [Select](ByVal filter As Common.FilterCondition) As WarehouseEntityCollection
+    Public Shadows Function [Select](Optional ByVal filter As Common.FilterCondition = Nothing) As WarehouseEntityCollection
         ' The filter goes through CreateCompositeFilter. Parent, properties, command and
         ' parameter names and id carry over, so only the condition differs.
         Dim condition As Common.FilterCondition = CreateCompositeFilter(filter)

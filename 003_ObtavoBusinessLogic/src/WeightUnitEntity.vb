@@ -29,7 +29,7 @@ Public Class WeightUnitEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.WeightUnit
+            Return GenericDBManager.EntityType.WeightUnitEntity
         End Get
     End Property
 

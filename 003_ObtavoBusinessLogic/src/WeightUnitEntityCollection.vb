@@ -24,7 +24,7 @@ Public Class WeightUnitEntityCollection
     End Property
     Protected Overrides ReadOnly Property EntityTypeId() As Obtavo.DataAccess.GenericDBManager.EntityType
         Get
-            Return EntityType.WeightUnit
+            Return EntityType.WeightUnitEntity
         End Get
     End Property
     ''' <summary>

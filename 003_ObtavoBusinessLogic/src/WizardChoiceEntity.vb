@@ -38,7 +38,7 @@ Public Class WizardChoiceEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.WizardChoice
+            Return GenericDBManager.EntityType.WizardChoiceEntity
         End Get
     End Property
 

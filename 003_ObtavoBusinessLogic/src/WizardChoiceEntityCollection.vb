@@ -22,7 +22,7 @@ Public Class WizardChoiceEntityCollection
     End Property
     Protected Overrides ReadOnly Property EntityTypeId() As Obtavo.DataAccess.GenericDBManager.EntityType
         Get
-            Return DataAccess.GenericDBManager.EntityType.WizardChoice
+            Return DataAccess.GenericDBManager.EntityType.WizardChoiceEntity
         End Get
     End Property
     ''' <summary>

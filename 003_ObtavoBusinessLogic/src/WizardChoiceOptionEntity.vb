@@ -34,7 +34,7 @@ Public Class WizardChoiceOptionEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.WizardChoiceOption
+            Return GenericDBManager.EntityType.WizardChoiceOptionEntity
         End Get
     End Property
 

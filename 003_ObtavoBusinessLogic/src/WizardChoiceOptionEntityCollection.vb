@@ -32,7 +32,7 @@ Public Class WizardChoiceOptionEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As DataAccess.GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.WizardChoiceOption
+            Return GenericDBManager.EntityType.WizardChoiceOptionEntity
         End Get
     End Property
 

@@ -100,7 +100,7 @@ Public Class WizardEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Wizard
+            Return GenericDBManager.EntityType.WizardEntity
         End Get
     End Property
 

@@ -32,7 +32,7 @@ Public Class WizardEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As DataAccess.GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.Wizard
+            Return GenericDBManager.EntityType.WizardEntity
         End Get
     End Property
 

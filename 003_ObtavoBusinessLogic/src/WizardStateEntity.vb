@@ -30,7 +30,7 @@ Public Class WizardStateEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.WizardState
+            Return GenericDBManager.EntityType.WizardStateEntity
         End Get
     End Property
 

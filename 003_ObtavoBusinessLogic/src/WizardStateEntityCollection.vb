@@ -31,7 +31,7 @@ Public Class WizardStateEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As DataAccess.GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.WizardState
+            Return GenericDBManager.EntityType.WizardStateEntity
         End Get
     End Property
 

@@ -32,7 +32,7 @@ Public Class WizardStateTypeEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As DataAccess.GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.WizardStateType
+            Return GenericDBManager.EntityType.WizardStateTypeEntity
         End Get
     End Property
 

@@ -32,7 +32,7 @@ Public Class WizardStepEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As DataAccess.GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.WizardStep
+            Return GenericDBManager.EntityType.WizardStepEntity
         End Get
     End Property
 

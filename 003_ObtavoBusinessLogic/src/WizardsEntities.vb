@@ -34,7 +34,7 @@ Public Class WizardStateTypeEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.WizardStageType
+            Return GenericDBManager.EntityType.WizardStateTypeEntity
         End Get
     End Property
 
@@ -245,7 +245,7 @@ Public Class WizardStepEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.WizardStep
+            Return GenericDBManager.EntityType.WizardStepEntity
         End Get
     End Property
 

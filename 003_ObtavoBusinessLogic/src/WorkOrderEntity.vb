@@ -65,6 +65,15 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
         Posted = 1
     End Enum
 
+    ' Other names the panes give these values.
+    Public Enum Post
+        Post = PostType.Posted
+    End Enum
+
+    Public Enum TransferType
+        Inbound = WorkOrderType.OrderType.WOIn
+    End Enum
+
     Public Const POST_TYPE_WorkOrder As String = "PostWorkOrder"
     Public Const POST_TYPE_TransferOrder As String = "PostTranferOrder"
     Public Const POST_TYPE_RepackageOrder As String = "PostRepackageOrder"
@@ -159,7 +168,7 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
 
     Public Property Remarks() As String
         Get
-            Return AsString(GetPropertyValue(PROPERTIES_ENTITY_Remarks))
+            Return Basic.AsString(GetPropertyValue(PROPERTIES_ENTITY_Remarks))
         End Get
         Set(ByVal Value As String)
             SetPropertyValue(PROPERTIES_ENTITY_Remarks, Value)
@@ -289,7 +298,7 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
 
             ' This takes care of zero == pending as well
             If post >= 0 Then
-                retval &= "-" & AsString(post + 1)
+                retval &= "-" & Basic.AsString(post + 1)
             End If
 
             Return retval
@@ -402,7 +411,7 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
         Get
             Dim user As UserEntity = UserEntity.CurrentUser
             Dim currentOwner As OwnerEntity = user.CurrentOwner
-            Return AsString(currentOwner.Name)
+            Return Basic.AsString(currentOwner.Name)
         End Get
     End Property
 
@@ -542,16 +551,16 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
             Dim coll As GenericEntityCollection = Me.GetCollection(key)
 
             If IsEmpty(coll) Then
-                Dim props As DataTable = GenericEntity.GetPropertyTable(GenericDBManager.EntityType.Reference)
+                Dim props As DataTable = GenericEntity.GetPropertyTable(GenericDBManager.EntityType.ReferenceEntity)
                 Dim filter As New FilterCondition("OrderId", EqualityCondition.Equals, Me.Id)
                 Dim rows As DataRow()
 
                 rows = props.Select(filter.ToString)
 
                 If rows.Length > 0 Then
-                    coll = New ReferenceEntityCollection(Me, GenericEntity.Properties, filter, Me.Owner, "stp_WorkOrder_SetReferences", "EntityId", "AddIds", "DeleteIds")
+                    coll = New ReferenceEntityCollection(Me, GenericEntity.Properties, filter, Me.Owner, "stp_WorkOrder_SetReferences", "EntityId", "AddIds", "DeleteIds", Nothing)
                 Else
-                    coll = New ReferenceEntityCollection(Me, Me.Owner, "stp_WorkOrder_SetReferences", "EntityId", "AddIds", "DeleteIds")
+                    coll = New ReferenceEntityCollection(Me, Me.Owner, "stp_WorkOrder_SetReferences", "EntityId", "AddIds", "DeleteIds", Nothing)
                 End If
 
                 MyBase.SetCollection(key, coll)
@@ -578,7 +587,7 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
                     .AddParameter("OwnerId", Me.Owner.Id)
 
                     Dim set_ As CommonDataSet = .ExecuteDataSet(GenericDBManager.ExecuteState.All)
-                    groupGuids = .RetrieveGroupGuids()
+                    groupGuids = .RetrieveGroupGuids(0)
 
                     coll = New ShipmentClassEntityCollection(Me, set_, Nothing, Me.Owner, "stp_WorkOrder_SetShippingClasses", "EntityId", "AddIds", "DeleteIds", groupGuids)
                 End With
@@ -597,16 +606,16 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
             Dim coll As GenericEntityCollection = MyBase.GetCollection(key)
 
             If IsEmpty(coll) Then
-                Dim props As DataTable = GenericEntity.GetPropertyTable(GenericDBManager.EntityType.ShippingReference)
+                Dim props As DataTable = GenericEntity.GetPropertyTable(GenericDBManager.EntityType.ShippingReferenceEntity)
                 Dim filter As New FilterCondition("OrderId", EqualityCondition.Equals, Me.Id)
                 Dim rows As DataRow()
 
                 rows = props.Select(filter.ToString)
 
                 If rows.Length > 0 Then
-                    coll = New ShippingReferenceEntityCollection(Me, GenericEntity.Properties, filter, Me.Owner, "stp_WorkOrder_SetShippingReferences", "EntityId", "AddIds", "DeleteIds")
+                    coll = New ShippingReferenceEntityCollection(Me, GenericEntity.Properties, filter, Me.Owner, "stp_WorkOrder_SetShippingReferences", "EntityId", "AddIds", "DeleteIds", Nothing)
                 Else
-                    coll = New ShippingReferenceEntityCollection(Me, Me.Owner, "stp_WorkOrder_SetShippingReferences", "EntityId", "AddIds", "DeleteIds")
+                    coll = New ShippingReferenceEntityCollection(Me, Me.Owner, "stp_WorkOrder_SetShippingReferences", "EntityId", "AddIds", "DeleteIds", Nothing)
                 End If
 
                 MyBase.SetCollection(key, coll)
@@ -618,7 +627,7 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
         Get
             Dim key As String
             Dim coll As GenericEntityCollection
-            Dim typeIds As String = CStr(WorkOrderType.Type.TransferOrder)
+            Dim typeIds As String = CStr(WorkOrderType.OrderType.TOR)
             key = GetCollectionName(PROPERTIES_COLLECTION_TransferOrderItems)
             coll = Me.GetCollection(key)
             If IsEmpty(coll) Then
@@ -632,7 +641,7 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
         Get
             Dim key As String
             Dim coll As GenericEntityCollection
-            Dim typeIds As String = CStr(WorkOrderType.Type.TransferOrder)
+            Dim typeIds As String = CStr(WorkOrderType.OrderType.TOR)
             key = GetCollectionName(PROPERTIES_COLLECTION_UnPostedTransferOrderItems)
             coll = Me.GetCollection(key)
             If IsEmpty(coll) Then
@@ -646,7 +655,7 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
         Get
             Dim key As String
             Dim coll As GenericEntityCollection
-            Dim typeIds As String = CStr(WorkOrderType.Type.RepackageOrder)
+            Dim typeIds As String = CStr(WorkOrderType.OrderType.RPKG)
             key = GetCollectionName(PROPERTIES_COLLECTION_UnPostedRepackageOrderItems)
             coll = Me.GetCollection(key)
             If IsEmpty(coll) Then
@@ -666,7 +675,7 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
             Dim coll As GenericEntityCollection
             ' Work order views pass the in and out type ids as one comma-separated list;
             ' transfer and repackage views pass a single id.
-            Dim typeIds As String = CStr(WorkOrderType.Type.WorkOrderIn) & "," & CStr(WorkOrderType.Type.WorkOrderOut)
+            Dim typeIds As String = CStr(WorkOrderType.OrderType.WOIn) & "," & CStr(WorkOrderType.OrderType.WOOut)
             key = GetCollectionName(PROPERTIES_COLLECTION_WorkOrderItems)
 
             coll = Me.GetCollection(key)
@@ -682,7 +691,7 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
         Get
             Dim key As String
             Dim coll As GenericEntityCollection
-            Dim typeIds As String = CStr(WorkOrderType.Type.WorkOrderIn) & "," & CStr(WorkOrderType.Type.WorkOrderOut)
+            Dim typeIds As String = CStr(WorkOrderType.OrderType.WOIn) & "," & CStr(WorkOrderType.OrderType.WOOut)
             key = GetCollectionName(PROPERTIES_COLLECTION_PostedWorkOrderItems)
             coll = Me.GetCollection(key)
             If IsEmpty(coll) Then
@@ -696,7 +705,7 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
         Get
             Dim key As String
             Dim coll As GenericEntityCollection
-            Dim typeIds As String = CStr(WorkOrderType.Type.TransferOrder)
+            Dim typeIds As String = CStr(WorkOrderType.OrderType.TOR)
             key = GetCollectionName(PROPERTIES_COLLECTION_PostedTransferOrderItems)
             coll = Me.GetCollection(key)
             If IsEmpty(coll) Then
@@ -710,7 +719,7 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
         Get
             Dim key As String
             Dim coll As GenericEntityCollection
-            Dim typeIds As String = CStr(WorkOrderType.Type.RepackageOrder)
+            Dim typeIds As String = CStr(WorkOrderType.OrderType.RPKG)
             key = GetCollectionName(PROPERTIES_COLLECTION_PostedRepackageOrderItems)
             coll = Me.GetCollection(key)
             If IsEmpty(coll) Then
@@ -725,7 +734,7 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
         Get
             Dim key As String
             Dim coll As GenericEntityCollection
-            Dim typeIds As String = CStr(WorkOrderType.Type.WorkOrderIn) & "," & CStr(WorkOrderType.Type.WorkOrderOut)
+            Dim typeIds As String = CStr(WorkOrderType.OrderType.WOIn) & "," & CStr(WorkOrderType.OrderType.WOOut)
             key = GetCollectionName(PROPERTIES_COLLECTION_UnPostedWorkOrderItems)
             coll = Me.GetCollection(key)
             If IsEmpty(coll) Then
@@ -763,7 +772,7 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.WorkOrder
+            Return GenericDBManager.EntityType.WorkOrderEntity
         End Get
     End Property
 
@@ -931,7 +940,7 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
             .AddParameter("WorkOrderTypeIds", workOrderTypeIds)
 
             Dim set_ As CommonDataSet = .ExecuteDataSet()
-            groupGuids = .RetrieveGroupGuids()
+            groupGuids = .RetrieveGroupGuids(0)
 
             col = New WorkOrderItemEntityCollection(Me, set_, Nothing, Me.Owner, "stp_WorkOrder_SetWorkOrderItems", "EntityId", "AddIds", "DeleteIds", groupGuids)
         End With
@@ -950,7 +959,7 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
             .AddParameter("WorkOrderTypeIds", workOrderTypeIds)
 
             Dim set_ As CommonDataSet = .ExecuteDataSet()
-            groupGuids = .RetrieveGroupGuids()
+            groupGuids = .RetrieveGroupGuids(0)
 
             col = New WorkOrderItemEntityCollection(Me, set_, Nothing, Me.Owner, "stp_WorkOrder_SetWorkOrderItems", "EntityId", "AddIds", "DeleteIds", groupGuids)
         End With
@@ -967,7 +976,7 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
             .AddParameter("WorkOrderTypeIds", workOrderTypeIds)
 
             Dim set_ As CommonDataSet = .ExecuteDataSet()
-            groupGuids = .RetrieveGroupGuids()
+            groupGuids = .RetrieveGroupGuids(0)
 
             col = New WorkOrderItemEntityCollection(Me, set_, Nothing, Me.Owner, "stp_WorkOrder_SetWorkOrderItems", "EntityId", "AddIds", "DeleteIds", groupGuids)
         End With
@@ -1469,25 +1478,25 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
         ' WorkOrderIn and WorkOrderOut lock the same owner lists. Any other type id adds no
         ' owner list.
         Select Case Me.WOType.Id
-            Case WorkOrderType.Type.WorkOrderIn
+            Case WorkOrderType.OrderType.WOIn
                 groups = OwnerEntity.CurrentOwner.UnPostedWorkOrders
                 MyBase.AddLockedGroupsDatum(lda, CType(groups, GenericEntityCollection))
 
                 groups = OwnerEntity.CurrentOwner.PostedWorkOrders
                 MyBase.AddLockedGroupsDatum(lda, CType(groups, GenericEntityCollection))
-            Case WorkOrderType.Type.WorkOrderOut
+            Case WorkOrderType.OrderType.WOOut
                 groups = OwnerEntity.CurrentOwner.UnPostedWorkOrders
                 MyBase.AddLockedGroupsDatum(lda, CType(groups, GenericEntityCollection))
 
                 groups = OwnerEntity.CurrentOwner.PostedWorkOrders
                 MyBase.AddLockedGroupsDatum(lda, CType(groups, GenericEntityCollection))
-            Case WorkOrderType.Type.TransferOrder
+            Case WorkOrderType.OrderType.TOR
                 groups = OwnerEntity.CurrentOwner.UnPostedTransferOrders
                 MyBase.AddLockedGroupsDatum(lda, CType(groups, GenericEntityCollection))
 
                 groups = OwnerEntity.CurrentOwner.PostedTransferOrders
                 MyBase.AddLockedGroupsDatum(lda, CType(groups, GenericEntityCollection))
-            Case WorkOrderType.Type.RepackageOrder
+            Case WorkOrderType.OrderType.RPKG
                 groups = OwnerEntity.CurrentOwner.UnPostedRepackageOrders
                 MyBase.AddLockedGroupsDatum(lda, CType(groups, GenericEntityCollection))
 

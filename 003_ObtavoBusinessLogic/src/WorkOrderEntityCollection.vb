@@ -8,6 +8,16 @@ Imports Obtavo.Common
 Public Class WorkOrderEntityCollection
     Inherits GenericOwnedEntityCollection
 
+    ''' <summary>
+    ''' Pending or posted orders as the consolidated work order pane names them; Bol_New (at
+    ''' least 2) opens a new bill of lading on the pending orders.
+    ''' </summary>
+    Public Enum PostedType
+        Pending = WorkOrderType.OrderStatus.Pending
+        Bol_Report = WorkOrderType.OrderStatus.Posted
+        Bol_New = WorkOrderType.OrderStatus.None
+    End Enum
+
 #Region " Properties "
 
     ''' <summary>
@@ -33,7 +43,7 @@ Public Class WorkOrderEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As DataAccess.GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.WorkOrder
+            Return GenericDBManager.EntityType.WorkOrderEntity
         End Get
     End Property
 
@@ -83,7 +93,7 @@ Public Class WorkOrderEntityCollection
         MyBase.Add(value)
     End Sub
 
-    Public Function Contains(ByVal value As WorkOrderEntity) As Boolean
+    Public Overloads Function Contains(ByVal value As WorkOrderEntity) As Boolean
         Return MyBase.Contains(value)
     End Function
 
@@ -95,7 +105,7 @@ Public Class WorkOrderEntityCollection
         MyBase.Insert(index, value)
     End Sub
 
-    Public Sub Remove(ByVal value As WorkOrderEntity)
+    Public Overloads Sub Remove(ByVal value As WorkOrderEntity)
         MyBase.Remove(value)
     End Sub
 

@@ -14,6 +14,11 @@ Public Class WorkOrderEntryConditionType
     Private Const FIELD_Name As String = "ConditionTypeName"
     Private Const FIELD_Ratio As String = "RatioType"
 
+    ' ConditionTypeId values of the built-in condition types.
+    Public Const Intact As Integer = 1
+    Public Const Dameged As Integer = 2
+    Public Const Loose As Integer = 3
+
 #End Region
 
 #Region " Database methods "

@@ -12,6 +12,12 @@ Public Class WorkOrderEntryEntity
     Public Enum Direction
         DirectionIn = 1
         DirectionOut = 2
+        [In] = DirectionIn
+        Inbound = DirectionIn
+        Out = DirectionOut
+        Outbound = DirectionOut
+        OutEntry = DirectionOut
+        Outgoing = DirectionOut
     End Enum
 
     Public Enum PostTypeStatus
@@ -779,7 +785,7 @@ Public Class WorkOrderEntryEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.WorkOrderEntry
+            Return GenericDBManager.EntityType.WorkOrderEntryEntity
         End Get
     End Property
 

@@ -32,7 +32,7 @@ Public Class WorkOrderEntryEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As DataAccess.GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.WorkOrderEntry
+            Return GenericDBManager.EntityType.WorkOrderEntryEntity
         End Get
     End Property
 
@@ -82,7 +82,7 @@ Public Class WorkOrderEntryEntityCollection
         MyBase.Add(value)
     End Sub
 
-    Public Function Contains(ByVal value As WorkOrderEntryEntity) As Boolean
+    Public Overloads Function Contains(ByVal value As WorkOrderEntryEntity) As Boolean
         Return MyBase.Contains(value)
     End Function
 
@@ -94,7 +94,7 @@ Public Class WorkOrderEntryEntityCollection
         MyBase.Insert(index, value)
     End Sub
 
-    Public Sub Remove(ByVal value As WorkOrderEntryEntity)
+    Public Overloads Sub Remove(ByVal value As WorkOrderEntryEntity)
         MyBase.Remove(value)
     End Sub
 

@@ -51,6 +51,13 @@ Partial Public Class WorkOrderItemEntity
 
     Private _InventoryItem As ItemEntity
     Private _TempUnPostedEntries As ArrayList
+    Private _Entries As WorkOrderEntryEntityCollection
+    Private _PostedEntries As WorkOrderEntryEntityCollection
+    Private _UnPostedEntries As WorkOrderEntryEntityCollection
+    Private _InTransferOrderEntries As WorkOrderEntryEntityCollection
+    Private _OutTransferOrderEntries As WorkOrderEntryEntityCollection
+    Private _InRepackageOrderEntries As WorkOrderEntryEntityCollection
+    Private _OutRepackageOrderEntries As WorkOrderEntryEntityCollection
     Private _HasErrors As Boolean = False
     Private _IsIncomplete As Boolean = False
 
@@ -498,7 +505,7 @@ Partial Public Class WorkOrderItemEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.WorkOrderItem
+            Return GenericDBManager.EntityType.WorkOrderItemEntity
         End Get
     End Property
 

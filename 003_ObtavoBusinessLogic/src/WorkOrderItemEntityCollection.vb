@@ -32,7 +32,7 @@ Public Class WorkOrderItemEntityCollection
 
     Protected Overrides ReadOnly Property EntityTypeId() As DataAccess.GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.WorkOrderItem
+            Return GenericDBManager.EntityType.WorkOrderItemEntity
         End Get
     End Property
 
@@ -82,7 +82,7 @@ Public Class WorkOrderItemEntityCollection
         MyBase.Add(value)
     End Sub
 
-    Public Function Contains(ByVal value As WorkOrderItemEntity) As Boolean
+    Public Overloads Function Contains(ByVal value As WorkOrderItemEntity) As Boolean
         Return MyBase.Contains(value)
     End Function
 
@@ -94,7 +94,7 @@ Public Class WorkOrderItemEntityCollection
         MyBase.Insert(index, value)
     End Sub
 
-    Public Sub Remove(ByVal value As WorkOrderItemEntity)
+    Public Overloads Sub Remove(ByVal value As WorkOrderItemEntity)
         MyBase.Remove(value)
     End Sub
 

@@ -25,12 +25,52 @@ Public Class WorkOrderType
         WOOut = 2
         TOR = 3
         RPKG = 4
+        ' Other names the panes use for the same types.
+        WorkOrderIn = WOIn
+        InType = WOIn
+        WorkOrderOut = WOOut
+        OutType = WOOut
+        Transfer = TOR
+        Repackage = RPKG
     End Enum
 
+    ''' <summary>
+    ''' Pending (0) and Posted (1) are the values of WorkOrderEntity.PostTypeId; the panes pass
+    ''' Posted to mean post without printing.
+    ''' </summary>
     Public Enum OrderStatus
         Pending
         Posted
         None
+        Incomplete = Pending
+        printwork_order = Pending
+        Complete = Posted
+        Unknown = None
+    End Enum
+
+    ' Other names the panes give OrderType.
+    Public Enum Type
+        WorkIn = OrderType.WOIn
+        WorkOut = OrderType.WOOut
+    End Enum
+
+    Public Enum WorkOrderTypeEnum
+        InBound = OrderType.WOIn
+        OutBound = OrderType.WOOut
+    End Enum
+
+    Public Enum TransferType
+        Inbound = OrderType.WOIn
+        Outbound = OrderType.WOOut
+    End Enum
+
+    Public Enum WorkOrderTypes
+        Repacking = OrderType.RPKG
+        CrossDocking = OrderType.TOR
+    End Enum
+
+    Public Enum WorkOrderTypeIdentifier
+        TransferOrder = OrderType.TOR
     End Enum
 #End Region
 

@@ -184,7 +184,7 @@ Public Class ShippingReferenceEntity
 #Region "OVERRIDABLE PROPERTIES AND METHODS IMPLEMENTATION"
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.ShippingReference
+            Return GenericDBManager.EntityType.ShippingReferenceEntity
         End Get
     End Property
 

@@ -29,7 +29,7 @@ Public Class StateEntity
 
     Protected Friend Overrides ReadOnly Property EntityTypeId() As GenericDBManager.EntityType
         Get
-            Return GenericDBManager.EntityType.State
+            Return GenericDBManager.EntityType.StateEntity
         End Get
     End Property
 

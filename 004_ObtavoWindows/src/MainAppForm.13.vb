@@ -67,7 +67,7 @@ Partial Public Class MainAppForm
         Dim _DefaultCarton As RatioEntity
         _DefaultCarton = New RatioEntity(AppUser.CurrentOwner)
 
-        _DefaultCarton.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Created)
+        _DefaultCarton.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
         _DefaultCarton.Name = "default name"
 
         If isDefault Then

@@ -273,7 +273,7 @@ Public Class CrmViewPane
         ' Get the Current Category as the Category      
         _Contact.Category = _Category
 
-        _Contact.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.NewData)
+        _Contact.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
 
         OpenSubPane("Obtavo.Windows.Forms.Panes.CrmPane", True, _Contact, True)
 
@@ -499,7 +499,7 @@ Public Class CrmViewPane
                 ' The new category is not yet part of any parent category. AfterLabelEdit attaches
                 ' it when a valid name is accepted, and RemoveNode discards it on cancel.
                 Dim _NewCategory As CategoryEntity = CategoryEntity.CreateContactCategory(_CurrentOwner)
-                _NewCategory.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.NewData)
+                _NewCategory.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
                 _NewCategory.Name = ""
                 _NewCategory.CategoryType = CategoryEntity.BuiltinCategoryType.User_Defined_Contact
 

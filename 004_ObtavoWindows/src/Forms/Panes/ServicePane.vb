@@ -81,7 +81,7 @@ Namespace Forms.Panes
 
             ' All fields are written to _Service before the uniqueness check, so a rejected save
             ' still leaves the edited values on the entity.
-            Me._Service.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Old)
+            Me._Service.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
 
             Me._Service.Description = Me.ServiceDescriptionEditBox.Text
             Me._Service.Name = Me.ServiceNameEditBox.Text

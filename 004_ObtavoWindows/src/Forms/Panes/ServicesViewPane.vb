@@ -52,7 +52,7 @@ Public Class ServicesViewPane
         End If
         ' The manager's status is reset to Normal on every load, including for the current
         ' manager.
-        man.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Normal)
+        man.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
 
         Me.Manager = man
 

@@ -70,7 +70,7 @@ Namespace Forms.Panes
                 ' Type 3 is the type PrintPostWorkOrder checks before loading the transfer order
                 ' report.
                 workOrder = New WorkOrderEntity(owner, WorkOrderType.GetWorkOrderType(3))
-                workOrder.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Actived)
+                workOrder.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
                 workOrder.Name = "Name"
                 workOrder.EnteredBy = Me.AppUser.Id
                 workOrder.CreationDate = Date.Now

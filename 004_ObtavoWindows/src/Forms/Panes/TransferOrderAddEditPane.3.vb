@@ -431,7 +431,7 @@ Namespace Forms.Panes
             ' target collection.
             Dim wo As New WorkOrderItemEntity(AppUser.CurrentOwner, WorkOrderType.GetWorkOrderType(WorkOrderType.WorkOrderTypeIdentifier.TransferOrder))
             wo.Name = "Name"
-            wo.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Open)
+            wo.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
             OpenSubPane("Obtavo.Windows.Forms.Panes.TransferOrderPane", True, wo, _TransferOrder.UnPostedTransferOrderItems, Nothing)
 
             SetItemButtons()
@@ -465,7 +465,7 @@ Namespace Forms.Panes
 
             Dim reference As New ReferenceEntity(AppUser.CurrentOwner)
             reference.Name = "Name"
-            reference.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Open)
+            reference.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
 
             Dim PaneName As String = "Obtavo.Windows.Forms.Panes.ReferencePane"
 
@@ -520,7 +520,7 @@ Namespace Forms.Panes
 
             Dim ShippingReference As New ShippingReferenceEntity(AppUser.CurrentOwner)
             ShippingReference.Name = "ShippingReference"
-            ShippingReference.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Open)
+            ShippingReference.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
             Dim PaneName As String = "Obtavo.Windows.Forms.Panes.ShippingReferencePane"
 
             Dim ShippingReferencePane As ShippingReferencePane = CType( _

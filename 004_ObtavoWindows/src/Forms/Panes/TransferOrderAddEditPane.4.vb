@@ -124,7 +124,7 @@ Namespace Forms.Panes
 			'cos class of shipment is still not yet added.
 			Dim newClass As New ShipmentClassEntity(AppUser.CurrentOwner)
 			' A class created here starts as unposted.
-			newClass.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Unposted)
+			newClass.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
 
 			Dim PaneType As String = "Obtavo.Windows.Forms.Panes.ShippingClassPane"
 			Dim ShippingClassPane As ShippingClassPane = DirectCast(CreatePane(PaneType, Me.ParentPane), ShippingClassPane)

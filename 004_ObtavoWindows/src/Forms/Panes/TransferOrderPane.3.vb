@@ -67,13 +67,13 @@ Partial Public Class TransferOrderPane
 
             _WorkOrderItem = New WorkOrderItemEntity(_Owner, woType)
             _RepackageOrder = New WorkOrderEntity(_Owner, woType)
-            _RepackageOrder.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Completed)
+            _RepackageOrder.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
             _RepackageOrder.Name = "Name"
             _RepackageOrder.EnteredBy = AppUser.Id
             _RepackageOrder.CreationDate = DateTime.Now
             _RepackageOrder.CustomPostDate = DateTime.Now
             _WorkOrderItem.Name = "Name"
-            _WorkOrderItem.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Completed)
+            _WorkOrderItem.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
             _ParentUnPostedTransferOrderItems = _RepackageOrder.UnPostedTransferOrderItems
             _NewOrderFromTree = True
 

@@ -307,7 +307,7 @@ Public Class UserManagementRoleEditPane
                     If Not _Role.CheckUniqueness Then
 
                         '********Set Status to Approved by default********
-                        Me._Role.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Approved)
+                        Me._Role.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
                         If Me.SaveData Then
 
                             Dim User As UserEntity = Me.AppUser

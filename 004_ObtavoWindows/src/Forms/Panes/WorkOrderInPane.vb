@@ -296,7 +296,7 @@ Public Class WorkOrderInPane
       entry.Name = "name"
       entry.EntryDirection = WorkOrderEntryEntity.Direction.In
       entry.EntryCreationDate = DateTime.Now
-      entry.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Normal)
+      entry.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
       entry.IsPosted = False
       entry.WOType = _WorkOrderItem.WOType
       entry.PostType = New WorkOrderEntryPostType(POST_TYPE_Complete)
@@ -671,7 +671,7 @@ Public Class WorkOrderInPane
    Private Sub QuickRatioButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles QuickRatioButton.Click
       Dim index As Integer
       Dim ratio As New RatioEntity(_Owner)
-      ratio.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Normal)
+      ratio.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
       Dim item As ItemEntity
       Dim masterCartonPane As MasterCartonRatioPane = CType(GenericPane.CreatePane("Obtavo.Windows.Forms.Panes.MasterCartonRatioPane", Me.ParentPane), MasterCartonRatioPane)
       item = _WorkOrderItem.InventoryItem

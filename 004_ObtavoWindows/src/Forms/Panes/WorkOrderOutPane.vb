@@ -281,7 +281,7 @@ Partial Public Class WorkOrderOutPane
 
             Dim originalWorkOrder As New WorkOrderEntity(AppUser.CurrentOwner)
 
-            originalWorkOrder.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Draft)
+            originalWorkOrder.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
             originalWorkOrder.Name = "Name"
 
             originalWorkOrder.EnteredBy = AppUser.Id
@@ -294,7 +294,7 @@ Partial Public Class WorkOrderOutPane
             originalTransferOrder.WOType = repackageOrderType
             originalTransferOrder.InventoryItem = invq.Item
 
-            originalTransferOrder.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Draft)
+            originalTransferOrder.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
 
             Dim namespaceName As String = "Obtavo.Windows.Forms.Panes.TransferOrderPane"
 
@@ -1172,7 +1172,7 @@ Partial Public Class WorkOrderOutPane
                         Entries.EntryDirection = WorkOrderEntryEntity.Direction.Outgoing
                         Entries.Name = "name"
                         Entries.EntryCreationDate = DateTime.Now
-                        Entries.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Draft)
+                        Entries.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
                         Entries.IsPosted = False
 
 
