@@ -37,6 +37,9 @@ Public Class CommonTests
         ' A quote inside a string argument.
         Dim quoted As New FilterCondition("Name", FilterCondition.EqualityCondition.Equals, FilterCondition.CreateStringArgument("O'Brien"))
         Assert.Equal("1", Ids(table.Select(quoted.AsString)))
+        ' The String() form the collections pass, and a missing condition that changes nothing.
+        Dim listed As New FilterCondition("Name", FilterCondition.EqualityCondition.In, FilterCondition.CreateStringArgument(New String() {"O'Brien", "Smith"}))
+        Assert.Equal("1,2", Ids(table.Select(listed.Append(Nothing).ToString)))
 
         ' Dates: a Date value, and the ISO text WorkOrderEntity passes.
         Dim after As New FilterCondition("Created", FilterCondition.EqualityCondition.GreaterThan, New Date(2026, 3, 5))

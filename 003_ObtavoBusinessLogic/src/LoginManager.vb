@@ -468,8 +468,9 @@ Public Class LoginManager
         'reset login manager's state
         Me.SetState(LoginState.None)
 
-        'to clean and leave cached data for the next session
-        Dim user As UserEntity = UserEntity.CurrentUser
+        'to clean and leave cached data for the next session (read only once a principal is set:
+        'under Mono the first read fixes the domain's default principal, and SetThreadPrincipal then fails)
+        Dim user As UserEntity = If(IsThreadPolicySet, UserEntity.CurrentUser, Nothing)
         If Not user Is Nothing Then
             'reset user data object (not required but recommend)
             user.ClearNonStateData()

@@ -254,7 +254,7 @@ Public Class ModuleEntity
             filterCondition = filterCondition.Append(New FilterCondition( _
                 ModuleEntity.PROPERTIES_ENTITY_ParentModuleId, FilterCondition.EqualityCondition.IsNullCondition, "NULL"))
             Dim groupGuids As String = .RetrieveGroupGuids(0)
-            Dim col As New ModuleEntityCollection(user, ds, Nothing, "stp_Entities_SetModules", "EntityId", "AddIds", "DeleteIds", groupGuids)
+            Dim col As New ModuleEntityCollection(user, ds, filterCondition, "stp_Entities_SetModules", "EntityId", "AddIds", "DeleteIds", groupGuids)
             Return col
         End With
     End Function

@@ -70,7 +70,7 @@ Public Class FilterCondition
     End Sub
 
     Public Sub New(ByVal left As FilterCondition, ByVal condition As LogicalCondition, ByVal right As FilterCondition)
-        _Filter = left.ToString
+        _Filter = Basic.AsString(left)
         Append(condition, right)
     End Sub
 
@@ -80,8 +80,8 @@ Public Class FilterCondition
     ''' </summary>
     Public Function Append(ByVal logical As LogicalCondition, ByVal condition As FilterCondition) As FilterCondition
         If IsEmpty(_Filter) Then
-            _Filter = condition.ToString
-        ElseIf Not IsEmpty(condition.ToString) Then
+            _Filter = Basic.AsString(condition)
+        ElseIf Not IsEmpty(condition) Then
             _Filter = "(" & _Filter & ")" & If(logical = LogicalCondition.Or, " OR ", " AND ") & "(" & condition.ToString & ")"
         End If
         Return Me
@@ -109,9 +109,16 @@ Public Class FilterCondition
     End Function
 
     ''' <summary>
-    ''' Text between single quotes, each quote doubled.
+    ''' Text between single quotes, each quote doubled; the items of a String() each so, separated by commas.
     ''' </summary>
     Public Shared Function CreateStringArgument(ByVal value As Object) As String
+        If TypeOf value Is String() Then
+            Dim parts As New ArrayList
+            For Each item As String In CType(value, String())
+                parts.Add(CreateStringArgument(item))
+            Next
+            Return ListToString(parts)
+        End If
         Return "'" & Basic.AsString(value).Replace("'", "''") & "'"
     End Function
 

@@ -1,7 +1,9 @@
 ''' <summary>
 ''' Base of the managers of every part. It holds no state of its own; Dispose releases nothing here,
-''' and a manager that holds resources releases them in its own Dispose.
+''' and a manager that holds resources releases them in its own Dispose. Serializable, since
+''' SessionManager travels to the data service in every call.
 ''' </summary>
+<Serializable()> _
 Public MustInherit Class GenericManager
     Implements IDisposable
 
