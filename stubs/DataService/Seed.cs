@@ -1,0 +1,85 @@
+// What the data service stand-in holds on its first start: one business manager, one account (owner),
+// the user admin (password admin) linked to the account and to the Administrators role, the modules
+// the main window's navigator shows, and the lookup lists.
+using System.Collections.Generic;
+using System.Data;
+using System.Linq;
+
+namespace Obtavo.DataService
+{
+    static class Seed
+    {
+        const string Panes = "Obtavo.Windows.Forms.Panes.";
+
+        // Scope (1 Global, 2 Owner, 3 Admin) | module | start pane | child modules (name:pane, ...)
+        static readonly string[] Modules =
+        {
+            "1|Business Management|ViewManagerPane|Manager Maintenance:WarehouseManagerPane,Warehouses:WarehousesViewPane,Stores:StoreViewPane,Accounts:ViewOwnersPane",
+            "2|Order Management|WorkOrderViewPane|Work Orders:WorkOrderViewPane,Posted Work Orders:WorkOrderViewPostedPane,Transfer Orders:TransferOrderViewPane,Posted Transfer Orders:TransferOrderViewPostedPane,Repackage Orders:RepackageOrderViewPane",
+            "2|CRM|CrmViewPane|",
+            "2|Inventory Management|InventoryViewPane|Inventory:InventoryViewPane,Items:ItemsListPane,Assets:AssetViewPane,Cycle Counting:CycleCountingViewPane,Services:ServicesViewPane",
+            "2|Financial Management|PriceListViewPane|Price Lists:PriceListViewPane,Purchase Orders:PurchaseOrderViewPane",
+            "2|Reports|InventoryReportOptionPane|Inventory Report:InventoryReportOptionPane,Item Activity:InventoryItemActivityPane,Monthly Volume:InventoryReportMonthlyVolumePane,Log History:LogHistoryReportPane,Log Forecast:LogForecastReportPane",
+            "2|Point of Sale (POS)|PosTransactionPane|",
+            "3|Administration|UserManagementPane|User Management:UserManagementPane,Mail Settings:MailAdminPane,Counter Management:CounterManagePane,Currency Management:CurrencyViewPane",
+        };
+
+        static int Add(string type, params object[] pairs) =>
+            Db.Add(type, Enumerable.Range(0, pairs.Length / 2).Select(i => new KeyValuePair<string, object>((string)pairs[2 * i], pairs[2 * i + 1])));
+
+        static void Link(int parent, int child) => Db.Link(Db.TypeOfId(parent) + "_" + Db.TypeOfId(child), parent, child, true);
+
+        static void Plain(string name, string columns, params string[] rows)
+        {
+            var table = Db.Store.Tables.Add(name);
+            foreach (var column in columns.Split('|')) table.Columns.Add(column);
+            foreach (var row in rows) table.Rows.Add(row.Split('|').Select(v => v.Length == 0 ? null : v).ToArray<object>());
+        }
+
+        static string Tree(string type, string collection) =>
+            "<layout><node type=\"Obtavo.BusinessLogic." + type + "\"><property>" + collection + "</property></node></layout>";
+
+        public static void Fill()
+        {
+            int manager = Add("ManagerEntity", "Name", "Main Business", "ManagerName", "Main Business");
+            int owner = Add("OwnerEntity", "Name", "Main Account", "ManagerId", manager);
+            int user = Add("UserEntity", "Name", "admin", "Password", "admin", "FirstName", "System", "LastName", "Administrator", "IsSystemUser", true);
+            int admins = Add("RoleEntity", "Name", "Administrators", "IsSystemRole", true);
+            Add("RoleEntity", "Name", "Users", "IsDefaultRole", "True", "IsSystemRole", false);
+            Link(user, owner);
+            Link(user, admins);
+            Link(manager, owner);
+            int sequence = 0;
+            foreach (var line in Modules.Select(m => m.Split('|')))
+            {
+                int module = Add("ModuleEntity", "Name", line[1], "ScopeId", int.Parse(line[0]), "StartPane", Panes + line[2], "Sequence", ++sequence, "IconIndex", 0, "EditMode", 0);
+                Link(admins, module);
+                foreach (var child in line[3].Split(new[] { ',' }, System.StringSplitOptions.RemoveEmptyEntries).Select(ch => ch.Split(':')))
+                    Link(admins, Add("ModuleEntity", "Name", child[0], "ScopeId", int.Parse(line[0]), "StartPane", Panes + child[1], "Sequence", ++sequence, "IconIndex", 0, "EditMode", 0, "ParentModuleId", module));
+            }
+            foreach (var type in new[] { "Warehouse|1|0", "Store|2|0", "Aisle|3|1", "Shelf|3|2", "Bin|3|3" }.Select(t => t.Split('|')))
+                Add("LocationTypeEntity", "Name", type[0], "ZoningTypeId", int.Parse(type[1]), "HierarchyLevel", type[2]);
+            foreach (var country in new[] { "United States|US|USA|840", "Canada|CA|CAN|124", "Mexico|MX|MEX|484", "United Kingdom|GB|GBR|826", "Germany|DE|DEU|276", "France|FR|FRA|250" }.Select(t => t.Split('|')))
+                Add("CountryEntity", "Name", country[0], "Alpha2Code", country[1], "Alpha3Code", country[2], "NumericCode", country[3]);
+            foreach (var culture in new[] { "en-US", "fr-FR", "es-ES", "de-DE" })
+                Add("CultureEntity", "Name", culture);
+            Add("CurrencyEntity", "Name", "US Dollar", "Symbol", "$", "IsBaseCurrency", 1, "IsDefaultCurrency", true, "BaseRate", 1m);
+            foreach (var unit in new[] { "Inch", "Foot", "Centimeter", "Meter" })
+                Add("LengthUnitEntity", "Name", unit, "OwnerId", owner);
+            foreach (var unit in new[] { "Pound", "Ounce", "Kilogram", "Gram" })
+                Add("WeightUnitEntity", "Name", unit, "OwnerId", owner);
+            Plain("WorkOrders_Types", "WorkOrderTypeId|WorkOrderTypeName", "1|Work Order In", "2|Work Order Out", "3|Transfer Order", "4|Repackage Order");
+            Plain("WorkOrderEntry_ConditionTypes", "ConditionTypeId|ConditionTypeName|RatioType", "1|Intact|", "2|Damaged|", "3|Loose|");
+            Plain("WorkOrderEntry_PostTypes", "PostTypeId|PostTypeName", "0|Pending", "1|Posted");
+            Plain("PriceListTypes", "TypeId|Name", "1|Buy", "2|Sell");
+            Plain("Services_Types", "ServiceTypeId|ServiceTypeName|Description|ManagerId", "1|Handling|Handling of goods|", "2|Storage|Storage of goods|");
+            Plain("MasterCartonRatioType", "MasterCartonRatioTypeId|Name", "1|Each", "2|Inner Pack", "3|Master Carton", "4|Pallet");
+            Plain("MontlyVolumePriceData", "OwnerId|Price|MaximumCharge|MinimumCharge|Discount");
+            Plain("Inventory", "Id|Recorded|ItemId|LocationId|RatioId|CartonQuantity|ItemQuantity|ConditionTypeId|ConfigurationId");
+            Plain("Strings", "StringName");
+            Plain("Strings_Values", "StringId|StringName|CultureId|StringValue");
+            Plain("Users_Layout", "UserId|controlLayoutLName|Layout",
+                "|GeneralModulesTree|" + Tree("ModuleEntity", "Modules"), "|CategoriesTree|" + Tree("CategoryEntity", "Categories"), "|TreeViewLocations|" + Tree("LocationEntity", "Locations"));
+        }
+    }
+}
