@@ -118,6 +118,10 @@ namespace Janus.Windows.GridEX.EditControls
 
         public NumericEditBox()
         {
+            // Its own font and colours, not its parent's: a wrapper that reads them back from this box would loop.
+            Font = Control.DefaultFont;
+            BackColor = SystemColors.Window;
+            ForeColor = SystemColors.WindowText;
             TextAlignment = TextAlignment.Far;
             DecimalDigits = 2;
             ShowValue();

@@ -71,7 +71,13 @@ namespace Janus.Windows.GridEX
         public event EventHandler CurrentCellChanged;
         public event EventHandler RowCountChanged;
         public event EventHandler SortKeysChanged;
+        /// <summary>
+        /// Raised by the filter row when the user applies its filter, never by a FilterCondition set
+        /// in code (handlers set one themselves); the stand-in shows no filter row, so it stays quiet.
+        /// </summary>
+#pragma warning disable 67
         public event EventHandler FilterApplied;
+#pragma warning restore 67
         public event ColumnActionEventHandler ColumnHeaderClick;
         public event ColumnActionEventHandler CellEdited;
         public event EditingCellEventHandler EditingCell;
@@ -371,11 +377,7 @@ namespace Janus.Windows.GridEX
             SortKeysChanged?.Invoke(this, EventArgs.Empty);
         }
 
-        internal void OnFilterChanged()
-        {
-            Refetch();
-            FilterApplied?.Invoke(this, EventArgs.Empty);
-        }
+        internal void OnFilterChanged() { Refetch(); }
 
         public void RemoveFilters() { RootTable.FilterCondition = null; }
 

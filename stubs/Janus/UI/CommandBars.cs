@@ -240,6 +240,10 @@ namespace Janus.Windows.UI.CommandBars
 
         internal void RaiseCommandClick(CommandEventArgs e) { CommandClick?.Invoke(this, e); }
 
+        /// <summary>False once the bar itself is hidden (whatever its parents show).</summary>
+        internal bool Shown { get; private set; } = true;
+        protected override void SetVisibleCore(bool value) { Shown = value; base.SetVisibleCore(value); }
+
         public void BeginInit() { initializing = true; }
         public void EndInit() { initializing = false; Rebuild(); }
 
@@ -307,7 +311,8 @@ namespace Janus.Windows.UI.CommandBars
                 case CommandType.CalendarCombo:
                     {
                         ToolStripTextBox tb = new ToolStripTextBox();
-                        if (c.ControlWidth > 0) tb.Width = c.ControlWidth;
+                        // A minimum width: Mono's tool strips give a text box none otherwise.
+                        tb.TextBox.MinimumSize = new Size(c.ControlWidth > 0 ? c.ControlWidth : 100, 0);
                         tb.TextChanged += (s, e) => { if (!Equals(Convert.ToString(c.ControlValue), tb.Text)) c.RaiseControlValueChanged(tb.Text); };
                         tb.KeyDown += (s, e) => { if (e.KeyCode == Keys.Enter) c.PerformClick(); };
                         item = tb;
@@ -505,9 +510,32 @@ namespace Janus.Windows.UI.CommandBars
             UICommandBar bar = e.Control as UICommandBar;
             if (bar != null)
             {
-                bar.Dock = DockStyle.Top;
+                bar.Dock = DockStyle.None;
                 CommandBars.Add(bar);
             }
+        }
+
+        /// <summary>
+        /// Lays the shown bars out as placed: one row per RowIndex, side by side from the left in the
+        /// order of their Left; the rebar takes the rows' height.
+        /// </summary>
+        protected override void OnLayout(LayoutEventArgs levent)
+        {
+            base.OnLayout(levent);
+            List<UICommandBar> bars = new List<UICommandBar>();
+            foreach (Control c in Controls) { UICommandBar b = c as UICommandBar; if (b != null && b.Shown) bars.Add(b); }
+            if (CommandBars.Count == 0) return;
+            bars.Sort((a, b) => a.RowIndex != b.RowIndex ? a.RowIndex.CompareTo(b.RowIndex)
+                : a.Left != b.Left ? a.Left.CompareTo(b.Left) : Controls.GetChildIndex(a).CompareTo(Controls.GetChildIndex(b)));
+            int x = 0, y = 0, rowHeight = 0, row = bars.Count > 0 ? bars[0].RowIndex : 0;
+            foreach (UICommandBar b in bars)
+            {
+                if (b.RowIndex != row) { x = 0; y += rowHeight; rowHeight = 0; row = b.RowIndex; }
+                b.Location = new Point(x, y);
+                x += b.Width;
+                rowHeight = Math.Max(rowHeight, b.Height);
+            }
+            if (Height != y + rowHeight) Height = y + rowHeight;
         }
 
         public void BeginInit() { }

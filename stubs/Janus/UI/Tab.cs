@@ -1,5 +1,5 @@
-// Stand-in for Janus.Windows.UI.Tab.UITab / UITabPage (commercial Janus suite): a TabControl whose
-// pages can be hidden (TabVisible) and which raises SelectedTabChanged with the page.
+// Stand-in for Janus.Windows.UI.Tab.UITab / UITabPage (commercial Janus suite): a panel with a TabControl
+// whose pages can be hidden (TabVisible) and which raises SelectedTabChanged with the page.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -16,27 +16,42 @@ namespace Janus.Windows.UI.Tab
 
     public delegate void TabEventHandler(object sender, TabEventArgs e);
 
-    public class UITab : TabControl, ISupportInitialize
+    /// <summary>
+    /// A panel holding the TabControl that shows the pages; other controls put on the tab (such as
+    /// rebars) dock around that strip.
+    /// </summary>
+    public class UITab : Panel, ISupportInitialize
     {
+        private readonly TabControl strip = new TabControl();
         private bool showTabs = true;
 
-        public UITab() { TabPages = new UITabPageCollection(this); }
+        public UITab()
+        {
+            TabPages = new UITabPageCollection(this);
+            strip.Dock = DockStyle.Fill;
+            strip.SelectedIndexChanged += (s, e) =>
+            {
+                UITabPage p = SelectedTab;
+                if (p != null) SelectedTabChanged?.Invoke(this, new TabEventArgs(p));
+            };
+            Controls.Add(strip);
+        }
 
         public event TabEventHandler SelectedTabChanged;
 
         /// <summary>All pages, shown or hidden.</summary>
-        public new UITabPageCollection TabPages { get; private set; }
+        public UITabPageCollection TabPages { get; private set; }
 
-        public new UITabPage SelectedTab
+        public UITabPage SelectedTab
         {
-            get { return base.SelectedTab as UITabPage; }
-            set { if (value != null && base.TabPages.Contains(value)) base.SelectedTab = value; }
+            get { return strip.SelectedTab as UITabPage; }
+            set { if (value != null && strip.TabPages.Contains(value)) strip.SelectedTab = value; }
         }
 
         public bool ShowTabs
         {
             get { return showTabs; }
-            set { showTabs = value; Appearance = TabAppearance.Normal; ItemSize = value ? new System.Drawing.Size(0, 18) : new System.Drawing.Size(0, 1); SizeMode = value ? TabSizeMode.Normal : TabSizeMode.Fixed; }
+            set { showTabs = value; strip.Appearance = TabAppearance.Normal; strip.ItemSize = value ? new System.Drawing.Size(0, 18) : new System.Drawing.Size(0, 1); strip.SizeMode = value ? TabSizeMode.Normal : TabSizeMode.Fixed; }
         }
 
         /// <summary>Space around the pages' content (applied to each page).</summary>
@@ -53,32 +68,34 @@ namespace Janus.Windows.UI.Tab
         public bool UseThemes { get; set; }
         public FormatStyle PanelFormatStyle { get; } = new FormatStyle();
 
-        protected override void OnSelectedIndexChanged(EventArgs e)
-        {
-            base.OnSelectedIndexChanged(e);
-            UITabPage p = SelectedTab;
-            if (p != null) SelectedTabChanged?.Invoke(this, new TabEventArgs(p));
-        }
+        protected override ControlCollection CreateControlsInstance() { return new TabControlCollection(this); }
 
-        protected override void OnControlAdded(ControlEventArgs e)
+        /// <summary>A page added to the tab's controls joins its pages; any other control goes on the panel.</summary>
+        private class TabControlCollection : ControlCollection
         {
-            base.OnControlAdded(e);
-            UITabPage p = e.Control as UITabPage;
-            if (p != null && !TabPages.Contains(p)) TabPages.AddInternal(p);
+            private readonly UITab tab;
+            public TabControlCollection(UITab tab) : base(tab) { this.tab = tab; }
+
+            public override void Add(Control value)
+            {
+                UITabPage p = value as UITabPage;
+                if (p != null) tab.TabPages.Add(p);
+                else base.Add(value);
+            }
         }
 
         /// <summary>Shows or hides a page's tab, keeping the pages' order.</summary>
         internal void ShowPage(UITabPage page, bool show)
         {
-            if (show == base.TabPages.Contains(page)) return;
-            if (!show) { base.TabPages.Remove(page); return; }
+            if (show == strip.TabPages.Contains(page)) return;
+            if (!show) { strip.TabPages.Remove(page); return; }
             int at = 0;
             foreach (UITabPage p in TabPages)
             {
                 if (p == page) break;
-                if (base.TabPages.Contains(p)) at++;
+                if (strip.TabPages.Contains(p)) at++;
             }
-            base.TabPages.Insert(at, page);
+            strip.TabPages.Insert(at, page);
         }
 
         public void BeginInit() { }
@@ -126,15 +143,8 @@ namespace Janus.Windows.UI.Tab
 
         public void Add(UITabPage page)
         {
-            if (!list.Contains(page)) AddInternal(page);
-            if (page.TabVisible && !tab.Controls.Contains(page)) tab.ShowPage(page, true);
-        }
-
-        internal void AddInternal(UITabPage page)
-        {
-            list.Add(page);
-            page.Owner = tab;
-            if (!page.TabVisible) tab.ShowPage(page, false);
+            if (!list.Contains(page)) { list.Add(page); page.Owner = tab; }
+            if (page.TabVisible) tab.ShowPage(page, true);
         }
 
         public void AddRange(UITabPage[] pages) { foreach (UITabPage p in pages) Add(p); }
