@@ -29,6 +29,39 @@ Public Class TaskBroadcaster
            MinimizeAllExcept
            Refresh
            CustomMessage
+           ' Names the panes, forms and the task manager use for the states above: requests
+           ' (Run, Edit, Unload, Selected, ManualRefresh) and what each listener does when the
+           ' state is broadcast (Loading/Initialize on Open, MakingActive/Activated/Selected on
+           ' Maximize, Closed/SelectionChanged on MinimizeAllExcept, ManualRefresh/Changed on
+           ' Refresh, Uninitialize on Close, TaskClosing on Closing).
+           Run = Open
+           Loading = Open
+           Initialize = Open
+           Edit = OpenEdit
+           MakingEditable = OpenEdit
+           Uninitialize = Close
+           Unload = CloseAll
+           TaskClosing = Closing
+           Activated = Maximize
+           MakingActive = Maximize
+           Selected = Maximize
+           Closed = MinimizeAllExcept
+           SelectionChanged = MinimizeAllExcept
+           ManualRefresh = Refresh
+           Changed = Refresh
+           ' States the broadcaster does not act on.
+           None
+           Maximized
+           MakingInEditable
+           MakingInactive
+           AutoSaveData
+           CultureChange
+           DataChanged
+           Executing
+           Post
+           Submit
+           Ready
+           Invalidate
        End Enum
 
        Public Enum MessageType
@@ -36,6 +69,37 @@ Public Class TaskBroadcaster
            Exception
            Confirmation
            Exclamation
+           ' Other names the callers use. MessageBoxPane shows the value as an index into its
+           ' four images, so each stands for one of the four above.
+           Info = Information
+           Message = Information
+           MessageToUser = Information
+           Notification = Information
+           WaitNotification = Information
+           Success = Information
+           Ok = Information
+           None = Information
+           [Event] = Information
+           Code_Message = Information
+           [Error] = Exception
+           Err = Exception
+           Error_ = Exception
+           ErrorMessage = Exception
+           MessageBoxError = Exception
+           SystemError = Exception
+           Critical = Exception
+           [Stop] = Exception
+           Failed = Exception
+           Question = Confirmation
+           PromptQuestion = Confirmation
+           Query = Confirmation
+           Code_Task = Confirmation
+           Warning = Exclamation
+           Exclamatory = Exclamation
+           Alert = Exclamation
+           Forbidden = Exclamation
+           Invalid = Exclamation
+           Validation = Exclamation
        End Enum
 
 #End Region
@@ -449,7 +513,7 @@ Public Class TaskBroadcaster
 	Private Function FindRegistration(ByVal task As ITaskListener) As DataRow
            ' Single quotes are doubled to suit DataTable.Select syntax, so an identifier O'Brien
            ' becomes the filter TaskId = 'O''Brien'.
-           Dim search As String = REGISTRATION_TaskId & " = '" & Replace(task.TaskIdentifier, "'", "''") & "'"
+           Dim search As String = REGISTRATION_TaskId & " = '" & Strings.Replace(task.TaskIdentifier, "'", "''") & "'"
 		Dim rows As DataRow() = Me._Registrations.Select(search)
 		FindRegistration = Nothing
 		If rows.Length > 0 Then

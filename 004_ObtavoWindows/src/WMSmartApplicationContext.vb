@@ -120,7 +120,7 @@ Partial Public Class WMSmartApplicationContext : Inherits ApplicationContext
         Get
             ' Volatile access because these flags can be read and written from the worker and
             ' UI threads.
-            Return Thread.VolatileRead(_IsStartup)
+            Return Volatile.Read(_IsStartup)
         End Get
         Set(ByVal value As Boolean)
             Thread.VolatileWrite(_IsStartup, value)
@@ -129,7 +129,7 @@ Partial Public Class WMSmartApplicationContext : Inherits ApplicationContext
 
     Public Property UseEncryption() As Boolean
         Get
-            Return Thread.VolatileRead(_UseEncryption)
+            Return Volatile.Read(_UseEncryption)
         End Get
         Set(ByVal value As Boolean)
             Thread.VolatileWrite(_UseEncryption, value)
@@ -141,7 +141,7 @@ Partial Public Class WMSmartApplicationContext : Inherits ApplicationContext
             ' While the feature is disabled this always returns False, whatever value was
             ' stored.
             If FeatureManager.IsEnabled(Basic.AppConfig(), FeatureManager.FeatureState.AllowAutoLogin) Then
-                Return Thread.VolatileRead(_IsAutoLogin)
+                Return Volatile.Read(_IsAutoLogin)
             Else
                 Return False
             End If

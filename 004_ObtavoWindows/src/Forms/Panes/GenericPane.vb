@@ -209,7 +209,7 @@ Namespace Forms.Panes
 #End Region
 
 #Region " Title Property "
-        Public Overridable Property Title() As String Implements ITaskListener.Title
+        Public Overridable Property Title() As String
             Get
                 Return Me._Title
             End Get
@@ -466,7 +466,7 @@ Namespace Forms.Panes
 #Region " ITaskListener Members "
 
 #Region " LoadPane() "
-        Public Sub LoadPane(ByVal ParamArray loadArgs() As Object) Implements ITaskListener.LoadPane
+        Public Sub LoadPane(ByVal ParamArray loadArgs() As Object)
             ' The first-load flag is set before LoadPaneInternal, which may start the first
             ' refresh.
             InitializePane()
@@ -490,12 +490,12 @@ Namespace Forms.Panes
             Broadcaster.Request(Me, Nothing, Nothing, TaskBroadcaster.TaskState.ManualRefresh)
         End Sub
 
-        Public Sub RefreshData(ByVal ParamArray args() As Object) Implements ITaskListener.RefreshData
+        Public Sub RefreshData(ByVal ParamArray args() As Object)
             ' A refresh that arrives while a worker thread has started and not yet marked
             ' _Finished is dropped, not queued. Before any worker has run, _AsyncThread is empty
             ' and this check is skipped.
             If Not IsEmpty(_AsyncThread) Then
-                If Not Thread.VolatileRead(_Finished) Then
+                If Not Volatile.Read(_Finished) Then
                     Exit Sub
                 End If
             End If
@@ -645,7 +645,7 @@ Namespace Forms.Panes
 
 #End Region
 
-        Public Sub RefreshEdit(ByVal ParamArray args() As Object) Implements ITaskListener.RefreshEdit
+        Public Sub RefreshEdit(ByVal ParamArray args() As Object)
             ' Asynchronous panes reload for edit on a worker. Synchronous ones skip the refresh
             ' while on the EditStack.
             If IsAsyncMethod Then
@@ -772,7 +772,7 @@ Namespace Forms.Panes
             If ThreadsCount = 0 Then
                 If Not IsEmpty(_AsyncThread) AndAlso _AsyncThread.ThreadState <> System.Threading.ThreadState.Aborted Then
 
-                    If Not Thread.VolatileRead(_Finished) Then
+                    If Not Volatile.Read(_Finished) Then
                         ' thread is still executing,
                         ' abort it.
                         _AsyncThread.Abort()
