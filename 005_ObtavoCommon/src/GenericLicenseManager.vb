@@ -336,7 +336,7 @@ Public Class GenericLicenseManager
 				licenseNode = xmlDocument.SelectSingleNode(CType(expression, String))
 
 				If Not IsEmpty(licenseNode) Then
-					result = AsString(licenseNode.Attributes.Item("FirstName").Value, String.Empty)
+					result = AsString(licenseNode.Attributes("FirstName").Value, String.Empty)
 				End If
 			End If
 			Return result
@@ -358,7 +358,7 @@ Public Class GenericLicenseManager
 				licenseNode = xmlDocument.SelectSingleNode(CType(expression, String))
 
 				If Not IsEmpty(licenseNode) Then
-					result = AsString(licenseNode.Attributes.Item("LastName").Value, String.Empty)
+					result = AsString(licenseNode.Attributes("LastName").Value, String.Empty)
 				End If
 			End If
 			Return result
@@ -380,7 +380,7 @@ Public Class GenericLicenseManager
 				licenseNode = xmlDocument.SelectSingleNode(CType(expression, String))
 
 				If Not IsEmpty(licenseNode) Then
-					result = AsString(licenseNode.Attributes.Item("CompanyName").Value, String.Empty)
+					result = AsString(licenseNode.Attributes("CompanyName").Value, String.Empty)
 				End If
 			End If
 			Return result
@@ -410,7 +410,7 @@ Public Class GenericLicenseManager
 					result = New ArrayList()
 
 					For Each licenseNode As XmlNode In nodeList
-						result.Add(AsString(licenseNode.Attributes.Item("Edition").Value, String.Empty))
+						result.Add(AsString(licenseNode.Attributes("Edition").Value, String.Empty))
 					Next
 				End If
 			End If

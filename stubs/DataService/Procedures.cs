@@ -345,9 +345,5 @@ namespace Obtavo.DataService
                     return AsDataSet(Column("Value", answer == null ? new object[0] : new[] { answer }), c);
             }
         }
-
-        /// <summary>LicenseService.CreateLicense: this service issues no licences, and says so in the answer the registration wizard reads.</summary>
-        public static string RefuseLicense() =>
-            new Obtavo.Common.SimpleEncryptionManager().Encrypt("<LicenseResponse><Message Type=\"InvalidRequestDocumen\">This service issues no licences.</Message></LicenseResponse>");
     }
 }

@@ -70,8 +70,8 @@ namespace Obtavo.DataService
         static object Dispatch(XmlElement op)
         {
             Func<string, string> arg = name => op.ChildNodes.OfType<XmlElement>().FirstOrDefault(e => e.LocalName == name)?.InnerText;
-            if (op.LocalName == "CreateLicense")
-                return Procedures.RefuseLicense();
+            if (op.LocalName == "CreateLicense") // refused as a SOAP fault, the failure the registration wizard retries and then falls back from
+                throw new NotSupportedException("This service issues no licences.");
             // DataFileService: item pictures, kept as sent ({bytes, 0, length}) under their server path.
             if (op.LocalName == "StoreFile" || op.LocalName == "LoadFile")
             {

@@ -16,7 +16,9 @@ namespace Janus.Windows.EditControls
 
         private ImageHorizontalAlignment imageHorizontalAlignment;
 
-        public UIButton() { }
+        // Mono draws no caption when a line does not fit between the button's inner margins (a 20-pixel
+        // button); the vertical margins are taken back so short buttons show their text as Janus does.
+        public UIButton() { Padding = new Padding(0, -2, 0, -2); }
 
         public Janus.Windows.UI.StateManagement.StateStyleSet StateStyles { get; } = new Janus.Windows.UI.StateManagement.StateStyleSet();
         public Janus.Windows.UI.VisualStyle VisualStyle { get; set; }
