@@ -411,6 +411,8 @@ Public Class LoginManager
             Dim domain As AppDomain = AppDomain.CurrentDomain
 
             If Not IsThreadPolicySet Then
+                'Mono fixes a default principal at the first read (the web calls above read one); the policy clears it
+                domain.SetPrincipalPolicy(PrincipalPolicy.UnauthenticatedPrincipal)
                 domain.SetThreadPrincipal(user)
                 Thread.CurrentPrincipal = user
                 IsThreadPolicySet = True
@@ -468,9 +470,8 @@ Public Class LoginManager
         'reset login manager's state
         Me.SetState(LoginState.None)
 
-        'to clean and leave cached data for the next session (read only once a principal is set:
-        'under Mono the first read fixes the domain's default principal, and SetThreadPrincipal then fails)
-        Dim user As UserEntity = If(IsThreadPolicySet, UserEntity.CurrentUser, Nothing)
+        'to clean and leave cached data for the next session
+        Dim user As UserEntity = UserEntity.CurrentUser
         If Not user Is Nothing Then
             'reset user data object (not required but recommend)
             user.ClearNonStateData()

@@ -39,6 +39,12 @@ Public Class ThreadManager
             result(RESULT_Arguments) = args
             ' Start the operation
             Dim cb As AsyncCallback = New AsyncCallback(AddressOf ThreadCallback)
+            ' The worker runs as the caller's principal (.NET carries it to the pool thread, Mono does not)
+            Dim principal As System.Security.Principal.IPrincipal = Thread.CurrentPrincipal, work As WorkHandler = Worker
+            Worker = Sub(a() As Object)
+                         Thread.CurrentPrincipal = principal
+                         work(a)
+                     End Sub
             Worker.BeginInvoke(args, cb, result)
             ' Raised after the work starts; ThreadCallback lowers it after ValidatePane, and only
             ' when a callback was supplied.

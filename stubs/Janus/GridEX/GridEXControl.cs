@@ -466,6 +466,8 @@ namespace Janus.Windows.GridEX
                 if (position < 0) View.CurrentCell = null;
                 return;
             }
+            // Mono's grid raises SelectionChanged even when the current row stays: moving to it again is no move.
+            if (View.CurrentCell != null && View.CurrentCell.RowIndex == position) return;
             int col = View.CurrentCell != null ? View.CurrentCell.ColumnIndex : -1;
             if (col < 0 || !View.Columns[col].Visible)
                 for (col = 0; col < View.Columns.Count && !View.Columns[col].Visible; col++) { }

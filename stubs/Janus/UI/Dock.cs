@@ -66,6 +66,9 @@ namespace Janus.Windows.UI.Dock
         /// <summary>A closed panel is hidden.</summary>
         public bool Closed { get { return closed; } set { closed = value; Visible = !value; } }
         public bool AutoHide { get; set; }
+        /// <summary>A -1 side means no limit (Mono would size the panel to it and never map it again).</summary>
+        public override Size MaximumSize { get { return base.MaximumSize; } set { base.MaximumSize = new Size(Math.Max(0, value.Width), Math.Max(0, value.Height)); } }
+        public override Size MinimumSize { get { return base.MinimumSize; } set { base.MinimumSize = new Size(Math.Max(0, value.Width), Math.Max(0, value.Height)); } }
         public bool StaticGroup { get; set; }
         public Point FloatingLocation { get; set; }
         public Image Image { get; set; }
@@ -172,7 +175,7 @@ namespace Janus.Windows.UI.Dock
                 UIPanelBase p = Panels[i];
                 if (p.Parent != this) Controls.Add(p);
                 p.Dock = i == count - 1 ? System.Windows.Forms.DockStyle.Fill : System.Windows.Forms.DockStyle.Top;
-                if (i < count - 1) p.Height = Math.Max(p.Height, 60);
+                if (i < count - 1) p.Height = Math.Max(Height / count, 60);
                 p.BringToFront();
             }
         }
@@ -273,7 +276,7 @@ namespace Janus.Windows.UI.Dock
             UIPanelBase p = Panels.FindById(panelId);
             UIPanelGroup g = Panels.FindById(groupId) as UIPanelGroup;
             if (p != null && g != null && !g.Panels.Contains(p)) g.Panels.Add(p);
-            if (p != null && !visible) p.Closed = true;
+            if (p != null) p.Closed = !visible;
         }
 
         /// <summary>Floating positions apply to panels torn off by the user; docked panels keep their place.</summary>
