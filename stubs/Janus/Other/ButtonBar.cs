@@ -18,17 +18,11 @@ namespace Janus.Windows.ButtonBar
         public Image Image { get; set; }
     }
 
-    public class ButtonBarItemCollection : IEnumerable
+    public class ButtonBarItemCollection : Common.KeyedList<ButtonBarItem>
     {
-        private readonly List<ButtonBarItem> list = new List<ButtonBarItem>();
         private readonly ButtonBarGroup group;
-        internal ButtonBarItemCollection(ButtonBarGroup group) { this.group = group; }
-        public int Count { get { return list.Count; } }
-        public ButtonBarItem this[int index] { get { return list[index]; } }
-        public ButtonBarItem this[string key] { get { return list.Find(i => i.Key == key); } }
-        public void Add(ButtonBarItem item) { list.Add(item); group.Changed(); }
-        public void AddRange(ButtonBarItem[] items) { foreach (ButtonBarItem i in items) Add(i); }
-        public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
+        internal ButtonBarItemCollection(ButtonBarGroup group) : base(i => i.Key) { this.group = group; }
+        protected override void Added(ButtonBarItem item) { group.Changed(); }
     }
 
     public class ButtonBarGroup
@@ -43,17 +37,11 @@ namespace Janus.Windows.ButtonBar
         internal void Changed() { if (Bar != null) Bar.Rebuild(); }
     }
 
-    public class ButtonBarGroupCollection : IEnumerable
+    public class ButtonBarGroupCollection : Common.KeyedList<ButtonBarGroup>
     {
-        private readonly List<ButtonBarGroup> list = new List<ButtonBarGroup>();
         private readonly ButtonBar bar;
-        internal ButtonBarGroupCollection(ButtonBar bar) { this.bar = bar; }
-        public int Count { get { return list.Count; } }
-        public ButtonBarGroup this[int index] { get { return list[index]; } }
-        public ButtonBarGroup this[string key] { get { return list.Find(g => g.Key == key); } }
-        public void Add(ButtonBarGroup group) { group.Bar = bar; list.Add(group); bar.Rebuild(); }
-        public void AddRange(ButtonBarGroup[] groups) { foreach (ButtonBarGroup g in groups) Add(g); }
-        public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
+        internal ButtonBarGroupCollection(ButtonBar bar) : base(g => g.Key) { this.bar = bar; }
+        protected override void Added(ButtonBarGroup group) { group.Bar = bar; bar.Rebuild(); }
     }
 
     public class ItemEventArgs : EventArgs

@@ -54,19 +54,12 @@ namespace Janus.Windows.ExplorerBar
         private void Changed() { if (Group != null) Group.Changed(); }
     }
 
-    public class ExplorerBarItemCollection : IEnumerable
+    public class ExplorerBarItemCollection : Common.KeyedList<ExplorerBarItem>
     {
-        private readonly List<ExplorerBarItem> list = new List<ExplorerBarItem>();
         private readonly ExplorerBarGroup group;
-        internal ExplorerBarItemCollection(ExplorerBarGroup group) { this.group = group; }
-
-        public int Count { get { return list.Count; } }
-        public ExplorerBarItem this[int index] { get { return list[index]; } }
-        public ExplorerBarItem this[string key] { get { return list.Find(i => i.Key == key); } }
-        public void Add(ExplorerBarItem item) { item.Group = group; list.Add(item); group.Changed(); }
-        public void AddRange(ExplorerBarItem[] items) { foreach (ExplorerBarItem i in items) Add(i); }
+        internal ExplorerBarItemCollection(ExplorerBarGroup group) : base(i => i.Key) { this.group = group; }
+        protected override void Added(ExplorerBarItem item) { item.Group = group; group.Changed(); }
         public void Clear() { list.Clear(); group.Changed(); }
-        public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
     }
 
     public class ExplorerBarGroup
@@ -91,19 +84,12 @@ namespace Janus.Windows.ExplorerBar
         internal void Changed() { if (Bar != null) Bar.Rebuild(); }
     }
 
-    public class ExplorerBarGroupCollection : IEnumerable
+    public class ExplorerBarGroupCollection : Common.KeyedList<ExplorerBarGroup>
     {
-        private readonly List<ExplorerBarGroup> list = new List<ExplorerBarGroup>();
         private readonly ExplorerBar bar;
-        internal ExplorerBarGroupCollection(ExplorerBar bar) { this.bar = bar; }
-
-        public int Count { get { return list.Count; } }
-        public ExplorerBarGroup this[int index] { get { return list[index]; } }
-        public ExplorerBarGroup this[string key] { get { return list.Find(g => g.Key == key); } }
-        public void Add(ExplorerBarGroup group) { group.Bar = bar; list.Add(group); bar.Rebuild(); }
-        public void AddRange(ExplorerBarGroup[] groups) { foreach (ExplorerBarGroup g in groups) Add(g); }
+        internal ExplorerBarGroupCollection(ExplorerBar bar) : base(g => g.Key) { this.bar = bar; }
+        protected override void Added(ExplorerBarGroup group) { group.Bar = bar; bar.Rebuild(); }
         public void Clear() { list.Clear(); bar.Rebuild(); }
-        public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
     }
 
     public class ExplorerBar : Panel, ISupportInitialize

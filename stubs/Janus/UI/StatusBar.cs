@@ -45,19 +45,11 @@ namespace Janus.Windows.UI.StatusBar
         private void Changed() { if (Bar != null) Bar.PerformLayout(); }
     }
 
-    public class UIStatusBarPanelCollection : IEnumerable
+    public class UIStatusBarPanelCollection : Common.KeyedList<UIStatusBarPanel>
     {
-        private readonly List<UIStatusBarPanel> list = new List<UIStatusBarPanel>();
         private readonly UIStatusBar bar;
-        internal UIStatusBarPanelCollection(UIStatusBar bar) { this.bar = bar; }
-
-        public int Count { get { return list.Count; } }
-        public UIStatusBarPanel this[int index] { get { return list[index]; } }
-        public UIStatusBarPanel this[string key] { get { return list.Find(p => p.Key == key); } }
-
-        public void Add(UIStatusBarPanel panel) { panel.Bar = bar; list.Add(panel); bar.PerformLayout(); }
-        public void AddRange(UIStatusBarPanel[] panels) { foreach (UIStatusBarPanel p in panels) Add(p); }
-        public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
+        internal UIStatusBarPanelCollection(UIStatusBar bar) : base(p => p.Key) { this.bar = bar; }
+        protected override void Added(UIStatusBarPanel panel) { panel.Bar = bar; bar.PerformLayout(); }
     }
 
     public class UIStatusBar : Panel, ISupportInitialize
