@@ -171,9 +171,10 @@ Partial Public Class [TreeView]
 
    ''' <summary>
    ''' A single left click on a node clears the selection first, so a click on the node that is
-   ''' already selected selects it again.
+   ''' already selected selects it again. The selection is cleared before the base class takes
+   ''' the click, which then selects the clicked node.
    ''' </summary>
-   Private Sub TreeView_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
+   Protected Overrides Sub OnMouseDown(ByVal e As System.Windows.Forms.MouseEventArgs)
      Select Case e.Button
        Case MouseButtons.Left
          Dim node As System.Windows.Forms.TreeNode = Me.GetNodeAt(e.X, e.Y)
@@ -181,6 +182,7 @@ Partial Public Class [TreeView]
            Me.SelectedNode = Nothing
          End If
      End Select
+     MyBase.OnMouseDown(e)
    End Sub
 
    ''' <summary>

@@ -113,6 +113,7 @@ Public Class AssetEntity
 
     Public ReadOnly Property LocationName() As String
         Get
+            If IsEmpty(Warehouse) Then Return String.Empty
             Return AsString(Warehouse.Name, String.Empty)
         End Get
     End Property

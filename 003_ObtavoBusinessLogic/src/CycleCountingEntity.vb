@@ -143,12 +143,14 @@ Public Class CycleCountingEntity
 
     Public ReadOnly Property LocationName() As String
         Get
+            If IsEmpty(Me.Warehouse) Then Return String.Empty
             Return AsString(Me.Warehouse.Name, String.Empty)
         End Get
     End Property
 
     Public ReadOnly Property AccountName() As String
         Get
+            If IsEmpty(Me.Account) Then Return String.Empty
             Return AsString(Me.Account.Name, String.Empty)
         End Get
     End Property

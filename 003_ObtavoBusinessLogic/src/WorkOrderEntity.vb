@@ -371,7 +371,7 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
     Public ReadOnly Property Quantity() As Integer
         Get
             Dim count As Integer = 0
-            Dim wois As WorkOrderItemEntityCollection = CType(GetCollection(PROPERTIES_COLLECTION_WorkOrderItems), WorkOrderItemEntityCollection)
+            Dim wois As WorkOrderItemEntityCollection = WorkOrderItems
             For Each woi As WorkOrderItemEntity In wois
                 count += woi.TotalQuantity
             Next

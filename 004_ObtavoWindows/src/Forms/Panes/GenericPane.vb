@@ -783,7 +783,8 @@ Namespace Forms.Panes
                 Dim result As Boolean = True
 
                 ' Each step runs only when the one before returned True. The broadcaster,
-                ' ClosePaneInternal and PostClosePaneInternal can each veto the close.
+                ' ClosePaneInternal and PostClosePaneInternal can each veto the close; the last
+                ' step closes the pane as Close all Windows does, asking first when it is modified.
                 If result Then
                     result = Broadcaster.Request(Me, Nothing, Nothing, TaskBroadcaster.TaskState.Closing, args)
                 End If
@@ -792,6 +793,9 @@ Namespace Forms.Panes
                 End If
                 If result Then
                     result = PostClosePane(args)
+                End If
+                If result Then
+                    result = Broadcaster.Request(Me, Nothing, Nothing, TaskBroadcaster.TaskState.Close, args)
                 End If
 
                 Return result
