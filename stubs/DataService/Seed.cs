@@ -1,8 +1,10 @@
 // What the data service stand-in holds on its first start: one business manager, one account (owner),
-// the user admin (password admin) linked to the account and to the Administrators role, the modules
-// the main window's navigator shows, and the lookup lists.
+// each with its identity and addresses, the user admin (password admin) linked to the account and to
+// the Administrators role, the modules the main window's navigator shows, the countries the runtime
+// knows, and the lookup lists.
 using System.Collections.Generic;
 using System.Data;
+using System.Globalization;
 using System.Linq;
 
 namespace Obtavo.DataService
@@ -39,8 +41,24 @@ namespace Obtavo.DataService
         static string Tree(string type, string collection) =>
             "<layout><node type=\"Obtavo.BusinessLogic." + type + "\"><property>" + collection + "</property></node></layout>";
 
+        // An actor's identity as the program saves one (InventoryOwnerPane): mailing, shipping and billing
+        // addresses, the last two the same as mailing; it is the actor's real and default identity.
+        static void Identity(int actor, int country)
+        {
+            var addresses = Enumerable.Range(0, 3).Select(i => Add("AddressEntity", "CountryId", country)).ToArray();
+            string name = Call.Text(Db.Find(actor)["Name"]);
+            int identity = Add("IdentityEntity", "Name", name, "BusinessName", name, "HolderId", actor, "HolderTypeId", Db.Find(actor)["EntityTypeId"],
+                "MailingAddressId", addresses[0], "ShippingAddressId", addresses[1], "BillingAddressId", addresses[2], "ShippingSameAsMailing", true, "BillingSameAsMailing", true);
+            Db.Set(Db.Find(actor), "RealIdentityId", identity);
+            Db.Set(Db.Find(actor), "DefaultIdentityId", identity);
+        }
+
         public static void Fill()
         {
+            // Name is the region name CountryEntity.CurrentCountry looks for; the combos show Description.
+            foreach (var region in CultureInfo.GetCultures(CultureTypes.SpecificCultures).Select(c => new RegionInfo(c.Name)).GroupBy(r => r.Name).Select(g => g.First()).OrderBy(r => r.EnglishName))
+                Add("CountryEntity", "Name", region.Name, "Description", region.EnglishName, "Alpha2Code", region.TwoLetterISORegionName, "Alpha3Code", region.ThreeLetterISORegionName);
+            int home = (int)Db.All("CountryEntity").First(c => Db.Same(c["Name"], "US"))["EntityId"];
             int manager = Add("ManagerEntity", "Name", "Main Business", "ManagerName", "Main Business");
             int owner = Add("OwnerEntity", "Name", "Main Account", "ManagerId", manager);
             int user = Add("UserEntity", "Name", "admin", "Password", "admin", "FirstName", "System", "LastName", "Administrator", "IsSystemUser", true);
@@ -49,6 +67,8 @@ namespace Obtavo.DataService
             Link(user, owner);
             Link(user, admins);
             Link(manager, owner);
+            Identity(manager, home);
+            Identity(owner, home);
             int sequence = 0;
             foreach (var line in Modules.Select(m => m.Split('|')))
             {
@@ -59,8 +79,6 @@ namespace Obtavo.DataService
             }
             foreach (var type in new[] { "Warehouse|1|0", "Store|2|0", "Aisle|3|1", "Shelf|3|2", "Bin|3|3" }.Select(t => t.Split('|')))
                 Add("LocationTypeEntity", "Name", type[0], "ZoningTypeId", int.Parse(type[1]), "HierarchyLevel", type[2]);
-            foreach (var country in new[] { "United States|US|USA|840", "Canada|CA|CAN|124", "Mexico|MX|MEX|484", "United Kingdom|GB|GBR|826", "Germany|DE|DEU|276", "France|FR|FRA|250" }.Select(t => t.Split('|')))
-                Add("CountryEntity", "Name", country[0], "Alpha2Code", country[1], "Alpha3Code", country[2], "NumericCode", country[3]);
             foreach (var culture in new[] { "en-US", "fr-FR", "es-ES", "de-DE" })
                 Add("CultureEntity", "Name", culture);
             Add("CurrencyEntity", "Name", "US Dollar", "Symbol", "$", "IsBaseCurrency", 1, "IsDefaultCurrency", true, "BaseRate", 1m);
