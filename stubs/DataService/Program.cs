@@ -1,8 +1,9 @@
 // Stand-in for the Obtavo data services that do not ship with the client: DataAccessService (every stp_
-// call of the WebService provider), DataFileService (item pictures) and LicenseService (it refuses
-// every request), SOAP 1.1 document/literal on HttpListener, one address for all. It keeps its own data
-// (Store.xml and Files/ in the data folder, seeded on the first start) and answers each stored
-// procedure by the rule its name follows (Procedures.cs).
+// call of the WebService provider), DataFileService (item pictures), LicenseService (it refuses
+// every request), VersionService (update checks) and FeedbackService (bug reports), SOAP 1.1
+// document/literal on HttpListener, one address for all. It keeps its own data (Store.xml, Files/,
+// Versions/ and Reports/ in the data folder, the store seeded on the first start) and answers each
+// stored procedure by the rule its name follows (Procedures.cs).
 using System;
 using System.Data;
 using System.IO;
@@ -81,6 +82,30 @@ namespace Obtavo.DataService
                 Directory.CreateDirectory(Path.GetDirectoryName(file));
                 File.WriteAllBytes(file, Convert.FromBase64String(op.GetElementsByTagName("serializableDataFile")[0].FirstChild.InnerText));
                 return true;
+            }
+            // VersionService and FeedbackService: payloads and answers encrypted as the client's managers do.
+            var crypt = new Obtavo.Common.SimpleEncryptionManager();
+            if (op.LocalName == "CheckForUpdate") // the newest version in Versions/ (a VersionInfo element a file) above the client's
+            {
+                var request = new XmlDocument();
+                request.LoadXml((string)crypt.Decrypt(arg("versionInfo")));
+                var current = Version.Parse(((XmlElement)request.SelectSingleNode("//NodeInfo")).GetAttribute("AppVersion"));
+                string versions = Path.Combine(Db.Folder, "Versions");
+                var newest = (Directory.Exists(versions) ? Directory.GetFiles(versions, "*.xml") : new string[0]).Select(file =>
+                {
+                    var stored = new XmlDocument();
+                    stored.Load(file);
+                    return stored.DocumentElement;
+                }).Where(v => Version.Parse(v.GetAttribute("AppVersion")) > current).OrderBy(v => Version.Parse(v.GetAttribute("AppVersion"))).LastOrDefault();
+                return crypt.Encrypt("<VersionResponse>" + newest?.OuterXml + "</VersionResponse>");
+            }
+            if (op.LocalName == "SubmitBugReport") // kept in Reports/ with the request's sender
+            {
+                string reports = Path.Combine(Db.Folder, "Reports");
+                Directory.CreateDirectory(reports);
+                File.WriteAllText(Path.Combine(reports, DateTime.Now.ToString("yyyyMMdd-HHmmss-fff") + ".xml"),
+                    "<BugReport>" + crypt.Decrypt(arg("requestInfo")) + crypt.Decrypt(arg("bugReport")) + "</BugReport>");
+                return crypt.Encrypt("<FeedbackResponse><FeedbackStatus SubmitSuccess=\"true\" /></FeedbackResponse>");
             }
             var command = (IDbCommand)new BinaryFormatter().Deserialize(new MemoryStream(Convert.FromBase64String(arg("serCommand"))));
             var call = new Call(command);
