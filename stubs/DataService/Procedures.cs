@@ -33,6 +33,24 @@ namespace Obtavo.DataService
             // The top modules of the user's roles in one scope (Modules_GetModules gives the ones under them).
             ["Users_GetModules"] = c => Db.Linked("UserEntity_RoleEntity", Db.Int(c["UserId"])).SelectMany(role => Db.Linked("RoleEntity_ModuleEntity", role)).Distinct()
                 .Select(Db.Find).Where(m => m != null && Db.Same(Db.Get(m, "ScopeId"), c["ScopeId"]) && Db.Get(m, "ParentModuleId") == null).ToList(),
+            ["Modules_GetFatherModulesByScope"] = c => Db.All("ModuleEntity").Where(m => Db.Same(Db.Get(m, "ScopeId"), c["ScopeID"]) && Db.Get(m, "ParentModuleId") == null).ToList(),
+            // An owner's categories of one supported type; Levels n keeps those at most n steps below a root.
+            ["Owners_GetCategories"] = c => Db.All("CategoryEntity").Where(r => Db.Same(Db.Get(r, "OwnerId"), c["OwnerId"]) && Db.Same(Db.Get(r, "SupportedEntityTypeId"), c["SupportedEntityTypeId"])
+                && (c["Levels"] == null || Depth(r) <= Db.Int(c["Levels"]))).ToList(),
+            // A category's children: their ParentCategoryId and FullPath (the parent's path and their name).
+            ["Categories_SetCategories"] = c =>
+            {
+                var parent = Db.Find(Db.Int(c["EntityId"]));
+                var added = Ids(c["AddIds"]).Select(Db.Find).Where(r => r != null && parent != null).ToList();
+                var removed = Ids(c["DeleteIds"]).Select(Db.Find).Where(r => r != null && Db.Same(Db.Get(r, "ParentCategoryId"), c["EntityId"])).ToList();
+                foreach (var child in added)
+                {
+                    Db.Set(child, "ParentCategoryId", parent["EntityId"]);
+                    Db.Set(child, "FullPath", (Db.Get(parent, "FullPath") ?? parent["Name"]) + "\\" + child["Name"]);
+                }
+                removed.ForEach(child => Db.Set(child, "ParentCategoryId", null));
+                return new Written(added.Count + removed.Count);
+            },
             ["EntitiesTypes_GetRoles"] = c => Column("RoleName", Db.All("RoleEntity").Select(r => r["Name"])),
             ["Strings_GetCultures"] = c => Column("CultureId", Db.All("CultureEntity").Select(r => r["Name"])),
             ["Strings_AddCulture"] = c => new Written(1, Db.Add("CultureEntity", new[] { new KeyValuePair<string, object>("Name", c["CultureId"]) })),
@@ -74,6 +92,8 @@ namespace Obtavo.DataService
         // A call of no entity form keeps its rows in a table of its own when its head names an entity type.
         static string Own(Call c, string type) => type == null ? c.Head : c.Name;
 
+        static int Depth(DataRow category) => Db.Find(Db.Int(Db.Get(category, "ParentCategoryId"))) is DataRow parent ? Depth(parent) + 1 : 0;
+
         static DataRow User(object name) => Db.All("UserEntity").FirstOrDefault(u => Db.Same(u["Name"], name));
 
         static object UserWithRoles(Call c, DataRow user)
@@ -97,7 +117,12 @@ namespace Obtavo.DataService
         {
             int id = Db.Int(c["EntityId"]);
             var info = id > 0 ? Db.Find(id) : null;
-            if (info == null) return new Written(1, Db.Add(type, c.Params.Where(p => p.Key != "EntityId")));
+            if (info == null)
+            {
+                int added = Db.Add(type, c.Params.Where(p => p.Key != "EntityId"));
+                Seed.Added(added);
+                return new Written(1, added);
+            }
             foreach (var p in c.Params) Db.Set(info, Db.Column(type, p.Key) ?? p.Key, p.Value);
             return new Written(1, id);
         }

@@ -1,5 +1,6 @@
 // What the data service stand-in holds on its first start: one business manager, one account (owner),
-// each with its identity and addresses, the user admin (password admin) linked to the account and to
+// each with its identity and addresses, the account's root categories, the counters that number new
+// entities, the user admin (password admin) linked to the account and to
 // the Administrators role, the modules the main window's navigator shows, the countries the runtime
 // knows, and the lookup lists.
 using System.Collections.Generic;
@@ -24,6 +25,13 @@ namespace Obtavo.DataService
             "2|Reports|InventoryReportOptionPane|Inventory Report:InventoryReportOptionPane,Item Activity:InventoryItemActivityPane,Monthly Volume:InventoryReportMonthlyVolumePane,Log History:LogHistoryReportPane,Log Forecast:LogForecastReportPane",
             "2|Point of Sale (POS)|PosTransactionPane|",
             "3|Administration|UserManagementPane|User Management:UserManagementPane,Mail Settings:MailAdminPane,Counter Management:CounterManagePane,Currency Management:CurrencyViewPane",
+        };
+
+        // Counter types: scope (1 General, 2 Account, 3 Administration) | name | the entities it numbers (type[:WorkOrderTypeId])
+        static readonly string[] CounterTypes =
+        {
+            "1|Account|OwnerEntity", "2|Work Order In|WorkOrderEntity:1", "2|Work Order Out|WorkOrderEntity:2", "2|Transfer Order|WorkOrderEntity:3",
+            "2|Repackage Order|WorkOrderEntity:4", "2|Item|ItemEntity", "2|Contact|ContactEntity", "2|Price List|PriceListEntity", "3|Currency|CurrencyEntity",
         };
 
         static int Add(string type, params object[] pairs) =>
@@ -53,6 +61,46 @@ namespace Obtavo.DataService
             Db.Set(Db.Find(actor), "DefaultIdentityId", identity);
         }
 
+        // The counters of one scope for one holder (none for Administration), each starting at 1.
+        static void Counters(int scope, object holder)
+        {
+            foreach (var type in Db.All("CounterTypeEntity").Where(t => Db.Int(Db.Get(t, "ScopeId")) == scope))
+                Add("CounterEntity", "Name", type["Name"], "CounterTypeId", type["EntityId"], "CounterTypeName", type["Name"], "HolderId", holder,
+                    "InitialNumber", "1", "NextNumber", "1", "MaxNumber", "0", "IsInUse", "0", "ShowLeadingZeroes", false);
+        }
+
+        /// <summary>
+        /// What a new entity gets from the database: a new account its categories and counters, an entity of a
+        /// counted type its counter and the counter's next number (its holder's: the account's, else the manager's).
+        /// </summary>
+        public static void Added(int id)
+        {
+            var info = Db.Find(id);
+            string type = Db.TypeName(info["EntityTypeId"]);
+            if (type == "OwnerEntity") Account(id);
+            var line = CounterTypes.Select(t => t.Split('|')).FirstOrDefault(t => t[2] == type || t[2] == type + ":" + Call.Text(Db.Get(info, "WorkOrderTypeId")));
+            if (line == null) return;
+            var counters = Db.All("CounterEntity").Where(r => Db.Same(Db.Get(r, "CounterTypeName"), line[1])).ToList();
+            var counter = counters.FirstOrDefault(r => Db.Same(Db.Get(r, "HolderId"), Db.Get(info, line[0] == "2" ? "OwnerId" : "ManagerId"))) ?? (line[0] == "2" ? null : counters.FirstOrDefault());
+            if (counter == null) return;
+            int number = Db.Int(Db.Get(counter, "NextNumber"));
+            Db.Set(info, "CounterId", counter["EntityId"]);
+            Db.Set(info, "Number", number);
+            Db.Set(counter, "NextNumber", number + 1);
+            Db.Set(counter, "MaxNumber", number);
+            Db.Set(counter, "IsInUse", "1");
+        }
+
+        // What an account holds from its start: the root categories of its items and contacts (All, Uncategorized)
+        // and its counters.
+        static void Account(int owner)
+        {
+            Counters(2, owner);
+            foreach (var category in new[] { "ItemEntity|1|All Items", "ItemEntity|2|Unclassified", "ContactEntity|1|All Contacts", "ContactEntity|2|General" }.Select(t => t.Split('|')))
+                Add("CategoryEntity", "Name", category[2], "Description", category[2], "FullPath", category[2], "OwnerId", owner,
+                    "SupportedEntityTypeId", Db.TypeId(category[0]), "CategoryTypeId", int.Parse(category[1]));
+        }
+
         public static void Fill()
         {
             // Name is the region name CountryEntity.CurrentCountry looks for; the combos show Description.
@@ -60,7 +108,12 @@ namespace Obtavo.DataService
                 Add("CountryEntity", "Name", region.Name, "Description", region.EnglishName, "Alpha2Code", region.TwoLetterISORegionName, "Alpha3Code", region.ThreeLetterISORegionName);
             int home = (int)Db.All("CountryEntity").First(c => Db.Same(c["Name"], "US"))["EntityId"];
             int manager = Add("ManagerEntity", "Name", "Main Business", "ManagerName", "Main Business");
+            foreach (var type in CounterTypes.Select(t => t.Split('|')))
+                Add("CounterTypeEntity", "Name", type[1], "Description", type[1], "ScopeId", int.Parse(type[0]));
+            Counters(1, manager);
+            Counters(3, null);
             int owner = Add("OwnerEntity", "Name", "Main Account", "ManagerId", manager);
+            Added(owner);
             int user = Add("UserEntity", "Name", "admin", "Password", "admin", "FirstName", "System", "LastName", "Administrator", "IsSystemUser", true);
             int admins = Add("RoleEntity", "Name", "Administrators", "IsSystemRole", true);
             Add("RoleEntity", "Name", "Users", "IsDefaultRole", "True", "IsSystemRole", false);
@@ -81,7 +134,7 @@ namespace Obtavo.DataService
                 Add("LocationTypeEntity", "Name", type[0], "ZoningTypeId", int.Parse(type[1]), "HierarchyLevel", type[2]);
             foreach (var culture in new[] { "en-US", "fr-FR", "es-ES", "de-DE" })
                 Add("CultureEntity", "Name", culture);
-            Add("CurrencyEntity", "Name", "US Dollar", "Symbol", "$", "IsBaseCurrency", 1, "IsDefaultCurrency", true, "BaseRate", 1m);
+            Added(Add("CurrencyEntity", "Name", "US Dollar", "Symbol", "$", "IsBaseCurrency", 1, "IsDefaultCurrency", true, "BaseRate", 1m));
             foreach (var unit in new[] { "Inch", "Foot", "Centimeter", "Meter" })
                 Add("LengthUnitEntity", "Name", unit, "OwnerId", owner);
             foreach (var unit in new[] { "Pound", "Ounce", "Kilogram", "Gram" })
