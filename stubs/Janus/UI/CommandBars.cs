@@ -135,14 +135,17 @@ namespace Janus.Windows.UI.CommandBars
             else if (Bar != null) Bar.Rebuild();
         }
 
-        internal void PerformClick()
+        /// <summary>Raises Click, then CommandClick of the bar the command was shown on (a drop-down entry's too) and of the manager.</summary>
+        internal void PerformClick(UICommandBar shownOn = null)
         {
             CommandEventArgs e = new CommandEventArgs(Master);
             UICommand master = Master;
             master.Click?.Invoke(master, e);
             if (master != this) Click?.Invoke(this, e);
-            if (Bar != null) Bar.RaiseCommandClick(e);
-            else { UICommand top = this; while (top.Owner != null) top = top.Owner; if (top.Bar != null) top.Bar.RaiseCommandClick(e); }
+            UICommand top = this;
+            while (top.Owner != null) top = top.Owner;
+            UICommandBar bar = shownOn ?? Bar ?? top.Bar;
+            if (bar != null) bar.RaiseCommandClick(e);
             UICommandManager m = FindManager();
             if (m != null) m.RaiseCommandClick(e);
         }
@@ -253,7 +256,7 @@ namespace Janus.Windows.UI.CommandBars
             if (initializing) return;
             SuspendLayout();
             Items.Clear();
-            foreach (UICommand c in Commands) Items.Add(CreateItem(c, commandBarType == CommandBarType.Menu));
+            foreach (UICommand c in Commands) Items.Add(CreateItem(c, commandBarType == CommandBarType.Menu, this));
             ResumeLayout();
         }
 
@@ -291,7 +294,7 @@ namespace Janus.Windows.UI.CommandBars
             if (dd != null) foreach (ToolStripItem child in dd.DropDownItems) RefreshItem(child);
         }
 
-        private static ToolStripItem CreateItem(UICommand c, bool menu)
+        private static ToolStripItem CreateItem(UICommand c, bool menu, UICommandBar bar)
         {
             ToolStripItem item;
             UICommandCollection children = c.ShownCommands;
@@ -314,7 +317,7 @@ namespace Janus.Windows.UI.CommandBars
                         // A minimum width: Mono's tool strips give a text box none otherwise.
                         tb.TextBox.MinimumSize = new Size(c.ControlWidth > 0 ? c.ControlWidth : 100, 0);
                         tb.TextChanged += (s, e) => { if (!Equals(Convert.ToString(c.ControlValue), tb.Text)) c.RaiseControlValueChanged(tb.Text); };
-                        tb.KeyDown += (s, e) => { if (e.KeyCode == Keys.Enter) c.PerformClick(); };
+                        tb.KeyDown += (s, e) => { if (e.KeyCode == Keys.Enter) c.PerformClick(bar); };
                         item = tb;
                         break;
                     }
@@ -330,20 +333,22 @@ namespace Janus.Windows.UI.CommandBars
                     if (menu)
                     {
                         ToolStripMenuItem mi = new ToolStripMenuItem();
-                        foreach (UICommand child in children) mi.DropDownItems.Add(CreateItem(child, true));
-                        if (children.Count == 0) mi.Click += (s, e) => c.PerformClick();
+                        foreach (UICommand child in children) mi.DropDownItems.Add(CreateItem(child, true, bar));
+                        if (children.Count == 0) mi.Click += (s, e) => c.PerformClick(bar);
                         item = mi;
                     }
                     else if (children.Count > 0)
                     {
-                        ToolStripDropDownButton db = new ToolStripDropDownButton();
-                        foreach (UICommand child in children) db.DropDownItems.Add(CreateItem(child, true));
+                        // The button raises the command (the panes expand it or run it, as Post does); its arrow opens the entries.
+                        ToolStripSplitButton db = new ToolStripSplitButton();
+                        foreach (UICommand child in children) db.DropDownItems.Add(CreateItem(child, true, bar));
+                        db.ButtonClick += (s, e) => c.PerformClick(bar);
                         item = db;
                     }
                     else
                     {
                         ToolStripButton b = new ToolStripButton();
-                        b.Click += (s, e) => c.PerformClick();
+                        b.Click += (s, e) => c.PerformClick(bar);
                         item = b;
                     }
                     break;
