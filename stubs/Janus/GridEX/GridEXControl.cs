@@ -142,10 +142,12 @@ namespace Janus.Windows.GridEX
             return best;
         }
 
+        /// <summary>Shows the list's changes; those made on a worker thread are shown by the grid's own thread.</summary>
         private void List_ListChanged(object sender, ListChangedEventArgs e)
         {
+            if (InvokeRequired) { BeginInvoke(new ListChangedEventHandler(List_ListChanged), sender, e); return; }
             if (!filling && e.ListChangedType != ListChangedType.ItemChanged) Refetch();
-            else if (e.ListChangedType == ListChangedType.ItemChanged && e.NewIndex >= 0) RefreshItem(list[e.NewIndex]);
+            else if (e.ListChangedType == ListChangedType.ItemChanged && e.NewIndex >= 0 && e.NewIndex < list.Count) RefreshItem(list[e.NewIndex]);
         }
 
         /// <summary>Rebuilds the root table's columns from the bound list's members.</summary>
@@ -201,32 +203,42 @@ namespace Janus.Windows.GridEX
             return properties.Find(column.DataMember, true);
         }
 
+        /// <summary>
+        /// A cell's value: one the code wrote that its member could not take (below), else the member's.
+        /// A member whose getter throws shows an empty cell; the other cells and rows still show.
+        /// </summary>
         internal object ReadValue(object item, GridEXColumn column)
         {
             if (item == null || column == null) return null;
-            PropertyDescriptor pd = Property(column);
-            if (pd != null) return pd.GetValue(item);
             Dictionary<GridEXColumn, object> values;
             object v;
-            return unbound.TryGetValue(item, out values) && values.TryGetValue(column, out v) ? v : null;
+            if (unbound.TryGetValue(item, out values) && values.TryGetValue(column, out v)) return v;
+            PropertyDescriptor pd = Property(column);
+            try { return pd == null ? null : pd.GetValue(item); } catch (Exception) { return null; }
         }
 
+        /// <summary>
+        /// Writes a cell: into its member when the member takes the value, else (an unbound column, a read-only
+        /// member, or display text written over a typed member) the cell keeps it for itself.
+        /// </summary>
         internal void WriteValue(GridEXRow row, GridEXColumn column, object value)
         {
             PropertyDescriptor pd = Property(column);
-            if (pd != null && !pd.IsReadOnly)
+            bool fits = pd != null && !pd.IsReadOnly;
+            if (fits && value != null && value != DBNull.Value && !pd.PropertyType.IsInstanceOfType(value))
             {
-                if (value != null && value != DBNull.Value && !pd.PropertyType.IsInstanceOfType(value))
-                {
-                    Type t = Nullable.GetUnderlyingType(pd.PropertyType) ?? pd.PropertyType;
-                    try { value = t.IsEnum ? Enum.ToObject(t, value) : Convert.ChangeType(value, t); } catch (Exception) { }
-                }
+                Type t = Nullable.GetUnderlyingType(pd.PropertyType) ?? pd.PropertyType;
+                try { value = t.IsEnum ? Enum.ToObject(t, value) : Convert.ChangeType(value, t); } catch (Exception) { fits = false; }
+            }
+            Dictionary<GridEXColumn, object> values;
+            if (fits)
+            {
                 if (value == null && pd.PropertyType.IsValueType && Nullable.GetUnderlyingType(pd.PropertyType) == null && row.DataRow is System.Data.DataRowView) value = DBNull.Value;
                 pd.SetValue(row.DataRow, value);
+                if (unbound.TryGetValue(row.DataRow, out values)) values.Remove(column);
             }
             else
             {
-                Dictionary<GridEXColumn, object> values;
                 if (!unbound.TryGetValue(row.DataRow, out values)) unbound[row.DataRow] = values = new Dictionary<GridEXColumn, object>();
                 values[column] = value;
             }
