@@ -4,6 +4,7 @@ using System;
 using System.Collections;
 using System.Collections.Generic;
 using System.ComponentModel;
+using System.Drawing;
 using System.Windows.Forms;
 
 namespace Janus.Windows.UI.Tab
@@ -110,6 +111,64 @@ namespace Janus.Windows.UI.Tab
         private bool tabVisible = true;
 
         public UITabPage() { }
+
+        /// <summary>
+        /// Controls anchored to the right or bottom keep the distances to those edges that they had when code
+        /// (the designer) last placed them. The strip gives a page its own size as soon as it takes it, often
+        /// while the designer still holds the page's layout, and Mono then measures the distances to the
+        /// edges of that passing size.
+        /// </summary>
+        private readonly Dictionary<Control, Size> margins = new Dictionary<Control, Size>();
+        private bool placing;
+
+        protected override void OnControlAdded(ControlEventArgs e)
+        {
+            base.OnControlAdded(e);
+            e.Control.Move += Remember;
+            e.Control.Resize += Remember;
+            Remember(e.Control, e);
+        }
+
+        protected override void OnControlRemoved(ControlEventArgs e)
+        {
+            base.OnControlRemoved(e);
+            e.Control.Move -= Remember;
+            e.Control.Resize -= Remember;
+            margins.Remove(e.Control);
+        }
+
+        private void Remember(object sender, EventArgs e)
+        {
+            Control c = (Control)sender;
+            if (!placing) margins[c] = new Size(ClientSize.Width - c.Right, ClientSize.Height - c.Bottom);
+        }
+
+        protected override void OnLayout(LayoutEventArgs e)
+        {
+            placing = true;
+            try
+            {
+                base.OnLayout(e);
+                foreach (Control c in Controls)
+                {
+                    Size m;
+                    if (c.Dock != DockStyle.None || !margins.TryGetValue(c, out m)) continue;
+                    Rectangle b = c.Bounds;
+                    if ((c.Anchor & AnchorStyles.Right) != 0)
+                    {
+                        if ((c.Anchor & AnchorStyles.Left) != 0) b.Width = Math.Max(0, ClientSize.Width - m.Width - b.X);
+                        else b.X = ClientSize.Width - m.Width - b.Width;
+                    }
+                    if ((c.Anchor & AnchorStyles.Bottom) != 0)
+                    {
+                        if ((c.Anchor & AnchorStyles.Top) != 0) b.Height = Math.Max(0, ClientSize.Height - m.Height - b.Y);
+                        else b.Y = ClientSize.Height - m.Height - b.Height;
+                    }
+                    c.Bounds = b;
+                }
+            }
+            finally { placing = false; }
+        }
 
         internal UITab Owner { get; set; }
         public string Key { get; set; }
