@@ -372,15 +372,14 @@ namespace Janus.Windows.GridEX
         public GridEXTable RootTable { get; private set; }
         public GridEXTableCollection Tables { get; private set; }
 
-        /// <summary>Shows changed columns or conditions without re-reading the list.</summary>
+        /// <summary>Shows changed columns or conditions without re-reading the list; the current row stays, so no selection change is raised.</summary>
         internal void OnStructureChanged()
         {
             if (filling) return;
             GridEXRow current = GetRow();
             filling = true;
-            try { BuildView(); }
+            try { BuildView(); if (current != null) MoveToPosition(current.Position); }
             finally { filling = false; }
-            if (current != null) MoveToPosition(current.Position);
         }
 
         internal void OnSortKeysChanged()
