@@ -245,7 +245,7 @@ namespace Janus.Windows.GridEX
             if (!filling) RefreshRow(row);
         }
 
-        /// <summary>Re-reads the bound list, applying the filter and sort keys, and raises LoadingRow for each row.</summary>
+        /// <summary>Re-reads the bound list, applying the filter and sort keys; raises RowCountChanged once the rows are counted, then LoadingRow for each row.</summary>
         public void Refetch()
         {
             GridEXRow current = GetRow();
@@ -282,6 +282,7 @@ namespace Janus.Windows.GridEX
                 }
                 for (int i = 0; i < items.Count; i++) rows.Add(new GridEXRow(this, items[i], i));
                 BuildView();
+                if (rows.Count != lastRowCount) { lastRowCount = rows.Count; RowCountChanged?.Invoke(this, EventArgs.Empty); }
                 int columns = RootTable.Columns.Count;
                 foreach (GridEXRow r in rows)
                 {
@@ -294,7 +295,6 @@ namespace Janus.Windows.GridEX
                 MoveToPosition(again >= 0 ? again : (rows.Count > 0 ? 0 : -1));
             }
             finally { filling = false; }
-            if (rows.Count != lastRowCount) { lastRowCount = rows.Count; RowCountChanged?.Invoke(this, EventArgs.Empty); }
         }
 
         private void BuildView()
