@@ -7,25 +7,23 @@ Public Class LoginTests
 
     <Fact>
     Public Sub LogInRefusesAWrongPasswordThenLoadsTheUsersAccountAndModulesAndSavesGetNewIds()
-        Using service As New StandIn()
-            StandIn.RunAsProgram(
-                Sub()
-                    Dim login As LoginManager = LoginManager.CurrentLogin
-                    Assert.False(login.LogIn("admin", "wrong", False))
-                    Assert.True(login.LogIn("admin", "admin", False))
-                    Dim user As UserEntity = UserEntity.CurrentUser
-                    Assert.Equal("admin", user.Name)
-                    Assert.Equal("Main Account", user.Owners(0).Name)
-                    Assert.True(user.OwnerModules.Contains("Order Management"))
-                    Assert.True(user.AdminModules.Count > 0)
+        StandIn.RunAsProgram(
+            Sub()
+                Dim login As LoginManager = LoginManager.CurrentLogin
+                Assert.False(login.LogIn("admin", "wrong", False))
+                Assert.True(login.LogIn("admin", "admin", False))
+                Dim user As UserEntity = UserEntity.CurrentUser
+                Assert.Equal("admin", user.Name)
+                Assert.Equal("Main Account", user.Owners(0).Name)
+                Assert.True(user.OwnerModules.Contains("Order Management"))
+                Assert.True(user.AdminModules.Count > 0)
 
-                    ' A new entity's save comes back with the id the service gave it.
-                    Dim unit As New LengthUnitEntity(user.Owners(0))
-                    unit.Name = "Yard"
-                    Assert.True(unit.Update())
-                    Assert.True(unit.Id > 0)
-                End Sub)
-        End Using
+                ' A new entity's save comes back with the id the service gave it.
+                Dim unit As New LengthUnitEntity(user.Owners(0))
+                unit.Name = "Yard"
+                Assert.True(unit.Update())
+                Assert.True(unit.Id > 0)
+            End Sub)
     End Sub
 
 End Class

@@ -1,49 +1,34 @@
 Imports System.Diagnostics
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
 Imports Microsoft.Win32
 Imports Xunit
 
-' Test helper: the data service stand-in on its own data folder (a free port unless one is given), with the
-' client's settings under the registry key that Tests/App.config names as RegPath, as LoginTests does.
+' Test helper: one data service stand-in for the whole run, shared by the collection "Data service stand-in" as one
+' program shares one database (the client's cache lives as long as the process), on the port Tests/App.config names
+' for the version and feedback services, with the client's settings under the registry key that Tests/App.config
+' names as RegPath. Tests count only what they add.
 Public Class StandIn
     Implements IDisposable
 
+    Public Const Port As Integer = 31419
     Public ReadOnly Data As String = Path.Combine(Path.GetTempPath(), "obtavo-test-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly Service As Process
     Private ReadOnly Key As String = CStr(Obtavo.Common.Basic.AppConfig.GetValue(Nothing, "RegPath"))
 
     Public Sub New()
-        Me.New(0)
-    End Sub
-
-    Public Sub New(ByVal port As Integer)
         Dim root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", ".."))
-        If port = 0 Then
-            Dim free As New TcpListener(IPAddress.Loopback, 0)
-            free.Start()
-            port = CType(free.LocalEndpoint, IPEndPoint).Port
-            free.Stop()
-        End If
         Service = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" http://localhost:{2}/",
-            Path.Combine(root, "stubs", "DataService", "bin", "Release", "Obtavo.DataService.exe"), Data, port)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Path.Combine(root, "stubs", "DataService", "bin", "Release", "Obtavo.DataService.exe"), Data, Port)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Using settings As RegistryKey = Registry.LocalMachine.CreateSubKey(Key)
-            For Each value As String() In {({"DBProvider", "WebService"}), ({"DBMachineName", "localhost"}), ({"DBPort", CStr(port)}), ({"FilePath", Data & "/"}),
+            For Each value As String() In {({"DBProvider", "WebService"}), ({"DBMachineName", "localhost"}), ({"DBPort", CStr(Port)}), ({"FilePath", Data & "/"}),
                     ({"SchemasPath", Path.Combine(root, "004_ObtavoWindows", "Schemas") & "/"}), ({"EntitySchemasPath", Path.Combine(root, "004_ObtavoWindows", "Schemas") & "/"})}
                 settings.SetValue(value(0), value(1))
             Next
             settings.SetValue("AccessMode", 0)
         End Using
-        For i As Integer = 1 To 100
-            Try
-                Using client As New TcpClient("localhost", port)
-                End Using
-                Exit For
-            Catch ex As SocketException
-                Threading.Thread.Sleep(100)
-            End Try
-        Next
+        ' The service says where it listens once it does (a port in use ends it); its log is then read and dropped.
+        If Service.StandardOutput.ReadLine() Is Nothing Then Throw New InvalidOperationException("The data service stand-in did not start on port " & Port)
+        Service.StandardOutput.BaseStream.CopyToAsync(Stream.Null)
     End Sub
 
     ' The program logs in and out on its one thread: its user goes from one run to the next.
@@ -77,7 +62,8 @@ Public Class StandIn
 
 End Class
 
-' The stand-in's tests share the registry key, the port and the program's singletons: they run one at a time.
+' The stand-in's tests share it, the registry key and the program's singletons: they run one at a time.
 <CollectionDefinition("Data service stand-in", DisableParallelization:=True)>
 Public Class StandInCollection
+    Implements ICollectionFixture(Of StandIn)
 End Class

@@ -8,32 +8,32 @@ Imports Xunit
 <Collection("Data service stand-in")>
 Public Class UpdateTests
 
-    Private Const Port As Integer = 31419
+    Private ReadOnly service As StandIn
+
+    Public Sub New(ByVal service As StandIn)
+        Me.service = service
+    End Sub
 
     <Fact>
     Public Sub CheckForUpdateFindsOnlyAStoredNewerVersion()
-        Using service As New StandIn(Port)
-            Dim manager As UpdateManager = UpdateManager.CurrentUpdateManager
-            Assert.False(manager.CheckForUpdate())
+        Dim manager As UpdateManager = UpdateManager.CurrentUpdateManager
+        Assert.False(manager.CheckForUpdate())
 
-            Dim current As New Version(Application.ProductVersion)
-            Dim newer As String = New Version(current.Major + 1, 0, 0, 0).ToString()
-            Directory.CreateDirectory(Path.Combine(service.Data, "Versions"))
-            File.WriteAllText(Path.Combine(service.Data, "Versions", newer & ".xml"), String.Format(
-                "<VersionInfo AppName=""WMSmart"" AppVersion=""{0}"" VersionType=""Release"" AccessMode=""Standalone"" DownloadUrl=""file:///tmp/Setup.exe"" />", newer))
-            Assert.True(manager.CheckForUpdate())
-            Assert.Equal(newer, manager.AvailableVersion)
-            Assert.Equal("file:///tmp/Setup.exe", UpdateManager.DownloadUrl)
-        End Using
+        Dim current As New Version(Application.ProductVersion)
+        Dim newer As String = New Version(current.Major + 1, 0, 0, 0).ToString()
+        Directory.CreateDirectory(Path.Combine(service.Data, "Versions"))
+        File.WriteAllText(Path.Combine(service.Data, "Versions", newer & ".xml"), String.Format(
+            "<VersionInfo AppName=""WMSmart"" AppVersion=""{0}"" VersionType=""Release"" AccessMode=""Standalone"" DownloadUrl=""file:///tmp/Setup.exe"" />", newer))
+        Assert.True(manager.CheckForUpdate())
+        Assert.Equal(newer, manager.AvailableVersion)
+        Assert.Equal("file:///tmp/Setup.exe", UpdateManager.DownloadUrl)
     End Sub
 
     <Fact>
     Public Sub SubmitBugReportIsKeptAndAnsweredAsSent()
-        Using service As New StandIn(Port)
-            Assert.True(New SupportManager().SubmitBugReport("Object reference not set to an instance of an object."))
-            Dim report As String = File.ReadAllText(Directory.GetFiles(Path.Combine(service.Data, "Reports")).Single())
-            Assert.Contains("Object reference not set to an instance of an object.", report)
-        End Using
+        Assert.True(New SupportManager().SubmitBugReport("Object reference not set to an instance of an object."))
+        Dim report As String = File.ReadAllText(Directory.GetFiles(Path.Combine(service.Data, "Reports")).Single())
+        Assert.Contains("Object reference not set to an instance of an object.", report)
     End Sub
 
 End Class

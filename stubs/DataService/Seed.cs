@@ -131,7 +131,7 @@ namespace Obtavo.DataService
                     Link(admins, Add("ModuleEntity", "Name", child[0], "ScopeId", int.Parse(line[0]), "StartPane", Panes + child[1], "Sequence", ++sequence, "IconIndex", 0, "EditMode", 0, "ParentModuleId", module));
             }
             foreach (var type in new[] { "Warehouse|1|0", "Store|2|0", "Aisle|3|1", "Shelf|3|2", "Bin|3|3" }.Select(t => t.Split('|')))
-                Add("LocationTypeEntity", "Name", type[0], "ZoningTypeId", int.Parse(type[1]), "HierarchyLevel", type[2]);
+                Add("LocationTypeEntity", "Name", type[0], "Description", type[0], "ZoningTypeId", int.Parse(type[1]), "HierarchyLevel", type[2]);
             foreach (var culture in new[] { "en-US", "fr-FR", "es-ES", "de-DE" })
                 Add("CultureEntity", "Name", culture);
             Added(Add("CurrencyEntity", "Name", "US Dollar", "Symbol", "$", "IsBaseCurrency", 1, "IsDefaultCurrency", true, "BaseRate", 1m));
