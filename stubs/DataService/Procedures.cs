@@ -51,6 +51,8 @@ namespace Obtavo.DataService
                 removed.ForEach(child => Db.Set(child, "ParentCategoryId", null));
                 return new Written(added.Count + removed.Count);
             },
+            // The currencies, or with IsDefault set the default ones.
+            ["PriceList_GetCurrencies"] = c => Db.All("CurrencyEntity").Where(r => Db.Int(c["IsDefault"]) == 0 || Db.Same(Db.Get(r, "IsDefaultCurrency"), true)).ToList(),
             ["EntitiesTypes_GetRoles"] = c => Column("RoleName", Db.All("RoleEntity").Select(r => r["Name"])),
             ["Strings_GetCultures"] = c => Column("CultureId", Db.All("CultureEntity").Select(r => r["Name"])),
             ["Strings_AddCulture"] = c => new Written(1, Db.Add("CultureEntity", new[] { new KeyValuePair<string, object>("Name", c["CultureId"]) })),
