@@ -60,24 +60,22 @@ Public Class SharedFaultsTests
     ''' </summary>
     <Fact>
     Public Sub ListGettersReadRowsWithoutItemsWarehouseOrAccount()
-        Using service As New StandIn()
-            StandIn.RunAsProgram(
-                Sub()
-                    Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
-                    Dim owner As OwnerEntity = UserEntity.CurrentUser.Owners(0)
-                    Assert.Equal(0, New WorkOrderEntity(owner).Quantity)
+        StandIn.RunAsProgram(
+            Sub()
+                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                Dim owner As OwnerEntity = UserEntity.CurrentUser.Owners(0)
+                Assert.Equal(0, New WorkOrderEntity(owner).Quantity)
 
-                    Dim count As New CycleCountingEntity
-                    Assert.Equal(String.Empty, count.LocationName)
-                    Assert.Equal(String.Empty, count.AccountName)
-                    count.Warehouse = New WarehouseEntity With {.Name = "North"}
-                    count.Account = owner
-                    Assert.Equal("North", count.LocationName)
-                    Assert.Equal("Main Account", count.AccountName)
+                Dim count As New CycleCountingEntity
+                Assert.Equal(String.Empty, count.LocationName)
+                Assert.Equal(String.Empty, count.AccountName)
+                count.Warehouse = New WarehouseEntity With {.Name = "North"}
+                count.Account = owner
+                Assert.Equal("North", count.LocationName)
+                Assert.Equal("Main Account", count.AccountName)
 
-                    Assert.Equal(String.Empty, New AssetEntity(ManagerEntity.CurrentManager).LocationName)
-                End Sub)
-        End Using
+                Assert.Equal(String.Empty, New AssetEntity(ManagerEntity.CurrentManager).LocationName)
+            End Sub)
     End Sub
 
 End Class
