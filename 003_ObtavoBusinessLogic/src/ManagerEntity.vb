@@ -30,6 +30,7 @@ Partial Public Class ManagerEntity
     Protected Friend Const PROPERTIES_COLLECTION_Stores As String = "ManagerEntity.Stores"
     Protected Friend Const PROPERTIES_COLLECTION_Assets As String = "ManagerEntity.Assets"
     Protected Friend Const PROPERTIES_COLLECTION_CycleCountings As String = "ManagerEntity.CycleCountings"
+    Protected Friend Const PROPERTIES_COLLECTION_Services As String = "ManagerEntity.Services"
     Protected Friend Const PROPERTIES_COLLECTION_Owners As String = "ManagerEntity.Owners"
     Protected Friend Const PROPERTIES_COLLECTION_StoresAndWarehouses As String = "ManagerEntity.StoresAndWarehouses"
     Protected Friend Const PROPERTIES_COLLECTION_StoresAndWarehousesLocations As String = "ManagerEntity.StoresAndWarehousesLocations"
@@ -369,6 +370,24 @@ Partial Public Class ManagerEntity
     End Property
 
     ''' <summary>
+    ''' Provides the list of services (ServicesViewPane) offered by a manager.
+    ''' </summary>
+    Public ReadOnly Property Services() As ServiceEntityCollection
+        Get
+            Dim colServices As GenericEntityCollection = GetCollection(GetCollectionName(PROPERTIES_COLLECTION_Services))
+            If IsEmpty(colServices) Then
+                Dim objCommand As GenericDBManager = Database
+                objCommand.CreateCommand("stp_WarehousesManager_GetServices")
+                objCommand.AddParameter("Id", Id)
+                Dim objData As CommonDataSet = objCommand.ExecuteDataSet()
+                colServices = New ServiceEntityCollection(Me, objData, Nothing, "stp_WarehousesManager_SetServices", "EntityId", "AddIds", "DeleteIds", objCommand.RetrieveGroupGuids(0))
+                SetCollection(GetCollectionName(PROPERTIES_COLLECTION_Services), colServices)
+            End If
+            Return CType(colServices, ServiceEntityCollection)
+        End Get
+    End Property
+
+    ''' <summary>
     ''' Provides the list of cycle countings managed by a manager.
     ''' </summary>
     Public ReadOnly Property CycleCountings() As CycleCountingEntityCollection
@@ -624,6 +643,7 @@ Partial Public Class ManagerEntity
         ' Cached collections and identities are dropped so each is loaded again for the new id.
         ClearCollection(PROPERTIES_COLLECTION_Assets, True)
         ClearCollection(PROPERTIES_COLLECTION_CycleCountings, True)
+        ClearCollection(PROPERTIES_COLLECTION_Services, True)
 
         ClearCollection(PROPERTIES_COLLECTION_Owners, True)
         ClearCollection(PROPERTIES_COLLECTION_StorageLocations, True)
@@ -674,12 +694,13 @@ Partial Public Class ManagerEntity
     ''' </summary>
 
     Protected Overrides Function PostUpdateInternal() As Boolean
-        ' Runs after the manager itself is updated. Only these five collections are saved, each
+        ' Runs after the manager itself is updated. Only these six collections are saved, each
         ' with the procedure it was built with.
         UpdateCollection(PROPERTIES_COLLECTION_Warehouses)
         UpdateCollection(PROPERTIES_COLLECTION_Identities)
         UpdateCollection(PROPERTIES_COLLECTION_Assets)
         UpdateCollection(PROPERTIES_COLLECTION_CycleCountings)
+        UpdateCollection(PROPERTIES_COLLECTION_Services)
         UpdateCollection(PROPERTIES_COLLECTION_Owners)
 
         Return True

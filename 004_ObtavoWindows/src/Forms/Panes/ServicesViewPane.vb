@@ -39,9 +39,9 @@ Public Class ServicesViewPane
         Me.IsAsyncMethod = False
         Me._DeliveryOptions.InitDeliveryOptions(String.Empty)
         Dim man As ManagerEntity = Nothing
-        ' With no arguments or a null first argument the current manager is used; otherwise the
+        ' With no arguments or an empty first argument the current manager is used; otherwise the
         ' first argument must convert to a manager id with CInt.
-        If loadArgs Is Nothing OrElse loadArgs.Length = 0 OrElse loadArgs(0) Is Nothing Then
+        If loadArgs Is Nothing OrElse loadArgs.Length = 0 OrElse IsEmpty(loadArgs(0)) Then
             man = ManagerEntity.CurrentManager
             _CurrManagerId = man.Id
         Else
@@ -55,6 +55,7 @@ Public Class ServicesViewPane
         man.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
 
         Me.Manager = man
+        Me.DataGridServices.DataSource = man.Services
 
     End Sub
     Protected Overrides Sub RetrieveDataInternal(ByVal args() As Object)
@@ -90,7 +91,9 @@ Public Class ServicesViewPane
 
         ' The manager is saved and the list refetched only if the dialog returns OK.
         If dr = DialogResult.OK Then
+            Me.Manager.Services.Add(service)
             Me.Manager.Update()
+            Me.DataGridServices.DataSource = Me.Manager.Services
             Me.Refetch()
         End If
     End Sub
