@@ -270,7 +270,7 @@ Public Class IdentityEntity
 			' first read. It is cleared only by InitializeEntityInternal.
 			If IsNull(regionText) Then
 				Dim state As StateEntity = MailingAddress.Region
-				regionText = state.Description
+				If Not IsNull(state) Then regionText = state.Description
 				_RegionDescription = regionText
 			End If
 			Return AsString(regionText)
