@@ -71,7 +71,7 @@ Public Class LocationEntity
     ''' querying stp_Locations_GetLocationsWithOutChild.
     ''' </summary>
     <IndexerName("LocationsWithOutChild")> _
-    Public ReadOnly Property Locations(ByVal childId As Integer) As LocationEntityCollection
+    Public ReadOnly Property LocationsWithOutChild(ByVal childId As Integer) As LocationEntityCollection
         Get
             Dim collectionName As String = GetCollectionName(PROPERTIES_COLLECTION_Locations)
             Dim temp As GenericEntityCollection = GetCollection(collectionName)

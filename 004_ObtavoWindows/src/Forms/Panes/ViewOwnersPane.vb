@@ -194,7 +194,7 @@ Public Class ViewOwnersPane
 
             Case "CommandEditOwner"
                 ' A row without a DataRow shows an error and opens nothing.
-                If Not ViewOwnersDataGrid.GetRow().DataRow Is Nothing Then
+                If Not ViewOwnersDataGrid.GetRow() Is Nothing AndAlso Not ViewOwnersDataGrid.GetRow().DataRow Is Nothing Then
                     selectedOwner = CType(ViewOwnersDataGrid.GetRow().DataRow, OwnerEntity)
                     Me.OpenSubPane("Obtavo.Windows.Forms.Panes.InventoryOwnerPane", True, selectedOwner)
                 Else
