@@ -1,7 +1,8 @@
 #!/usr/bin/env bash
 # Starts WMSmart under Mono: puts the machine settings of 004_ObtavoWindows/Settings/registry.xml
 # under HKLM\SOFTWARE\Obtavo\WMSmart (Mono keeps HKLM in /etc/mono/registry), starts the data and
-# licence service stand-in unless one already answers on port 31415, then runs the program.
+# licence service stand-in unless one already answers on port 31415, the SMTP stand-in unless one
+# answers on port 2525 (mail kept in $WMSMART_DATA/mail), then runs the program.
 # Data: $WMSMART_DATA (default ~/.wmsmart). Run it under X, e.g. xvfb-run -a ./start.sh
 set -e
 root=$(cd "$(dirname "$0")" && pwd)
@@ -9,13 +10,20 @@ data=${WMSMART_DATA:-$HOME/.wmsmart}
 export MONO_IOMAP=all
 key=/etc/mono/registry/LocalMachine/software/obtavo/wmsmart
 mkdir -p "$key" "$data/files"
-sed -e "s|@SCHEMAS@|$root/004_ObtavoWindows/Schemas/|" -e "s|@FILES@|$data/files/|" \
-  "$root/004_ObtavoWindows/Settings/registry.xml" > "$key/values.xml"
-up() { (exec 3<>/dev/tcp/127.0.0.1/31415) 2>/dev/null; }
+settings="$root/004_ObtavoWindows/Settings/registry.xml"
+# Values the program saved there itself (the mail settings) are kept.
+{ sed -e "s|@SCHEMAS@|$root/004_ObtavoWindows/Schemas/|" -e "s|@FILES@|$data/files/|" -e '/<\/values>/d' "$settings"
+  grep -s '<value ' "$key/values.xml" | grep -v -F -f <(grep -o 'name="[^"]*"' "$settings") || true
+  echo '</values>'; } > "$key/values.new" && mv "$key/values.new" "$key/values.xml"
+up() { (exec 3<>/dev/tcp/127.0.0.1/${1:-31415}) 2>/dev/null; }
+if ! up 2525; then
+  mono "$root/stubs/Smtp/bin/Release/Obtavo.Smtp.exe" "$data/mail" 2525 > "$data/smtp.log" 2>&1 &
+  smtp=$!
+fi
+trap 'kill ${service:-} ${smtp:-} 2>/dev/null || true' EXIT
 if ! up; then
   mono "$root/stubs/DataService/bin/Release/Obtavo.DataService.exe" "$data/service" http://localhost:31415/ > "$data/service.log" 2>&1 &
   service=$!
-  trap 'kill $service' EXIT
   for i in $(seq 100); do up && break; sleep 0.2; done
 fi
 cd "$root/004_ObtavoWindows/src/bin/Release"
