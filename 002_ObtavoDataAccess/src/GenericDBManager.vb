@@ -198,7 +198,6 @@ Public MustInherit Class GenericDBManager
         Search = AllowCache
         ForSearch = AllowCache
         ForPreLoad = AllowCache
-        Config = AllowCache
         Masterdata = AllowCache
         All = AllowCache
         Flat = AllowCache
@@ -210,6 +209,8 @@ Public MustInherit Class GenericDBManager
         ' Names the callers give a read that always queries.
         Refresh = ForceDb Or AllowCache
         Enforce = ForceDb Or AllowCache
+        ' The users, roles and accounts read for editing (UserEntity) are always read again.
+        Config = ForceDb Or AllowCache
     End Enum
 
     Public Enum Provider As Integer

@@ -110,6 +110,10 @@ Public Class CurrencyViewPane
     Private Sub UiCommandBarManager_CommandClick(ByVal sender As Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles UiCommandBarManager.CommandClick
         Select Case e.Command.Key
             Case COMMAND_Add
+                ' A new currency is edited in the same pane and listed once it is saved.
+                Dim currency As New CurrencyEntity()
+                If OpenModalPane(CreatePane("Obtavo.Windows.Forms.Panes.CurrencyPane", ParentPane), currency) = System.Windows.Forms.DialogResult.OK Then _CurrenciesCollection.Add(currency)
+                Refetch()
             Case COMMAND_Edit
                 EditCurrencies()
             Case COMMAND_Close
