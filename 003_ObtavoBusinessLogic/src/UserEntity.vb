@@ -588,7 +588,7 @@ Public Class UserEntity
 
         'Check if we are retrieving values directly into the Data Source(masterData), it can cause a null exception and the values retrieved wont be put in the Collection.
         Dim groups As String = Database.RetrieveGroupGuids(0)
-        Dim roleList As New RoleEntityCollection(Me, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, groups)
+        Dim roleList As New RoleEntityCollection(Me, Nothing, Nothing, "stp_Users_SetRoles", "UserId", "AddIds", "DeleteIds", groups)
 
         find = currentFilter.ToString
         ' DataTable.Select returns an array, so rows added to masterTable inside this loop do
