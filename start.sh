@@ -13,7 +13,7 @@ mkdir -p "$key" "$data/files"
 settings="$root/004_ObtavoWindows/Settings/registry.xml"
 # Values the program saved there itself (the mail settings) are kept.
 { sed -e "s|@SCHEMAS@|$root/004_ObtavoWindows/Schemas/|" -e "s|@FILES@|$data/files/|" -e '/<\/values>/d' "$settings"
-  grep -s '<value ' "$key/values.xml" | grep -v -F -f <(grep -o 'name="[^"]*"' "$settings") || true
+  cat "$key/values.xml" 2>/dev/null | tr '\n' ' ' | grep -o '<value [^<]*</value>' | grep -v -F -f <(grep -o 'name="[^"]*"' "$settings") || true
   echo '</values>'; } > "$key/values.new" && mv "$key/values.new" "$key/values.xml"
 up() { (exec 3<>/dev/tcp/127.0.0.1/${1:-31415}) 2>/dev/null; }
 if ! up 2525; then
