@@ -602,7 +602,7 @@ Public Class UserEntity
                 'Update the object Collection
                 Dim entity As New RoleEntity(roleId)
 
-                roleList.Add(entity)
+                roleList.Add(False, entity, False)
 
                 'Add only the Rows that are not in the Data Source
                 filter = New FilterCondition("RoleId", FilterCondition.EqualityCondition.Equal, roleId)
