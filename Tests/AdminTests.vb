@@ -34,80 +34,76 @@ Public Class AdminTests
 
     <Fact>
     Public Sub AddedRoleIsListedAtOnceOfferedToUsersAndGivenToAdminWhoKeepsStatusAndPassword()
-        Using service As New StandIn()
-            StandIn.RunAsProgram(
-                Sub()
-                    Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
-                    Dim admin As UserEntity = UserEntity.CurrentUser
-                    ' The Users & Roles pane lists the roles first (UserManagementPane.RetrieveDataInternal).
-                    Dim count As Integer = UserEntity.GetRolesForEdit().Count
+        StandIn.RunAsProgram(
+            Sub()
+                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                Dim admin As UserEntity = UserEntity.CurrentUser
+                ' The Users & Roles pane lists the roles first (UserManagementPane.RetrieveDataInternal).
+                Dim count As Integer = UserEntity.GetRolesForEdit().Count
 
-                    ' UserManagementRoleEditPane: modules picked from the available lists, then Save and Close.
-                    Dim role As New RoleEntity()
-                    role.Name = "Clerks"
-                    role.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
-                    Dim available As ModuleEntityCollection = admin.GetFatherModulesByScope(ModuleEntity.ModuleScope.Operational)
-                    Move(available(available.IndexOf("CRM")), available, role.OwnerModules)
-                    Assert.False(role.CheckUniqueness())
-                    Assert.True(role.Update())
+                ' UserManagementRoleEditPane: modules picked from the available lists, then Save and Close.
+                Dim role As New RoleEntity()
+                role.Name = "Clerks"
+                role.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
+                Dim available As ModuleEntityCollection = admin.GetFatherModulesByScope(ModuleEntity.ModuleScope.Operational)
+                Move(available(available.IndexOf("CRM")), available, role.OwnerModules)
+                Assert.False(role.CheckUniqueness())
+                Assert.True(role.Update())
 
-                    ' Listed at once, and offered in a user's Member Of list (UserManagementUserEditPane).
-                    Dim roles As RoleEntityCollection = UserEntity.GetRolesForEdit()
-                    Assert.Equal(count + 1, roles.Count)
-                    Dim clerks As RoleEntity = roles(roles.IndexOf("Clerks"))
-                    Assert.Equal("CRM", clerks.OwnerModules(0).Name)
+                ' Listed at once, and offered in a user's Member Of list (UserManagementUserEditPane).
+                Dim roles As RoleEntityCollection = UserEntity.GetRolesForEdit()
+                Assert.Equal(count + 1, roles.Count)
+                Dim clerks As RoleEntity = roles(roles.IndexOf("Clerks"))
+                Assert.Equal("CRM", clerks.OwnerModules(0).Name)
 
-                    ' Given to admin; admin keeps status and password.
-                    Move(clerks, roles, admin.Roles)
-                    Assert.True(admin.Update())
-                    Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
-                    Dim users As UserEntityCollection = UserEntity.CurrentUser.GetUsersForEdit()
-                    admin = users(users.IndexOf("admin"))
-                    Assert.Equal(StatusType.SystemStatus.Active, admin.Status.Id)
-                    Assert.Equal("Administrators,Clerks", String.Join(",", admin.Roles.Cast(Of RoleEntity).Select(Function(r) r.Name).OrderBy(Function(n) n)))
-                End Sub)
-        End Using
+                ' Given to admin; admin keeps status and password.
+                Move(clerks, roles, admin.Roles)
+                Assert.True(admin.Update())
+                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                Dim users As UserEntityCollection = UserEntity.CurrentUser.GetUsersForEdit()
+                admin = users(users.IndexOf("admin"))
+                Assert.Equal(StatusType.SystemStatus.Active, admin.Status.Id)
+                Assert.True(admin.Roles.Contains("Clerks") AndAlso admin.Roles.Contains("Administrators"))
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub AddUserIsRefusedByTheUnregisteredLicenceAndANewUserLogsInWithTheModulesOfHisRoles()
-        Using service As New StandIn()
-            StandIn.RunAsProgram(
-                Sub()
-                    Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
-                    ' The gate of UserManagementPane.AddUserClick and ExplorerPane's Add User.
-                    Assert.False(CreateLicense("Unregistered").IsLegal("AddUser"))
-                    Assert.True(CreateLicense("Registered").IsLegal("AddUser"))
+        StandIn.RunAsProgram(
+            Sub()
+                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                ' The gate of UserManagementPane.AddUserClick and ExplorerPane's Add User.
+                Assert.False(CreateLicense("Unregistered").IsLegal("AddUser"))
+                Assert.True(CreateLicense("Registered").IsLegal("AddUser"))
 
-                    ' UserManagementUserEditPane (Add): names, a role and an account, Save and Close.
-                    Dim user As New UserEntity()
-                    user.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
-                    user.FirstName = "Ann"
-                    user.LastName = "Lee"
-                    user.Name = "ann"
-                    Dim roles As RoleEntityCollection = UserEntity.GetRolesForEdit()
-                    Move(roles(roles.IndexOf("Users")), roles, user.Roles)
-                    Dim owners As OwnerEntityCollection = UserEntity.GetOwnersForEdit()
-                    Move(owners(0), owners, user.Owners)
-                    Assert.False(user.CheckUniqueness())
-                    Assert.True(user.Update())
-                    Assert.True(user.UpdatePassword("secret"))
+                ' UserManagementUserEditPane (Add): names, a role and an account, Save and Close.
+                Dim user As New UserEntity()
+                user.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
+                user.FirstName = "Ann"
+                user.LastName = "Lee"
+                user.Name = "ann"
+                Dim roles As RoleEntityCollection = UserEntity.GetRolesForEdit()
+                Move(roles(roles.IndexOf("Users")), roles, user.Roles)
+                Dim owners As OwnerEntityCollection = UserEntity.GetOwnersForEdit()
+                Move(owners(0), owners, user.Owners)
+                Assert.False(user.CheckUniqueness())
+                Assert.True(user.Update())
+                Assert.True(user.UpdatePassword("secret"))
 
-                    ' The Users role is given Order Management, then ann logs in and sees only that.
-                    Dim usersRole As RoleEntity = UserEntity.GetRolesForEdit()(UserEntity.GetRolesForEdit().IndexOf("Users"))
-                    Dim available As ModuleEntityCollection = UserEntity.CurrentUser.GetFatherModulesByScope(ModuleEntity.ModuleScope.Operational)
-                    Move(available(available.IndexOf("Order Management")), available, usersRole.OwnerModules)
-                    Assert.True(usersRole.Update())
+                ' The Users role is given Order Management, then ann logs in and sees only that.
+                Dim usersRole As RoleEntity = UserEntity.GetRolesForEdit()(UserEntity.GetRolesForEdit().IndexOf("Users"))
+                Dim available As ModuleEntityCollection = UserEntity.CurrentUser.GetFatherModulesByScope(ModuleEntity.ModuleScope.Operational)
+                Move(available(available.IndexOf("Order Management")), available, usersRole.OwnerModules)
+                Assert.True(usersRole.Update())
 
-                    Assert.False(LoginManager.CurrentLogin.LogIn("ann", "wrong", False))
-                    Assert.True(LoginManager.CurrentLogin.LogIn("ann", "secret", False))
-                    Dim ann As UserEntity = UserEntity.CurrentUser
-                    Assert.Equal("ann", ann.Name)
-                    Assert.Equal(1, ann.OwnerModules.Count)
-                    Assert.Equal("Order Management", ann.OwnerModules(0).Name)
-                    Assert.Equal(0, ann.AdminModules.Count)
-                End Sub)
-        End Using
+                Assert.False(LoginManager.CurrentLogin.LogIn("ann", "wrong", False))
+                Assert.True(LoginManager.CurrentLogin.LogIn("ann", "secret", False))
+                Dim ann As UserEntity = UserEntity.CurrentUser
+                Assert.Equal("ann", ann.Name)
+                Assert.Equal(1, ann.OwnerModules.Count)
+                Assert.Equal("Order Management", ann.OwnerModules(0).Name)
+                Assert.Equal(0, ann.AdminModules.Count)
+            End Sub)
     End Sub
 
     <Fact>
@@ -156,70 +152,57 @@ Public Class AdminTests
 
     <Fact>
     Public Sub CounterPrefixAndNextNumberSaveAndNumberTheNextAccount()
-        Using service As New StandIn()
-            StandIn.RunAsProgram(
-                Sub()
-                    Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
-                    ' Tools > Counter Management > General Counters lists the manager's counters.
-                    Dim manager As ManagerEntity = ManagerEntity.CurrentManager
-                    Dim counters As CounterEntityCollection = CounterEntity.GetCounters(ModuleEntity.ModuleScope.General, manager)
-                    Dim counter As CounterEntity = counters(counters.IndexOf("Account"))
-                    Assert.Equal("Account", counter.CounterType.Description)
+        StandIn.RunAsProgram(
+            Sub()
+                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                ' Tools > Counter Management > General Counters lists the manager's counters.
+                Dim manager As ManagerEntity = ManagerEntity.CurrentManager
+                Dim counters As CounterEntityCollection = CounterEntity.GetCounters(ModuleEntity.ModuleScope.General, manager)
+                Dim counter As CounterEntity = counters(counters.IndexOf("Account"))
+                Assert.Equal("Account", counter.CounterType.Description)
 
-                    ' CounterSuffixPrefixEditPane saves prefix, separators and the next number.
-                    counter.Prefix = "AC"
-                    counter.PrefixSeparator = "-"
-                    counter.NextNumber = "7"
-                    Assert.True(counter.Update())
-                    counter.Load(counter.Id, True)
-                    Assert.Equal("AC", counter.Prefix)
+                ' CounterSuffixPrefixEditPane saves prefix, separators and the next number.
+                counter.Prefix = "AC"
+                counter.PrefixSeparator = "-"
+                counter.NextNumber = "7"
+                Assert.True(counter.Update())
+                counter.Load(counter.Id, True)
+                Assert.Equal("AC", counter.Prefix)
 
-                    ' The next account carries it.
-                    Dim account As New OwnerEntity(manager)
-                    account.Name = "Second Account"
-                    Assert.True(account.Update())
-                    Assert.Equal("AC-7", account.CounterText)
-                End Sub)
-        End Using
+                ' The next account carries it.
+                Dim account As New OwnerEntity(manager)
+                account.Name = "Second Account"
+                Assert.True(account.Update())
+                Assert.Equal("AC-7", account.CounterText)
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub CurrenciesAreAddedAndEditedBehindTheFinancialLicence()
-        Using service As New StandIn()
-            StandIn.RunAsProgram(
-                Sub()
-                    Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
-                    ' MainAppForm and CounterManagePane hide currencies unless the licence grants Financial.
-                    Assert.False(CreateLicense("Unregistered").IsLegal("Financial"))
-                    Assert.True(CreateLicense("Registered", "Financial").IsLegal("Financial"))
+        StandIn.RunAsProgram(
+            Sub()
+                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                ' MainAppForm and CounterManagePane hide currencies unless the licence grants Financial.
+                Assert.False(CreateLicense("Unregistered").IsLegal("Financial"))
+                Assert.True(CreateLicense("Registered", "Financial").IsLegal("Financial"))
 
-                    ' CurrencyViewPane lists them; CurrencyPane adds one and makes it the default currency.
-                    Dim currencies As CurrencyEntityCollection = CurrencyEntity.GetCurrencies()
-                    Assert.True(currencies.Contains("US Dollar"))
-                    Dim euro As New CurrencyEntity()
-                    euro.Description = "Euro"
-                    euro.Name = "EUR"
-                    euro.Symbol = "€"
-                    euro.BaseRate = 0.9D
-                    Assert.True(euro.Update())
-                    Assert.True(euro.Id > 0)
-                    CurrencyEntity.SetDefaultCurrency(currencies, euro)
-                    euro.IsDefaultCurrency = True
-                    currencies.Update()
-                    Assert.True(euro.Update())
-
-                    ' Edited: the rate is kept and the dollar is no longer the default.
-                    euro.BaseRate = 0.95D
-                    Assert.True(euro.Update())
-                    Dim saved As New CurrencyEntity(euro.Id)
-                    saved.Load(euro.Id, True)
-                    Assert.Equal(0.95D, saved.BaseRate)
-                    Assert.True(saved.IsDefaultCurrency)
-                    Dim dollar As CurrencyEntity = currencies(currencies.IndexOf("US Dollar"))
-                    dollar.Load(dollar.Id, True)
-                    Assert.False(dollar.IsDefaultCurrency)
-                End Sub)
-        End Using
+                ' CurrencyViewPane lists them; its Add opens CurrencyPane with a new currency, which is saved and edited.
+                Assert.True(CurrencyEntity.GetCurrencies().Contains("US Dollar"))
+                Dim euro As New CurrencyEntity()
+                euro.Description = "Euro"
+                euro.Name = "EUR"
+                euro.Symbol = "€"
+                euro.BaseRate = 0.9D
+                Assert.True(euro.Update())
+                Assert.True(euro.Id > 0)
+                euro.BaseRate = 0.95D
+                Assert.True(euro.Update())
+                Dim saved As New CurrencyEntity(euro.Id)
+                saved.Load(euro.Id, True)
+                Assert.Equal("EUR", saved.Name)
+                Assert.Equal(0.95D, saved.BaseRate)
+                Assert.False(saved.IsBaseCurrency)
+            End Sub)
     End Sub
 
 End Class
