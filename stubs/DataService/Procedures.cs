@@ -53,6 +53,9 @@ namespace Obtavo.DataService
             },
             // The currencies, or with IsDefault set the default ones.
             ["PriceList_GetCurrencies"] = c => Db.All("CurrencyEntity").Where(r => Db.Int(c["IsDefault"]) == 0 || Db.Same(Db.Get(r, "IsDefaultCurrency"), true)).ToList(),
+            // Date ranges of no account answer for every account.
+            ["Dates_Ranges_Load"] = c => Db.All("DateRangeEntity").Where(r => (Db.Empty(c["Id"]) || Db.Same(r["EntityId"], c["Id"]))
+                && (Db.Get(r, "OwnerId") == null || Db.Empty(c["OwnerId"]) || Db.Same(Db.Get(r, "OwnerId"), c["OwnerId"]))).ToList(),
             ["EntitiesTypes_GetRoles"] = c => Column("RoleName", Db.All("RoleEntity").Select(r => r["Name"])),
             ["Strings_GetCultures"] = c => Column("CultureId", Db.All("CultureEntity").Select(r => r["Name"])),
             ["Strings_AddCulture"] = c => new Written(1, Db.Add("CultureEntity", new[] { new KeyValuePair<string, object>("Name", c["CultureId"]) })),
@@ -69,7 +72,7 @@ namespace Obtavo.DataService
 
         static object Answer(Call c)
         {
-            if (Handlers.TryGetValue(c.Name, out var handler) || Stock.Handlers.TryGetValue(c.Name, out handler)) return c.Rule("handler", handler(c));
+            if (Handlers.TryGetValue(c.Name, out var handler) || Stock.Handlers.TryGetValue(c.Name, out handler) || Reports.Handlers.TryGetValue(c.Name, out handler)) return c.Rule("handler", handler(c));
             string verb = c.Verb, part = Regex.Replace(verb, "^(Get|Set|Search|Insert|Update)", "");
             string plain = new[] { c.Head + "_" + part, c.Head }.FirstOrDefault(n => Db.Store.Tables.Contains(n) && !Db.IsType(n));
             if (plain != null) return c.Rule("plain " + plain, Plain(c, plain));

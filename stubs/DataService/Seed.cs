@@ -1,8 +1,8 @@
 // What the data service stand-in holds on its first start: one business manager, one account (owner),
 // each with its identity and addresses, the account's root categories, the counters that number new
-// entities, the user admin (password admin) linked to the account and to
-// the Administrators role, the modules the main window's navigator shows, the countries the runtime
-// knows, and the lookup lists.
+// entities, the user admin (password admin) linked to the account and to the Administrators role, the
+// modules the main window's navigator shows, the countries the runtime knows, the report types with
+// their parameters, the report date ranges, and the lookup lists.
 using System.Collections.Generic;
 using System.Data;
 using System.Globalization;
@@ -32,6 +32,34 @@ namespace Obtavo.DataService
         {
             "1|Account|OwnerEntity", "2|Work Order In|WorkOrderEntity:1", "2|Work Order Out|WorkOrderEntity:2", "2|Transfer Order|WorkOrderEntity:3",
             "2|Repackage Order|WorkOrderEntity:4", "2|Item|ItemEntity", "2|Contact|ContactEntity", "2|Price List|PriceListEntity", "3|Currency|CurrencyEntity",
+        };
+
+        // Report types: name | description | command | report class | data set schema (Schemas/Reports) | counted table | parameters
+        const string StockParameters = "OwnerId Int32,OrderBy String,Filters String,Balance Int32,ItemId Int32,ManufacturerId Int32,PackageTypeId Int32,ConditionType Int32,RatioType String,LocationId Int32,StartDate DateTime,EndDate DateTime";
+        const string LogParameters = "OwnerId Int32,WorkOrderId String,WorkOrderTypeId Int32,PostType Int32,Direction String,AlternativeTitle String,Filters String,LocationId Int32,StartDate DateTime,EndDate DateTime";
+        const string OrderParameters = "WorkOrderId String,PostType Int32,WorkOrderTypeId Int32,ItemId String,WorkOrderFilter String,Direction String";
+        static readonly string[] ReportTypes =
+        {
+            "InventoryReport|Inventory Report|stp_Reports_Inventory|InventoryReport|InventoryReport|2|" + StockParameters,
+            "InventoryVolumeReport|Monthly Volume Report|stp_Reports_InventoryVolume|InventoryVolumeReport|InventoryVolumeReport|2|" + StockParameters.Replace("Balance Int32,", "")
+                + ",Price Decimal,MinCharge Decimal,MaxCharge Decimal,Discount Decimal",
+            "ItemActivityReport|Item Activity Report|stp_Reports_ItemActivity|ItemActivityReport|ItemActivityReport|2|ItemId Int32,OwnerId Int32,StartDate DateTime,EndDate DateTime,LocationId String,Balance Int32,ReportTitle String,Filters String",
+            "HistoryInOutReport|History Report|stp_Reports_WorkOrderLog|HistoryReport|WorkOrderLogReport|2|" + LogParameters,
+            "HistoryTransferRepackageReport|History Report|stp_Reports_WorkOrderLog|HistoryReport|WorkOrderLogReport|2|" + LogParameters,
+            "ForecastInOutReport|Forecast Report|stp_Reports_WorkOrderLog|ForecastReport|WorkOrderLogReport|2|" + LogParameters,
+            "ForecastTransferRepackageReport|Forecast Report|stp_Reports_WorkOrderLog|ForecastReport|WorkOrderLogReport|2|" + LogParameters,
+            "InboundWorkOrder|Work Order In|stp_Reports_WorkOrder|WorkOrderReport|WorkOrderReport|2|" + OrderParameters,
+            "OutboundWorkOrder|Work Order Out|stp_Reports_WorkOrder|WorkOrderReport|WorkOrderReport|2|" + OrderParameters,
+            "PackingList|Packing List|stp_Reports_PackingList|PackingList|PackingList|2|" + OrderParameters,
+            "BillOfLading|Bill of Lading|stp_Reports_BillOfLading|BillOfLading|BillOfLading|3|" + OrderParameters,
+            "ConsolidatedWorkOrders|Bill of Lading|stp_Reports_BillOfLading|BillOfLading|BillOfLading|3|" + OrderParameters,
+        };
+
+        // Date ranges for the report panes: sequence | text | scope (DateRangeEntity.RangeScope) | range
+        static readonly string[] DateRanges =
+        {
+            "0|Today|4|1", "1|Yesterday|4|2", "2|Last Week|5|1", "3|All Dates|11|0", "4|This Month|6|1", "5|Last Month|6|2",
+            "6|Last 3 Months|6|3", "7|Last 6 Months|6|6", "8|Last Year|7|1", "9|Custom Selection|8|0",
         };
 
         static int Add(string type, params object[] pairs) =>
@@ -149,6 +177,16 @@ namespace Obtavo.DataService
             Plain("Inventory", "Id|Recorded|ItemId|LocationId|RatioId|CartonQuantity|ItemQuantity|ConditionTypeId|ConfigurationId");
             Plain("Strings", "StringName");
             Plain("Strings_Values", "StringId|StringName|CultureId|StringValue");
+            Plain("Reports_Parameters", "ReportTypeId|Name|DataType");
+            foreach (var report in ReportTypes.Select(t => t.Split('|')))
+            {
+                int id = Add("ReportTypeEntity", "Name", report[0], "Description", report[1], "Command", report[2], "ReportDir", "Obtavo.Windows." + report[3],
+                    "SchemaPath", report[4] + ".xsd", "DataSetTableIndex", report[5], "PrinterCopyTableIndex", 0);
+                foreach (var parameter in report[6].Split(',').Select(p => p.Split(' ')))
+                    Db.Store.Tables["Reports_Parameters"].Rows.Add(id, parameter[0], parameter[1]);
+            }
+            foreach (var range in DateRanges.Select(t => t.Split('|')))
+                Add("DateRangeEntity", "Name", range[1], "Description", range[1], "Sequence", int.Parse(range[0]), "Scope", int.Parse(range[2]), "Range", int.Parse(range[3]));
             Plain("Users_Layout", "UserId|controlLayoutLName|Layout",
                 "|GeneralModulesTree|" + Tree("ModuleEntity", "Modules"), "|CategoriesTree|" + Tree("CategoryEntity", "Categories"), "|TreeViewLocations|" + Tree("LocationEntity", "Locations"));
         }

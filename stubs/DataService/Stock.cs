@@ -67,7 +67,7 @@ namespace Obtavo.DataService
         };
 
         /// <summary>The stock rows of the owner's items (OwnerId) that match the Keys given.</summary>
-        static IEnumerable<DataRow> Rows(Func<string, object> value)
+        internal static IEnumerable<DataRow> Rows(Func<string, object> value)
         {
             var table = Db.Store.Tables["Inventory"];
             int owner = Db.Int(value("OwnerId"));
@@ -105,12 +105,12 @@ namespace Obtavo.DataService
         static bool InDates(object date, Call c) =>
             !DateTime.TryParse(Call.Text(date), out DateTime d) || (!(c["StartDate"] is DateTime start) || d >= start) && (!(c["EndDate"] is DateTime end) || d <= end);
 
-        static bool Posted(DataRow entry) => Db.Get(entry, "IsPosted") is bool posted ? posted : Db.Int(Db.Get(entry, "PostTypeId")) == 1;
+        internal static bool Posted(DataRow entry) => Db.Get(entry, "IsPosted") is bool posted ? posted : Db.Int(Db.Get(entry, "PostTypeId")) == 1;
 
-        static object ItemEntry(DataRow entry) =>
+        internal static object ItemEntry(DataRow entry) =>
             Db.Get(entry, "WorkOrderItemId") ?? Db.Links.Select("Relation = 'WorkOrderItemEntity_WorkOrderEntryEntity' AND ChildId = " + entry["EntityId"]).Select(r => r["ParentId"]).FirstOrDefault();
 
-        static object ItemOf(DataRow entry) => Db.Find(Db.Int(ItemEntry(entry))) is DataRow item ? Db.Get(item, "ItemId") : null;
+        internal static object ItemOf(DataRow entry) => Db.Find(Db.Int(ItemEntry(entry))) is DataRow item ? Db.Get(item, "ItemId") : null;
 
         static IEnumerable<DataRow> Entries(int owner) => Db.All("WorkOrderEntryEntity").Where(e => owner == 0 || Db.Int(Db.Find(Db.Int(ItemOf(e)))?["OwnerId"]) == owner);
 
@@ -121,7 +121,7 @@ namespace Obtavo.DataService
         }
 
         /// <summary>A location and every location under it (ParentLocationId).</summary>
-        static IEnumerable<int> Below(int location)
+        internal static IEnumerable<int> Below(int location)
         {
             yield return location;
             foreach (var child in Db.All("LocationEntity").Where(l => Db.Int(Db.Get(l, "ParentLocationId")) == location && location != 0))
