@@ -17,8 +17,6 @@ Public Class StandIn
 
     Public Sub New()
         Dim root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", ".."))
-        Service = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" http://localhost:{2}/",
-            Path.Combine(root, "stubs", "DataService", "bin", "Release", "Obtavo.DataService.exe"), Data, Port)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Using settings As RegistryKey = Registry.LocalMachine.CreateSubKey(Key)
             For Each value As String() In {({"DBProvider", "WebService"}), ({"DBMachineName", "localhost"}), ({"DBPort", CStr(Port)}), ({"FilePath", Data & "/"}),
                     ({"SchemasPath", Path.Combine(root, "004_ObtavoWindows", "Schemas") & "/"}), ({"EntitySchemasPath", Path.Combine(root, "004_ObtavoWindows", "Schemas") & "/"})}
@@ -26,8 +24,14 @@ Public Class StandIn
             Next
             settings.SetValue("AccessMode", 0)
         End Using
-        ' The service says where it listens once it does (a port in use ends it); its log is then read and dropped.
-        If Service.StandardOutput.ReadLine() Is Nothing Then Throw New InvalidOperationException("The data service stand-in did not start on port " & Port)
+        ' The service says where it listens once it does; while another run holds the port it ends, and is started again.
+        For attempt As Integer = 1 To 60
+            Service = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" http://localhost:{2}/",
+                Path.Combine(root, "stubs", "DataService", "bin", "Release", "Obtavo.DataService.exe"), Data, Port)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            If Service.StandardOutput.ReadLine() IsNot Nothing Then Exit For
+            Threading.Thread.Sleep(1000)
+        Next
+        If Service.HasExited Then Throw New InvalidOperationException("The data service stand-in did not start on port " & Port)
         Service.StandardOutput.BaseStream.CopyToAsync(Stream.Null)
     End Sub
 

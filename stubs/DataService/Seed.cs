@@ -119,14 +119,20 @@ namespace Obtavo.DataService
             Db.Set(counter, "IsInUse", "1");
         }
 
-        // What an account holds from its start: the root categories of its items and contacts (All, Uncategorized)
-        // and its counters.
+        // What an account holds from its start: the root categories of its items and contacts (All, Uncategorized),
+        // its counters, its length and weight units and package type "Carton", the first of each its default.
         static void Account(int owner)
         {
             Counters(2, owner);
             foreach (var category in new[] { "ItemEntity|1|All Items", "ItemEntity|2|Unclassified", "ContactEntity|1|All Contacts", "ContactEntity|2|General" }.Select(t => t.Split('|')))
                 Add("CategoryEntity", "Name", category[2], "Description", category[2], "FullPath", category[2], "OwnerId", owner,
                     "SupportedEntityTypeId", Db.TypeId(category[0]), "CategoryTypeId", int.Parse(category[1]));
+            var units = new[] { "LengthUnitEntity|Inch,Foot,Centimeter,Meter", "WeightUnitEntity|Pound,Ounce,Kilogram,Gram" }.Select(t => t.Split('|'))
+                .Select(t => t[1].Split(',').Select(unit => Add(t[0], "Name", unit, "Description", unit, "OwnerId", owner)).ToList()).ToList();
+            var info = Db.Find(owner);
+            Db.Set(info, "DefaultLengthUnitId", units[0][0]);
+            Db.Set(info, "DefaultWeightUnitId", units[1][0]);
+            Db.Set(info, "DefaultPackageTypeId", Add("PackageTypeEntity", "Name", "Carton", "Description", "Carton", "OwnerId", owner));
         }
 
         public static void Fill()
@@ -163,10 +169,6 @@ namespace Obtavo.DataService
             foreach (var culture in new[] { "en-US", "fr-FR", "es-ES", "de-DE" })
                 Add("CultureEntity", "Name", culture);
             Added(Add("CurrencyEntity", "Name", "US Dollar", "Symbol", "$", "IsBaseCurrency", 1, "IsDefaultCurrency", true, "BaseRate", 1m));
-            foreach (var unit in new[] { "Inch", "Foot", "Centimeter", "Meter" })
-                Add("LengthUnitEntity", "Name", unit, "OwnerId", owner);
-            foreach (var unit in new[] { "Pound", "Ounce", "Kilogram", "Gram" })
-                Add("WeightUnitEntity", "Name", unit, "OwnerId", owner);
             Plain("WorkOrders_Types", "WorkOrderTypeId|WorkOrderTypeName", "1|Work Order In", "2|Work Order Out", "3|Transfer Order", "4|Repackage Order");
             Plain("WorkOrderEntry_ConditionTypes", "ConditionTypeId|ConditionTypeName|RatioType", "1|Intact|", "2|Damaged|", "3|Loose|");
             Plain("WorkOrderEntry_PostTypes", "PostTypeId|PostTypeName", "0|Pending", "1|Posted");
