@@ -54,7 +54,7 @@ namespace Janus.Windows.GridEX
                 foreach (GridEXColumn c in columns)
                 {
                     float w = Math.Max(c.Width, 1) * scale;
-                    g.DrawString(c.Caption, bold, Brushes.Black, new RectangleF(x, y, w, lineHeight));
+                    Cell(g, c.Caption, bold, x, y, w);
                     x += w;
                 }
                 y += lineHeight;
@@ -68,7 +68,7 @@ namespace Janus.Windows.GridEX
                     {
                         float w = Math.Max(c.Width, 1) * scale;
                         object v = rows[nextRow].Cells[c].Value;
-                        g.DrawString(v == null || v == DBNull.Value ? "" : v.ToString(), font, Brushes.Black, new RectangleF(x, y, w, lineHeight));
+                        Cell(g, v == null || v == DBNull.Value ? "" : v.ToString(), font, x, y, w);
                         x += w;
                     }
                     y += lineHeight;
@@ -78,11 +78,20 @@ namespace Janus.Windows.GridEX
             }
         }
 
+        /// <summary>
+        /// Texts are drawn at a point, cut to the width they have: Mono's printer surface prints nothing drawn into
+        /// a rectangle of one line's height.
+        /// </summary>
+        private static void Cell(Graphics g, string s, Font f, float x, float y, float w)
+        {
+            while (s.Length > 0 && g.MeasureString(s, f).Width > w) s = s.Substring(0, s.Length - 1);
+            g.DrawString(s, f, Brushes.Black, x, y);
+        }
+
         private static void DrawBand(Graphics g, Font font, float left, float top, float width, string l, string c)
         {
-            RectangleF band = new RectangleF(left, top, width, font.GetHeight(g) + 4);
-            if (!string.IsNullOrEmpty(l)) g.DrawString(l, font, Brushes.Black, band, new StringFormat { Alignment = StringAlignment.Near });
-            if (!string.IsNullOrEmpty(c)) g.DrawString(c, font, Brushes.Black, band, new StringFormat { Alignment = StringAlignment.Center });
+            if (!string.IsNullOrEmpty(l)) Cell(g, l, font, left, top, width);
+            if (!string.IsNullOrEmpty(c)) Cell(g, c, font, left + Math.Max(0, (width - g.MeasureString(c, font).Width) / 2), top, width);
         }
     }
 }
