@@ -88,7 +88,8 @@ namespace Janus.Windows.CalendarCombo
         public DateTime MinDate { get { return minDate; } set { minDate = value; if (this.value < value) Value = value; } }
         public DateTime MaxDate { get { return maxDate; } set { maxDate = value; if (this.value > value) Value = value; } }
 
-        protected virtual void OnValueChanged(EventArgs e) { ValueChanged?.Invoke(this, e); }
+        /// <summary>Raised for changes once the combo is on a form: the designer's settings before that are its initial state.</summary>
+        protected virtual void OnValueChanged(EventArgs e) { if (FindForm() != null) ValueChanged?.Invoke(this, e); }
 
         private void ShowValue()
         {
