@@ -2,12 +2,12 @@ Imports Janus.Windows.UI.CommandBars
 Imports Obtavo.Windows.Forms.Panes
 Imports Xunit
 
-' Panes read the installed printers when they are made, and Mono's printer list is not safe to fill from two threads at once.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
 ''' Jobs whose rules sit in the program's panes and controls, reached through the bars and grids they are shown on.
+''' They run beside WindowsTests, not at the same time: panes read the installed printers when they are made, and
+''' Mono's printer list is not safe to fill from two threads at once.
 ''' </summary>
+<Collection("Test collection for Obtavo.Tests.WindowsTests")>
 Public Class JanusBoundTests
 
     Private Shared Function FindBar(ByVal parent As Control, ByVal name As String) As UICommandBar
@@ -33,25 +33,26 @@ Public Class JanusBoundTests
     ''' <summary>Post's entries on the pending work orders' bar switch the post mode; choosing the mode already chosen keeps it.</summary>
     <Fact>
     Public Sub PostEntriesOfTheWorkOrderBarSwitchThePostMode()
-        Dim pane As GenericPane = GenericPane.CreatePane("Obtavo.Windows.Forms.Panes.WorkOrderViewPane", Nothing)
-        ' Its Dispose unhooks the broadcaster that registering the pane hands it; this pane is never registered.
-        GC.SuppressFinalize(pane)
-        Dim bar As UICommandBar = FindBar(pane, "WorkOrderCommandBar")
-        Dim withPrint As ToolStripMenuItem = Entry(bar.Items, "CommandPostWithPrint")
-        Dim noPrint As ToolStripMenuItem = Entry(bar.Items, "CommandPostNoPrint")
-        Assert.True(noPrint.Checked)
-        Assert.False(withPrint.Checked)
+        Using pane As GenericPane = GenericPane.CreatePane("Obtavo.Windows.Forms.Panes.WorkOrderViewPane", Nothing)
+            ' The broadcaster the program hands a pane it opens; Dispose unhooks it.
+            pane.SetBroadcaster(New Obtavo.Windows.Forms.TaskBroadcaster(Obtavo.BusinessLogic.MessageInterpreter.Interperter))
+            Dim bar As UICommandBar = FindBar(pane, "WorkOrderCommandBar")
+            Dim withPrint As ToolStripMenuItem = Entry(bar.Items, "CommandPostWithPrint")
+            Dim noPrint As ToolStripMenuItem = Entry(bar.Items, "CommandPostNoPrint")
+            Assert.True(noPrint.Checked)
+            Assert.False(withPrint.Checked)
 
-        withPrint.PerformClick()
-        Assert.True(Entry(bar.Items, "CommandPostWithPrint").Checked)
-        Assert.False(Entry(bar.Items, "CommandPostNoPrint").Checked)
+            withPrint.PerformClick()
+            Assert.True(Entry(bar.Items, "CommandPostWithPrint").Checked)
+            Assert.False(Entry(bar.Items, "CommandPostNoPrint").Checked)
 
-        Entry(bar.Items, "CommandPostWithPrint").PerformClick()
-        Assert.True(Entry(bar.Items, "CommandPostWithPrint").Checked)
+            Entry(bar.Items, "CommandPostWithPrint").PerformClick()
+            Assert.True(Entry(bar.Items, "CommandPostWithPrint").Checked)
 
-        Entry(bar.Items, "CommandPostNoPrint").PerformClick()
-        Assert.True(Entry(bar.Items, "CommandPostNoPrint").Checked)
-        Assert.False(Entry(bar.Items, "CommandPostWithPrint").Checked)
+            Entry(bar.Items, "CommandPostNoPrint").PerformClick()
+            Assert.True(Entry(bar.Items, "CommandPostNoPrint").Checked)
+            Assert.False(Entry(bar.Items, "CommandPostWithPrint").Checked)
+        End Using
     End Sub
 
     Public Class Person
