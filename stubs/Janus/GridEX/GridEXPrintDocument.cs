@@ -35,7 +35,9 @@ namespace Janus.Windows.GridEX
             Page++;
             base.OnPrintPage(e);
             Graphics g = e.Graphics;
-            Rectangle m = e.MarginBounds;
+            // Laid out in points, where Mono's printer surface puts shapes and text alike (margins come in 1/100 in).
+            g.PageUnit = GraphicsUnit.Point;
+            RectangleF m = new RectangleF(e.MarginBounds.X * 0.72f, e.MarginBounds.Y * 0.72f, e.MarginBounds.Width * 0.72f, e.MarginBounds.Height * 0.72f);
             using (Font font = new Font(FontFamily.GenericSansSerif, 8f))
             using (Font bold = new Font(font, FontStyle.Bold))
             {
