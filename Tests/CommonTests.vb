@@ -66,6 +66,8 @@ Public Class CommonTests
             File.WriteAllText(Path.Combine(folder, GenericLicenseManager.LICENSE_FileName), cipher, System.Text.Encoding.UTF8)
 
             GenericLicenseManager.AppStartPath = folder
+            ' The manager keeps the file it found first (the program sets its path once, at start); other tests may have read one.
+            GetType(GenericLicenseManager).GetField("_FileInfo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, Nothing)
             Assert.Equal("42", GenericLicenseManager.CustomerId)
             Assert.Equal(xml, New SimpleEncryptionManager().Decrypt(cipher))
         Finally
