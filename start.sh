@@ -2,20 +2,25 @@
 # Starts WMSmart under Mono: puts the machine settings of 004_ObtavoWindows/Settings/registry.xml
 # under HKLM\SOFTWARE\Obtavo\WMSmart (Mono keeps HKLM in /etc/mono/registry), starts the data and
 # licence service stand-in unless one already answers on port 31415, then runs the program.
+# Under Xvfb there is no desktop: trayer stands in for its system tray (the program's tray icon), and
+# stubs/Desktop, put on PATH, for its calculator (Calc) and the help viewer that Mono runs (chmsee).
 # Data: $WMSMART_DATA (default ~/.wmsmart). Run it under X, e.g. xvfb-run -a ./start.sh
 set -e
 root=$(cd "$(dirname "$0")" && pwd)
 data=${WMSMART_DATA:-$HOME/.wmsmart}
-export MONO_IOMAP=all
+export MONO_IOMAP=all PATH="$root/stubs/Desktop:$PATH"
 key=/etc/mono/registry/LocalMachine/software/obtavo/wmsmart
 mkdir -p "$key" "$data/files"
 sed -e "s|@SCHEMAS@|$root/004_ObtavoWindows/Schemas/|" -e "s|@FILES@|$data/files/|" \
   "$root/004_ObtavoWindows/Settings/registry.xml" > "$key/values.xml"
+pids=
+trap '[ -z "$pids" ] || kill $pids' EXIT
+# Where a tray runs already, trayer only says so.
+if command -v trayer >/dev/null; then trayer --align right --widthtype request >/dev/null 2>&1 & pids=$!; fi
 up() { (exec 3<>/dev/tcp/127.0.0.1/31415) 2>/dev/null; }
 if ! up; then
   mono "$root/stubs/DataService/bin/Release/Obtavo.DataService.exe" "$data/service" http://localhost:31415/ > "$data/service.log" 2>&1 &
-  service=$!
-  trap 'kill $service' EXIT
+  pids="$pids $!"
   for i in $(seq 100); do up && break; sleep 0.2; done
 fi
 cd "$root/004_ObtavoWindows/src/bin/Release"

@@ -160,11 +160,9 @@ Partial Public Class SysTrayForm
 
         ' do not allow the system tray form to become visible
         ' over other forms:
-        RemoveHandler Me.VisibleChanged, AddressOf SysTrayForm_VisibleChanged
-        ' The handler is detached while hiding, so this assignment does not re-enter it.
-        ' TaskForm's own VisibleChanged handler still sees the change.
-        Me.Visible = False
-        AddHandler Me.VisibleChanged, AddressOf SysTrayForm_VisibleChanged
+        ' Mono raises VisibleChanged before it maps the window, so the form is hidden once the
+        ' show is done. TaskForm's own VisibleChanged handler still sees the change.
+        If Me.Visible Then Me.BeginInvoke(New MethodInvoker(AddressOf Me.Hide))
     End Sub
 
     Private Sub LicenseTimer_Tick( _
