@@ -1,8 +1,11 @@
 // What the data service stand-in holds on its first start: one business manager, one account (owner),
-// the user admin (password admin) linked to the account and to the Administrators role, the modules
-// the main window's navigator shows, and the lookup lists.
+// each with its identity and addresses, the account's root categories, the counters that number new
+// entities, the user admin (password admin) linked to the account and to the Administrators role, the
+// modules the main window's navigator shows, the countries the runtime knows, the report types with
+// their parameters, the report date ranges, and the lookup lists.
 using System.Collections.Generic;
 using System.Data;
+using System.Globalization;
 using System.Linq;
 
 namespace Obtavo.DataService
@@ -24,6 +27,41 @@ namespace Obtavo.DataService
             "3|Administration|UserManagementPane|User Management:UserManagementPane,Mail Settings:MailAdminPane,Counter Management:CounterManagePane,Currency Management:CurrencyViewPane",
         };
 
+        // Counter types: scope (1 General, 2 Account, 3 Administration) | name | the entities it numbers (type[:WorkOrderTypeId])
+        static readonly string[] CounterTypes =
+        {
+            "1|Account|OwnerEntity", "2|Work Order In|WorkOrderEntity:1", "2|Work Order Out|WorkOrderEntity:2", "2|Transfer Order|WorkOrderEntity:3",
+            "2|Repackage Order|WorkOrderEntity:4", "2|Item|ItemEntity", "2|Contact|ContactEntity", "2|Price List|PriceListEntity", "3|Currency|CurrencyEntity",
+        };
+
+        // Report types: name | description | command | report class | data set schema (Schemas/Reports) | counted table | parameters
+        const string StockParameters = "OwnerId Int32,OrderBy String,Filters String,Balance Int32,ItemId Int32,ManufacturerId Int32,PackageTypeId Int32,ConditionType Int32,RatioType String,LocationId Int32,StartDate DateTime,EndDate DateTime";
+        const string LogParameters = "OwnerId Int32,WorkOrderId String,WorkOrderTypeId Int32,PostType Int32,Direction String,AlternativeTitle String,Filters String,LocationId Int32,StartDate DateTime,EndDate DateTime";
+        const string OrderParameters = "WorkOrderId String,PostType Int32,WorkOrderTypeId Int32,ItemId String,WorkOrderFilter String,Direction String";
+        static readonly string[] ReportTypes =
+        {
+            "InventoryReport|Inventory Report|stp_Reports_Inventory|InventoryReport|InventoryReport|2|" + StockParameters,
+            "InventoryVolumeReport|Monthly Volume Report|stp_Reports_InventoryVolume|InventoryVolumeReport|InventoryVolumeReport|2|" + StockParameters.Replace("Balance Int32,", "")
+                + ",Price Decimal,MinCharge Decimal,MaxCharge Decimal,Discount Decimal",
+            "ItemActivityReport|Item Activity Report|stp_Reports_ItemActivity|ItemActivityReport|ItemActivityReport|2|ItemId Int32,OwnerId Int32,StartDate DateTime,EndDate DateTime,LocationId String,Balance Int32,ReportTitle String,Filters String",
+            "HistoryInOutReport|History Report|stp_Reports_WorkOrderLog|HistoryReport|WorkOrderLogReport|2|" + LogParameters,
+            "HistoryTransferRepackageReport|History Report|stp_Reports_WorkOrderLog|HistoryReport|WorkOrderLogReport|2|" + LogParameters,
+            "ForecastInOutReport|Forecast Report|stp_Reports_WorkOrderLog|ForecastReport|WorkOrderLogReport|2|" + LogParameters,
+            "ForecastTransferRepackageReport|Forecast Report|stp_Reports_WorkOrderLog|ForecastReport|WorkOrderLogReport|2|" + LogParameters,
+            "InboundWorkOrder|Work Order In|stp_Reports_WorkOrder|WorkOrderReport|WorkOrderReport|2|" + OrderParameters,
+            "OutboundWorkOrder|Work Order Out|stp_Reports_WorkOrder|WorkOrderReport|WorkOrderReport|2|" + OrderParameters,
+            "PackingList|Packing List|stp_Reports_PackingList|PackingList|PackingList|2|" + OrderParameters,
+            "BillOfLading|Bill of Lading|stp_Reports_BillOfLading|BillOfLading|BillOfLading|3|" + OrderParameters,
+            "ConsolidatedWorkOrders|Bill of Lading|stp_Reports_BillOfLading|BillOfLading|BillOfLading|3|" + OrderParameters,
+        };
+
+        // Date ranges for the report panes: sequence | text | scope (DateRangeEntity.RangeScope) | range
+        static readonly string[] DateRanges =
+        {
+            "0|Today|4|1", "1|Yesterday|4|2", "2|Last Week|5|1", "3|All Dates|11|0", "4|This Month|6|1", "5|Last Month|6|2",
+            "6|Last 3 Months|6|3", "7|Last 6 Months|6|6", "8|Last Year|7|1", "9|Custom Selection|8|0",
+        };
+
         static int Add(string type, params object[] pairs) =>
             Db.Add(type, Enumerable.Range(0, pairs.Length / 2).Select(i => new KeyValuePair<string, object>((string)pairs[2 * i], pairs[2 * i + 1])));
 
@@ -39,16 +77,79 @@ namespace Obtavo.DataService
         static string Tree(string type, string collection) =>
             "<layout><node type=\"Obtavo.BusinessLogic." + type + "\"><property>" + collection + "</property></node></layout>";
 
+        // An actor's identity as the program saves one (InventoryOwnerPane): mailing, shipping and billing
+        // addresses, the last two the same as mailing; it is the actor's real and default identity.
+        static void Identity(int actor, int country)
+        {
+            var addresses = Enumerable.Range(0, 3).Select(i => Add("AddressEntity", "CountryId", country)).ToArray();
+            string name = Call.Text(Db.Find(actor)["Name"]);
+            int identity = Add("IdentityEntity", "Name", name, "BusinessName", name, "HolderId", actor, "HolderTypeId", Db.Find(actor)["EntityTypeId"],
+                "MailingAddressId", addresses[0], "ShippingAddressId", addresses[1], "BillingAddressId", addresses[2], "ShippingSameAsMailing", true, "BillingSameAsMailing", true);
+            Db.Set(Db.Find(actor), "RealIdentityId", identity);
+            Db.Set(Db.Find(actor), "DefaultIdentityId", identity);
+        }
+
+        // The counters of one scope for one holder (none for Administration), each starting at 1.
+        static void Counters(int scope, object holder)
+        {
+            foreach (var type in Db.All("CounterTypeEntity").Where(t => Db.Int(Db.Get(t, "ScopeId")) == scope))
+                Add("CounterEntity", "Name", type["Name"], "CounterTypeId", type["EntityId"], "CounterTypeName", type["Name"], "HolderId", holder,
+                    "InitialNumber", "1", "NextNumber", "1", "MaxNumber", "0", "IsInUse", "0", "ShowLeadingZeroes", false);
+        }
+
+        /// <summary>
+        /// What a new entity gets from the database: a new account its categories and counters, an entity of a
+        /// counted type its counter and the counter's next number (its holder's: the account's, else the manager's).
+        /// </summary>
+        public static void Added(int id)
+        {
+            var info = Db.Find(id);
+            string type = Db.TypeName(info["EntityTypeId"]);
+            if (type == "OwnerEntity") Account(id);
+            var line = CounterTypes.Select(t => t.Split('|')).FirstOrDefault(t => t[2] == type || t[2] == type + ":" + Call.Text(Db.Get(info, "WorkOrderTypeId")));
+            if (line == null) return;
+            var counters = Db.All("CounterEntity").Where(r => Db.Same(Db.Get(r, "CounterTypeName"), line[1])).ToList();
+            var counter = counters.FirstOrDefault(r => Db.Same(Db.Get(r, "HolderId"), Db.Get(info, line[0] == "2" ? "OwnerId" : "ManagerId"))) ?? (line[0] == "2" ? null : counters.FirstOrDefault());
+            if (counter == null) return;
+            int number = Db.Int(Db.Get(counter, "NextNumber"));
+            Db.Set(info, "CounterId", counter["EntityId"]);
+            Db.Set(info, "Number", number);
+            Db.Set(counter, "NextNumber", number + 1);
+            Db.Set(counter, "MaxNumber", number);
+            Db.Set(counter, "IsInUse", "1");
+        }
+
+        // What an account holds from its start: the root categories of its items and contacts (All, Uncategorized)
+        // and its counters.
+        static void Account(int owner)
+        {
+            Counters(2, owner);
+            foreach (var category in new[] { "ItemEntity|1|All Items", "ItemEntity|2|Unclassified", "ContactEntity|1|All Contacts", "ContactEntity|2|General" }.Select(t => t.Split('|')))
+                Add("CategoryEntity", "Name", category[2], "Description", category[2], "FullPath", category[2], "OwnerId", owner,
+                    "SupportedEntityTypeId", Db.TypeId(category[0]), "CategoryTypeId", int.Parse(category[1]));
+        }
+
         public static void Fill()
         {
+            // Name is the region name CountryEntity.CurrentCountry looks for; the combos show Description.
+            foreach (var region in CultureInfo.GetCultures(CultureTypes.SpecificCultures).Select(c => new RegionInfo(c.Name)).GroupBy(r => r.Name).Select(g => g.First()).OrderBy(r => r.EnglishName))
+                Add("CountryEntity", "Name", region.Name, "Description", region.EnglishName, "Alpha2Code", region.TwoLetterISORegionName, "Alpha3Code", region.ThreeLetterISORegionName);
+            int home = (int)Db.All("CountryEntity").First(c => Db.Same(c["Name"], "US"))["EntityId"];
             int manager = Add("ManagerEntity", "Name", "Main Business", "ManagerName", "Main Business");
+            foreach (var type in CounterTypes.Select(t => t.Split('|')))
+                Add("CounterTypeEntity", "Name", type[1], "Description", type[1], "ScopeId", int.Parse(type[0]));
+            Counters(1, manager);
+            Counters(3, null);
             int owner = Add("OwnerEntity", "Name", "Main Account", "ManagerId", manager);
+            Added(owner);
             int user = Add("UserEntity", "Name", "admin", "Password", "admin", "FirstName", "System", "LastName", "Administrator", "IsSystemUser", true);
             int admins = Add("RoleEntity", "Name", "Administrators", "IsSystemRole", true);
             Add("RoleEntity", "Name", "Users", "IsDefaultRole", "True", "IsSystemRole", false);
             Link(user, owner);
             Link(user, admins);
             Link(manager, owner);
+            Identity(manager, home);
+            Identity(owner, home);
             int sequence = 0;
             foreach (var line in Modules.Select(m => m.Split('|')))
             {
@@ -58,12 +159,10 @@ namespace Obtavo.DataService
                     Link(admins, Add("ModuleEntity", "Name", child[0], "ScopeId", int.Parse(line[0]), "StartPane", Panes + child[1], "Sequence", ++sequence, "IconIndex", 0, "EditMode", 0, "ParentModuleId", module));
             }
             foreach (var type in new[] { "Warehouse|1|0", "Store|2|0", "Aisle|3|1", "Shelf|3|2", "Bin|3|3" }.Select(t => t.Split('|')))
-                Add("LocationTypeEntity", "Name", type[0], "ZoningTypeId", int.Parse(type[1]), "HierarchyLevel", type[2]);
-            foreach (var country in new[] { "United States|US|USA|840", "Canada|CA|CAN|124", "Mexico|MX|MEX|484", "United Kingdom|GB|GBR|826", "Germany|DE|DEU|276", "France|FR|FRA|250" }.Select(t => t.Split('|')))
-                Add("CountryEntity", "Name", country[0], "Alpha2Code", country[1], "Alpha3Code", country[2], "NumericCode", country[3]);
+                Add("LocationTypeEntity", "Name", type[0], "Description", type[0], "ZoningTypeId", int.Parse(type[1]), "HierarchyLevel", type[2]);
             foreach (var culture in new[] { "en-US", "fr-FR", "es-ES", "de-DE" })
                 Add("CultureEntity", "Name", culture);
-            Add("CurrencyEntity", "Name", "US Dollar", "Symbol", "$", "IsBaseCurrency", 1, "IsDefaultCurrency", true, "BaseRate", 1m);
+            Added(Add("CurrencyEntity", "Name", "US Dollar", "Symbol", "$", "IsBaseCurrency", 1, "IsDefaultCurrency", true, "BaseRate", 1m));
             foreach (var unit in new[] { "Inch", "Foot", "Centimeter", "Meter" })
                 Add("LengthUnitEntity", "Name", unit, "OwnerId", owner);
             foreach (var unit in new[] { "Pound", "Ounce", "Kilogram", "Gram" })
@@ -78,6 +177,16 @@ namespace Obtavo.DataService
             Plain("Inventory", "Id|Recorded|ItemId|LocationId|RatioId|CartonQuantity|ItemQuantity|ConditionTypeId|ConfigurationId");
             Plain("Strings", "StringName");
             Plain("Strings_Values", "StringId|StringName|CultureId|StringValue");
+            Plain("Reports_Parameters", "ReportTypeId|Name|DataType");
+            foreach (var report in ReportTypes.Select(t => t.Split('|')))
+            {
+                int id = Add("ReportTypeEntity", "Name", report[0], "Description", report[1], "Command", report[2], "ReportDir", "Obtavo.Windows." + report[3],
+                    "SchemaPath", report[4] + ".xsd", "DataSetTableIndex", report[5], "PrinterCopyTableIndex", 0);
+                foreach (var parameter in report[6].Split(',').Select(p => p.Split(' ')))
+                    Db.Store.Tables["Reports_Parameters"].Rows.Add(id, parameter[0], parameter[1]);
+            }
+            foreach (var range in DateRanges.Select(t => t.Split('|')))
+                Add("DateRangeEntity", "Name", range[1], "Description", range[1], "Sequence", int.Parse(range[0]), "Scope", int.Parse(range[2]), "Range", int.Parse(range[3]));
             Plain("Users_Layout", "UserId|controlLayoutLName|Layout",
                 "|GeneralModulesTree|" + Tree("ModuleEntity", "Modules"), "|CategoriesTree|" + Tree("CategoryEntity", "Categories"), "|TreeViewLocations|" + Tree("LocationEntity", "Locations"));
         }

@@ -1,0 +1,69 @@
+Imports System.Diagnostics
+Imports System.IO
+Imports Microsoft.Win32
+Imports Xunit
+
+' Test helper: one data service stand-in for the whole run, shared by the collection "Data service stand-in" as one
+' program shares one database (the client's cache lives as long as the process), on the port Tests/App.config names
+' for the version and feedback services, with the client's settings under the registry key that Tests/App.config
+' names as RegPath. Tests count only what they add.
+Public Class StandIn
+    Implements IDisposable
+
+    Public Const Port As Integer = 31419
+    Public ReadOnly Data As String = Path.Combine(Path.GetTempPath(), "obtavo-test-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly Service As Process
+    Private ReadOnly Key As String = CStr(Obtavo.Common.Basic.AppConfig.GetValue(Nothing, "RegPath"))
+
+    Public Sub New()
+        Dim root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", ".."))
+        Service = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" http://localhost:{2}/",
+            Path.Combine(root, "stubs", "DataService", "bin", "Release", "Obtavo.DataService.exe"), Data, Port)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Using settings As RegistryKey = Registry.LocalMachine.CreateSubKey(Key)
+            For Each value As String() In {({"DBProvider", "WebService"}), ({"DBMachineName", "localhost"}), ({"DBPort", CStr(Port)}), ({"FilePath", Data & "/"}),
+                    ({"SchemasPath", Path.Combine(root, "004_ObtavoWindows", "Schemas") & "/"}), ({"EntitySchemasPath", Path.Combine(root, "004_ObtavoWindows", "Schemas") & "/"})}
+                settings.SetValue(value(0), value(1))
+            Next
+            settings.SetValue("AccessMode", 0)
+        End Using
+        ' The service says where it listens once it does (a port in use ends it); its log is then read and dropped.
+        If Service.StandardOutput.ReadLine() Is Nothing Then Throw New InvalidOperationException("The data service stand-in did not start on port " & Port)
+        Service.StandardOutput.BaseStream.CopyToAsync(Stream.Null)
+    End Sub
+
+    ' The program logs in and out on its one thread: its user goes from one run to the next.
+    Private Shared User As System.Security.Principal.IPrincipal
+
+    ''' <summary>Runs the steps on a thread of their own, as the program does (a pool thread gets a new data manager at every use).</summary>
+    Public Shared Sub RunAsProgram(ByVal steps As Action)
+        Dim failure As Exception = Nothing
+        Dim ui As New Threading.Thread(
+            Sub()
+                If User IsNot Nothing Then Threading.Thread.CurrentPrincipal = User
+                Try
+                    steps()
+                Catch ex As Exception
+                    failure = ex
+                End Try
+                User = Threading.Thread.CurrentPrincipal
+            End Sub)
+        ui.Start()
+        ui.Join()
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not Service.HasExited Then Service.Kill()
+        Service.WaitForExit()
+        Registry.LocalMachine.DeleteSubKeyTree(Key, False)
+        Registry.Users.DeleteSubKeyTree(Key, False)
+        If Directory.Exists(Data) Then Directory.Delete(Data, True)
+    End Sub
+
+End Class
+
+' The stand-in's tests share it, the registry key and the program's singletons: they run one at a time.
+<CollectionDefinition("Data service stand-in", DisableParallelization:=True)>
+Public Class StandInCollection
+    Implements ICollectionFixture(Of StandIn)
+End Class
