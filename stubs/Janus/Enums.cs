@@ -58,7 +58,7 @@ namespace Janus.Windows.UI
 
 namespace Janus.Windows.UI.CommandBars
 {
-    public enum CommandBarType { Menu }
+    public enum CommandBarType { ToolBar, Menu }
     public enum CommandStyle { TextImage, Text, Image, ImageAndText, ImageOnly, IconAndText }
     /// <summary>Numbers as the designer files write them: 0 a label, 5 a text box, 10 a separator.</summary>
     public enum CommandType { Label = 0, Command = 1, Static = 2, Blank = 3, Text = 4, TextBoxCommand = 5, Textbox = 5, ComboBoxCommand = 6, ComboBox = 6, ControlContainer = 7, CalendarCombo = 8, TextControl = 9, Separator = 10, ToolbarCommand = 11 }
