@@ -105,12 +105,13 @@ namespace Janus.Windows.UI.CommandBars
         internal bool IsVisible { get { return visible == InheritableBoolean.Default ? (OtherMaster == null || OtherMaster.IsVisible) : visible == InheritableBoolean.True; } }
         internal bool IsChecked { get { return Checked == InheritableBoolean.True; } }
 
-        /// <summary>The text of a text box or combo command.</summary>
+        /// <summary>The text of a text box or combo command; a link on a bar shares its manager command's.</summary>
         public object ControlValue
         {
-            get { return controlValue; }
+            get { return OtherMaster != null ? OtherMaster.ControlValue : controlValue; }
             set
             {
+                if (OtherMaster != null) { OtherMaster.ControlValue = value; return; }
                 if (Equals(controlValue, value)) return;
                 controlValue = value;
                 Changed();
@@ -150,10 +151,13 @@ namespace Janus.Windows.UI.CommandBars
             if (m != null) m.RaiseCommandClick(e);
         }
 
+        /// <summary>The user's text: the manager's command takes it and raises ControlValueChanged, then the link shown.</summary>
         internal void RaiseControlValueChanged(object value)
         {
-            controlValue = value;
-            ControlValueChanged?.Invoke(this, new CommandEventArgs(this));
+            UICommand master = Master;
+            master.controlValue = value;
+            master.ControlValueChanged?.Invoke(master, new CommandEventArgs(master));
+            if (master != this) ControlValueChanged?.Invoke(this, new CommandEventArgs(this));
         }
     }
 
@@ -273,7 +277,7 @@ namespace Janus.Windows.UI.CommandBars
             if (!(item is ToolStripSeparator))
             {
                 if (!(item is ToolStripTextBox) && !(item is ToolStripComboBox)) item.Text = c.Text;
-                else if (!Equals(item.Text, Convert.ToString(c.ControlValue))) item.Text = Convert.ToString(c.ControlValue);
+                else if (!Equals(item.Text, Convert.ToString(c.ControlValue))) ((ToolStripControlHost)item).Control.Text = Convert.ToString(c.ControlValue);
                 item.ToolTipText = c.ToolTipText;
                 item.Image = c.Image;
                 item.DisplayStyle = c.Image == null ? ToolStripItemDisplayStyle.Text
