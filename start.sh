@@ -3,11 +3,13 @@
 # under HKLM\SOFTWARE\Obtavo\WMSmart (Mono keeps HKLM in /etc/mono/registry), starts the data and
 # licence service stand-in unless one already answers on port 31415, the SMTP stand-in unless one
 # answers on port 2525 (mail kept in $WMSMART_DATA/mail), then runs the program.
+# Under Xvfb there is no desktop: trayer stands in for its system tray (the program's tray icon), and
+# stubs/Desktop, put on PATH, for its calculator (Calc) and the help viewer that Mono runs (chmsee).
 # Data: $WMSMART_DATA (default ~/.wmsmart). Run it under X, e.g. xvfb-run -a ./start.sh
 set -e
 root=$(cd "$(dirname "$0")" && pwd)
 data=${WMSMART_DATA:-$HOME/.wmsmart}
-export MONO_IOMAP=all
+export MONO_IOMAP=all PATH="$root/stubs/Desktop:$PATH"
 key=/etc/mono/registry/LocalMachine/software/obtavo/wmsmart
 mkdir -p "$key" "$data/files"
 settings="$root/004_ObtavoWindows/Settings/registry.xml"
@@ -20,7 +22,9 @@ if ! up 2525; then
   mono "$root/stubs/Smtp/bin/Release/Obtavo.Smtp.exe" "$data/mail" 2525 > "$data/smtp.log" 2>&1 &
   smtp=$!
 fi
-trap 'kill ${service:-} ${smtp:-} 2>/dev/null || true' EXIT
+# Where a tray runs already, trayer only says so.
+if command -v trayer >/dev/null; then trayer --align right --widthtype request >/dev/null 2>&1 & tray=$!; fi
+trap 'kill ${service:-} ${smtp:-} ${tray:-} 2>/dev/null || true' EXIT
 if ! up; then
   mono "$root/stubs/DataService/bin/Release/Obtavo.DataService.exe" "$data/service" http://localhost:31415/ > "$data/service.log" 2>&1 &
   service=$!
