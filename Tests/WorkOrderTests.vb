@@ -1,0 +1,116 @@
+Imports Obtavo.BusinessLogic
+Imports Obtavo.Common
+Imports Xunit
+
+' Work orders in and out through the program's own entities, against the data service stand-in: an order is
+' saved with its items and entries as WorkOrderAddEditPane and its item panes build it, listed as pending,
+' posted as PrintPostWorkOrder posts it, then listed as posted, and the stock of its items rises or falls.
+<Collection("Data service stand-in")>
+Public Class WorkOrderTests
+
+    ' An item as InventoryManagementPane makes one: its one-unit carton is its default and loose ratio.
+    Private Shared Function NewItem(ByVal owner As OwnerEntity, ByVal name As String) As ItemEntity
+        Dim item As New ItemEntity(owner)
+        item.Name = name
+        item.Description = name
+        item.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
+        item.ItemCreationDate = Date.Today
+        Dim carton As New RatioEntity(owner)
+        carton.Name = "default name"
+        carton.IsDefault = True
+        carton.Ratio = 1
+        carton.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
+        carton.Type = New MasterCartonRatioType(1)
+        item.LooseMasterCartonRatio = carton
+        item.MasterCartonRatios.Add(carton)
+        carton.Update()
+        item.RatioOneId = carton.Id
+        item.Category = owner.ItemCategories(CategoryEntity.BuiltinCategoryType.Root)
+        Assert.True(item.Update())
+        Return item
+    End Function
+
+    ' A new order as WorkOrderAddEditPane.LoadPaneInternal starts it.
+    Private Shared Function NewOrder(ByVal owner As OwnerEntity, ByVal type As Integer) As WorkOrderEntity
+        Dim order As New WorkOrderEntity(owner)
+        order.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
+        order.Name = "Name"
+        order.EnteredBy = UserEntity.CurrentUser.Id
+        order.CreationDate = Date.Now
+        order.CustomPostDate = Date.Now
+        order.WOType = WorkOrderType.GetWorkOrderType(type)
+        Return order
+    End Function
+
+    ' An entry of an item put at a location, as WorkOrderInItemsAddEditPane.AddSelectedItemToGrid and SetEntry add it.
+    Private Shared Function AddEntry(ByVal order As WorkOrderEntity, ByVal item As ItemEntity, ByVal location As LocationEntity, ByVal cartons As Integer) As WorkOrderEntryEntity
+        Dim owner As OwnerEntity = order.Owner
+        Dim entry As New WorkOrderEntryEntity(owner, order.WOType)
+        Dim orderItem As New WorkOrderItemEntity(owner, order.WOType)
+        orderItem.Name = "Name"
+        orderItem.InventoryItem = item
+        orderItem.UnPostedEntries.Add(entry)
+        order.UnPostedWorkOrderItems.Add(orderItem)
+        entry.Name = "name"
+        entry.EntryDirection = If(order.WOType.Id = 1, WorkOrderEntryEntity.Direction.In, WorkOrderEntryEntity.Direction.Out)
+        entry.EntryCreationDate = Date.Now
+        entry.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
+        entry.IsPosted = False
+        entry.PostType = New WorkOrderEntryPostType(1)
+        entry.ConditionType = New WorkOrderEntryConditionType(1)
+        entry.MasterCarton = item.DefaultRatio
+        entry.Location = location
+        entry.Configuration = New ConfigurationEntity(owner.EmptyConfiguration.Id)
+        entry.ExpectedQuantity = cartons
+        Return entry
+    End Function
+
+    Private Shared Function OnHand(ByVal owner As OwnerEntity, ByVal item As ItemEntity) As Integer
+        Dim total As Integer = 0
+        For Each quantity As InventoryQuantity In owner.GetInventoryQuantitiesByItem(item)
+            total += quantity.ItemsQuantity
+        Next
+        Return total
+    End Function
+
+    <Fact>
+    Public Sub AWorkOrderInIsSavedListedPostedAndRaisesTheStockThenAnOrderOutLowersIt()
+        StandIn.RunAsProgram(
+            Sub()
+                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                Dim owner As OwnerEntity = UserEntity.CurrentUser.Owners(0)
+                LoginManager.CurrentLogin.SelectOwner(owner)
+                Dim location As New LocationEntity()
+                location.Name = "Bay 1"
+                Assert.True(location.Update())
+                Dim bolts As ItemEntity = NewItem(owner, "Bolts")
+                Dim nuts As ItemEntity = NewItem(owner, "Nuts")
+
+                Dim order As WorkOrderEntity = NewOrder(owner, 1)
+                AddEntry(order, bolts, location, 5)
+                AddEntry(order, nuts, location, 3)
+                owner.UnPostedWorkOrders.Add(order)
+                Assert.True(order.Update())
+                Assert.True(order.Id > 0)
+                Dim listed As WorkOrderEntity = owner.UnPostedWorkOrders.FindObject(order.Id)
+                Assert.Equal(8, listed.Quantity)
+
+                order.PostDash += 1
+                order.PostWorkOrder()
+                Assert.True(order.Update())
+                Assert.Equal(5, OnHand(owner, bolts))
+                Assert.Equal(3, OnHand(owner, nuts))
+
+                Dim out As WorkOrderEntity = NewOrder(owner, 2)
+                AddEntry(out, bolts, location, 2)
+                owner.UnPostedWorkOrders.Add(out)
+                Assert.True(out.Update())
+                out.PostDash += 1
+                out.PostWorkOrder()
+                Assert.True(out.Update())
+                Assert.Equal(3, OnHand(owner, bolts))
+                Assert.Equal(3, OnHand(owner, nuts))
+            End Sub)
+    End Sub
+
+End Class
