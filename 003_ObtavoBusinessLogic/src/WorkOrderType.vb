@@ -64,8 +64,9 @@ Public Class WorkOrderType
         Outbound = OrderType.WOOut
     End Enum
 
+    ' WorkOrderOutItemsAddEditPane gives the items and entries of a work order out the Repacking type.
     Public Enum WorkOrderTypes
-        Repacking = OrderType.RPKG
+        Repacking = OrderType.WOOut
         CrossDocking = OrderType.TOR
     End Enum
 
