@@ -134,7 +134,7 @@ namespace Obtavo.DataService
 
         /// <summary>
         /// Keeps the rows that match the parameters from position skip on: a parameter naming a column is an
-        /// equality filter, XIds a list filter on XId; "Posted"/"UnPosted" in the name split on PostTypeId.
+        /// equality filter, XIds a list filter on XId; "Posted"/"UnPosted" in the name split orders, items and entries (Stock.InList).
         /// </summary>
         static List<DataRow> Filter(string type, IEnumerable<DataRow> rows, Call c, int skip, string part)
         {
@@ -151,8 +151,8 @@ namespace Obtavo.DataService
                 else if (Db.Int(p.Value) != 0 && Db.Store.Tables.Cast<DataTable>().Any(t => Db.IsType(t.TableName) && t.Columns.Contains(p.Key)))
                     rows = rows.Where(r => Reaches(r, p.Key, p.Value, 2)).ToList();
             }
-            if (Db.Column(type, "PostTypeId") != null && part.Contains("Posted"))
-                rows = rows.Where(r => (Db.Int(Db.Get(r, "PostTypeId")) == 1) != part.Contains("UnPosted")).ToList();
+            if (part.Contains("Posted") && (Db.Column(type, "PostTypeId") != null || type == "WorkOrderItemEntity"))
+                rows = rows.Where(r => Stock.InList(r, !part.Contains("UnPosted"))).ToList();
             return rows.ToList();
         }
 
@@ -303,7 +303,9 @@ namespace Obtavo.DataService
                     if (ds.Tables["Info"].Rows.Find(info["EntityId"]) == null)
                     {
                         Copy(info, ds.Tables["Info"], now);
-                        if (Db.TypeRow(info) is DataRow row) Copy(row, ds.Tables[row.Table.TableName], now);
+                        // A work order item answers the quantity its entries expect.
+                        if (Db.TypeRow(info) is DataRow row && Copy(row, ds.Tables[row.Table.TableName], now) is DataRow copy && copy.Table.TableName == "WorkOrderItemEntity")
+                            copy["Quantity"] = Stock.Quantity(info);
                     }
                     Add(ds.Tables["InfoGroups"], "GroupsId", groupId, "EntityId", info["EntityId"]);
                 }
@@ -318,7 +320,7 @@ namespace Obtavo.DataService
             table.Rows.Add(row);
         }
 
-        static void Copy(DataRow source, DataTable target, DateTime now)
+        static DataRow Copy(DataRow source, DataTable target, DateTime now)
         {
             var row = target.NewRow();
             foreach (DataColumn column in target.Columns)
@@ -329,6 +331,7 @@ namespace Obtavo.DataService
                 row["AccessedTimeStamp"] = now;
             }
             target.Rows.Add(row);
+            return row;
         }
 
         public static object AsScalar(object answer, Call c)

@@ -171,7 +171,7 @@ namespace Obtavo.DataService
             Added(Add("CurrencyEntity", "Name", "US Dollar", "Symbol", "$", "IsBaseCurrency", 1, "IsDefaultCurrency", true, "BaseRate", 1m));
             Plain("WorkOrders_Types", "WorkOrderTypeId|WorkOrderTypeName", "1|Work Order In", "2|Work Order Out", "3|Transfer Order", "4|Repackage Order");
             Plain("WorkOrderEntry_ConditionTypes", "ConditionTypeId|ConditionTypeName|RatioType", "1|Intact|", "2|Damaged|", "3|Loose|");
-            Plain("WorkOrderEntry_PostTypes", "PostTypeId|PostTypeName", "0|Pending", "1|Posted");
+            Plain("WorkOrderEntry_PostTypes", "PostTypeId|PostTypeName", "1|Complete", "2|Incomplete", "3|Posted", "4|Missing", "5|Extra");
             Plain("PriceListTypes", "TypeId|Name", "1|Buy", "2|Sell");
             Plain("Services_Types", "ServiceTypeId|ServiceTypeName|Description|ManagerId", "1|Handling|Handling of goods|", "2|Storage|Storage of goods|");
             Plain("MasterCartonRatioType", "MasterCartonRatioTypeId|Name", "1|Each", "2|Inner Pack", "3|Master Carton", "4|Pallet");

@@ -49,6 +49,7 @@ namespace Obtavo.DataService
             ["Inventory_GetAllocatedItems"] = c => Db.All("WorkOrderEntryEntity")
                 .Where(e => !Posted(e) && Db.Int(Db.Get(e, "Direction")) == 2 && Keys.Skip(1).All(k => Db.Same(Db.Get(e, k), c[k])) && Db.Int(ItemEntry(e)) != Db.Int(c["WorkOrderItemId"]))
                 .Sum(e => Db.Int(Db.Get(e, "ActualQuantity"))),
+            ["WorkOrderEntry_GetInventoryItem"] = c => Db.Find(Db.Int(c["Id"])) is DataRow entry ? ItemOf(entry) : null,
             ["Activity_GetItemActivity"] = c => Entries(Db.Int(c["OwnerId"])).Where(e => Posted(e) && Db.Same(ItemOf(e), c["ItemId"]) && InDates(Db.Get(e, "ActualPostDate"), c)
                 && (Db.Empty(c["LocationId"]) || Db.Same(Db.Get(e, "LocationId"), c["LocationId"]))).ToList(),
             // The entries that continue one (the same work order item), their dashes and the dashed number.
@@ -105,7 +106,31 @@ namespace Obtavo.DataService
         static bool InDates(object date, Call c) =>
             !DateTime.TryParse(Call.Text(date), out DateTime d) || (!(c["StartDate"] is DateTime start) || d >= start) && (!(c["EndDate"] is DateTime end) || d <= end);
 
-        internal static bool Posted(DataRow entry) => Db.Get(entry, "IsPosted") is bool posted ? posted : Db.Int(Db.Get(entry, "PostTypeId")) == 1;
+        // An entry's PostTypeId is its post type (3 Posted); IsPosted says whether it was posted.
+        internal static bool Posted(DataRow entry) => Db.Get(entry, "IsPosted") is bool posted ? posted : Db.Int(Db.Get(entry, "PostTypeId")) == 3;
+
+        /// <summary>
+        /// Whether a row belongs in the posted (or pending) list: an entry by its own post; an item when one of its
+        /// entries is (pending also with none yet); an order by its PostTypeId 1, pending too while an item has a pending entry.
+        /// </summary>
+        internal static bool InList(DataRow row, bool posted)
+        {
+            int id = (int)row["EntityId"];
+            switch (Db.TypeName(row["EntityTypeId"]))
+            {
+                case "WorkOrderEntryEntity": return Posted(row) == posted;
+                case "WorkOrderItemEntity":
+                    var entries = Db.Linked("WorkOrderItemEntity_WorkOrderEntryEntity", id).Select(Db.Find).Where(e => e != null).ToList();
+                    return entries.Count == 0 ? !posted : entries.Any(e => Posted(e) == posted);
+                default:
+                    bool done = Db.Int(Db.Get(row, "PostTypeId")) == 1;
+                    return posted ? done : !done || Db.Linked("WorkOrderEntity_WorkOrderItemEntity", id).Select(Db.Find).Any(i => i != null && InList(i, false));
+            }
+        }
+
+        /// <summary>A work order item's quantity: the item quantity its entries expect (ExpectedQuantity x the ratio's Ratio).</summary>
+        internal static int Quantity(DataRow item) => Db.Linked("WorkOrderItemEntity_WorkOrderEntryEntity", (int)item["EntityId"]).Select(Db.Find).Where(e => e != null)
+            .Sum(e => Db.Int(Db.Get(e, "ExpectedQuantity")) * Math.Max(1, Db.Find(Db.Int(Db.Get(e, "RatioId"))) is DataRow ratio ? Db.Int(Db.Get(ratio, "Ratio")) : 1));
 
         internal static object ItemEntry(DataRow entry) =>
             Db.Get(entry, "WorkOrderItemId") ?? Db.Links.Select("Relation = 'WorkOrderItemEntity_WorkOrderEntryEntity' AND ChildId = " + entry["EntityId"]).Select(r => r["ParentId"]).FirstOrDefault();
