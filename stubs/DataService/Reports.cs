@@ -220,7 +220,13 @@ namespace Obtavo.DataService
                 && (places == null || places.Contains(Db.Int(r["LocationId"])))).ToList();
         }
 
-        static object OrderOf(DataRow entry) => Db.Get(entry, "WorkOrderId") ?? (Db.Find(Db.Int(Stock.ItemEntry(entry))) is DataRow item ? Db.Get(item, "WorkOrderId") : null);
+        /// <summary>An entry's work order: its WorkOrderId, its item's, or the order its item is linked to.</summary>
+        static object OrderOf(DataRow entry)
+        {
+            object item = Stock.ItemEntry(entry);
+            return Db.Get(entry, "WorkOrderId") ?? (Db.Find(Db.Int(item)) is DataRow row ? Db.Get(row, "WorkOrderId") : null)
+                ?? Db.Links.Select("Relation = 'WorkOrderEntity_WorkOrderItemEntity' AND ChildId = " + Db.Int(item)).Select(r => r["ParentId"]).FirstOrDefault();
+        }
 
         static List<DataRow> Orders(Call c) => Ids(c["WorkOrderId"]).Select(Db.Find).Where(o => o != null).ToList();
 
