@@ -178,12 +178,16 @@ namespace Obtavo.DataService
 
         static string Relation(string parent, string child) => parent + "_" + child;
 
+        // The type a relation hangs from: the procedure head's, but identities (aliases) belong to whichever entity
+        // holds them (manager, account or contact), whatever type the procedure names.
+        static string Parent(Call c, string part, int id) => (part == "Identities" ? Db.TypeOfId(id) : null) ?? Db.TypeFor(c.Head, null) ?? Db.TypeOfId(id);
+
         /// <summary>A_GetB: the B entities linked to the A whose id is the first parameter, or whose AId/ParentAId column holds it.</summary>
         static object Related(Call c, string part)
         {
             string first = c.Params.Count > 0 ? c.Params[0].Key : "";
             int id = c.Params.Count > 0 ? Db.Int(c.Params[0].Value) : 0;
-            string parent = Db.TypeFor(c.Head, null) ?? Db.TypeOfId(id), child = Db.TypeFor(part, parent);
+            string parent = Parent(c, part, id), child = Db.TypeFor(part, parent);
             string shortParent = parent?.Substring(0, parent.Length - "Entity".Length);
             bool byParent = id != 0 && (child == null || first == "Id" || first == "EntityId" || first == shortParent + "Id" || child != parent && Db.Column(child, first) == null);
             if (!byParent) return child == null ? new List<DataRow>() : Filter(child, Db.All(child), c, 0, part);
@@ -202,7 +206,7 @@ namespace Obtavo.DataService
         static object Relate(Call c, string part)
         {
             int id = Db.Int(c.Params[0].Value);
-            string parent = Db.TypeFor(c.Head, null) ?? Db.TypeOfId(id), child = Db.TypeFor(part, parent);
+            string parent = Parent(c, part, id), child = Db.TypeFor(part, parent);
             string relation = Relation(parent ?? c.Head, child ?? Db.Stem(part));
             var lists = c.Params.Skip(1).Where(p => p.Key.EndsWith("Ids")).ToList();
             if (c.Has("TargetId") || lists.Count == 0 && c.Params.Count == 2)

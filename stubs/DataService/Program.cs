@@ -9,6 +9,7 @@ using System.Data;
 using System.IO;
 using System.Linq;
 using System.Net;
+using System.Reflection;
 using System.Runtime.Serialization.Formatters.Binary;
 using System.Security;
 using System.Text;
@@ -73,14 +74,18 @@ namespace Obtavo.DataService
             Func<string, string> arg = name => op.ChildNodes.OfType<XmlElement>().FirstOrDefault(e => e.LocalName == name)?.InnerText;
             if (op.LocalName == "CreateLicense") // refused as a SOAP fault, the failure the registration wizard retries and then falls back from
                 throw new NotSupportedException("This service issues no licences.");
-            // DataFileService: item pictures, kept as sent ({bytes, 0, length}) under their server path.
+            // DataFileService: item pictures, kept under <fullPathOnServer>\<fileNameToSave> and answered as {bytes, 0, length}.
             if (op.LocalName == "StoreFile" || op.LocalName == "LoadFile")
             {
-                string file = Path.Combine(Db.Folder, "Files", string.Concat((arg("fullPathOnServer") ?? arg("fileToLoad")).Select(ch => char.IsLetterOrDigit(ch) || ch == '.' ? ch : '_')));
+                string file = Path.Combine(Db.Folder, "Files", string.Concat((arg("fileToLoad") ?? arg("fullPathOnServer") + "\\" + arg("fileNameToSave")).Select(ch => char.IsLetterOrDigit(ch) || ch == '.' ? ch : '_')));
                 if (op.LocalName == "LoadFile")
                     return File.Exists(file) ? new object[] { File.ReadAllBytes(file), 0, (int)new FileInfo(file).Length } : null;
+                // The client sends {bytes, 0, count} of a serialized Obtavo.Common.DataFile, which holds the file's bytes.
+                var sent = op.GetElementsByTagName("serializableDataFile")[0].ChildNodes.OfType<XmlElement>().ToList();
+                var dataFile = new BinaryFormatter().Deserialize(new MemoryStream(Convert.FromBase64String(sent[0].InnerText), 0, int.Parse(sent[2].InnerText)));
+                Func<string, object> field = name => dataFile.GetType().GetField(name, BindingFlags.NonPublic | BindingFlags.Instance).GetValue(dataFile);
                 Directory.CreateDirectory(Path.GetDirectoryName(file));
-                File.WriteAllBytes(file, Convert.FromBase64String(op.GetElementsByTagName("serializableDataFile")[0].FirstChild.InnerText));
+                File.WriteAllBytes(file, ((byte[])field("_Buffer")).Skip((int)field("_Offset")).Take((int)field("_Count")).ToArray());
                 return true;
             }
             // VersionService and FeedbackService: payloads and answers encrypted as the client's managers do.
