@@ -46,7 +46,7 @@ namespace Obtavo.DataService
                 {
                     var item = Db.Find(Db.Int(g.First()["ItemId"]));
                     int cartons = g.Sum(r => Db.Int(r["CartonQuantity"]));
-                    decimal size = Decimal(Db.Find(Db.Int(g.First()["RatioId"])), "TotalCartonSize");
+                    decimal size = Decimal(Db.Find(Db.Int(g.First()["RatioId"])), "TotalCartonSize") / 1728; // cubic inches to the cubic feet the price is per
                     answer.Rows.Add(Counter(item).Concat(new object[] { item["Name"], Name(item, "ManufacturerId"), Name(g.First(), "RatioId"), PathOf(g.First()["LocationId"]), cartons, size, cartons * size }).ToArray());
                 }
                 decimal volume = answer.Rows.Cast<DataRow>().Sum(r => (decimal)r["Volume"]), charge = volume * Decimal(c["Price"]);
