@@ -192,6 +192,9 @@ namespace Obtavo.DataService
             bool byParent = id != 0 && (child == null || first == "Id" || first == "EntityId" || first == shortParent + "Id" || child != parent && Db.Column(child, first) == null);
             if (!byParent) return child == null ? new List<DataRow>() : Filter(child, Db.All(child), c, 0, part);
             var ids = Db.Linked(Relation(parent ?? c.Head, child ?? Db.Stem(part)), id).ToList();
+            // One link table: with none from this side, the entities whose links name this one.
+            if (ids.Count == 0 && parent != null && child != null && parent != child)
+                ids = Db.Links.Select("Relation = '" + Relation(child, parent) + "' AND ChildId = " + id).Select(r => (int)r["ParentId"]).ToList();
             var rows = ids.Select(Db.Find).Where(r => r != null).ToList();
             if (child == null) return rows;
             foreach (var column in new[] { shortParent + "Id", "Parent" + shortParent + "Id" }.Where(col => parent != null && Db.Column(child, col) != null))
@@ -307,9 +310,12 @@ namespace Obtavo.DataService
                     if (ds.Tables["Info"].Rows.Find(info["EntityId"]) == null)
                     {
                         Copy(info, ds.Tables["Info"], now);
-                        // A work order item answers the quantity its entries expect.
-                        if (Db.TypeRow(info) is DataRow row && Copy(row, ds.Tables[row.Table.TableName], now) is DataRow copy && copy.Table.TableName == "WorkOrderItemEntity")
+                        // A work order item answers the quantity its entries expect, a ratio the item that links it.
+                        DataRow copy = Db.TypeRow(info) is DataRow row ? Copy(row, ds.Tables[row.Table.TableName], now) : null;
+                        if (copy?.Table.TableName == "WorkOrderItemEntity")
                             copy["Quantity"] = Stock.Quantity(info);
+                        else if (copy?.Table.TableName == "RatioEntity" && Db.Links.Select("Relation = 'ItemEntity_RatioEntity' AND ChildId = " + info["EntityId"]).FirstOrDefault() is DataRow link)
+                            copy["ItemId"] = link["ParentId"];
                     }
                     Add(ds.Tables["InfoGroups"], "GroupsId", groupId, "EntityId", info["EntityId"]);
                 }

@@ -119,7 +119,8 @@ namespace Obtavo.DataService
             Db.Set(counter, "IsInUse", "1");
         }
 
-        // What an account holds from its start: the root categories of its items and contacts (All, Uncategorized),
+        // What an account holds from its start: the root categories of its items and contacts (All, Uncategorized) and
+        // of its price lists (All, with the system categories Buy and Sell under it),
         // its counters, its length and weight units and package type "Carton", the first of each its default.
         static void Account(int owner)
         {
@@ -127,6 +128,11 @@ namespace Obtavo.DataService
             foreach (var category in new[] { "ItemEntity|1|All Items", "ItemEntity|2|Unclassified", "ContactEntity|1|All Contacts", "ContactEntity|2|General" }.Select(t => t.Split('|')))
                 Add("CategoryEntity", "Name", category[2], "Description", category[2], "FullPath", category[2], "OwnerId", owner,
                     "SupportedEntityTypeId", Db.TypeId(category[0]), "CategoryTypeId", int.Parse(category[1]));
+            int prices = Add("CategoryEntity", "Name", "All Price Lists", "Description", "All Price Lists", "FullPath", "All Price Lists", "OwnerId", owner,
+                "SupportedEntityTypeId", Db.TypeId("PriceListEntity"), "CategoryTypeId", 1);
+            foreach (var name in new[] { "Buy", "Sell" })
+                Add("CategoryEntity", "Name", name, "Description", name, "FullPath", "All Price Lists\\" + name, "OwnerId", owner, "ParentCategoryId", prices,
+                    "SupportedEntityTypeId", Db.TypeId("PriceListEntity"), "CategoryTypeId", 3);
             var units = new[] { "LengthUnitEntity|Inch,Foot,Centimeter,Meter", "WeightUnitEntity|Pound,Ounce,Kilogram,Gram" }.Select(t => t.Split('|'))
                 .Select(t => t[1].Split(',').Select(unit => Add(t[0], "Name", unit, "Description", unit, "OwnerId", owner)).ToList()).ToList();
             var info = Db.Find(owner);
