@@ -191,7 +191,8 @@ namespace Obtavo.DataService
             string shortParent = parent?.Substring(0, parent.Length - "Entity".Length);
             bool byParent = id != 0 && (child == null || first == "Id" || first == "EntityId" || first == shortParent + "Id" || child != parent && Db.Column(child, first) == null);
             if (!byParent) return child == null ? new List<DataRow>() : Filter(child, Db.All(child), c, 0, part);
-            var ids = Db.Linked(Relation(parent ?? c.Head, child ?? Db.Stem(part)), id).ToList();
+            var ids = Db.Linked(Relation(parent ?? c.Head, Db.Stem(part)), id).ToList();
+            if (ids.Count == 0) ids = Db.Linked(Relation(parent ?? c.Head, child ?? Db.Stem(part)), id).ToList();
             // One link table: with none from this side, the entities whose links name this one.
             if (ids.Count == 0 && parent != null && child != null && parent != child)
                 ids = Db.Links.Select("Relation = '" + Relation(child, parent) + "' AND ChildId = " + id).Select(r => (int)r["ParentId"]).ToList();
@@ -204,7 +205,7 @@ namespace Obtavo.DataService
 
         /// <summary>
         /// A_SetB: adds and deletes links from the id lists (AddIds, DeleteIds); with a TargetId (or a
-        /// second id alone, as in X_InsertY) it sets the single link.
+        /// second id alone, as in X_InsertY) it sets the single link, which A_GetB reads back first.
         /// </summary>
         static object Relate(Call c, string part)
         {
@@ -214,6 +215,8 @@ namespace Obtavo.DataService
             var lists = c.Params.Skip(1).Where(p => p.Key.EndsWith("Ids")).ToList();
             if (c.Has("TargetId") || lists.Count == 0 && c.Params.Count == 2)
             {
+                // A named single link (SourceId, TargetId) keeps a relation of its own, apart from a list of the same type.
+                if (c.Has("TargetId") && part.Length > 0) relation = Relation(parent ?? c.Head, Db.Stem(part));
                 int target = Db.Int(c.Has("TargetId") ? c["TargetId"] : c.Params[1].Value);
                 foreach (int old in Db.Linked(relation, id)) Db.Link(relation, id, old, false);
                 if (target != 0) Db.Link(relation, id, target, true);

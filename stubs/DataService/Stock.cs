@@ -129,8 +129,13 @@ namespace Obtavo.DataService
         }
 
         /// <summary>A work order item's quantity: the item quantity its entries expect (ExpectedQuantity x the ratio's Ratio).</summary>
-        internal static int Quantity(DataRow item) => Db.Linked("WorkOrderItemEntity_WorkOrderEntryEntity", (int)item["EntityId"]).Select(Db.Find).Where(e => e != null)
-            .Sum(e => Db.Int(Db.Get(e, "ExpectedQuantity")) * Math.Max(1, Db.Find(Db.Int(Db.Get(e, "RatioId"))) is DataRow ratio ? Db.Int(Db.Get(ratio, "Ratio")) : 1));
+        internal static int Quantity(DataRow item)
+        {
+            var entries = Db.Linked("WorkOrderItemEntity_WorkOrderEntryEntity", (int)item["EntityId"]).Select(Db.Find).Where(e => e != null).ToList();
+            // A transfer or repackage item holds both directions: it moves (or makes) what it takes in.
+            if (entries.Select(e => Db.Int(Db.Get(e, "Direction"))).Distinct().Count() > 1) entries = entries.Where(e => Db.Int(Db.Get(e, "Direction")) == 1).ToList();
+            return entries.Sum(e => Db.Int(Db.Get(e, "ExpectedQuantity")) * Math.Max(1, Db.Find(Db.Int(Db.Get(e, "RatioId"))) is DataRow ratio ? Db.Int(Db.Get(ratio, "Ratio")) : 1));
+        }
 
         internal static object ItemEntry(DataRow entry) =>
             Db.Get(entry, "WorkOrderItemId") ?? Db.Links.Select("Relation = 'WorkOrderItemEntity_WorkOrderEntryEntity' AND ChildId = " + entry["EntityId"]).Select(r => r["ParentId"]).FirstOrDefault();
