@@ -406,7 +406,10 @@ Partial Public MustInherit Class DataAwareManager
   End Sub
 
   Public Overridable Function Load(ByVal name As String) As Boolean Implements IBindableNode.Load
-
+    Dim db As GenericDBManager = Database
+    db.CreateCommand(CommonLoadCommandName)
+    db.AddParameter("Name", name)
+    Return db.ExecuteDataSet.Tables(0).Rows.Count > 0
   End Function
 
   ''' Note: The only way to assign this Manager to the parent collections (in the
