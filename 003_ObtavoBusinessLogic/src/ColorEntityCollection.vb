@@ -69,7 +69,7 @@ Public Class ColorEntityCollection
         MyBase.Add(value)
     End Sub
 
-    Public Function Contains(ByVal value As ColorEntity) As Boolean
+    Public Overloads Function Contains(ByVal value As ColorEntity) As Boolean
         Return MyBase.Contains(value)
     End Function
 

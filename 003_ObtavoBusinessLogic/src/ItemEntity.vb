@@ -164,7 +164,7 @@ Public Class ItemEntity
 
     Public Property ManufacturerName() As String
         Get
-            Return Me.Manufacturer.Name
+            Return Me.Manufacturer?.Name
         End Get
         Set(ByVal value As String)
             Me.Manufacturer.Name = value
