@@ -733,6 +733,15 @@ Namespace Forms.Panes
                 previewDialog.PrintPreviewControl.Zoom = 1
                 previewDialog.WindowState = System.Windows.Forms.FormWindowState.Maximized
                 previewDialog.Document = printDoc
+                ' Mono's preview dialog leaves the click on its Print button to its caller, and its
+                ' preview controller on the document.
+                For Each bar As ToolBar In previewDialog.Controls.OfType(Of ToolBar)()
+                    AddHandler bar.ButtonClick, Sub(sender, e)
+                                                    If e.Button.ToolTipText <> "Print" Then Return
+                                                    printDoc.PrintController = New StandardPrintController()
+                                                    printDoc.Print()
+                                                End Sub
+                Next
                 previewDialog.ShowDialog()
             End If
         End Sub
