@@ -43,6 +43,7 @@ Partial Public Class MainAppForm
         Dim fromAddress As String
         Dim mailer As MailManager = New MailManager
         mailer.SmtpHost = CStr(application.RegConfig.Settings(SMTP_Host))
+        mailer.SmtpPort = AsInteger(application.RegConfig.Settings("SmtpOutPort"), mailer.SmtpPort)
         mailer.AuthUsername = CStr(application.RegConfig.Settings(SMTP_Username))
         ' The password setting holds the encrypted form; only the value passed through Decrypt
         ' is given to the mailer.
