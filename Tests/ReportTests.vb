@@ -1,0 +1,219 @@
+Imports System.Diagnostics
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Drawing.Printing
+Imports Microsoft.Win32
+Imports Obtavo.BusinessLogic
+Imports Obtavo.Common
+Imports Obtavo.Windows
+Imports Obtavo.Windows.Forms.Panes
+Imports Xunit
+
+' Reports, printing and mailing through the program's own classes, against the data service stand-in: a report
+' shown from what its pane sends, a grid and a report printed to the CUPS PDF printer of the run (README), a report
+' mailed to the SMTP stand-in, and the dates a pane's date range gives a report.
+<Collection("Data service stand-in")>
+Public Class ReportTests
+
+    ' Logs in and adds an item to the account, as ItemsListPane's Add Item does.
+    Private Shared Function AddItem(ByVal name As String) As ItemEntity
+        Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+        LoginManager.CurrentLogin.SelectOwner(UserEntity.CurrentUser.Owners(0))
+        Dim item As New ItemEntity(UserEntity.CurrentUser.CurrentOwner)
+        item.Name = name
+        item.Description = name & " in blue"
+        Assert.True(item.Update())
+        Return item
+    End Function
+
+    ' The inventory report as InventoryReportOptionPane.ReportDataViewer fills it: every item (Balance All), no filter.
+    Private Shared Function InventoryReport(ByVal delivery As DeliveryOptions) As ReportViewer
+        Dim report As New ReportTypeEntity()
+        report.Load("InventoryReport")
+        report.SetParameterValue("OwnerId", UserEntity.CurrentUser.CurrentOwner.Id)
+        report.SetParameterValue("OrderBy", "I")
+        report.SetParameterValue("Filters", "Date Range: today.   ")
+        report.SetParameterValue("Balance", DataAwareManager.BalanceStatus.All)
+        report.SetParameterValue("StartDate", Date.Now)
+        report.SetParameterValue("EndDate", Date.Now)
+        Dim viewer As New ReportViewer()
+        Assert.True(viewer(report))
+        viewer.RetrieveReportData(delivery)
+        Return viewer
+    End Function
+
+    Private Shared Function ShownText(ByVal viewer As ReportViewer) As String
+        viewer.SetReportDataSource()
+        Return viewer.Controls.OfType(Of CrystalDecisions.Windows.Forms.CrystalReportViewer)().Single().Controls(0).Text
+    End Function
+
+    <Fact>
+    Public Sub InventoryReportShowsTheAccountsItemsInTheViewer()
+        Using service As New StandIn()
+            StandIn.RunAsProgram(
+                Sub()
+                    AddItem("Widget")
+                    AddItem("Gadget")
+                    Using viewer As ReportViewer = InventoryReport(New DeliveryOptions())
+                        Assert.Equal("WMSmart Viewer - Inventory Report", viewer.Text)
+                        Dim shown As String = ShownText(viewer)
+                        ' Ordered by item, with the account and the user who asked for it.
+                        Assert.True(shown.IndexOf("Gadget in blue") > 0 AndAlso shown.IndexOf("Gadget in blue") < shown.IndexOf("Widget in blue"), shown)
+                        Assert.Contains("Main Account", shown)
+                        Assert.Contains("- O r i g i n a l -", shown)
+                        Assert.Contains("Administrator", shown)
+                    End Using
+                End Sub)
+        End Using
+    End Sub
+
+    ' The PDF files the printer made since the given time, as text (cups-pdf's folder, pdftotext).
+    Private Shared Function Printed(ByVal since As Date, ByVal count As Integer) As String
+        Dim folder As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        Dim files As FileInfo() = {}
+        For i As Integer = 1 To 300
+            If Directory.Exists(folder) Then files = New DirectoryInfo(folder).GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= since).ToArray()
+            If files.Length >= count Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Equal(count, files.Length)
+        Threading.Thread.Sleep(500)
+        Dim text As String = String.Empty
+        For Each file As FileInfo In files
+            Using pdftotext As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & file.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                text &= pdftotext.StandardOutput.ReadToEnd()
+            End Using
+        Next
+        Return text
+    End Function
+
+    <Fact>
+    Public Sub AGridAndAReportPrintTheirRowsToThePdfPrinter()
+        Assert.Contains("PDF", PrinterSettings.InstalledPrinters.Cast(Of String)())
+        Dim since As Date = Date.Now.AddSeconds(-1)
+        Using service As New StandIn()
+            StandIn.RunAsProgram(
+                Sub()
+                    Dim item As ItemEntity = AddItem("Widget")
+
+                    ' A pane's Print: the preview opens, its Print button prints the grid (GenericPane.PrintGrid).
+                    Using pane As GenericPane = GenericPane.CreatePane("Obtavo.Windows.Forms.Panes.ItemsListPane", Nothing),
+                          grid As New Janus.Windows.GridEX.GridEX()
+                        Dim rows As New DataTable()
+                        rows.Columns.Add("Item")
+                        rows.Columns.Add("Description")
+                        rows.Rows.Add(item.Name, item.Description)
+                        grid.DataSource = rows
+                        Dim press As New System.Windows.Forms.Timer() With {.Interval = 500}
+                        AddHandler press.Tick,
+                            Sub()
+                                Dim preview As System.Windows.Forms.PrintPreviewDialog = System.Windows.Forms.Application.OpenForms.OfType(Of System.Windows.Forms.PrintPreviewDialog)().FirstOrDefault()
+                                If preview Is Nothing Then Return
+                                press.Stop()
+                                Dim bar As System.Windows.Forms.ToolBar = preview.Controls.OfType(Of System.Windows.Forms.ToolBar)().Single()
+                                Dim print As System.Windows.Forms.ToolBarButton = bar.Buttons.Cast(Of System.Windows.Forms.ToolBarButton)().Single(Function(b) b.ToolTipText = "Print")
+                                GetType(System.Windows.Forms.ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, {New System.Windows.Forms.ToolBarButtonClickEventArgs(print)})
+                                preview.Close()
+                            End Sub
+                        press.Start()
+                        pane.PrintGrid(grid, "Items")
+                    End Using
+
+                    ' A report printed without preview (ReportViewer.PrintReport) on the printer of the delivery options.
+                    Dim delivery As New DeliveryOptions()
+                    delivery.InitDeliveryOptions("Inventory Report")
+                    Assert.Equal("PDF", delivery.PrinterName)
+                    Using viewer As ReportViewer = InventoryReport(delivery)
+                        viewer.PrintReport(False)
+                    End Using
+                End Sub)
+        End Using
+        Dim text As String = Printed(since, 2)
+        Assert.Contains("Items", text)
+        Assert.Contains("Widget in blue", text)
+        Assert.Contains("InventoryReport", text)
+        Assert.Contains("Main Account", text)
+    End Sub
+
+    <Fact>
+    Public Sub AReportMailedArrivesAtTheSmtpStandInAsAPdfAttachment()
+        Dim root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", ".."))
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "obtavo-mail-" & Guid.NewGuid().ToString("N"))
+        Dim free As New TcpListener(IPAddress.Loopback, 0)
+        free.Start()
+        Dim port As Integer = CType(free.LocalEndpoint, IPEndPoint).Port
+        free.Stop()
+        Dim smtp As Process = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" {2}",
+            Path.Combine(root, "stubs", "Smtp", "bin", "Release", "Obtavo.Smtp.exe"), folder, port)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Try
+            smtp.StandardOutput.ReadLine()
+            Using service As New StandIn()
+                ' The mail settings as MailAdminPane saves them.
+                Using settings As RegistryKey = Registry.LocalMachine.CreateSubKey(CStr(Basic.AppConfig.GetValue(Nothing, "RegPath")))
+                    For Each value As String() In {({"SmtpServer", "localhost"}), ({"SmtpOutPort", CStr(port)}), ({"SmtpUserName", "clerk@example.com"}),
+                            ({"SmtpPassword", New SimpleEncryptionManager().Encrypt("secret")}), ({"SmtpFromAddress", "clerk@example.com"})}
+                        settings.SetValue(value(0), value(1))
+                    Next
+                End Using
+                Dim exported As String = Nothing
+                StandIn.RunAsProgram(
+                    Sub()
+                        AddItem("Widget")
+                        Dim delivery As New DeliveryOptions()
+                        delivery.InitDeliveryOptions("Inventory Report")
+                        delivery.IsSendByMail = True
+                        Using viewer As ReportViewer = InventoryReport(delivery)
+                            viewer.SendReportByEmail("Inventory Report", delivery)
+                            exported = CType(viewer.ReportDocument.ExportOptions.DestinationOptions, CrystalDecisions.Shared.DiskFileDestinationOptions).DiskFileName
+                        End Using
+                    End Sub)
+                Dim mail As String() = {}
+                For i As Integer = 1 To 300
+                    If Directory.Exists(folder) Then mail = Directory.GetFiles(folder, "*.eml")
+                    If mail.Length > 0 Then Exit For
+                    Threading.Thread.Sleep(100)
+                Next
+                Dim kept As String = File.ReadAllText(mail.Single())
+                Assert.Contains("Subject: Inventory Report", kept)
+                Assert.Contains(Path.GetFileName(exported), kept)
+                Dim pdf As Byte() = File.ReadAllBytes(exported)
+                Assert.Contains("Widget in blue", Text.Encoding.ASCII.GetString(pdf))
+                Assert.Contains(Convert.ToBase64String(pdf, 0, 57), kept)
+            End Using
+        Finally
+            If Not smtp.HasExited Then smtp.Kill()
+            If Directory.Exists(folder) Then Directory.Delete(folder, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub APanesDateRangeGivesTheReportTheDatesItsNameSays()
+        Using service As New StandIn()
+            StandIn.RunAsProgram(
+                Sub()
+                    Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                    Dim ranges As DateRangeEntityCollection = DateRangeEntity.GetDateRanges(UserEntity.CurrentUser.Owners(0))
+                    ' The panes pass -1 (back from the end date) and the calendars' dates.
+                    Dim dates = Function(name As String, ByVal start As Date, ByVal [end] As Date)
+                                    ranges(ranges.IndexOf(name)).SetDatesRange(-1, start, [end])
+                                    Return {start, [end]}
+                                End Function
+                    Dim march15 As New Date(2026, 3, 15, 10, 30, 0)
+                    Assert.Equal({march15.AddDays(-1), march15.AddDays(-1)}, dates("Yesterday", march15, march15))
+                    Assert.Equal({march15.AddDays(-7), march15}, dates("Last Week", march15, march15))
+                    Assert.Equal({New Date(2026, 3, 1, 10, 30, 0), march15}, dates("This Month", march15, march15))
+                    Assert.Equal({New Date(2026, 2, 1, 10, 30, 0), New Date(2026, 2, 28, 10, 30, 0)}, dates("Last Month", march15, march15))
+                    Assert.Equal({march15.AddMonths(-3), march15}, dates("Last 3 Months", march15, march15))
+                    Assert.Equal({march15.AddYears(-1), march15}, dates("Last Year", march15, march15))
+                    Dim all As Date() = dates("All Dates", march15, march15)
+                    Assert.Equal(New Date(2000, 1, 1), all(0))
+                    Assert.True(all(1) > march15)
+                    Dim today As Date() = dates("Today", march15, march15)
+                    Assert.Equal(Date.Today, today(0).Date)
+                    Assert.Equal(Date.Today, today(1).Date)
+                End Sub)
+        End Using
+    End Sub
+
+End Class
