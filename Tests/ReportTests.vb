@@ -50,22 +50,20 @@ Public Class ReportTests
 
     <Fact>
     Public Sub InventoryReportShowsTheAccountsItemsInTheViewer()
-        Using service As New StandIn()
-            StandIn.RunAsProgram(
-                Sub()
-                    AddItem("Widget")
-                    AddItem("Gadget")
-                    Using viewer As ReportViewer = InventoryReport(New DeliveryOptions())
-                        Assert.Equal("WMSmart Viewer - Inventory Report", viewer.Text)
-                        Dim shown As String = ShownText(viewer)
-                        ' Ordered by item, with the account and the user who asked for it.
-                        Assert.True(shown.IndexOf("Gadget in blue") > 0 AndAlso shown.IndexOf("Gadget in blue") < shown.IndexOf("Widget in blue"), shown)
-                        Assert.Contains("Main Account", shown)
-                        Assert.Contains("- O r i g i n a l -", shown)
-                        Assert.Contains("Administrator", shown)
-                    End Using
-                End Sub)
-        End Using
+        StandIn.RunAsProgram(
+            Sub()
+                AddItem("Widget")
+                AddItem("Gadget")
+                Using viewer As ReportViewer = InventoryReport(New DeliveryOptions())
+                    Assert.Equal("WMSmart Viewer - Inventory Report", viewer.Text)
+                    Dim shown As String = ShownText(viewer)
+                    ' Ordered by item, with the account and the user who asked for it.
+                    Assert.True(shown.IndexOf("Gadget in blue") > 0 AndAlso shown.IndexOf("Gadget in blue") < shown.IndexOf("Widget in blue"), shown)
+                    Assert.Contains("Main Account", shown)
+                    Assert.Contains("- O r i g i n a l -", shown)
+                    Assert.Contains("Administrator", shown)
+                End Using
+            End Sub)
     End Sub
 
     ' The PDF files the printer made since the given time, as text (cups-pdf's folder, pdftotext).
@@ -92,46 +90,44 @@ Public Class ReportTests
     Public Sub AGridAndAReportPrintTheirRowsToThePdfPrinter()
         Assert.Contains("PDF", PrinterSettings.InstalledPrinters.Cast(Of String)())
         Dim since As Date = Date.Now.AddSeconds(-1)
-        Using service As New StandIn()
-            StandIn.RunAsProgram(
-                Sub()
-                    Dim item As ItemEntity = AddItem("Widget")
+        StandIn.RunAsProgram(
+            Sub()
+                Dim item As ItemEntity = AddItem("Sprocket")
 
-                    ' A pane's Print: the preview opens, its Print button prints the grid (GenericPane.PrintGrid).
-                    Using pane As GenericPane = GenericPane.CreatePane("Obtavo.Windows.Forms.Panes.ItemsListPane", Nothing),
-                          grid As New Janus.Windows.GridEX.GridEX()
-                        Dim rows As New DataTable()
-                        rows.Columns.Add("Item")
-                        rows.Columns.Add("Description")
-                        rows.Rows.Add(item.Name, item.Description)
-                        grid.DataSource = rows
-                        Dim press As New System.Windows.Forms.Timer() With {.Interval = 500}
-                        AddHandler press.Tick,
-                            Sub()
-                                Dim preview As System.Windows.Forms.PrintPreviewDialog = System.Windows.Forms.Application.OpenForms.OfType(Of System.Windows.Forms.PrintPreviewDialog)().FirstOrDefault()
-                                If preview Is Nothing Then Return
-                                press.Stop()
-                                Dim bar As System.Windows.Forms.ToolBar = preview.Controls.OfType(Of System.Windows.Forms.ToolBar)().Single()
-                                Dim print As System.Windows.Forms.ToolBarButton = bar.Buttons.Cast(Of System.Windows.Forms.ToolBarButton)().Single(Function(b) b.ToolTipText = "Print")
-                                GetType(System.Windows.Forms.ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, {New System.Windows.Forms.ToolBarButtonClickEventArgs(print)})
-                                preview.Close()
-                            End Sub
-                        press.Start()
-                        pane.PrintGrid(grid, "Items")
-                    End Using
+                ' A pane's Print: the preview opens, its Print button prints the grid (GenericPane.PrintGrid).
+                Using pane As GenericPane = GenericPane.CreatePane("Obtavo.Windows.Forms.Panes.ItemsListPane", Nothing),
+                      grid As New Janus.Windows.GridEX.GridEX()
+                    Dim rows As New DataTable()
+                    rows.Columns.Add("Item")
+                    rows.Columns.Add("Description")
+                    rows.Rows.Add(item.Name, item.Description)
+                    grid.DataSource = rows
+                    Dim press As New System.Windows.Forms.Timer() With {.Interval = 500}
+                    AddHandler press.Tick,
+                        Sub()
+                            Dim preview As System.Windows.Forms.PrintPreviewDialog = System.Windows.Forms.Application.OpenForms.OfType(Of System.Windows.Forms.PrintPreviewDialog)().FirstOrDefault()
+                            If preview Is Nothing Then Return
+                            press.Stop()
+                            Dim bar As System.Windows.Forms.ToolBar = preview.Controls.OfType(Of System.Windows.Forms.ToolBar)().Single()
+                            Dim print As System.Windows.Forms.ToolBarButton = bar.Buttons.Cast(Of System.Windows.Forms.ToolBarButton)().Single(Function(b) b.ToolTipText = "Print")
+                            GetType(System.Windows.Forms.ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, {New System.Windows.Forms.ToolBarButtonClickEventArgs(print)})
+                            preview.Close()
+                        End Sub
+                    press.Start()
+                    pane.PrintGrid(grid, "Items")
+                End Using
 
-                    ' A report printed without preview (ReportViewer.PrintReport) on the printer of the delivery options.
-                    Dim delivery As New DeliveryOptions()
-                    delivery.InitDeliveryOptions("Inventory Report")
-                    Assert.Equal("PDF", delivery.PrinterName)
-                    Using viewer As ReportViewer = InventoryReport(delivery)
-                        viewer.PrintReport(False)
-                    End Using
-                End Sub)
-        End Using
+                ' A report printed without preview (ReportViewer.PrintReport) on the printer of the delivery options.
+                Dim delivery As New DeliveryOptions()
+                delivery.InitDeliveryOptions("Inventory Report")
+                Assert.Equal("PDF", delivery.PrinterName)
+                Using viewer As ReportViewer = InventoryReport(delivery)
+                    viewer.PrintReport(False)
+                End Using
+            End Sub)
         Dim text As String = Printed(since, 2)
         Assert.Contains("Items", text)
-        Assert.Contains("Widget in blue", text)
+        Assert.Contains("Sprocket in blue", text)
         Assert.Contains("InventoryReport", text)
         Assert.Contains("Main Account", text)
     End Sub
@@ -148,39 +144,37 @@ Public Class ReportTests
             Path.Combine(root, "stubs", "Smtp", "bin", "Release", "Obtavo.Smtp.exe"), folder, port)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Try
             smtp.StandardOutput.ReadLine()
-            Using service As New StandIn()
-                ' The mail settings as MailAdminPane saves them.
-                Using settings As RegistryKey = Registry.LocalMachine.CreateSubKey(CStr(Basic.AppConfig.GetValue(Nothing, "RegPath")))
-                    For Each value As String() In {({"SmtpServer", "localhost"}), ({"SmtpOutPort", CStr(port)}), ({"SmtpUserName", "clerk@example.com"}),
-                            ({"SmtpPassword", New SimpleEncryptionManager().Encrypt("secret")}), ({"SmtpFromAddress", "clerk@example.com"})}
-                        settings.SetValue(value(0), value(1))
-                    Next
-                End Using
-                Dim exported As String = Nothing
-                StandIn.RunAsProgram(
-                    Sub()
-                        AddItem("Widget")
-                        Dim delivery As New DeliveryOptions()
-                        delivery.InitDeliveryOptions("Inventory Report")
-                        delivery.IsSendByMail = True
-                        Using viewer As ReportViewer = InventoryReport(delivery)
-                            viewer.SendReportByEmail("Inventory Report", delivery)
-                            exported = CType(viewer.ReportDocument.ExportOptions.DestinationOptions, CrystalDecisions.Shared.DiskFileDestinationOptions).DiskFileName
-                        End Using
-                    End Sub)
-                Dim mail As String() = {}
-                For i As Integer = 1 To 300
-                    If Directory.Exists(folder) Then mail = Directory.GetFiles(folder, "*.eml")
-                    If mail.Length > 0 Then Exit For
-                    Threading.Thread.Sleep(100)
+            ' The mail settings as MailAdminPane saves them.
+            Using settings As RegistryKey = Registry.LocalMachine.CreateSubKey(CStr(Basic.AppConfig.GetValue(Nothing, "RegPath")))
+                For Each value As String() In {({"SmtpServer", "localhost"}), ({"SmtpOutPort", CStr(port)}), ({"SmtpUserName", "clerk@example.com"}),
+                        ({"SmtpPassword", New SimpleEncryptionManager().Encrypt("secret")}), ({"SmtpFromAddress", "clerk@example.com"})}
+                    settings.SetValue(value(0), value(1))
                 Next
-                Dim kept As String = File.ReadAllText(mail.Single())
-                Assert.Contains("Subject: Inventory Report", kept)
-                Assert.Contains(Path.GetFileName(exported), kept)
-                Dim pdf As Byte() = File.ReadAllBytes(exported)
-                Assert.Contains("Widget in blue", Text.Encoding.ASCII.GetString(pdf))
-                Assert.Contains(Convert.ToBase64String(pdf, 0, 57), kept)
             End Using
+            Dim exported As String = Nothing
+            StandIn.RunAsProgram(
+                Sub()
+                    AddItem("Gizmo")
+                    Dim delivery As New DeliveryOptions()
+                    delivery.InitDeliveryOptions("Inventory Report")
+                    delivery.IsSendByMail = True
+                    Using viewer As ReportViewer = InventoryReport(delivery)
+                        viewer.SendReportByEmail("Inventory Report", delivery)
+                        exported = CType(viewer.ReportDocument.ExportOptions.DestinationOptions, CrystalDecisions.Shared.DiskFileDestinationOptions).DiskFileName
+                    End Using
+                End Sub)
+            Dim mail As String() = {}
+            For i As Integer = 1 To 300
+                If Directory.Exists(folder) Then mail = Directory.GetFiles(folder, "*.eml")
+                If mail.Length > 0 Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Dim kept As String = File.ReadAllText(mail.Single())
+            Assert.Contains("Subject: Inventory Report", kept)
+            Assert.Contains(Path.GetFileName(exported), kept)
+            Dim pdf As Byte() = File.ReadAllBytes(exported)
+            Assert.Contains("Gizmo in blue", Text.Encoding.ASCII.GetString(pdf))
+            Assert.Contains(Convert.ToBase64String(pdf, 0, 57), kept)
         Finally
             If Not smtp.HasExited Then smtp.Kill()
             If Directory.Exists(folder) Then Directory.Delete(folder, True)
@@ -189,31 +183,29 @@ Public Class ReportTests
 
     <Fact>
     Public Sub APanesDateRangeGivesTheReportTheDatesItsNameSays()
-        Using service As New StandIn()
-            StandIn.RunAsProgram(
-                Sub()
-                    Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
-                    Dim ranges As DateRangeEntityCollection = DateRangeEntity.GetDateRanges(UserEntity.CurrentUser.Owners(0))
-                    ' The panes pass -1 (back from the end date) and the calendars' dates.
-                    Dim dates = Function(name As String, ByVal start As Date, ByVal [end] As Date)
-                                    ranges(ranges.IndexOf(name)).SetDatesRange(-1, start, [end])
-                                    Return {start, [end]}
-                                End Function
-                    Dim march15 As New Date(2026, 3, 15, 10, 30, 0)
-                    Assert.Equal({march15.AddDays(-1), march15.AddDays(-1)}, dates("Yesterday", march15, march15))
-                    Assert.Equal({march15.AddDays(-7), march15}, dates("Last Week", march15, march15))
-                    Assert.Equal({New Date(2026, 3, 1, 10, 30, 0), march15}, dates("This Month", march15, march15))
-                    Assert.Equal({New Date(2026, 2, 1, 10, 30, 0), New Date(2026, 2, 28, 10, 30, 0)}, dates("Last Month", march15, march15))
-                    Assert.Equal({march15.AddMonths(-3), march15}, dates("Last 3 Months", march15, march15))
-                    Assert.Equal({march15.AddYears(-1), march15}, dates("Last Year", march15, march15))
-                    Dim all As Date() = dates("All Dates", march15, march15)
-                    Assert.Equal(New Date(2000, 1, 1), all(0))
-                    Assert.True(all(1) > march15)
-                    Dim today As Date() = dates("Today", march15, march15)
-                    Assert.Equal(Date.Today, today(0).Date)
-                    Assert.Equal(Date.Today, today(1).Date)
-                End Sub)
-        End Using
+        StandIn.RunAsProgram(
+            Sub()
+                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                Dim ranges As DateRangeEntityCollection = DateRangeEntity.GetDateRanges(UserEntity.CurrentUser.Owners(0))
+                ' The panes pass -1 (back from the end date) and the calendars' dates.
+                Dim dates = Function(name As String, ByVal start As Date, ByVal [end] As Date)
+                                ranges(ranges.IndexOf(name)).SetDatesRange(-1, start, [end])
+                                Return {start, [end]}
+                            End Function
+                Dim march15 As New Date(2026, 3, 15, 10, 30, 0)
+                Assert.Equal({march15.AddDays(-1), march15.AddDays(-1)}, dates("Yesterday", march15, march15))
+                Assert.Equal({march15.AddDays(-7), march15}, dates("Last Week", march15, march15))
+                Assert.Equal({New Date(2026, 3, 1, 10, 30, 0), march15}, dates("This Month", march15, march15))
+                Assert.Equal({New Date(2026, 2, 1, 10, 30, 0), New Date(2026, 2, 28, 10, 30, 0)}, dates("Last Month", march15, march15))
+                Assert.Equal({march15.AddMonths(-3), march15}, dates("Last 3 Months", march15, march15))
+                Assert.Equal({march15.AddYears(-1), march15}, dates("Last Year", march15, march15))
+                Dim all As Date() = dates("All Dates", march15, march15)
+                Assert.Equal(New Date(2000, 1, 1), all(0))
+                Assert.True(all(1) > march15)
+                Dim today As Date() = dates("Today", march15, march15)
+                Assert.Equal(Date.Today, today(0).Date)
+                Assert.Equal(Date.Today, today(1).Date)
+            End Sub)
     End Sub
 
 End Class
