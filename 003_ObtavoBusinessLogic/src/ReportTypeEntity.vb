@@ -126,7 +126,7 @@ Public Class ReportTypeEntity
         ' "C:\Schemas\" + "Reports\" + "Sales.xsd" gives "C:\Schemas\Reports\Sales.xsd".
         XMLschemaPath = DataAwareManager.RegConfig.Settings("SchemasPath").ToString + "Reports\" + ReportSchemaPath
         db = Database
-        db.CreateCommand(Command)
+        db.CreateCommand(Me.Command)
         For Each param As DataRow In Parameters.Rows
             paramName = Basic.AsString(param(PROPERTIES_COMMON_Name))
             paramValue = param("Value")
