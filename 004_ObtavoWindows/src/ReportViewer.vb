@@ -180,7 +180,7 @@ ReportViewer.KEY_PRINT_Button, _
             ' The Click handler is always removed first and re-added only in the branch below.
             ' This keeps at most one "sent to printer" handler attached however many times the
             ' report is printed.
-            If Not IsEmpty(_PrintButton) Then
+            If Not IsNull(_PrintButton) Then
                 RemoveHandler _PrintButton.Click, AddressOf PrintButton_Click
             End If
 
@@ -189,7 +189,7 @@ ReportViewer.KEY_PRINT_Button, _
                 ' This branch sends all copies in one job, with no per-copy original/copy marking.
                 _ReportDoc.PrintToPrinter(_DeliveryOptions.CopiesNumber, True, 0, 0)
             Else
-                If Not IsEmpty(_PrintButton) Then
+                If Not IsNull(_PrintButton) Then
                     AddHandler _PrintButton.Click, AddressOf PrintButton_Click
                 End If
                 Dim copy As Integer
