@@ -114,8 +114,12 @@ namespace CrystalDecisions.CrystalReports.Engine
         public void PrintToPrinter(int nCopies, bool collated, int startPageN, int endPageN)
         {
             List<string> lines = ReportWriter.ToLines(Title, Render());
+            string longest = string.Empty;
+            foreach (string text in lines)
+                if (text.Length > longest.Length)
+                    longest = text;
+            Font font = null;
             using (PrintDocument document = new PrintDocument())
-            using (Font font = new Font(FontFamily.GenericMonospace, 9f))
             {
                 document.DocumentName = Title;
                 if (_printOptions.PrinterName.Length > 0)
@@ -128,18 +132,25 @@ namespace CrystalDecisions.CrystalReports.Engine
                 bool started = false;
                 document.PrintPage += delegate (object sender, PrintPageEventArgs e)
                 {
+                    // Laid out in points: Mono's printer Graphics places text in points whatever its page unit (the
+                    // margins are in hundredths of an inch). Courier 9 pt, smaller when the longest line is wider.
+                    e.Graphics.PageUnit = GraphicsUnit.Point;
+                    RectangleF margins = new RectangleF(e.MarginBounds.X * 0.72f, e.MarginBounds.Y * 0.72f, e.MarginBounds.Width * 0.72f, e.MarginBounds.Height * 0.72f);
+                    if (font == null)
+                        using (Font standard = new Font(FontFamily.GenericMonospace, 9f))
+                            font = new Font(FontFamily.GenericMonospace, Math.Max(4f, Math.Min(9f, 9f * margins.Width / Math.Max(1f, e.Graphics.MeasureString(longest, standard).Width))));
                     float height = font.GetHeight(e.Graphics);
-                    int perPage = Math.Max(1, (int)(e.MarginBounds.Height / height));
+                    int perPage = Math.Max(1, (int)(margins.Height / height));
                     if (!started && startPageN > 1)
                     {
                         page = startPageN - 1;
                         line = page * perPage;
                     }
                     started = true;
-                    float y = e.MarginBounds.Top;
+                    float y = margins.Top;
                     for (int i = 0; i < perPage && line < lines.Count; i++, line++)
                     {
-                        e.Graphics.DrawString(lines[line], font, Brushes.Black, e.MarginBounds.Left, y);
+                        e.Graphics.DrawString(lines[line], font, Brushes.Black, margins.Left, y);
                         y += height;
                     }
                     page++;
@@ -147,6 +158,8 @@ namespace CrystalDecisions.CrystalReports.Engine
                 };
                 document.Print();
             }
+            if (font != null)
+                font.Dispose();
         }
 
         /// <summary>The report's name as shown above its rows.</summary>
