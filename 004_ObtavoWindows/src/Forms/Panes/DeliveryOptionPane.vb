@@ -159,7 +159,7 @@ Public Class DeliveryOptionPane
 
         Select Case e.Command.Key
             Case COMMAND_Save
-                Dim username As Object = Basic.RegConfig.Settings("SmtpUsername")
+                Dim username As Object = Basic.RegConfig.Settings("SmtpUserName")
                 Dim server As Object = Basic.RegConfig.Settings("SmtpServer")
                 Dim password As Object = Basic.RegConfig.Settings("SmtpPassword")
                 Dim outPort As Object = Basic.RegConfig.Settings("SmtpOutPort")
