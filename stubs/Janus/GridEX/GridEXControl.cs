@@ -311,6 +311,8 @@ namespace Janus.Windows.GridEX
                 vc.Tag = c;
                 vc.ReadOnly = Property(c) == null ? false : Property(c).IsReadOnly;
                 View.Columns.Add(vc);
+                // A grid that fills its width still keeps each caption readable; a wide list scrolls sideways.
+                vc.MinimumWidth = Math.Max(vc.MinimumWidth, TextRenderer.MeasureText(vc.HeaderText ?? "", View.ColumnHeadersDefaultCellStyle.Font ?? View.Font).Width + 10);
             }
             View.ColumnHeadersVisible = columnHeaders != InheritableBoolean.False;
             View.AutoSizeColumnsMode = columnAutoResize ? DataGridViewAutoSizeColumnsMode.Fill : DataGridViewAutoSizeColumnsMode.None;
