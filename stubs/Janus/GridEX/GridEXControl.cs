@@ -23,6 +23,7 @@ namespace Janus.Windows.GridEX
         private bool filling;
         private readonly Dictionary<object, Dictionary<GridEXColumn, object>> unbound = new Dictionary<object, Dictionary<GridEXColumn, object>>();
         private int lastRowCount;
+        private bool leaveCell;
         private InheritableBoolean allowEdit = InheritableBoolean.Default;
         private InheritableBoolean columnHeaders = InheritableBoolean.Default;
         private bool columnAutoResize;
@@ -259,6 +260,9 @@ namespace Janus.Windows.GridEX
                 if (bl != null) bl.ListChanged += List_ListChanged;
             }
             if (!RootTable.UserColumns && !SameMembers()) ReadStructure();
+            // Text written over a member's value shows until the list is read again (LoadingRow may write it anew).
+            foreach (Dictionary<GridEXColumn, object> values in unbound.Values)
+                foreach (GridEXColumn written in new List<GridEXColumn>(values.Keys)) if (Property(written) != null) values.Remove(written);
             filling = true;
             try
             {
@@ -309,7 +313,8 @@ namespace Janus.Windows.GridEX
                 vc.Width = c.Width;
                 vc.SortMode = DataGridViewColumnSortMode.Programmatic;
                 vc.Tag = c;
-                vc.ReadOnly = Property(c) == null ? false : Property(c).IsReadOnly;
+                // A read-only member's cell is still entered where the code handles EditingCell (it picks the value itself).
+                vc.ReadOnly = Property(c) != null && Property(c).IsReadOnly && EditingCell == null;
                 View.Columns.Add(vc);
                 // A grid that fills its width still keeps each caption readable; a wide list scrolls sideways.
                 vc.MinimumWidth = Math.Max(vc.MinimumWidth, TextRenderer.MeasureText(vc.HeaderText ?? "", View.ColumnHeadersDefaultCellStyle.Font ?? View.Font).Width + 10);
@@ -420,8 +425,9 @@ namespace Janus.Windows.GridEX
             }
             GridEXColumn c = View.Columns[e.ColumnIndex].Tag as GridEXColumn;
             EditingCellEventArgs args = new EditingCellEventArgs(c, ReadValue(rows[e.RowIndex].DataRow, c));
+            leaveCell = false;
             EditingCell?.Invoke(this, args);
-            e.Cancel = args.Cancel;
+            e.Cancel = args.Cancel || leaveCell;
         }
 
         private void View_CellEndEdit(object sender, DataGridViewCellEventArgs e)
@@ -455,12 +461,13 @@ namespace Janus.Windows.GridEX
             set { MoveTo(value); }
         }
 
-        /// <summary>The current column's index.</summary>
+        /// <summary>The current column's index; -1 leaves the cell (no edit starts or stays in it).</summary>
         public int Col
         {
             get { return View.CurrentCell == null ? -1 : View.CurrentCell.ColumnIndex; }
             set
             {
+                if (value < 0) { leaveCell = true; if (View.IsCurrentCellInEditMode) View.EndEdit(); return; }
                 int r = Math.Max(Row, 0);
                 if (r < View.Rows.Count && value >= 0 && value < View.Columns.Count && View.Columns[value].Visible)
                     View.CurrentCell = View.Rows[r].Cells[value];
