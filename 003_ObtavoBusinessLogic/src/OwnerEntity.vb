@@ -1224,7 +1224,7 @@ Public Class OwnerEntity
         Get
             Dim _RegionDesc As String = _RegionDescription
             If Basic.IsNull(_RegionDesc) Then
-                _RegionDesc = RealMailingAddress.Region.Description
+                If Not Basic.IsNull(RealMailingAddress.Region) Then _RegionDesc = RealMailingAddress.Region.Description
                 _RegionDescription = _RegionDesc
             End If
             Return Basic.AsString(_RegionDesc)

@@ -196,7 +196,7 @@ Public Class ViewOwnersPane
                 ' A row without a DataRow shows an error and opens nothing.
                 If Not ViewOwnersDataGrid.GetRow() Is Nothing AndAlso Not ViewOwnersDataGrid.GetRow().DataRow Is Nothing Then
                     selectedOwner = CType(ViewOwnersDataGrid.GetRow().DataRow, OwnerEntity)
-                    Me.OpenSubPane("Obtavo.Windows.Forms.Panes.InventoryOwnerPane", True, selectedOwner)
+                    EditOwner(selectedOwner)
                 Else
                     MessageForm.ShowMessage(Me.ParentForm, TaskBroadcaster.MessageType.Error, _
                                         MessageBoxButtons.OK, MessageBoxDefaultButton.Button1, MessageBoxDefaultButton.Button1, _
