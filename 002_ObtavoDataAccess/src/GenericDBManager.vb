@@ -199,7 +199,6 @@ Public MustInherit Class GenericDBManager
         ForSearch = AllowCache
         ForPreLoad = AllowCache
         Config = AllowCache
-        Masterdata = AllowCache
         All = AllowCache
         Flat = AllowCache
         KeepOpen = AllowCache
@@ -210,6 +209,7 @@ Public MustInherit Class GenericDBManager
         ' Names the callers give a read that always queries.
         Refresh = ForceDb Or AllowCache
         Enforce = ForceDb Or AllowCache
+        Masterdata = ForceDb Or AllowCache
     End Enum
 
     Public Enum Provider As Integer
