@@ -80,13 +80,13 @@ Partial Public Class MainAppForm
     Private Const COMMAND_CheckUpdates As String = "CommandCheckUpdate"
 
     ''' <summary>
-    ''' The two parts go on either side of a name. With "Main" in between, the result is "5.
+    ''' The two parts go on either side of a name. With "Main" in between, the result is "6.
     ''' Login to the Main Account". The trailing space in the first part and the leading space
     ''' in the second part supply the gaps, so trimming either one runs the words together. The
-    ''' "5. " prefix is part of the text, so any match against the whole caption must include
+    ''' "6. " prefix is part of the text, so any match against the whole caption must include
     ''' it.
     ''' </summary>
-    Private Const LOGIN_ITEM_FIRSTPART_Text As String = "5. Login to the "
+    Private Const LOGIN_ITEM_FIRSTPART_Text As String = "6. Login to the "
     Private Const LOGIN_ITEM_SECONDPART_Text As String = " Account"
 
     ''' <summary>
