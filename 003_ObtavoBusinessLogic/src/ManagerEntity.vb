@@ -621,7 +621,8 @@ Partial Public Class ManagerEntity
 
 
     Protected Overrides Function InitializeEntityInternal(ByVal id As Integer) As Boolean
-        ' Cached collections and identities are dropped so each is loaded again for the new id.
+        ' Cached collections and identities are dropped so each is loaded again for the new id; the
+        ' identities only for this instance, so a manager being saved keeps the aliases added to it.
         ClearCollection(PROPERTIES_COLLECTION_Assets, True)
         ClearCollection(PROPERTIES_COLLECTION_CycleCountings, True)
 
@@ -631,7 +632,7 @@ Partial Public Class ManagerEntity
         ClearCollection(PROPERTIES_COLLECTION_StoresAndWarehouses, False)
         ClearCollection(PROPERTIES_COLLECTION_Stores, True)
 
-        ClearCollection(PROPERTIES_COLLECTION_Identities, True)
+        ClearCollection(PROPERTIES_COLLECTION_Identities, False)
 
         m_RealIdentity = Nothing
         m_DefaultIdentity = Nothing

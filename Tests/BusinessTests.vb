@@ -1,0 +1,129 @@
+Imports System.Xml
+Imports Microsoft.Win32
+Imports Obtavo.BusinessLogic
+Imports Obtavo.Windows.Forms
+Imports Xunit
+
+' Business management against the data service stand-in, in the Server access mode the program runs in
+' (004_ObtavoWindows/Settings/registry.xml): the manager's aliases, a warehouse's location tree, the accounts.
+<Collection("Data service stand-in")>
+Public Class BusinessTests
+
+    Private Shared Sub AsProgram(ByVal steps As Action)
+        Dim key As String = CStr(Obtavo.Common.Basic.AppConfig.GetValue(Nothing, "RegPath"))
+        Registry.LocalMachine.CreateSubKey(key).SetValue("AccessMode", 1)
+        Try
+            StandIn.RunAsProgram(
+                Sub()
+                    Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                    steps()
+                End Sub)
+        Finally
+            Registry.LocalMachine.CreateSubKey(key).SetValue("AccessMode", 0)
+        End Try
+    End Sub
+
+    Private Shared Function NewAddress(ByVal street As String) As AddressEntity
+        Return New AddressEntity With {.Address = street, .City = "Springfield", .ZipCode = "12345",
+            .Country = ManagerEntity.CurrentManager.RealIdentity.MailingAddress.Country}
+    End Function
+
+    ''' <summary>As WarehouseManagerPane.AddAlias saves an AliasPane identity, then ViewManagerPane reopens the manager.</summary>
+    <Fact>
+    Public Sub AnAliasSavedWithTheManagerIsListedWhenTheManagerIsReopened()
+        AsProgram(
+            Sub()
+                Dim manager As ManagerEntity = ManagerEntity.CurrentManager
+                Dim [alias] As New IdentityEntity(manager)
+                [alias].Name = "Springfield Storage"
+                [alias].MailingAddress = NewAddress("2 Dock Road")
+                Assert.True([alias].Update())
+                manager.Identities.Add([alias])
+                Assert.True(manager.Update())
+                Dim reopened As New ManagerEntity(manager.Id)
+                Dim listed As IdentityEntity = reopened.Identities.Cast(Of IdentityEntity)().Single(Function(i) i.Id = [alias].Id)
+                Assert.Equal("2 Dock Road", listed.Address)
+                ' The alias grid reads every column: an address without a region reads an empty one.
+                Assert.Equal(String.Empty, listed.RegionDescription)
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' As AddEditWarehousePane saves a warehouse with locations added under its root and shows the stored tree
+    ''' again in its Sublocations tree; Remove Location refuses a location with child locations.
+    ''' </summary>
+    <Fact>
+    Public Sub AWarehouseKeepsItsLocationTreeAndALocationWithChildrenIsNotRemovable()
+        AsProgram(
+            Sub()
+                Dim warehouse As New WarehouseEntity()
+                warehouse.MailingAddress = NewAddress("10 North Road")
+                warehouse.Name = "North Warehouse"
+                Dim parent As LocationEntity = warehouse.RootLocation
+                For Each name As String In {"Aisle A", "Shelf 1", "Bin 1"}
+                    Dim location As New LocationEntity()
+                    location.ParentLocation = parent
+                    location.Name = name
+                    location.LocationType = LocationTypeEntity.GetLocationType(LocationTypeEntity.LocationZoningType.NotWarehouseZone)
+                    parent.Locations.Add(location)
+                    location.MarkAllParentLocationModified(True)
+                    parent = location
+                Next
+                warehouse.LocationType = LocationTypeEntity.GetLocationType(LocationTypeEntity.LocationZoningType.Zone)
+                ManagerEntity.CurrentManager.Warehouses.Add(warehouse)
+                Assert.True(warehouse.Update())
+
+                ' Reopened from the manager's stored warehouses, as WarehousesViewPane lists them.
+                Dim manager As New ManagerEntity(ManagerEntity.CurrentManager.Id)
+                Dim stored As WarehouseEntity = ManagerEntity.CurrentManager.Warehouses.Cast(Of WarehouseEntity)().Single(Function(w) w.Id = warehouse.Id)
+                Dim layout As New XmlDocument()
+                layout.LoadXml(UserEntity.CurrentUser.GetControlLayout("TreeViewLocations"))
+                Dim tree As New Obtavo.Windows.Forms.TreeView()
+                Dim node As New DataBoundNode(stored.RootLocation, layout)
+                tree.Nodes.Add(node)
+                Dim path As New List(Of String)
+                Dim withChildren As LocationEntity = Nothing
+                While node.Nodes.Count > 0
+                    ' As the tree opens a branch: the placeholder gives way to the stored child locations.
+                    node.Nodes.RemoveAt(0)
+                    node.LoadNextLevel()
+                    If node.Nodes.Count = 0 Then Exit While
+                    withChildren = CType(node.Entity, LocationEntity)
+                    node = CType(node.Nodes(0), DataBoundNode)
+                    path.Add(node.Text)
+                End While
+                Assert.Equal(New String() {"Aisle A", "Shelf 1", "Bin 1"}, path)
+
+                ' RemoveLocation_Click refuses a location whose Locations are not empty; a leaf without activity goes.
+                Assert.NotEmpty(withChildren.Locations)
+                Dim leaf As LocationEntity = CType(node.Entity, LocationEntity)
+                Assert.Empty(leaf.Locations)
+                Assert.False(leaf.HasActivity)
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' As InventoryOwnerPane saves a new account and adds it to the saving user: the account reopens filled,
+    ''' ViewOwnersPane finds it under its manager, and the user's accounts (login, Save and Login) hold it.
+    ''' </summary>
+    <Fact>
+    Public Sub ASavedAccountIsFoundUnderItsManagerAndAmongTheUsersAccounts()
+        AsProgram(
+            Sub()
+                Dim user As UserEntity = UserEntity.CurrentUser
+                Dim before As Integer = user.Owners.Count
+                Dim account As New OwnerEntity()
+                account.Name = "Acme Foods"
+                account.RealIdentity.MailingAddress = NewAddress("7 Harbor Way")
+                Assert.True(account.Update())
+                user.Owners.Add(New OwnerEntity(account.Id))
+                user.Owners.Update()
+                user.Load(user.Id, DataAwareManager.LoadState.Reload, True)
+
+                Assert.Equal(before + 1, user.Owners.Count)
+                Assert.Equal("7 Harbor Way", New OwnerEntity(account.Id).RealIdentity.MailingAddress.Address)
+                Assert.Contains(New ManagerEntity(ManagerEntity.CurrentManager.Id).Owners.Cast(Of OwnerEntity)(), Function(o) o.Id = account.Id)
+            End Sub)
+    End Sub
+
+End Class
