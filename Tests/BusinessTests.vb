@@ -1,26 +1,18 @@
 Imports System.Xml
-Imports Microsoft.Win32
 Imports Obtavo.BusinessLogic
 Imports Obtavo.Windows.Forms
 Imports Xunit
 
-' Business management against the data service stand-in, in the Server access mode the program runs in
-' (004_ObtavoWindows/Settings/registry.xml): the manager's aliases, a warehouse's location tree, the accounts.
+' Business management against the data service stand-in: the manager's aliases, a warehouse's location tree, the accounts.
 <Collection("Data service stand-in")>
 Public Class BusinessTests
 
     Private Shared Sub AsProgram(ByVal steps As Action)
-        Dim key As String = CStr(Obtavo.Common.Basic.AppConfig.GetValue(Nothing, "RegPath"))
-        Registry.LocalMachine.CreateSubKey(key).SetValue("AccessMode", 1)
-        Try
-            StandIn.RunAsProgram(
-                Sub()
-                    Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
-                    steps()
-                End Sub)
-        Finally
-            Registry.LocalMachine.CreateSubKey(key).SetValue("AccessMode", 0)
-        End Try
+        StandIn.RunAsProgram(
+            Sub()
+                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                steps()
+            End Sub)
     End Sub
 
     Private Shared Function NewAddress(ByVal street As String) As AddressEntity
