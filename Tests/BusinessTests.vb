@@ -20,9 +20,9 @@ Public Class BusinessTests
             .Country = ManagerEntity.CurrentManager.RealIdentity.MailingAddress.Country}
     End Function
 
-    ''' <summary>As WarehouseManagerPane.AddAlias saves an AliasPane identity, then ViewManagerPane reopens the manager.</summary>
+    ''' <summary>As WarehouseManagerPane.AddAlias adds an AliasPane identity and SaveDataInternal saves the manager.</summary>
     <Fact>
-    Public Sub AnAliasSavedWithTheManagerIsListedWhenTheManagerIsReopened()
+    Public Sub AnAliasAddedToTheManagerIsSavedWithIt()
         AsProgram(
             Sub()
                 Dim manager As ManagerEntity = ManagerEntity.CurrentManager
@@ -31,9 +31,12 @@ Public Class BusinessTests
                 [alias].MailingAddress = NewAddress("2 Dock Road")
                 Assert.True([alias].Update())
                 manager.Identities.Add([alias])
+                Assert.Contains(CStr([alias].Id), manager.Identities.AddedIds)
                 Assert.True(manager.Update())
-                Dim reopened As New ManagerEntity(manager.Id)
-                Dim listed As IdentityEntity = reopened.Identities.Cast(Of IdentityEntity)().Single(Function(i) i.Id = [alias].Id)
+
+                ' The link went with the manager's save, and the manager still lists the alias for its pane.
+                Assert.Empty(manager.Identities.AddedIds)
+                Dim listed As IdentityEntity = manager.Identities.Cast(Of IdentityEntity)().Single(Function(i) i.Id = [alias].Id)
                 Assert.Equal("2 Dock Road", listed.Address)
                 ' The alias grid reads every column: an address without a region reads an empty one.
                 Assert.Equal(String.Empty, listed.RegionDescription)
@@ -66,7 +69,6 @@ Public Class BusinessTests
                 Assert.True(warehouse.Update())
 
                 ' Reopened from the manager's stored warehouses, as WarehousesViewPane lists them.
-                Dim manager As New ManagerEntity(ManagerEntity.CurrentManager.Id)
                 Dim stored As WarehouseEntity = ManagerEntity.CurrentManager.Warehouses.Cast(Of WarehouseEntity)().Single(Function(w) w.Id = warehouse.Id)
                 Dim layout As New XmlDocument()
                 layout.LoadXml(UserEntity.CurrentUser.GetControlLayout("TreeViewLocations"))

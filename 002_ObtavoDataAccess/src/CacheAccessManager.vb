@@ -371,14 +371,6 @@ Public Class CacheAccessManager
             Next
         Next
 
-        ' With no access mode there is no session and nothing is locked before a write, so the
-        ' write dirties every cached read (marked with the mode's name).
-        If SessionManager.CurrentAccessMode = SessionManager.SessionAccessMode.None Then
-            For Each rowCommand In GenericDBManager.Entities.Tables("Commands").Rows
-                Me.MarkDirty(SessionManager.SessionAccessMode.None.ToString, rowCommand)
-            Next
-        End If
-
         ' Only the empty local table is accepted; the changes made above to cache rows stay
         ' pending in the shared dataset, and callers always get an empty table.
         dt.AcceptChanges()
