@@ -176,12 +176,20 @@ namespace Janus.Windows.GridEX
             return have.Count == want.Count && have.TrueForAll(want.Contains);
         }
 
+        /// <summary>Columns met before, by key: what the code set on a column (caption, drop-down) stays across data sources.</summary>
+        private readonly Dictionary<string, GridEXColumn> knownColumns = new Dictionary<string, GridEXColumn>(StringComparer.OrdinalIgnoreCase);
+
         private void ReadStructure()
         {
+            foreach (GridEXColumn c in RootTable.Columns) if (c.Key != null) knownColumns[c.Key] = c;
             RootTable.Columns.ClearAll();
             RootTable.SortKeys.SetSilently(null);
             foreach (string name in Members())
-                RootTable.Columns.AddFromData(new GridEXColumn(name) { Caption = properties.Find(name, false).DisplayName });
+            {
+                GridEXColumn c;
+                if (!knownColumns.TryGetValue(name, out c)) c = new GridEXColumn(name) { Caption = properties.Find(name, false).DisplayName };
+                RootTable.Columns.AddFromData(c);
+            }
             RootTable.UserColumns = false;
         }
 
@@ -314,7 +322,7 @@ namespace Janus.Windows.GridEX
                 vc.SortMode = DataGridViewColumnSortMode.Programmatic;
                 vc.Tag = c;
                 // A read-only member's cell is still entered where the code handles EditingCell (it picks the value itself).
-                vc.ReadOnly = Property(c) != null && Property(c).IsReadOnly && EditingCell == null;
+                vc.ReadOnly = Property(c) != null && Property(c).IsReadOnly && EditingCell == null && c.DropDown == null;
                 View.Columns.Add(vc);
                 // A grid that fills its width still keeps each caption readable; a wide list scrolls sideways.
                 vc.MinimumWidth = Math.Max(vc.MinimumWidth, TextRenderer.MeasureText(vc.HeaderText ?? "", View.ColumnHeadersDefaultCellStyle.Font ?? View.Font).Width + 10);
@@ -417,17 +425,19 @@ namespace Janus.Windows.GridEX
         /// </summary>
         private void View_CellBeginEdit(object sender, DataGridViewCellCancelEventArgs e)
         {
+            GridEXColumn c = View.Columns[e.ColumnIndex].Tag as GridEXColumn;
             if (allowEdit == InheritableBoolean.False
-                || (allowEdit == InheritableBoolean.Default && EditingCell == null && CellEdited == null))
+                || (allowEdit == InheritableBoolean.Default && EditingCell == null && CellEdited == null && (c == null || c.DropDown == null)))
             {
                 e.Cancel = true;
                 return;
             }
-            GridEXColumn c = View.Columns[e.ColumnIndex].Tag as GridEXColumn;
             EditingCellEventArgs args = new EditingCellEventArgs(c, ReadValue(rows[e.RowIndex].DataRow, c));
             leaveCell = false;
             EditingCell?.Invoke(this, args);
             e.Cancel = args.Cancel || leaveCell;
+            // A column with a drop-down is edited by picking one of its rows.
+            if (!e.Cancel && c != null && c.DropDown != null && this is GridEX) { e.Cancel = true; ((GridEX)this).PickFromDropDown(c, e.RowIndex, e.ColumnIndex); }
         }
 
         private void View_CellEndEdit(object sender, DataGridViewCellEventArgs e)
@@ -619,6 +629,29 @@ namespace Janus.Windows.GridEX
 
         public event DropDownHideEventHandler DropDownHide;
         protected virtual void OnDropDownHide(DropDownHideEventArgs e) { DropDownHide?.Invoke(this, e); }
+
+        /// <summary>
+        /// Lists the rows of the column's drop-down under the cell (by its DisplayMember, else its first visible column); the row
+        /// picked becomes the drop-down's current row, and DropDownHide tells whether one was. Nothing is written to the cell.
+        /// </summary>
+        internal void PickFromDropDown(GridEXColumn column, int row, int col)
+        {
+            GridEXDropDown dd = column.DropDown;
+            GridEXColumn shown = null;
+            foreach (GridEXColumn c in dd.RootTable.Columns)
+                if (shown == null && c.Visible || !string.IsNullOrEmpty(dd.DisplayMember) && c.Matches(dd.DisplayMember)) shown = c;
+            ContextMenuStrip list = new ContextMenuStrip();
+            foreach (GridEXRow r in dd.GetRows()) list.Items.Add(Convert.ToString(dd.ReadValue(r.DataRow, shown)));
+            int picked = -1;
+            list.ItemClicked += (s, e) => picked = list.Items.IndexOf(e.ClickedItem);
+            list.Closed += (s, e) =>
+            {
+                if (picked >= 0) dd.MoveTo(picked);
+                OnDropDownHide(new DropDownHideEventArgs(column, picked >= 0));
+            };
+            Rectangle cell = View.GetCellDisplayRectangle(col, row, false);
+            list.Show(View, new Point(cell.Left, cell.Bottom));
+        }
 
         public GridEXDropDownCollection DropDowns { get; } = new GridEXDropDownCollection();
 

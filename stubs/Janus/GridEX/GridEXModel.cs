@@ -31,7 +31,8 @@ namespace Janus.Windows.GridEX
         private string dataMember;
         public ColumnType ColumnType { get; set; }
         public EditType EditType { get; set; }
-        public GridEXDropDown DropDown { get; set; }
+        public GridEXDropDown DropDown { get { return dropDown; } set { dropDown = value; Changed(); } }
+        private GridEXDropDown dropDown;
         public SelectableCells SelectableCells { get; set; }
         public GridEXFormatStyle CellStyle { get; } = new GridEXFormatStyle();
         public string Caption { get { return caption ?? Key ?? DataMember; } set { caption = value; Changed(); } }
