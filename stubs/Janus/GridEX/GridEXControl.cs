@@ -14,7 +14,7 @@ namespace Janus.Windows.GridEX
     [ToolboxItem(false)]
     public class GridEXControlBase : UserControl, ISupportInitialize
     {
-        internal readonly DataGridView View = new DataGridView();
+        internal readonly DataGridView View;
         private object dataSource;
         private string dataMember = "";
         private IList list;
@@ -28,8 +28,31 @@ namespace Janus.Windows.GridEX
         private InheritableBoolean columnHeaders = InheritableBoolean.Default;
         private bool columnAutoResize;
 
+        /// <summary>
+        /// The view; Mono's grid moves to its first row when its window is made or it joins a form, so it is put back on
+        /// the current row, quietly.
+        /// </summary>
+        private class GridView : DataGridView
+        {
+            private readonly GridEXControlBase grid;
+            public GridView(GridEXControlBase grid) { this.grid = grid; }
+
+            protected override void OnHandleCreated(EventArgs e) { KeepRow(() => base.OnHandleCreated(e)); }
+            protected override void OnBindingContextChanged(EventArgs e) { KeepRow(() => base.OnBindingContextChanged(e)); }
+
+            private void KeepRow(Action rebind)
+            {
+                int row = grid.Row;
+                bool was = grid.filling;
+                grid.filling = true;
+                try { rebind(); if (row >= 0) grid.MoveToPosition(row); }
+                finally { grid.filling = was; }
+            }
+        }
+
         public GridEXControlBase()
         {
+            View = new GridView(this);
             RootTable = new GridEXTable(this);
             Tables = new GridEXTableCollection(this, RootTable);
             SelectedItems = new GridEXSelectedItemCollection(this);
