@@ -330,7 +330,11 @@ namespace Janus.Windows.GridEX
                 MoveToPosition(again >= 0 ? again : (rows.Count > 0 ? 0 : -1));
             }
             finally { filling = false; }
+            Refetched?.Invoke(this, EventArgs.Empty);
         }
+
+        /// <summary>Raised once the rows are read again (a combo follows its chosen row).</summary>
+        internal event EventHandler Refetched;
 
         private void BuildView()
         {

@@ -14,6 +14,7 @@ namespace Janus.Windows.GridEX.EditControls
         private readonly Button arrow = new Button();
         private Form popup;
         private int selectedIndex = -1;
+        private object selectedRow;
         private object lastValue;
         private bool settingText;
 
@@ -35,6 +36,21 @@ namespace Janus.Windows.GridEX.EditControls
                 else if (e.KeyCode == Keys.Escape) { CloseDropDown(false); e.Handled = true; }
             };
             Box.KeyDown += Box_KeyDown;
+            // The list read again in another order (sort keys, filter): the chosen row stays the same object.
+            dropDown.Refetched += (s, e) =>
+            {
+                if (selectedIndex < 0) return;
+                Choose(IndexOf(r => Equals(r.DataRow, selectedRow)));
+                ShowSelection();
+                CheckValueChanged();
+            };
+        }
+
+        private void Choose(int index)
+        {
+            GridEXRow r = dropDown.GetRow(index);
+            selectedIndex = r == null ? -1 : index;
+            selectedRow = r == null ? null : r.DataRow;
         }
 
         public event EventHandler ValueChanged;
@@ -52,7 +68,7 @@ namespace Janus.Windows.GridEX.EditControls
                 object keep = Value;
                 dropDown.SetDataBinding(value, "");
                 dropDown.ShowOnlyDisplayColumn(DisplayMember);
-                selectedIndex = -1;
+                Choose(-1);
                 if (keep != null) Value = keep;
                 else { dropDown.MoveTo(-1); ShowSelection(); }
             }
@@ -80,7 +96,7 @@ namespace Janus.Windows.GridEX.EditControls
             set
             {
                 if (value < -1 || value >= dropDown.RowCount) value = -1;
-                selectedIndex = value;
+                Choose(value);
                 dropDown.MoveTo(value);
                 ShowSelection();
                 CheckValueChanged();
@@ -170,7 +186,7 @@ namespace Janus.Windows.GridEX.EditControls
             if (!settingText)
             {
                 int i = IndexOf(r => string.Equals(DisplayOf(r), Box.Text, StringComparison.CurrentCultureIgnoreCase));
-                selectedIndex = i;
+                Choose(i);
                 if (i >= 0) dropDown.MoveTo(i);
                 CheckValueChanged();
             }
