@@ -456,7 +456,7 @@ Namespace Forms.Panes
             result = Me.AddPictureDialog.ShowDialog()
 
             If result = DialogResult.OK Then
-                Me.SetItemPicture(Me.AddPictureDialog.FileName)
+                Me.SetItemPicture(Me.AddPictureDialog.FileName.Replace(IO.Path.DirectorySeparatorChar, "\"c))
             End If
 
         End Sub
