@@ -30,13 +30,14 @@ Public Class CategoryEntity
         Contact = Uncategorized
         CustomCategory = UserDefined
         User_Defined_Contact = UserDefined
+        ' The top of an item's category path (InventoryManagementPane's save walks up to it).
+        Brand = All
         ' Built-in categories the panes name that no type above stands for.
         Generic = 5
         Unknown = 6
         PartnerOrganization = 7
         Employee = 8
         Contacts_to_be_deleted = 9
-        Brand = 10
         Category = 11
         Bestsellers = 12
         Searched = 13
