@@ -471,6 +471,7 @@ Namespace Forms.Panes
                     _Item.Category.Load(_Item.Category.Id, True)
                 End If
             End If
+            Return True
         End Function
 
 #End Region
