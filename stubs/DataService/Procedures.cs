@@ -134,7 +134,7 @@ namespace Obtavo.DataService
 
         /// <summary>
         /// Keeps the rows that match the parameters from position skip on: a parameter naming a column is an
-        /// equality filter, XIds a list filter on XId; "Posted"/"UnPosted" in the name split on PostTypeId.
+        /// equality filter, XIds a list filter on XId; "Posted"/"UnPosted" in the name split orders, items and entries (Stock.InList).
         /// </summary>
         static List<DataRow> Filter(string type, IEnumerable<DataRow> rows, Call c, int skip, string part)
         {
@@ -151,8 +151,8 @@ namespace Obtavo.DataService
                 else if (Db.Int(p.Value) != 0 && Db.Store.Tables.Cast<DataTable>().Any(t => Db.IsType(t.TableName) && t.Columns.Contains(p.Key)))
                     rows = rows.Where(r => Reaches(r, p.Key, p.Value, 2)).ToList();
             }
-            if (Db.Column(type, "PostTypeId") != null && part.Contains("Posted"))
-                rows = rows.Where(r => (Db.Int(Db.Get(r, "PostTypeId")) == 1) != part.Contains("UnPosted")).ToList();
+            if (part.Contains("Posted") && (Db.Column(type, "PostTypeId") != null || type == "WorkOrderItemEntity"))
+                rows = rows.Where(r => Stock.InList(r, !part.Contains("UnPosted"))).ToList();
             return rows.ToList();
         }
 
@@ -178,12 +178,16 @@ namespace Obtavo.DataService
 
         static string Relation(string parent, string child) => parent + "_" + child;
 
+        // The type a relation hangs from: the procedure head's, but identities (aliases) belong to whichever entity
+        // holds them (manager, account or contact), whatever type the procedure names.
+        static string Parent(Call c, string part, int id) => (part == "Identities" ? Db.TypeOfId(id) : null) ?? Db.TypeFor(c.Head, null) ?? Db.TypeOfId(id);
+
         /// <summary>A_GetB: the B entities linked to the A whose id is the first parameter, or whose AId/ParentAId column holds it.</summary>
         static object Related(Call c, string part)
         {
             string first = c.Params.Count > 0 ? c.Params[0].Key : "";
             int id = c.Params.Count > 0 ? Db.Int(c.Params[0].Value) : 0;
-            string parent = Db.TypeFor(c.Head, null) ?? Db.TypeOfId(id), child = Db.TypeFor(part, parent);
+            string parent = Parent(c, part, id), child = Db.TypeFor(part, parent);
             string shortParent = parent?.Substring(0, parent.Length - "Entity".Length);
             bool byParent = id != 0 && (child == null || first == "Id" || first == "EntityId" || first == shortParent + "Id" || child != parent && Db.Column(child, first) == null);
             if (!byParent) return child == null ? new List<DataRow>() : Filter(child, Db.All(child), c, 0, part);
@@ -202,7 +206,7 @@ namespace Obtavo.DataService
         static object Relate(Call c, string part)
         {
             int id = Db.Int(c.Params[0].Value);
-            string parent = Db.TypeFor(c.Head, null) ?? Db.TypeOfId(id), child = Db.TypeFor(part, parent);
+            string parent = Parent(c, part, id), child = Db.TypeFor(part, parent);
             string relation = Relation(parent ?? c.Head, child ?? Db.Stem(part));
             var lists = c.Params.Skip(1).Where(p => p.Key.EndsWith("Ids")).ToList();
             if (c.Has("TargetId") || lists.Count == 0 && c.Params.Count == 2)
@@ -303,7 +307,9 @@ namespace Obtavo.DataService
                     if (ds.Tables["Info"].Rows.Find(info["EntityId"]) == null)
                     {
                         Copy(info, ds.Tables["Info"], now);
-                        if (Db.TypeRow(info) is DataRow row) Copy(row, ds.Tables[row.Table.TableName], now);
+                        // A work order item answers the quantity its entries expect.
+                        if (Db.TypeRow(info) is DataRow row && Copy(row, ds.Tables[row.Table.TableName], now) is DataRow copy && copy.Table.TableName == "WorkOrderItemEntity")
+                            copy["Quantity"] = Stock.Quantity(info);
                     }
                     Add(ds.Tables["InfoGroups"], "GroupsId", groupId, "EntityId", info["EntityId"]);
                 }
@@ -318,7 +324,7 @@ namespace Obtavo.DataService
             table.Rows.Add(row);
         }
 
-        static void Copy(DataRow source, DataTable target, DateTime now)
+        static DataRow Copy(DataRow source, DataTable target, DateTime now)
         {
             var row = target.NewRow();
             foreach (DataColumn column in target.Columns)
@@ -329,6 +335,7 @@ namespace Obtavo.DataService
                 row["AccessedTimeStamp"] = now;
             }
             target.Rows.Add(row);
+            return row;
         }
 
         public static object AsScalar(object answer, Call c)
