@@ -748,6 +748,9 @@ Partial Public Class ManagerEntity
         colData = GetCollection(PROPERTIES_COLLECTION_CycleCountings)
         AddLockedGroupsDatum(lda, colData)
 
+        colData = GetCollection(PROPERTIES_COLLECTION_Services)
+        AddLockedGroupsDatum(lda, colData)
+
         colData = GetCollection(PROPERTIES_COLLECTION_Owners)
         AddLockedGroupsDatum(lda, colData)
 
