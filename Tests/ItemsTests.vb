@@ -1,0 +1,147 @@
+Imports Obtavo.BusinessLogic
+Imports Xunit
+
+' Items and inventory through the program's own classes, against the data service stand-in: the account's category
+' tree, an item with a master carton ratio, stock after a repair, lookup lists and the manager's services.
+<Collection("Data service stand-in")>
+Public Class ItemsTests
+
+    Private Shared Sub RunOnline(ByVal steps As Action)
+        StandIn.RunAsProgram(
+            Sub()
+                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                LoginManager.CurrentLogin.SelectOwner(UserEntity.CurrentUser.Owners(UserEntity.CurrentUser.Owners.IndexOf("Main Account")))
+                steps()
+            End Sub)
+    End Sub
+
+    Private Shared Function Names(ByVal entities As IEnumerable) As List(Of String)
+        Return entities.Cast(Of GenericEntity)().Select(Function(e) e.Name).ToList()
+    End Function
+
+    <Fact>
+    Public Sub AnItemIsAddedInANewCategoryWithACartonRatioAndReopened()
+        RunOnline(
+            Sub()
+                Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                Dim all As CategoryEntity = owner.ItemCategories(CategoryEntity.BuiltinCategoryType.All)
+
+                ' ItemCategoryPane: the category joins its parent's list, the parent is saved, the tree is cleared.
+                Dim tools As CategoryEntity = CategoryEntity.CreateItemCategory(owner)
+                tools.Name = "Tools"
+                tools.Description = "Tools"
+                tools.CategoryType = CategoryEntity.BuiltinCategoryType.CustomCategory
+                all.Categories.Add(tools)
+                Assert.True(all.Update())
+                tools.ClearParentCategories(all)
+                Dim listed As CategoryEntity = owner.ItemCategories(CategoryEntity.BuiltinCategoryType.All).Categories.Cast(Of CategoryEntity)().Single(Function(c) c.Name = "Tools")
+
+                ' InventoryManagementPane's save walks up the item's categories to the top one (Brand).
+                Dim walked As CategoryEntity = listed
+                For steps As Integer = 1 To 3
+                    If walked.CategoryType = CategoryEntity.BuiltinCategoryType.Brand Then Exit For
+                    walked = walked.ParentCategory
+                Next
+                Assert.Equal(all.Id, walked.Id)
+
+                Dim item As New ItemEntity(owner)
+                item.Name = "TL-01"
+                item.Category = listed
+                Dim carton As New RatioEntity(owner)
+                carton.Ratio = 24
+                item.MasterCartonRatios.Add(carton)
+                ' InventoryManagementPane's save puts the new item in the account's items, which the panes list and reopen.
+                owner.Items.Add(item)
+                Assert.True(item.Update())
+
+                Dim reopened As ItemEntity = CType(owner.Items.FindObject(item.Id), ItemEntity)
+                Assert.Equal("TL-01", reopened.Name)
+                Assert.Equal(listed.Id, reopened.Category.Id)
+                Assert.Equal({24}, reopened.MasterCartonRatios.Cast(Of RatioEntity)().Select(Function(r) r.Ratio).ToArray())
+                Assert.Contains("TL-01", Names(listed.Items))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ANewAccountHoldsItsOwnCategoryRootsAndCarton()
+        RunOnline(
+            Sub()
+                Dim account As New OwnerEntity()
+                account.Name = "Second Account"
+                Assert.True(account.Update())
+                Dim reread As New OwnerEntity(account.Id)
+
+                For Each roots As CategoryEntityCollection In {reread.ItemCategories, reread.ContactCategories}
+                    Assert.Equal(2, roots.Count)
+                    Assert.NotNull(roots(CategoryEntity.BuiltinCategoryType.All))
+                    Assert.NotNull(roots(CategoryEntity.BuiltinCategoryType.Uncategorized))
+                    Assert.All(roots.Cast(Of CategoryEntity)(), Sub(c) Assert.Equal(account.Id, c.Owner.Id))
+                Next
+                ' An item without its own category or package type takes the account's.
+                Dim item As New ItemEntity(reread)
+                Assert.Equal(CategoryEntity.BuiltinCategoryType.Uncategorized, item.Category.CategoryType)
+                Assert.Equal("Carton", item.PackageType.Name)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RepairingTheInventoryCountsThePostedEntriesOnly()
+        RunOnline(
+            Sub()
+                Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                Dim item As New ItemEntity(owner)
+                item.Name = "RP-01"
+                Dim carton As New RatioEntity(owner)
+                carton.Ratio = 12
+                item.MasterCartonRatios.Add(carton)
+                Assert.True(item.Update())
+
+                Dim ordered As New WorkOrderItemEntity(owner)
+                ordered.InventoryItem = item
+                Assert.True(ordered.Update())
+                For Each quantity As Integer In {5, 3}
+                    Dim entry As New WorkOrderEntryEntity(owner)
+                    entry.MasterCarton = carton
+                    entry.ActualQuantity = quantity
+                    entry.IsPosted = quantity = 5
+                    entry.PostTypeId = If(entry.IsPosted, 1, 0)
+                    ordered.Entries.Add(entry)
+                Next
+                Assert.True(ordered.Entries.Update())
+
+                ItemEntity.RepairInventory(owner)
+                Dim stock As InventoryQuantity = owner.GetInventoryQuantitiesByItem(item).Cast(Of InventoryQuantity)().Single()
+                Assert.Equal(5, stock.CartonQuantity)
+                Assert.Equal(60, stock.ItemsQuantity)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LookupEntriesAndServicesAddedShowInTheirLists()
+        RunOnline(
+            Sub()
+                Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                ' ComboListViewPane: new entries join the combo's list, which is saved.
+                Dim makers As ManufacturerEntityCollection = owner.Manufacturers
+                For Each name As String In {"Acme", "Bolt Works"}
+                    Dim maker As New ManufacturerEntity(owner)
+                    maker.Name = name
+                    maker.Description = name
+                    makers.Add(maker)
+                Next
+                Assert.True(makers.Update())
+                Assert.Superset(New HashSet(Of String)({"Acme", "Bolt Works"}), New HashSet(Of String)(Names(New OwnerEntity(owner.Id).Manufacturers)))
+
+                ' ServicesViewPane: a new service joins the manager's services and is saved with them.
+                Dim manager As New ManagerEntity(ManagerEntity.CurrentManager.Id)
+                Dim service As New ServiceEntity()
+                service.Name = "Pallet wrapping"
+                service.Value = 12.5D
+                manager.Services.Add(service)
+                Assert.True(manager.Update())
+                Assert.True(service.Id > 0)
+                Assert.Contains("Pallet wrapping", Names(manager.Services))
+            End Sub)
+    End Sub
+
+End Class
