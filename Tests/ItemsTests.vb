@@ -47,6 +47,13 @@ Public Class ItemsTests
                 Dim item As New ItemEntity(owner)
                 item.Name = "TL-01"
                 item.Category = listed
+                ' As InventoryManagementPane does, the loose ratio (one item a carton) is saved first, then a carton of 24.
+                Dim loose As New RatioEntity(owner)
+                loose.Ratio = 1
+                loose.IsDefault = True
+                item.LooseMasterCartonRatio = loose
+                item.MasterCartonRatios.Add(loose)
+                loose.Update()
                 Dim carton As New RatioEntity(owner)
                 carton.Ratio = 24
                 item.MasterCartonRatios.Add(carton)
@@ -54,10 +61,12 @@ Public Class ItemsTests
                 owner.Items.Add(item)
                 Assert.True(item.Update())
 
+                ' The panes reload a saved item (InventoryManagementPane.PostClosePaneInternal).
+                item.Load(item.Id, True)
                 Dim reopened As ItemEntity = CType(owner.Items.FindObject(item.Id), ItemEntity)
                 Assert.Equal("TL-01", reopened.Name)
                 Assert.Equal(listed.Id, reopened.Category.Id)
-                Assert.Equal({24}, reopened.MasterCartonRatios.Cast(Of RatioEntity)().Select(Function(r) r.Ratio).ToArray())
+                Assert.Equal({1, 24}, reopened.MasterCartonRatios.Cast(Of RatioEntity)().Select(Function(r) r.Ratio).OrderBy(Function(r) r).ToArray())
                 Assert.Contains("TL-01", Names(listed.Items))
             End Sub)
     End Sub
@@ -132,13 +141,13 @@ Public Class ItemsTests
                 Assert.True(makers.Update())
                 Assert.Superset(New HashSet(Of String)({"Acme", "Bolt Works"}), New HashSet(Of String)(Names(New OwnerEntity(owner.Id).Manufacturers)))
 
-                ' ServicesViewPane: a new service joins the manager's services and is saved with them.
-                Dim manager As New ManagerEntity(ManagerEntity.CurrentManager.Id)
+                ' ServicesViewPane: a new service joins the manager's services, which are saved.
+                Dim manager As ManagerEntity = ManagerEntity.CurrentManager
                 Dim service As New ServiceEntity()
                 service.Name = "Pallet wrapping"
                 service.Value = 12.5D
                 manager.Services.Add(service)
-                Assert.True(manager.Update())
+                Assert.True(manager.Services.Update())
                 Assert.True(service.Id > 0)
                 Assert.Contains("Pallet wrapping", Names(manager.Services))
             End Sub)

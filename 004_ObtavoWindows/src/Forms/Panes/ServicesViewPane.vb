@@ -89,10 +89,11 @@ Public Class ServicesViewPane
 
         dr = Me.OpenModalPane(servicePane, service, _CurrManagerId)
 
-        ' The manager is saved and the list refetched only if the dialog returns OK.
+        ' The manager's services (and the manager, when modified) are saved and the list refetched only if the
+        ' dialog returns OK.
         If dr = DialogResult.OK Then
             Me.Manager.Services.Add(service)
-            Me.Manager.Update()
+            Me.Manager.Services.Update()
             Me.DataGridServices.DataSource = Me.Manager.Services
             Me.Refetch()
         End If
