@@ -66,7 +66,6 @@ Namespace Forms.Panes
 
             ' The success message appears only when the report was viewed as part of posting.
             If _PostPrint AndAlso _IsBeingPosted Then
-                _IsBeingPosted = True
                 MessageForm.ShowMessage(MyBase.ParentForm, TaskBroadcaster.MessageType.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1, MessageBoxDefaultButton.Button2, False, 0, "Post Work Order", "The work order was posted successfully")
             End If
             ' During posting the email offer is skipped.
@@ -83,6 +82,8 @@ Namespace Forms.Panes
                     End If
                 End If
             End If
+            ' The post ends with its report, so the next report printed does not post the selected order.
+            _IsBeingPosted = False
         End Sub
 
 #End Region
