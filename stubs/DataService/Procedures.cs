@@ -226,7 +226,10 @@ namespace Obtavo.DataService
             foreach (var p in lists)
                 foreach (int other in Ids(p.Value))
                 {
-                    Db.Link(relation, id, other, p.Key.StartsWith("Add", StringComparison.OrdinalIgnoreCase));
+                    bool add = p.Key.StartsWith("Add", StringComparison.OrdinalIgnoreCase);
+                    Db.Link(relation, id, other, add);
+                    // A linked row that names its order (references) learns it.
+                    if (child != null && Db.Column(child, "OrderId") != null && Db.Find(other) is DataRow linked) Db.Set(linked, "OrderId", add ? (object)id : null);
                     count++;
                 }
             return new Written(count);
@@ -381,7 +384,7 @@ namespace Obtavo.DataService
             switch (answer)
             {
                 case DataSet ds: return ds;
-                case List<DataRow> rows: return Shape(c, rows);
+                case List<DataRow> rows: return Shape(c, new[] { rows }.Concat(Stock.OrderParts(rows)).ToArray());
                 case Written _: return AsWritten(answer, c);
                 case DataTable table:
                     var plain = new DataSet("Results");

@@ -128,6 +128,11 @@ namespace Obtavo.DataService
             }
         }
 
+        /// <summary>Work orders come with their references and shipping references (further groups), which the client finds by OrderId.</summary>
+        internal static IEnumerable<List<DataRow>> OrderParts(List<DataRow> rows) =>
+            rows.Count == 0 || Db.TypeName(rows[0]["EntityTypeId"]) != "WorkOrderEntity" ? new List<DataRow>[0]
+            : new[] { "ReferenceEntity", "ShippingReferenceEntity" }.Select(type => rows.SelectMany(o => Db.Linked("WorkOrderEntity_" + type, (int)o["EntityId"])).Select(Db.Find).Where(r => r != null).ToList());
+
         /// <summary>A work order item's quantity: the item quantity its entries expect (ExpectedQuantity x the ratio's Ratio).</summary>
         internal static int Quantity(DataRow item)
         {
