@@ -354,7 +354,8 @@ namespace Obtavo.DataService
         {
             switch (answer)
             {
-                case List<DataRow> rows: return rows.Select(r => r["EntityId"]).FirstOrDefault();
+                // A search read as one id answers 0 for none (the accounts' generic price lists).
+                case List<DataRow> rows: return rows.Select(r => r["EntityId"]).FirstOrDefault() ?? (c.Verb.StartsWith("Search") ? (object)0 : null);
                 case DataTable table:
                     var column = table.Columns.Cast<DataColumn>().FirstOrDefault(col => !c.Has(col.ColumnName));
                     return table.Rows.Count == 0 || column == null || table.Rows[0][column] is DBNull ? null : table.Rows[0][column];
