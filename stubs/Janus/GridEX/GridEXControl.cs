@@ -30,7 +30,7 @@ namespace Janus.Windows.GridEX
 
         /// <summary>
         /// The view; Mono's grid moves to its first row when its window is made or it joins a form, so it is put back on
-        /// the current row, quietly.
+        /// the current row, quietly; and it raises Scroll when it is resized, which is not passed on.
         /// </summary>
         private class GridView : DataGridView
         {
@@ -38,6 +38,10 @@ namespace Janus.Windows.GridEX
             public GridView(GridEXControlBase grid) { this.grid = grid; }
 
             protected override void OnHandleCreated(EventArgs e) { KeepRow(() => base.OnHandleCreated(e)); }
+
+            /// <summary>True while Mono's grid resizes: the Scroll it raises then is no user's.</summary>
+            internal bool Resizing { get; private set; }
+            protected override void OnResize(EventArgs e) { Resizing = true; try { base.OnResize(e); } finally { Resizing = false; } }
             protected override void OnBindingContextChanged(EventArgs e) { KeepRow(() => base.OnBindingContextChanged(e)); }
 
             private void KeepRow(Action rebind)
@@ -45,7 +49,7 @@ namespace Janus.Windows.GridEX
                 int row = grid.Row;
                 bool was = grid.filling;
                 grid.filling = true;
-                try { rebind(); if (row >= 0) grid.MoveToPosition(row); }
+                try { rebind(); grid.MoveToPosition(row); }
                 finally { grid.filling = was; }
             }
         }
@@ -73,7 +77,7 @@ namespace Janus.Windows.GridEX
             View.ColumnHeaderMouseClick += View_ColumnHeaderMouseClick;
             View.CellBeginEdit += View_CellBeginEdit;
             View.CellEndEdit += View_CellEndEdit;
-            View.Scroll += (s, e) => OnScroll(e);
+            View.Scroll += (s, e) => { if (!filling && !((GridView)View).Resizing) OnScroll(e); };
             View.MouseDown += (s, e) => OnMouseDown(e);
             View.MouseUp += (s, e) => OnMouseUp(e);
             View.MouseMove += (s, e) => OnMouseMove(e);

@@ -29,7 +29,8 @@ namespace Janus.Windows.GridEX.EditControls
             dropDown.Dock = DockStyle.Fill;
             dropDown.ColumnAutoResize = true;
             dropDown.AllowEdit = InheritableBoolean.False;
-            dropDown.View.CellClick += (s, e) => { if (e.RowIndex >= 0) CloseDropDown(true); };
+            // A click on a row closes the list once the click is over, after the list's own MouseUp.
+            dropDown.View.CellClick += (s, e) => { if (e.RowIndex >= 0) BeginInvoke(new Action(() => CloseDropDown(true))); };
             dropDown.View.KeyDown += (s, e) =>
             {
                 if (e.KeyCode == Keys.Enter) { CloseDropDown(true); e.Handled = true; }
@@ -243,6 +244,8 @@ namespace Janus.Windows.GridEX.EditControls
             Form owner = FindForm();
             if (owner != null && popup.Owner == null) popup.Owner = owner;
             popup.Show();
+            // The keys stay with the box (Up/Down move the list's row, Enter takes it), as in a combo.
+            Box.Focus();
         }
 
         /// <summary>Closes the list; with commit the highlighted row becomes the chosen one.</summary>
