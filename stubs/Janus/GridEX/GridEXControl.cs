@@ -391,6 +391,14 @@ namespace Janus.Windows.GridEX
             PaintRow(r);
         }
 
+        /// <summary>Shows the bound objects' current values again (rows, order and current row stay), then repaints.</summary>
+        public override void Refresh()
+        {
+            if (InvokeRequired) { BeginInvoke(new Action(Refresh)); return; }
+            foreach (GridEXRow r in rows) RefreshRow(r);
+            base.Refresh();
+        }
+
         private void RefreshItem(object item)
         {
             GridEXRow r = rows.Find(x => x.DataRow == item);
