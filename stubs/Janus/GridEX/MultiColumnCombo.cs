@@ -15,6 +15,7 @@ namespace Janus.Windows.GridEX.EditControls
         private Form popup;
         private int selectedIndex = -1;
         private object selectedRow;
+        private object heldValue;
         private object lastValue;
         private bool settingText;
 
@@ -67,9 +68,10 @@ namespace Janus.Windows.GridEX.EditControls
             set
             {
                 object keep = Value;
+                Choose(-1);
+                heldValue = keep;
                 dropDown.SetDataBinding(value, "");
                 dropDown.ShowOnlyDisplayColumn(DisplayMember);
-                Choose(-1);
                 if (keep != null) Value = keep;
                 else { dropDown.MoveTo(-1); ShowSelection(); }
             }
@@ -94,14 +96,18 @@ namespace Janus.Windows.GridEX.EditControls
         public int SelectedIndex
         {
             get { return selectedIndex; }
-            set
-            {
-                if (value < -1 || value >= dropDown.RowCount) value = -1;
-                Choose(value);
-                dropDown.MoveTo(value);
-                ShowSelection();
-                CheckValueChanged();
-            }
+            set { ChooseShown(value, null); }
+        }
+
+        /// <summary>Chooses the row at this position; with none, the combo still holds the value given (shown once a list has it).</summary>
+        private void ChooseShown(int index, object held)
+        {
+            if (index < -1 || index >= dropDown.RowCount) index = -1;
+            Choose(index);
+            heldValue = index < 0 ? held : null;
+            dropDown.MoveTo(index);
+            ShowSelection();
+            CheckValueChanged();
         }
 
         /// <summary>The chosen row object (a DataRowView for tables), Nothing for none.</summary>
@@ -111,18 +117,18 @@ namespace Janus.Windows.GridEX.EditControls
             set { SelectedIndex = IndexOf(r => Equals(r.DataRow, value)); }
         }
 
-        /// <summary>The chosen row's ValueMember (the row itself without one); setting it chooses the row with that value.</summary>
+        /// <summary>The chosen row's ValueMember (the row itself without one); setting it chooses the row with that value, or holds it until a list has one.</summary>
         public object Value
         {
             get
             {
                 GridEXRow r = dropDown.GetRow(selectedIndex);
-                return r == null ? null : ValueOf(r);
+                return r == null ? heldValue : ValueOf(r);
             }
             set
             {
-                int i = value == null || value == DBNull.Value ? -1 : IndexOf(r => SameValue(ValueOf(r), value));
-                SelectedIndex = i;
+                bool none = value == null || value == DBNull.Value;
+                ChooseShown(none ? -1 : IndexOf(r => SameValue(ValueOf(r), value)), none ? null : value);
             }
         }
 
@@ -188,6 +194,7 @@ namespace Janus.Windows.GridEX.EditControls
             {
                 int i = IndexOf(r => string.Equals(DisplayOf(r), Box.Text, StringComparison.CurrentCultureIgnoreCase));
                 Choose(i);
+                heldValue = null;
                 if (i >= 0) dropDown.MoveTo(i);
                 CheckValueChanged();
             }
