@@ -110,6 +110,8 @@ Public Class WorkOrderTests
                 Assert.True(out.Update())
                 Assert.Equal(3, OnHand(owner, bolts))
                 Assert.Equal(3, OnHand(owner, nuts))
+                Assert.NotNull(owner.GetPostedOrders("1,2").FindObject(order.Id))
+                Assert.NotNull(owner.GetPostedOrders("1,2").FindObject(out.Id))
             End Sub)
     End Sub
 
