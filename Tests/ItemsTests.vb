@@ -150,6 +150,9 @@ Public Class ItemsTests
                 Assert.True(manager.Services.Update())
                 Assert.True(service.Id > 0)
                 Assert.Contains("Pallet wrapping", Names(manager.Services))
+                ' The list read again (another manager instance, as ServicePane makes) holds it too.
+                Assert.Contains("Pallet wrapping", Names(New ManagerEntity(manager.Id).Services))
+                Assert.Contains("Pallet wrapping", Names(ManagerEntity.CurrentManager.Services))
             End Sub)
     End Sub
 

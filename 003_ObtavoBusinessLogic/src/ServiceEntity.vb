@@ -175,7 +175,9 @@ Public Class ServiceEntity
         db = Database
 
         manager = _BaseService
-        If Not IsEmpty(manager) Then
+        ' Only a loaded base service is linked: BaseService gives a new empty service when there is none
+        ' (the grid reads BaseName), and that one is not saved.
+        If Not IsEmpty(manager) AndAlso Not manager.IsNew Then
             manager.Update(False)
             ' Call the associate table stored procedure
 
@@ -212,6 +214,9 @@ Public Class ServiceEntity
 
         entity = _BaseService
         Me.AddLockedDatum(lda, entity)
+        ' As ManufacturerEntity does with its owner's list: the manager's services group is locked as well, so
+        ' the save marks its cached list dirty and the next read of it shows the new service.
+        Me.AddLockedGroupsDatum(lda, UserEntity.CurrentUser.CurrentOwner.Manager.Services)
 
         Return lda
     End Function
