@@ -97,6 +97,9 @@ namespace Obtavo.DataService
         // A call of no entity form keeps its rows in a table of its own when its head names an entity type.
         static string Own(Call c, string type) => type == null ? c.Head : c.Name;
 
+        static string CategoryPath(DataRow category) =>
+            (Db.Find(Db.Int(Db.Get(category, "ParentCategoryId"))) is DataRow parent && parent != category ? CategoryPath(parent) + "\\" : "") + Call.Text(category["Name"]);
+
         static int Depth(DataRow category) => Db.Find(Db.Int(Db.Get(category, "ParentCategoryId"))) is DataRow parent ? Depth(parent) + 1 : 0;
 
         static DataRow User(object name) => Db.All("UserEntity").FirstOrDefault(u => Db.Same(u["Name"], name));
@@ -128,7 +131,9 @@ namespace Obtavo.DataService
                 Seed.Added(added);
                 return new Written(1, added);
             }
-            foreach (var p in c.Params) Db.Set(info, Db.Column(type, p.Key) ?? p.Key, p.Value);
+            // An order saved without its post type keeps the stored one.
+            foreach (var p in c.Params.Where(p => !(p.Key == "PostTypeId" && type == "WorkOrderEntity" && Db.Empty(p.Value))))
+                Db.Set(info, Db.Column(type, p.Key) ?? p.Key, p.Value);
             return new Written(1, id);
         }
 
@@ -316,12 +321,15 @@ namespace Obtavo.DataService
                     if (ds.Tables["Info"].Rows.Find(info["EntityId"]) == null)
                     {
                         Copy(info, ds.Tables["Info"], now);
-                        // A work order item answers the quantity its entries expect, a ratio the item that links it.
+                        // A work order item answers the quantity its entries expect, a ratio the item that links it, a
+                        // category the path of names from its root down.
                         DataRow copy = Db.TypeRow(info) is DataRow row ? Copy(row, ds.Tables[row.Table.TableName], now) : null;
                         if (copy?.Table.TableName == "WorkOrderItemEntity")
                             copy["Quantity"] = Stock.Quantity(info);
                         else if (copy?.Table.TableName == "RatioEntity" && Db.Links.Select("Relation = 'ItemEntity_RatioEntity' AND ChildId = " + info["EntityId"]).FirstOrDefault() is DataRow link)
                             copy["ItemId"] = link["ParentId"];
+                        else if (copy?.Table.TableName == "CategoryEntity")
+                            copy["FullPath"] = CategoryPath(info);
                     }
                     Add(ds.Tables["InfoGroups"], "GroupsId", groupId, "EntityId", info["EntityId"]);
                 }

@@ -98,7 +98,8 @@ namespace Obtavo.DataService
         }
 
         /// <summary>
-        /// What a new entity gets from the database: a new account its categories and counters, an entity of a
+        /// What a new entity gets from the database: a new account its categories and counters, a new order the post
+        /// type Pending (0) when none is given, an entity of a
         /// counted type its counter and the counter's next number (its holder's: the account's, else the manager's).
         /// </summary>
         public static void Added(int id)
@@ -106,6 +107,7 @@ namespace Obtavo.DataService
             var info = Db.Find(id);
             string type = Db.TypeName(info["EntityTypeId"]);
             if (type == "OwnerEntity") Account(id);
+            if (type == "WorkOrderEntity" && Db.Get(info, "PostTypeId") == null) Db.Set(info, "PostTypeId", 0); // a new order is pending
             var line = CounterTypes.Select(t => t.Split('|')).FirstOrDefault(t => t[2] == type || t[2] == type + ":" + Call.Text(Db.Get(info, "WorkOrderTypeId")));
             if (line == null) return;
             var counters = Db.All("CounterEntity").Where(r => Db.Same(Db.Get(r, "CounterTypeName"), line[1])).ToList();
