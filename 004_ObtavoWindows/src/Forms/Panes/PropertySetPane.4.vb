@@ -73,10 +73,9 @@ Namespace Forms.Panes
             Dim whereCondition2 As FilterCondition
             Dim propertyValueId As Integer
 
-            ' Rows with a negative Id never pass this filter. Only Id 0 and positive ids reach the
-            ' loop below.
-            whereCondition2 = New FilterCondition(TABLES_PROPERTIESVALUES_Id, FilterCondition.EqualityCondition.EqualOrGreaterThan, 0)
-            whereCondition2 = whereCondition2.Append(FilterCondition.LogicalCondition.And, New FilterCondition(TABLES_PROPERTIESVALUES_Edited, FilterCondition.EqualityCondition.Equal, True))
+            ' New rows (negative Id) and edited ones reach the loop below.
+            whereCondition2 = New FilterCondition(TABLES_PROPERTIESVALUES_Id, FilterCondition.EqualityCondition.LessThan, 0)
+            whereCondition2 = whereCondition2.Append(FilterCondition.LogicalCondition.Or, New FilterCondition(TABLES_PROPERTIESVALUES_Edited, FilterCondition.EqualityCondition.Equal, True))
 
             whereCondition = New FilterCondition(TABLES_PROPERTIESVALUES_PropertyId, FilterCondition.EqualityCondition.Equal, propertyRowId)
             whereCondition = whereCondition.Append(whereCondition2)
@@ -89,7 +88,7 @@ Namespace Forms.Panes
 
                 For Each dRow As DataRow In propertyValueRows
                     propertyValueId = AsInteger(dRow.Item(TABLES_PROPERTIESVALUES_Id))
-                    ' A positive id loads the existing value. Id 0 becomes a new entity.
+                    ' A positive id loads the existing value; a new row becomes a new entity.
                     If propertyValueId > 0 Then
                         propValue = New PropertyValueEntity(propertyValueId)
                     Else
@@ -225,6 +224,9 @@ Namespace Forms.Panes
         ''' reapply the captured layout.
         ''' </summary>
         Private Sub BindPropertiesDataGrid()
+            ' The grid's layout does not ship: it showed each table's Description.
+            PropertiesDataGrid.RootTable.Columns(TABLES_PROPERTIES_Description).Visible = True
+            PropertiesDataGrid.RootTable.ChildTables(0).Columns(TABLES_PROPERTIESVALUES_Description).Visible = True
             Call Initialize_GridColumnsArrays()
             PropertiesDataGrid.DataSource = _PropertiesDataSet
             PropertiesDataGrid.SetDataBinding(_PropertiesDataSet, CStr(TABLES_Properties))
