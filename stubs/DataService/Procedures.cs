@@ -131,8 +131,8 @@ namespace Obtavo.DataService
                 Seed.Added(added);
                 return new Written(1, added);
             }
-            // An order saved without its post type keeps the stored one.
-            foreach (var p in c.Params.Where(p => !(p.Key == "PostTypeId" && type == "WorkOrderEntity" && Db.Empty(p.Value))))
+            // A column with a default (Seed.Defaults) saved empty keeps the stored value.
+            foreach (var p in c.Params.Where(p => !(Seed.Defaults.TryGetValue(type, out var column) && column.Key == p.Key && Db.Empty(p.Value))))
                 Db.Set(info, Db.Column(type, p.Key) ?? p.Key, p.Value);
             return new Written(1, id);
         }

@@ -62,6 +62,13 @@ namespace Obtavo.DataService
             "6|Last 3 Months|6|3", "7|Last 6 Months|6|6", "8|Last Year|7|1", "9|Custom Selection|8|0",
         };
 
+        // Column defaults the database gives an entity saved without them (a later save without them keeps the stored value).
+        public static readonly Dictionary<string, KeyValuePair<string, object>> Defaults = new Dictionary<string, KeyValuePair<string, object>>
+        {
+            ["WorkOrderEntity"] = new KeyValuePair<string, object>("PostTypeId", 0), // Pending
+            ["PropertySetEntity"] = new KeyValuePair<string, object>("Visibility", 1), // Visible
+        };
+
         static int Add(string type, params object[] pairs) =>
             Db.Add(type, Enumerable.Range(0, pairs.Length / 2).Select(i => new KeyValuePair<string, object>((string)pairs[2 * i], pairs[2 * i + 1])));
 
@@ -98,16 +105,16 @@ namespace Obtavo.DataService
         }
 
         /// <summary>
-        /// What a new entity gets from the database: a new account its categories and counters, a new order the post
-        /// type Pending (0) when none is given, an entity of a
-        /// counted type its counter and the counter's next number (its holder's: the account's, else the manager's).
+        /// What a new entity gets from the database: a new account its categories and counters, the column defaults
+        /// it was saved without, an entity of a counted type its counter and the counter's next number (its
+        /// holder's: the account's, else the manager's).
         /// </summary>
         public static void Added(int id)
         {
             var info = Db.Find(id);
             string type = Db.TypeName(info["EntityTypeId"]);
             if (type == "OwnerEntity") Account(id);
-            if (type == "WorkOrderEntity" && Db.Get(info, "PostTypeId") == null) Db.Set(info, "PostTypeId", 0); // a new order is pending
+            if (Defaults.TryGetValue(type, out var column) && Db.Get(info, column.Key) == null) Db.Set(info, column.Key, column.Value);
             var line = CounterTypes.Select(t => t.Split('|')).FirstOrDefault(t => t[2] == type || t[2] == type + ":" + Call.Text(Db.Get(info, "WorkOrderTypeId")));
             if (line == null) return;
             var counters = Db.All("CounterEntity").Where(r => Db.Same(Db.Get(r, "CounterTypeName"), line[1])).ToList();
