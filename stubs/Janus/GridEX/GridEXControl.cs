@@ -305,7 +305,7 @@ namespace Janus.Windows.GridEX
                 List<object> items = new List<object>();
                 if (list != null)
                     foreach (object o in list)
-                        if (RootTable.FilterCondition == null || RootTable.FilterCondition.Evaluate(this, o)) items.Add(o);
+                        if ((RootTable.FilterCondition == null || RootTable.FilterCondition.Evaluate(this, o)) && ChildrenMatch(o)) items.Add(o);
                 if (RootTable.SortKeys.Count > 0)
                 {
                     Comparer<object> byKeys = Comparer<object>.Create((a, b) =>
@@ -335,6 +335,37 @@ namespace Janus.Windows.GridEX
             }
             finally { filling = false; }
             Refetched?.Invoke(this, EventArgs.Empty);
+        }
+
+        /// <summary>
+        /// A child table's filter keeps the rows with a child that meets it: an item of one of the row's lists whose items
+        /// have the filter's column. An empty text matches all.
+        /// </summary>
+        private bool ChildrenMatch(object item)
+        {
+            foreach (GridEXTable t in Tables)
+            {
+                GridEXFilterCondition f = t.FilterCondition;
+                if (t == RootTable || f == null || f.Column == null || Equals(f.Value1, "")) continue;
+                bool any = false;
+                foreach (PropertyDescriptor pd in TypeDescriptor.GetProperties(item))
+                {
+                    if (any || pd.PropertyType == typeof(string) || !typeof(IEnumerable).IsAssignableFrom(pd.PropertyType)) continue;
+                    IEnumerable children;
+                    try { children = pd.GetValue(item) as IEnumerable; } catch (Exception) { continue; }
+                    if (children == null) continue;
+                    foreach (object child in children)
+                    {
+                        PropertyDescriptor cp = child == null ? null : TypeDescriptor.GetProperties(child).Find(f.Column.DataMember, true);
+                        if (cp == null) break;
+                        object v;
+                        try { v = cp.GetValue(child); } catch (Exception) { v = null; }
+                        if (GridEXFilterCondition.Compare(v, f.ConditionOperator, f.Value1)) { any = true; break; }
+                    }
+                }
+                if (!any) return false;
+            }
+            return true;
         }
 
         /// <summary>Raised once the rows are read again (a combo follows its chosen row).</summary>

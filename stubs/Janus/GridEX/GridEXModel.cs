@@ -328,7 +328,12 @@ namespace Janus.Windows.GridEX
             get
             {
                 GridEXTable t = list.Find(x => string.Equals(x.Key, key, StringComparison.OrdinalIgnoreCase));
-                if (t == null && list.Count > 0 && list[0] == grid.RootTable && (grid.RootTable.Key == null || key == null)) return list[0];
+                // The first key asked of a root that has none names it; another key is a child table.
+                if (t == null && list.Count > 0 && list[0] == grid.RootTable && (grid.RootTable.Key == null || key == null))
+                {
+                    if (key != null) grid.RootTable.Key = key;
+                    return list[0];
+                }
                 if (t == null) { t = new GridEXTable(grid) { Key = key }; list.Add(t); }
                 return t;
             }
