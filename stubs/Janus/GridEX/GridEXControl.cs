@@ -5,6 +5,7 @@ using System;
 using System.Collections;
 using System.Collections.Generic;
 using System.ComponentModel;
+using System.Data;
 using System.Drawing;
 using System.Windows.Forms;
 
@@ -218,6 +219,28 @@ namespace Janus.Windows.GridEX
                 RootTable.Columns.AddFromData(c);
             }
             RootTable.UserColumns = false;
+            DataRelation relation = ChildRelation();
+            if (relation == null) return;
+            GridEXTable childTable = RootTable.ChildTables[0];
+            foreach (GridEXColumn c in childTable.Columns) if (c.Key != null) knownChildColumns[c.Key] = c;
+            childTable.Columns.ClearAll();
+            foreach (PropertyDescriptor pd in ((ITypedList)relation.ChildTable.DefaultView).GetItemProperties(null))
+            {
+                GridEXColumn c;
+                if (typeof(IList).IsAssignableFrom(pd.PropertyType)) continue;
+                if (!knownChildColumns.TryGetValue(pd.Name, out c)) c = new GridEXColumn(pd.Name) { Caption = pd.DisplayName };
+                childTable.Columns.AddFromData(c);
+            }
+        }
+
+        private readonly Dictionary<string, GridEXColumn> knownChildColumns = new Dictionary<string, GridEXColumn>(StringComparer.OrdinalIgnoreCase);
+
+        /// <summary>On a Hierarchical grid bound to a DataSet table, the relation whose child rows show under each row.</summary>
+        private DataRelation ChildRelation()
+        {
+            DataView view = list as DataView;
+            GridEX grid = this as GridEX;
+            return grid == null || !grid.Hierarchical || view == null || view.Table == null || view.Table.ChildRelations.Count == 0 ? null : view.Table.ChildRelations[0];
         }
 
         /// <summary>
@@ -235,7 +258,7 @@ namespace Janus.Windows.GridEX
 
         internal PropertyDescriptor Property(GridEXColumn column)
         {
-            if (properties == null || column == null || string.IsNullOrEmpty(column.DataMember)) return null;
+            if (properties == null || column == null || string.IsNullOrEmpty(column.DataMember) || column.Table != null && column.Table != RootTable) return null;
             return properties.Find(column.DataMember, true);
         }
 
@@ -249,7 +272,8 @@ namespace Janus.Windows.GridEX
             Dictionary<GridEXColumn, object> values;
             object v;
             if (unbound.TryGetValue(item, out values) && values.TryGetValue(column, out v)) return v;
-            PropertyDescriptor pd = Property(column);
+            PropertyDescriptor pd = column.Table != null && column.Table != RootTable
+                ? TypeDescriptor.GetProperties(item).Find(column.DataMember ?? "", true) : Property(column);
             try { return pd == null ? null : pd.GetValue(item); } catch (Exception) { return null; }
         }
 
@@ -319,7 +343,15 @@ namespace Janus.Windows.GridEX
                     });
                     items = System.Linq.Enumerable.ToList(System.Linq.Enumerable.OrderBy(items, x => x, byKeys));
                 }
-                for (int i = 0; i < items.Count; i++) rows.Add(new GridEXRow(this, items[i], i));
+                DataRelation relation = ChildRelation();
+                foreach (object item in items)
+                {
+                    GridEXRow r = new GridEXRow(this, item, rows.Count);
+                    rows.Add(r);
+                    if (relation != null && item is DataRowView)
+                        foreach (DataRowView child in ((DataRowView)item).CreateChildView(relation))
+                            rows.Add(new GridEXRow(this, child, rows.Count) { Table = RootTable.ChildTables[0], Parent = r });
+                }
                 BuildView();
                 if (rows.Count != lastRowCount) { lastRowCount = rows.Count; RowCountChanged?.Invoke(this, EventArgs.Empty); }
                 int columns = RootTable.Columns.Count;
@@ -330,7 +362,8 @@ namespace Janus.Windows.GridEX
                     if (RootTable.Columns.Count == columns) RefreshRow(r);
                 }
                 if (RootTable.Columns.Count != columns) BuildView();
-                int again = currentItem == null ? -1 : rows.FindIndex(r => r.DataRow == currentItem);
+                int again = currentItem == null ? -1 : rows.FindIndex(r => r.DataRow == currentItem
+                    || r.DataRow is DataRowView && currentItem is DataRowView && ((DataRowView)r.DataRow).Row == ((DataRowView)currentItem).Row);
                 MoveToPosition(again >= 0 ? again : (rows.Count > 0 ? 0 : -1));
             }
             finally { filling = false; }
@@ -405,6 +438,15 @@ namespace Janus.Windows.GridEX
         private object[] Values(GridEXRow r)
         {
             object[] values = new object[RootTable.Columns.Count];
+            if (r.Table != RootTable)
+            {
+                // A child row shows its table's i-th shown column under the root's i-th shown column, indented.
+                List<GridEXColumn> shown = new List<GridEXColumn>();
+                foreach (GridEXColumn c in r.Table.Columns) if (c.Visible) shown.Add(c);
+                for (int i = 0, k = 0; i < values.Length && k < shown.Count; i++)
+                    if (RootTable.Columns[i].Visible) values[i] = (k == 0 ? "    " : "") + Convert.ToString(Display(ReadValue(r.DataRow, shown[k++])));
+                return values;
+            }
             for (int i = 0; i < values.Length; i++) values[i] = Display(ReadValue(r.DataRow, RootTable.Columns[i]));
             return values;
         }
@@ -426,6 +468,7 @@ namespace Janus.Windows.GridEX
         public override void Refresh()
         {
             if (InvokeRequired) { BeginInvoke(new Action(Refresh)); return; }
+            if (ChildRelation() != null) Refetch();
             foreach (GridEXRow r in rows) RefreshRow(r);
             base.Refresh();
         }
@@ -443,7 +486,7 @@ namespace Janus.Windows.GridEX
             DataGridViewCellStyle style = View.Rows[r.Position].DefaultCellStyle;
             Janus.Windows.Common.FormatStyleBase applied = r.RowStyle;
             foreach (GridEXFormatCondition fc in RootTable.FormatConditions)
-                if (fc.Column != null && GridEXFilterCondition.Compare(ReadValue(r.DataRow, fc.Column), fc.ConditionOperator, fc.Value1))
+                if (fc.Column != null && r.Table == RootTable && GridEXFilterCondition.Compare(ReadValue(r.DataRow, fc.Column), fc.ConditionOperator, fc.Value1))
                     applied = fc.FormatStyle;
             if (applied == null) return;
             if (!applied.ForeColor.IsEmpty) style.ForeColor = applied.ForeColor;
@@ -595,7 +638,7 @@ namespace Janus.Windows.GridEX
             int step = direction < 0 ? -1 : 1;
             int i = startRow < 0 ? (step > 0 ? 0 : rows.Count - 1) : startRow;
             for (; i >= 0 && i < rows.Count; i += step)
-                if (GridEXFilterCondition.Compare(ReadValue(rows[i].DataRow, column), conditionOperator, value))
+                if (rows[i].Table == (column.Table ?? RootTable) && GridEXFilterCondition.Compare(ReadValue(rows[i].DataRow, column), conditionOperator, value))
                 {
                     MoveToPosition(i);
                     return true;

@@ -301,7 +301,7 @@ namespace Janus.Windows.GridEX
             set { filterCondition = value; if (Grid != null) Grid.OnFilterChanged(); }
         }
 
-        internal void OnStructureChanged() { if (Grid != null && Grid.RootTable == this) Grid.OnStructureChanged(); }
+        internal void OnStructureChanged() { if (Grid != null) Grid.OnStructureChanged(); }
         internal void OnSortChanged() { if (Grid != null && Grid.RootTable == this) Grid.OnSortKeysChanged(); }
     }
 
@@ -393,16 +393,18 @@ namespace Janus.Windows.GridEX
     {
         internal GridEXRow(GridEXControlBase grid, object item, int position)
         {
-            Grid = grid; DataRow = item; Position = position;
+            Grid = grid; DataRow = item; Position = position; Table = grid.RootTable;
             Cells = new GridEXCellCollection(this);
         }
 
         internal GridEXControlBase Grid { get; private set; }
+        /// <summary>The table of the row: the root's, or a child table's for a child row under its Parent.</summary>
+        public GridEXTable Table { get; internal set; }
         public object DataRow { get; private set; }
         public int Position { get; internal set; }
         public int RowIndex { get { return Position; } }
         public RowType RowType { get { return RowType.Record; } }
-        public GridEXRow Parent { get { return null; } }
+        public GridEXRow Parent { get; internal set; }
         public bool Expanded { get; set; }
         public bool Selected { get { return Grid.IsSelected(Position); } }
         public GridEXCellCollection Cells { get; private set; }
