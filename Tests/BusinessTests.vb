@@ -40,6 +40,8 @@ Public Class BusinessTests
                 Assert.Equal("2 Dock Road", listed.Address)
                 ' The alias grid reads every column: an address without a region reads an empty one.
                 Assert.Equal(String.Empty, listed.RegionDescription)
+                ' The manager read again, as the pane reopens it, lists the alias: the save dirtied its cached list.
+                Assert.Contains(New ManagerEntity(manager.Id).Identities.Cast(Of IdentityEntity)(), Function(i) i.Id = [alias].Id)
             End Sub)
     End Sub
 

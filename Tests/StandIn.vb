@@ -22,7 +22,7 @@ Public Class StandIn
                     ({"SchemasPath", Path.Combine(root, "004_ObtavoWindows", "Schemas") & "/"}), ({"EntitySchemasPath", Path.Combine(root, "004_ObtavoWindows", "Schemas") & "/"})}
                 settings.SetValue(value(0), value(1))
             Next
-            settings.SetValue("AccessMode", 0)
+            settings.SetValue("AccessMode", 1)
         End Using
         ' The service says where it listens once it does; while another run holds the port it ends, and is started again.
         For attempt As Integer = 1 To 60
