@@ -46,6 +46,26 @@ Public Class BusinessTests
     End Sub
 
     ''' <summary>
+    ''' As WarehouseManagerPane saves the manager again in the session: the first save made the cached manager list stale, and
+    ''' that list, read again while the second save locks it, leaves the manager's unsaved edit as it is.
+    ''' </summary>
+    <Fact>
+    Public Sub AManagerSavedAgainInTheSessionKeepsItsEdit()
+        AsProgram(
+            Sub()
+                Dim manager As ManagerEntity = ManagerEntity.CurrentManager
+                Assert.True(manager.Update())
+                ' Closing the pane loads the manager again, which drops the shared manager list.
+                manager.Load(manager.Id)
+                manager.ContactName = "Jane Boss"
+                Assert.True(manager.Update())
+                Dim stored As New ManagerEntity()
+                stored.Load(manager.Id, True)
+                Assert.Equal("Jane Boss", stored.ContactName)
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' As AddEditWarehousePane saves a warehouse with locations added under its root and shows the stored tree
     ''' again in its Sublocations tree; Remove Location refuses a location with child locations.
     ''' </summary>

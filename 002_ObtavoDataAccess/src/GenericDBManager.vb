@@ -391,7 +391,22 @@ Public MustInherit Class GenericDBManager
                     ' AddWithKey adds any tables or columns the result has and the cache
                     ' lacks, together with their primary keys, so later Rows.Find calls on
                     ' them work.
+                    ' A read the cache could have answered (a dirty command read again) keeps, as a
+                    ' cache hit would, the unsaved changes of the entities it brings; ForceDb
+                    ' replaces them.
+                    Dim editedRows As New List(Of System.Data.DataRow), editedValues As New List(Of Object())
+                    If Not Basic.IsInMask(state, ExecuteState.ForceDb) Then
+                        For Each table As System.Data.DataTable In ExecuteDataSet.Tables
+                            If table.Columns.Contains(ENTITIES_COMMON_EntityId) AndAlso currentCache.Tables.Contains(table.TableName) Then
+                                editedRows.AddRange(currentCache.Tables(table.TableName).Select(Nothing, Nothing, System.Data.DataViewRowState.ModifiedCurrent))
+                            End If
+                        Next
+                        editedRows.ForEach(Sub(row) editedValues.Add(row.ItemArray))
+                    End If
                     currentCache.Merge(ExecuteDataSet, False, System.Data.MissingSchemaAction.AddWithKey)
+                    For i As Integer = 0 To editedRows.Count - 1
+                        editedRows(i).ItemArray = editedValues(i)
+                    Next
                     If SessionManager.CurrentAccessMode <> SessionManager.SessionAccessMode.Client AndAlso session.SessionId IsNot Nothing Then
                         AddSessionCommand(session)
                     End If
