@@ -1,7 +1,4 @@
-Imports System.Diagnostics
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
 Imports System.Xml
 Imports Obtavo.BusinessLogic
 Imports Obtavo.Common
@@ -108,22 +105,13 @@ Public Class AdminTests
 
     <Fact>
     Public Sub TestMailOfTheMailSettingsLiesInTheSmtpStandInsFolder()
-        Dim root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", ".."))
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "obtavo-mail-" & Guid.NewGuid().ToString("N"))
-        Dim free As New TcpListener(IPAddress.Loopback, 0)
-        free.Start()
-        Dim port As Integer = CType(free.LocalEndpoint, IPEndPoint).Port
-        free.Stop()
-        Dim smtp As Process = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" {2}",
-            Path.Combine(root, "stubs", "Smtp", "bin", "Release", "Obtavo.Smtp.exe"), folder, port)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Try
-            smtp.StandardOutput.ReadLine()
+        Using smtp As New SmtpStandIn()
             ' As MailAdminPane.SendMessage sends it: asynchronously, with a login, reporting its state.
             Dim states As New List(Of String)
             Dim done As New Threading.ManualResetEvent(False)
             Dim mail As New MailManager()
             mail.SmtpHost = "localhost"
-            mail.SmtpPort = port
+            mail.SmtpPort = smtp.Port
             mail.AuthUsername = "clerk@example.com"
             mail.AuthPassword = "secret"
             mail.From = MailManager.CreateMailAddress("clerk@example.com")
@@ -140,14 +128,11 @@ Public Class AdminTests
             Assert.Equal(MailManager.MessageSendState.Sent, mail.SendState)
             Assert.Equal("Message Sent Successfuly", states(states.Count - 1))
 
-            Dim kept As String = File.ReadAllText(Directory.GetFiles(folder, "*.eml").Single())
+            Dim kept As String = File.ReadAllText(Directory.GetFiles(smtp.Folder, "*.eml").Single())
             Assert.Contains("To: boss@example.com", kept)
             Assert.Contains("Subject: Test", kept)
             Assert.Contains(Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("Sending Test")), kept)
-        Finally
-            If Not smtp.HasExited Then smtp.Kill()
-            If Directory.Exists(folder) Then Directory.Delete(folder, True)
-        End Try
+        End Using
     End Sub
 
     <Fact>

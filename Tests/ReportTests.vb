@@ -1,7 +1,5 @@
 Imports System.Diagnostics
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
 Imports System.Drawing.Printing
 Imports Microsoft.Win32
 Imports Obtavo.BusinessLogic
@@ -134,19 +132,10 @@ Public Class ReportTests
 
     <Fact>
     Public Sub AReportMailedArrivesAtTheSmtpStandInAsAPdfAttachment()
-        Dim root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", ".."))
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "obtavo-mail-" & Guid.NewGuid().ToString("N"))
-        Dim free As New TcpListener(IPAddress.Loopback, 0)
-        free.Start()
-        Dim port As Integer = CType(free.LocalEndpoint, IPEndPoint).Port
-        free.Stop()
-        Dim smtp As Process = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" {2}",
-            Path.Combine(root, "stubs", "Smtp", "bin", "Release", "Obtavo.Smtp.exe"), folder, port)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Try
-            smtp.StandardOutput.ReadLine()
+        Using smtp As New SmtpStandIn()
             ' The mail settings as MailAdminPane saves them.
             Using settings As RegistryKey = Registry.LocalMachine.CreateSubKey(CStr(Basic.AppConfig.GetValue(Nothing, "RegPath")))
-                For Each value As String() In {({"SmtpServer", "localhost"}), ({"SmtpOutPort", CStr(port)}), ({"SmtpUserName", "clerk@example.com"}),
+                For Each value As String() In {({"SmtpServer", "localhost"}), ({"SmtpOutPort", CStr(smtp.Port)}), ({"SmtpUserName", "clerk@example.com"}),
                         ({"SmtpPassword", New SimpleEncryptionManager().Encrypt("secret")}), ({"SmtpFromAddress", "clerk@example.com"})}
                     settings.SetValue(value(0), value(1))
                 Next
@@ -165,7 +154,7 @@ Public Class ReportTests
                 End Sub)
             Dim mail As String() = {}
             For i As Integer = 1 To 300
-                If Directory.Exists(folder) Then mail = Directory.GetFiles(folder, "*.eml")
+                If Directory.Exists(smtp.Folder) Then mail = Directory.GetFiles(smtp.Folder, "*.eml")
                 If mail.Length > 0 Then Exit For
                 Threading.Thread.Sleep(100)
             Next
@@ -175,10 +164,7 @@ Public Class ReportTests
             Dim pdf As Byte() = File.ReadAllBytes(exported)
             Assert.Contains("Gizmo in blue", Text.Encoding.ASCII.GetString(pdf))
             Assert.Contains(Convert.ToBase64String(pdf, 0, 57), kept)
-        Finally
-            If Not smtp.HasExited Then smtp.Kill()
-            If Directory.Exists(folder) Then Directory.Delete(folder, True)
-        End Try
+        End Using
     End Sub
 
     <Fact>

@@ -71,3 +71,29 @@ End Class
 Public Class StandInCollection
     Implements ICollectionFixture(Of StandIn)
 End Class
+
+' Test helper: the SMTP stand-in (stubs/Smtp) on a free localhost port, keeping its mail in a folder of its own.
+Public Class SmtpStandIn
+    Implements IDisposable
+
+    Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "obtavo-mail-" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly Port As Integer
+    Private ReadOnly Smtp As Process
+
+    Public Sub New()
+        Dim root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", ".."))
+        Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        free.Start()
+        Port = CType(free.LocalEndpoint, Net.IPEndPoint).Port
+        free.Stop()
+        Smtp = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" {2}",
+            Path.Combine(root, "stubs", "Smtp", "bin", "Release", "Obtavo.Smtp.exe"), Folder, Port)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Smtp.StandardOutput.ReadLine()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not Smtp.HasExited Then Smtp.Kill()
+        If Directory.Exists(Folder) Then Directory.Delete(Folder, True)
+    End Sub
+
+End Class
