@@ -45,7 +45,8 @@ Public Class MessageBoxPane
             Return DetailsTextBox.Lines
         End Get
         Set(ByVal value As String())
-            DetailsTextBox.Lines = value
+            ' No detail lines (Nothing) shows none; Mono's TextBox.Lines throws on Nothing.
+            DetailsTextBox.Lines = If(value, New String() {})
         End Set
     End Property
 
