@@ -417,6 +417,8 @@ Partial Public Class TransferOrderPane
         Me.DataGridWorkOrdEntries.DropDowns(0).SetDataBinding(woItem.InventoryItem.MasterCartonRatios, "")
         Me.DataGridWorkOrdEntries.DropDowns(1).SetDataBinding(WorkOrderEntryPostType.GetWorkOrderEntryPostTypesForDisplay(), "")
         Me.DataGridWorkOrdEntries.DropDowns(2).SetDataBinding(WorkOrderEntryConditionType.GetWorkOrderEntryConditionTypes(), "")
+        ' The grid's layout does not ship: it picked an entry's ratio from the first list.
+        Me.DataGridWorkOrdEntries.RootTable.Columns(COLUMN_KEY_Ratio).DropDown = Me.DataGridWorkOrdEntries.DropDowns(0)
 
 
         If Not woItem.InventoryItem.IsNew Then
