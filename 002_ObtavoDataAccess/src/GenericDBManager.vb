@@ -198,7 +198,6 @@ Public MustInherit Class GenericDBManager
         Search = AllowCache
         ForSearch = AllowCache
         ForPreLoad = AllowCache
-        Masterdata = AllowCache
         All = AllowCache
         Flat = AllowCache
         KeepOpen = AllowCache
@@ -211,6 +210,7 @@ Public MustInherit Class GenericDBManager
         Enforce = ForceDb Or AllowCache
         ' The users, roles and accounts read for editing (UserEntity) are always read again.
         Config = ForceDb Or AllowCache
+        Masterdata = ForceDb Or AllowCache
     End Enum
 
     Public Enum Provider As Integer
