@@ -762,6 +762,12 @@ Public Class CrmViewPane
             CType(_ParentNode.Entity, CategoryEntity)
 
             ' Add the new Category.
+            ' A new category drops the parent link it took for the check, as ItemCategoryPane does, so
+            ' the parent's list is read without it and records it as added.
+            If _IsAddingNewCategory Then
+                _Category.ParentCategory = Nothing
+                _ParentCategory.ClearContactsAndCategories()
+            End If
             If Not _ParentCategory.Categories.Contains(_Category.Id) Then
                 _ParentCategory.Categories.Add(_Category)
             End If
