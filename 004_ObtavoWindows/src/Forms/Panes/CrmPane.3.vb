@@ -116,13 +116,13 @@ Partial Public Class CrmPane
                         oTempCategory = oBottomCategory
 
                         ' This walks up from the contact's category, reloading each level. It
-                        ' stops at the first Employee or Contact built-in category, or when a
-                        ' category has no parent.
+                        ' stops at the first Employee or Contact built-in category, or at the root
+                        ' (All), above which ParentCategory gives only new placeholders.
                         While Not oTempCategory Is Nothing
 
                             oTempCategory.Load(oTempCategory.Id, True)
 
-                            If oTempCategory.CategoryType = CategoryEntity.BuiltinCategoryType.Employee OrElse oTempCategory.CategoryType = CategoryEntity.BuiltinCategoryType.Contact Then
+                            If oTempCategory.CategoryType = CategoryEntity.BuiltinCategoryType.Employee OrElse oTempCategory.CategoryType = CategoryEntity.BuiltinCategoryType.Contact OrElse oTempCategory.CategoryType = CategoryEntity.BuiltinCategoryType.All Then
 
                                 oTempCategory = Nothing
 
