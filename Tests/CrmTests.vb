@@ -1,0 +1,226 @@
+Imports System.IO
+Imports System.Xml
+Imports Janus.Windows.UI.CommandBars
+Imports Obtavo.BusinessLogic
+Imports Obtavo.Common
+Imports Obtavo.DataAccess
+Imports Obtavo.Windows
+Imports Obtavo.Windows.Forms.Panes
+Imports Xunit
+
+' Contacts, and behind the Financial licence gate price lists, purchase orders, invoices and point of sale, through
+' the program's own main form and panes against the data service stand-in. Each test writes the licence the program
+' reads at its start, as the registration wizard writes one.
+<Collection("Data service stand-in")>
+Public Class CrmTests
+
+    Private Const Panes As String = "Obtavo.Windows.Forms.Panes."
+
+    ' WMSmart.lic beside the program, encrypted, read again as at the program's start.
+    Private Shared Sub UseLicence(ByVal edition As String, ByVal ParamArray features() As String)
+        Dim doc As New XmlDocument
+        doc.LoadXml(LicenseAccessManager.CurrentManager.CreateLicense(edition, 7, "1.0", "00AA11BB22CC", "Ann", "Lee", "Acme"))
+        For Each name As String In features
+            Dim feature As XmlElement = doc.CreateElement("Feature")
+            feature.SetAttribute("Name", name)
+            doc.SelectSingleNode("//Features").AppendChild(feature)
+        Next
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "obtavo-crm-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        File.WriteAllText(Path.Combine(folder, GenericLicenseManager.LICENSE_FileName), New SimpleEncryptionManager().Encrypt(doc.OuterXml), Text.Encoding.UTF8)
+        GenericLicenseManager.AppStartPath = folder
+        GetType(GenericLicenseManager).GetField("_FileInfo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, Nothing)
+        GetType(LicenseManager).GetField("_License", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, Nothing)
+    End Sub
+
+    ' The messages the program showed, answered with their default button as they come.
+    Private Shared ReadOnly Messages As New List(Of String)
+
+    Private Shared Function Texts(ByVal c As Control) As String
+        Return c.Text & " " & String.Join(" ", c.Controls.Cast(Of Control)().Select(AddressOf Texts))
+    End Function
+
+    ' Logs in to the account and shows the main form, as the program does after the login.
+    Private Shared Function Start() As MainAppForm
+        Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+        LoginManager.CurrentLogin.SelectOwner(UserEntity.CurrentUser.Owners(0))
+        Messages.Clear()
+        Dim answer As New Timer With {.Interval = 100}
+        AddHandler answer.Tick, Sub()
+                                    For Each box As MessageForm In Application.OpenForms.OfType(Of MessageForm)().Where(Function(f) f.Visible).ToList()
+                                        Messages.Add(Texts(box))
+                                        CType(box.AcceptButton, Button).PerformClick()
+                                    Next
+                                End Sub
+        answer.Start()
+        Dim main As New MainAppForm()
+        AddHandler main.Disposed, Sub() answer.Dispose()
+        main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
+
+    Private Shared Sub WaitFor(ByVal done As Func(Of Boolean))
+        Dim until As Date = Date.Now.AddSeconds(30)
+        While Not done() AndAlso Date.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+        Assert.True(done(), String.Join(" | ", Messages))
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Find(Of T As Control)(ByVal parent As Control, Optional ByVal name As String = Nothing) As T
+        For Each c As Control In parent.Controls
+            If TypeOf c Is T AndAlso (name Is Nothing OrElse c.Name = name) Then Return CType(c, T)
+            Dim found As T = Find(Of T)(c, name)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    ' Opens a pane as a command of the program does (MainAppForm.OpenPane) and waits until its data is bound.
+    Private Shared Function Open(Of T As GenericPane)(ByVal main As MainAppForm, ByVal name As String, ByVal forEdit As Boolean, ByVal ParamArray args() As Object) As T
+        Assert.True(main.OpenPane(Panes & name, Nothing, Nothing, forEdit, args))
+        Return Shown(Of T)(main)
+    End Function
+
+    ' The pane of that type the main form shows, once its data is bound.
+    Private Shared Function Shown(Of T As GenericPane)(ByVal main As MainAppForm) As T
+        Dim pane As T = Nothing
+        WaitFor(Function()
+                    pane = Find(Of T)(main)
+                    Return pane IsNot Nothing AndAlso pane.Enabled AndAlso Not pane.IsDisposed
+                End Function)
+        Return pane
+    End Function
+
+    Private Shared Sub ShowTab(ByVal pane As Control, ByVal name As String)
+        Dim page As Janus.Windows.UI.Tab.UITabPage = Find(Of Janus.Windows.UI.Tab.UITabPage)(pane, name)
+        Find(Of Janus.Windows.UI.Tab.UITab)(pane).SelectedTab = page
+        Application.DoEvents()
+    End Sub
+
+    ' Clicks a command on one of the pane's bars.
+    Private Shared Sub Press(ByVal pane As Control, ByVal key As String)
+        For Each bar As UICommandBar In Bars(pane)
+            For Each item As ToolStripItem In bar.Items
+                If TypeOf item.Tag Is UICommand AndAlso CType(item.Tag, UICommand).Key = key Then
+                    item.PerformClick()
+                    Application.DoEvents()
+                    Return
+                End If
+            Next
+        Next
+        Throw New ArgumentException(key)
+    End Sub
+
+    Private Shared Function Bars(ByVal parent As Control) As List(Of UICommandBar)
+        Dim found As New List(Of UICommandBar)
+        For Each c As Control In parent.Controls
+            If TypeOf c Is UICommandBar Then found.Add(CType(c, UICommandBar))
+            found.AddRange(Bars(c))
+        Next
+        Return found
+    End Function
+
+    ' An item with its one-piece ratio, as the item panes save them.
+    Private Shared Function AddItem(ByVal owner As OwnerEntity, ByVal name As String) As RatioEntity
+        Dim item As New ItemEntity(owner)
+        item.Name = name
+        item.Description = name & " in steel"
+        Assert.True(item.Update())
+        Dim ratio As New RatioEntity(owner)
+        ratio.InventoryItem = item
+        ratio.Ratio = 1
+        item.MasterCartonRatios.Add(ratio)
+        Assert.True(item.Update())
+        Return ratio
+    End Function
+
+    Private Shared Function AddContact(ByVal owner As OwnerEntity, ByVal name As String) As ContactEntity
+        Dim contact As New ContactEntity(owner)
+        contact.Name = name
+        contact.Category = owner.ContactCategories.Item(CategoryEntity.BuiltinCategoryType.General_Contact)
+        contact.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
+        Assert.True(contact.Update())
+        Return contact
+    End Function
+
+    <Fact>
+    Public Sub PriceListWithCurrencyTypeContactsAndItemsIsSavedAndReadBack()
+        StandIn.RunAsProgram(
+            Sub()
+                UseLicence("Registered", "Financial")
+                Assert.True(LicenseManager.CurrentLicense.IsLegal("Financial"))
+                Using main As MainAppForm = Start()
+                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                    Dim buyer As ContactEntity = AddContact(owner, "Price Buyer")
+                    Dim ratio As RatioEntity = AddItem(owner, "Hinge")
+
+                    ' Add Price List (ExplorerPane): a new price list of the account.
+                    Dim pane As PriceListAddPane = Open(Of PriceListAddPane)(main, "PriceListAddPane", True, New PriceListEntity(owner), True)
+                    Dim currency As Obtavo.Windows.Forms.ComboBox = Find(Of Obtavo.Windows.Forms.ComboBox)(pane, "CurrencyComboBox")
+                    Assert.Equal("US Dollar", currency.Text)
+                    Find(Of Janus.Windows.GridEX.EditControls.EditBox)(pane, "NameEditBox").Text = "Spring Prices"
+                    pane.IsModified = True ' as typing marks it (GenericPane.ProcessCmdKey)
+                    Find(Of Obtavo.Windows.Forms.ComboBox)(pane, "PriceListTypeComboBox").Value = 2
+                    ShowTab(pane, "ContactTabPage")
+                    Dim contacts As Obtavo.Windows.Forms.DataBoundListBoxes = Find(Of Obtavo.Windows.Forms.DataBoundListBoxes)(pane)
+                    Dim source As Obtavo.Windows.Forms.DataGrid = contacts.SourceDataGrid
+                    Assert.True(source.Find(source.RootTable.Columns("Name"), Janus.Windows.GridEX.ConditionOperator.Equal, "Price Buyer", -1, 1))
+                    Find(Of Janus.Windows.EditControls.UIButton)(contacts, "ButtonMoveRight").PerformClick()
+                    Assert.Equal(1, contacts.TargetDataGrid.RowCount)
+
+                    ' Items: Add Item opens PriceListItemAddPane, whose item list offers the account's ratios.
+                    ShowTab(pane, "ItemsTabPage")
+                    Find(Of Janus.Windows.EditControls.UIButton)(pane, "AddItemButton").PerformClick()
+                    Dim prices As PriceListItemAddPane = Shown(Of PriceListItemAddPane)(main)
+                    Dim items As Obtavo.Windows.Forms.ComboBox = Find(Of Obtavo.Windows.Forms.ComboBox)(prices, "ItemsMultiColumnCombo")
+                    items.Value = ratio.Id
+                    Dim grid As Obtavo.Windows.Forms.DataGrid = Find(Of Obtavo.Windows.Forms.DataGrid)(prices, "PricesDataGrid")
+                    Assert.Equal(1, grid.RowCount)
+                    CType(grid.GetRow(0).DataRow, PriceEntity).RatioPrice = 12.5D
+                    Press(prices, "CommandSaveAndClose")
+                    pane = Shown(Of PriceListAddPane)(main)
+                    Assert.Equal(1, Find(Of Obtavo.Windows.Forms.DataGrid)(pane, "PriceListItemsDataGrid").RowCount)
+
+                    ' Save and Close lists it in PriceListViewPane.
+                    Press(pane, "CommandSaveAndClose")
+                    Dim view As PriceListViewPane = Shown(Of PriceListViewPane)(main)
+                    Dim lists As Obtavo.Windows.Forms.DataGrid = Find(Of Obtavo.Windows.Forms.DataGrid)(view, "PriceListsDataGrid")
+                    Assert.True(lists.Find(lists.RootTable.Columns("Name"), Janus.Windows.GridEX.ConditionOperator.Equal, "Spring Prices", -1, 1))
+                    Dim saved As PriceListEntity = CType(lists.GetRow().DataRow, PriceListEntity)
+                    ' Its category tree: the account's root, and under it the Sell list holds it.
+                    Dim tree As Obtavo.Windows.Forms.TreeView = Find(Of Obtavo.Windows.Forms.TreeView)(view)
+                    Assert.Equal("All Price Lists", tree.Nodes(0).Text)
+                    tree.Nodes(0).Expand()
+                    tree.SelectedNode = tree.Nodes(0).Nodes.Cast(Of TreeNode)().Single(Function(n) n.Text = "Sell")
+                    tree.RefreshCurrentNode()
+                    Assert.Equal("Price List - Sell", view.Title)
+                    Assert.Equal(1, lists.RowCount)
+                    ' PriceListCategoryPane offers the same categories to choose from.
+                    Using chooser As PriceListCategoryPane = CType(GenericPane.CreatePane(Panes & "PriceListCategoryPane", view), PriceListCategoryPane)
+                        chooser.LoadPane()
+                        Dim categories As Obtavo.Windows.Forms.TreeView = Find(Of Obtavo.Windows.Forms.TreeView)(chooser)
+                        categories.Nodes(0).Expand()
+                        categories.SelectedNode = categories.Nodes(0).Nodes.Cast(Of TreeNode)().Single(Function(n) n.Text = "Buy")
+                        categories.RefreshCurrentNode()
+                        Assert.Equal("Buy", chooser.PriceListCategory.Name)
+                    End Using
+
+                    ' Read back.
+                    Dim read As New PriceListEntity(saved.Id)
+                    Assert.Equal("Spring Prices", read.Name)
+                    Assert.Equal(2, read.Type.Id)
+                    Assert.Equal("US Dollar", read.DefaultCurrency.Name)
+                    Assert.Equal("Sell", read.Category.Name)
+                    Assert.Equal("Price Buyer", read.SearchContacts(Nothing, Nothing).Item(0).Name)
+                    Dim item As PriceListItemEntity = read.PriceListItems(0)
+                    Assert.Equal("Hinge", item.InventoryItem.Name)
+                    Assert.Equal(12.5D, CType(item.Prices(0), PriceEntity).RatioPrice)
+                End Using
+            End Sub)
+    End Sub
+
+End Class
