@@ -14,7 +14,7 @@ Imports Xunit
 <Collection("Data service stand-in")>
 Public Class CrmTests
 
-    Private Const Panes As String = "Obtavo.Windows.Forms.Panes."
+    Private Const Names As String = "Obtavo.Windows.Forms.Panes."
 
     ' WMSmart.lic beside the program, encrypted, read again as at the program's start.
     Private Shared Sub UseLicence(ByVal edition As String, ByVal ParamArray features() As String)
@@ -81,18 +81,26 @@ Public Class CrmTests
 
     ' Opens a pane as a command of the program does (MainAppForm.OpenPane) and waits until its data is bound.
     Private Shared Function Open(Of T As GenericPane)(ByVal main As MainAppForm, ByVal name As String, ByVal forEdit As Boolean, ByVal ParamArray args() As Object) As T
-        Assert.True(main.OpenPane(Panes & name, Nothing, Nothing, forEdit, args))
-        Return Shown(Of T)(main)
+        Assert.True(main.OpenPane(Names & name, Nothing, Nothing, forEdit, args))
+        Return CType(Shown(main, name), T)
     End Function
 
-    ' The pane of that type the main form shows, once its data is bound.
+    ' The pane of that class the main form shows, once its data is bound.
     Private Shared Function Shown(Of T As GenericPane)(ByVal main As MainAppForm) As T
-        Dim pane As T = Nothing
+        Return CType(Shown(main, GetType(T).Name), T)
+    End Function
+
+    Private Shared Function Shown(ByVal main As MainAppForm, ByVal name As String) As GenericPane
+        Dim pane As GenericPane = Nothing
         WaitFor(Function()
-                    pane = Find(Of T)(main)
-                    Return pane IsNot Nothing AndAlso pane.Enabled AndAlso Not pane.IsDisposed
+                    pane = Panes(main).FirstOrDefault(Function(p) p.GetType().Name = name)
+                    Return pane IsNot Nothing AndAlso pane.Enabled
                 End Function)
         Return pane
+    End Function
+
+    Private Shared Function Panes(ByVal parent As Control) As IEnumerable(Of GenericPane)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) If(TypeOf c Is GenericPane, {CType(c, GenericPane)}, Panes(c)))
     End Function
 
     Private Shared Sub ShowTab(ByVal pane As Control, ByVal name As String)
@@ -138,12 +146,30 @@ Public Class CrmTests
         Return ratio
     End Function
 
+    ' Chooses the row of that name in a combo's list with the mouse.
+    Private Shared Sub Choose(ByVal combo As Obtavo.Windows.Forms.ComboBox, ByVal name As String)
+        combo.DroppedDown = True
+        Dim list As Janus.Windows.GridEX.GridEXDropDown = combo.DropDownList
+        Assert.True(list.Find(list.RootTable.Columns("Name"), Janus.Windows.GridEX.ConditionOperator.Equal, name, -1, 1), name)
+        GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+        combo.DroppedDown = False
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Address(ByVal street As String, ByVal city As String) As AddressEntity
+        Dim place As New AddressEntity
+        place.Address = street
+        place.City = city
+        Return place
+    End Function
+
     Private Shared Function AddContact(ByVal owner As OwnerEntity, ByVal name As String) As ContactEntity
         Dim contact As New ContactEntity(owner)
         contact.Name = name
         contact.Category = owner.ContactCategories.Item(CategoryEntity.BuiltinCategoryType.General_Contact)
         contact.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
         Assert.True(contact.Update())
+        owner.Contacts.Add(contact) ' as CrmPane's Save and Close lists it
         Return contact
     End Function
 
@@ -200,7 +226,7 @@ Public Class CrmTests
                     Assert.Equal("Price List - Sell", view.Title)
                     Assert.Equal(1, lists.RowCount)
                     ' PriceListCategoryPane offers the same categories to choose from.
-                    Using chooser As PriceListCategoryPane = CType(GenericPane.CreatePane(Panes & "PriceListCategoryPane", view), PriceListCategoryPane)
+                    Using chooser As PriceListCategoryPane = CType(GenericPane.CreatePane(Names & "PriceListCategoryPane", view), PriceListCategoryPane)
                         chooser.LoadPane()
                         Dim categories As Obtavo.Windows.Forms.TreeView = Find(Of Obtavo.Windows.Forms.TreeView)(chooser)
                         categories.Nodes(0).Expand()
@@ -219,6 +245,49 @@ Public Class CrmTests
                     Dim item As PriceListItemEntity = read.PriceListItems(0)
                     Assert.Equal("Hinge", item.InventoryItem.Name)
                     Assert.Equal(12.5D, CType(item.Prices(0), PriceEntity).RatioPrice)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PurchaseOrderAndInvoicePanesListTheStoredContactsAddressesPriceListsAndItems()
+        StandIn.RunAsProgram(
+            Sub()
+                UseLicence("Registered", "Financial")
+                Using main As MainAppForm = Start()
+                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                    ' A contact with its addresses, a price list and an item, as their panes save them.
+                    Dim vendor As ContactEntity = AddContact(owner, "Dock Supplies")
+                    vendor.RealIdentity.ShippingAddress = Address("9 Dock Road", "Linz")
+                    vendor.RealIdentity.BillingAddress = Address("1 Bank Street", "Wels")
+                    Assert.True(vendor.Update())
+                    Dim list As New PriceListEntity(owner)
+                    list.Name = "Autumn Prices"
+                    Assert.True(list.Update())
+                    owner.PriceLists.Add(list) ' as PriceListViewPane lists a saved one
+                    AddItem(owner, "Latch")
+
+                    For Each name As String In {"PurchaseOrderAddPane", "InvoiceAddPane"}
+                        Dim pane As GenericPane = Open(Of GenericPane)(main, name, False)
+                        Dim combo As Func(Of String, Obtavo.Windows.Forms.ComboBox) = Function(n) Find(Of Obtavo.Windows.Forms.ComboBox)(pane, n)
+                        Dim box As Func(Of String, String) = Function(n) Find(Of Janus.Windows.GridEX.EditControls.EditBox)(pane, n).Text
+                        Choose(combo(If(name = "InvoiceAddPane", "CustomerComboBox", "VendorComboBox")), "Dock Supplies")
+                        Assert.Contains("9 Dock Road", box("VendorEditBox"))
+                        Choose(combo(If(name = "InvoiceAddPane", "BilltoComboBox", "BillToComboBox")), "Dock Supplies")
+                        Assert.Contains("1 Bank Street", box("BillToEditBox"))
+                        Choose(combo("ShipToComboBox"), "Dock Supplies")
+                        Assert.Contains("Linz", box("ShipToEditBox"))
+                        Choose(combo("ShipFromComboBox"), "Dock Supplies")
+                        Assert.Contains("9 Dock Road", box("ShipFromEditBox"))
+                        Choose(combo("PriceListComboBox"), "Autumn Prices")
+                        Assert.Equal("Autumn Prices", combo("PriceListComboBox").Text)
+                        ' The item list is searched by item code.
+                        Dim items As Obtavo.Windows.Forms.ComboBox = combo("ItemsMultiColumnCombo")
+                        Assert.Equal("ItemName", items.DisplayMember)
+                        Assert.Contains("Latch", CType(items.DataSource, RatioEntityCollection).Cast(Of RatioEntity)().Select(Function(r) r.ItemName))
+                        Assert.True(main.OpenPane(Names & "PurchaseOrderItemAddPane", pane, Nothing, False))
+                        pane.Dispose()
+                    Next
                 End Using
             End Sub)
     End Sub

@@ -108,7 +108,7 @@ Namespace Forms.Panes
         Private Sub SetItemMultiComboBoxDataSource()
             Dim ratios As RatioEntityCollection = AppUser.CurrentOwner.Ratios
             ItemsMultiColumnCombo.DataSource = ratios
-            ItemsMultiColumnCombo.DisplayMember = "Ratio"
+            ItemsMultiColumnCombo.DisplayMember = "ItemName" ' the default search option, chosen before the list is bound
             ItemsMultiColumnCombo.ValueMember = "Id"
             ItemsMultiColumnCombo.Text = EMPTYCOMBO_TEXT
 

@@ -96,7 +96,7 @@ Namespace Forms.Panes
             ' Items are taken from the current owner's ratios.
             Dim ratios As RatioEntityCollection = AppUser.CurrentOwner.Ratios
             ItemsMultiColumnCombo.DataSource = ratios
-            ItemsMultiColumnCombo.DisplayMember = "Ratio"
+            ItemsMultiColumnCombo.DisplayMember = "ItemName" ' the default search option, chosen before the list is bound
             ItemsMultiColumnCombo.ValueMember = "Id"
             ItemsMultiColumnCombo.Text = EMPTYCOMBO_TEXT
         End Sub
