@@ -292,4 +292,25 @@ Public Class CrmTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub PointOfSaleBarReachesItsHandler()
+        StandIn.RunAsProgram(
+            Sub()
+                UseLicence("Registered", "Financial")
+                Using main As MainAppForm = Start()
+                    AddItem(UserEntity.CurrentUser.CurrentOwner, "Clasp")
+                    ' ExplorerPane's Point of Sale item opens it; its item list is searched by item code.
+                    Dim pane As PosTransactionPane = Open(Of PosTransactionPane)(main, "PosTransactionPane", False)
+                    Dim items As Obtavo.Windows.Forms.ComboBox = Find(Of Obtavo.Windows.Forms.ComboBox)(pane, "ItemsMultiColumnCombo")
+                    Assert.Contains("Clasp", CType(items.DataSource, RatioEntityCollection).Cast(Of RatioEntity)().Select(Function(r) r.ItemName))
+                    Press(pane, "CommandRefresh")
+                    pane = Shown(Of PosTransactionPane)(main)
+                    ' Cancel closes it.
+                    Press(pane, "CommandClose")
+                    Assert.True(pane.IsDisposed)
+                    Assert.Empty(Panes(main).OfType(Of PosTransactionPane)())
+                End Using
+            End Sub)
+    End Sub
+
 End Class

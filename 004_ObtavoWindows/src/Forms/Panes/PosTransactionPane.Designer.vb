@@ -14,6 +14,7 @@ Namespace Forms.Panes
 
         Friend WithEvents MainCommandManager As Janus.Windows.UI.CommandBars.UICommandManager
         Friend WithEvents TopRebar1 As Janus.Windows.UI.CommandBars.UIRebar
+        Friend WithEvents POSCommandBar As Janus.Windows.UI.CommandBars.UICommandBar
         Friend WithEvents MainErrorSplitter As System.Windows.Forms.Splitter
         Friend WithEvents MainErrorBox As Obtavo.Windows.Forms.MessageSummary
         Friend WithEvents ContentPanel As System.Windows.Forms.Panel
@@ -175,6 +176,16 @@ Namespace Forms.Panes
             Me.TopRebar1.Dock = System.Windows.Forms.DockStyle.Top
             Me.TopRebar1.Location = New System.Drawing.Point(0, 0)
             Me.TopRebar1.Name = "TopRebar1"
+            '
+            'POSCommandBar: the commands POSCommandBar_CommandClick answers
+            '
+            Me.POSCommandBar = New Janus.Windows.UI.CommandBars.UICommandBar
+            Me.POSCommandBar.CommandManager = Me.MainCommandManager
+            Me.POSCommandBar.Commands.AddRange(New Janus.Windows.UI.CommandBars.UICommand() {New Janus.Windows.UI.CommandBars.UICommand(COMMAND_Save_and_Close, "O&K"), _
+                New Janus.Windows.UI.CommandBars.UICommand(COMMAND_Close, "Cancel"), New Janus.Windows.UI.CommandBars.UICommand(COMMAND_Refresh, "Refresh")})
+            Me.POSCommandBar.Name = "POSCommandBar"
+            Me.MainCommandManager.CommandBars.AddRange(New Janus.Windows.UI.CommandBars.UICommandBar() {Me.POSCommandBar})
+            Me.TopRebar1.Controls.Add(Me.POSCommandBar)
             Me.TopRebar1.Size = New System.Drawing.Size(833, 0)
             Me.TopRebar1.TabIndex = 0
             '

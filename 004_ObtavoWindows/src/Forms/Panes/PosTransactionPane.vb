@@ -394,7 +394,7 @@ Namespace Forms.Panes
         ''' changes. Save and Close reopens the price list pane with _PriceList before closing, so
         ''' unsaved additions go with it.
         ''' </summary>
-        Private Sub POSCommandBar_CommandClick(ByVal sender As Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs)
+        Private Sub POSCommandBar_CommandClick(ByVal sender As Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles POSCommandBar.CommandClick
             Select Case e.Command.Key
                 Case COMMAND_Save_and_Close
                     If (Me.SaveData) Then
