@@ -33,8 +33,10 @@ Public Class CrmTests
         GetType(LicenseManager).GetField("_License", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, Nothing)
     End Sub
 
-    ' The messages the program showed, answered with their default button as they come.
+    ' The messages the program showed, answered Yes or with their default button as they come.
     Private Shared ReadOnly Messages As New List(Of String)
+    ' What the user does in the next dialog that shows a pane of that class.
+    Private Shared ReadOnly Dialogs As New Dictionary(Of String, Action(Of GenericPane))
 
     Private Shared Function Texts(ByVal c As Control) As String
         Return c.Text & " " & String.Join(" ", c.Controls.Cast(Of Control)().Select(AddressOf Texts))
@@ -49,7 +51,21 @@ Public Class CrmTests
         AddHandler answer.Tick, Sub()
                                     For Each box As MessageForm In Application.OpenForms.OfType(Of MessageForm)().Where(Function(f) f.Visible).ToList()
                                         Messages.Add(Texts(box))
-                                        CType(box.AcceptButton, Button).PerformClick()
+                                        Dim yes As Button = Find(Of Button)(box, "Button1")
+                                        If yes.Text <> "&Yes" Then yes = CType(box.AcceptButton, Button)
+                                        yes.PerformClick()
+                                    Next
+                                    For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.Modal).ToList()
+                                        For Each pane As GenericPane In Panes(dialog).Where(Function(p) Dialogs.ContainsKey(p.GetType().Name)).ToList()
+                                            Dim fill As Action(Of GenericPane) = Dialogs(pane.GetType().Name)
+                                            Dialogs.Remove(pane.GetType().Name)
+                                            Try
+                                                fill(pane)
+                                            Catch ex As Exception
+                                                Messages.Add(ex.ToString())
+                                                dialog.Close()
+                                            End Try
+                                        Next
                                     Next
                                 End Sub
         answer.Start()
@@ -150,7 +166,7 @@ Public Class CrmTests
     Private Shared Sub Choose(ByVal combo As Obtavo.Windows.Forms.ComboBox, ByVal name As String)
         combo.DroppedDown = True
         Dim list As Janus.Windows.GridEX.GridEXDropDown = combo.DropDownList
-        Assert.True(list.Find(list.RootTable.Columns("Name"), Janus.Windows.GridEX.ConditionOperator.Equal, name, -1, 1), name)
+        Assert.True(list.Find(list.RootTable.Columns(combo.DisplayMember), Janus.Windows.GridEX.ConditionOperator.Equal, name, -1, 1), name)
         GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
         combo.DroppedDown = False
         Application.DoEvents()
@@ -309,6 +325,127 @@ Public Class CrmTests
                     Press(pane, "CommandClose")
                     Assert.True(pane.IsDisposed)
                     Assert.Empty(Panes(main).OfType(Of PosTransactionPane)())
+                End Using
+            End Sub)
+    End Sub
+
+    Private Shared Function Box(ByVal pane As Control, ByVal name As String) As Janus.Windows.GridEX.EditControls.EditBox
+        Return Find(Of Janus.Windows.GridEX.EditControls.EditBox)(pane, name)
+    End Function
+
+    ' Chooses a node of the tree as a click does.
+    Private Shared Sub Pick(ByVal tree As Obtavo.Windows.Forms.TreeView, ByVal ParamArray path() As String)
+        Dim nodes As TreeNodeCollection = tree.Nodes
+        Dim node As TreeNode = Nothing
+        For Each name As String In path
+            node = nodes.Cast(Of TreeNode)().Single(Function(n) n.Text = name)
+            node.Expand()
+            nodes = node.Nodes
+        Next
+        tree.SelectedNode = node
+        tree.RefreshCurrentNode()
+        Application.DoEvents()
+    End Sub
+
+    ' Add Contact in a category: details, an address, an alias through AliasPane, the category chosen in ContactCategoryPane.
+    Private Shared Sub AddContact(ByVal main As MainAppForm, ByVal view As CrmViewPane, ByVal name As String, ByVal street As String, ByVal aliasName As String)
+        Press(view, "CommandAdd")
+        Dim pane As CrmPane = Shown(Of CrmPane)(main)
+        Box(pane, "NameEditBox").Text = name
+        Box(pane, "AddressEditBox").Text = street
+        Box(pane, "CityEditBox").Text = "Linz"
+        Choose(Find(Of Obtavo.Windows.Forms.ComboBox)(pane, "CountryComboBox"), "Austria")
+        ShowTab(pane, "UiTabPageDetails")
+        Box(pane, "DepartmentEditBox").Text = "Purchasing"
+        Dialogs("AliasPane") = Sub(dialog)
+                                   Box(dialog, "NameEditBox").Text = aliasName
+                                   Box(dialog, "AddressEditBox").Text = "2 Rail Yard"
+                                   Box(dialog, "CityEditBox").Text = "Wels"
+                                   Box(dialog, "ZipEditBox").Text = "4600"
+                                   Choose(Find(Of Obtavo.Windows.Forms.ComboBox)(dialog, "CountryComboBox"), "Austria")
+                                   Press(dialog, "CommandSave")
+                               End Sub
+        Find(Of Janus.Windows.EditControls.UIButton)(pane, "AddAliasButton").PerformClick()
+        Assert.Equal(1, Find(Of Obtavo.Windows.Forms.DataGrid)(pane, "DataGridAliase").RowCount)
+        Dialogs("ContactCategoryPane") = Sub(dialog)
+                                             Pick(Find(Of Obtavo.Windows.Forms.TreeView)(dialog), "All Contacts", "Suppliers")
+                                             Press(dialog, "CommandSave")
+                                         End Sub
+        ShowTab(pane, "UiTabPage1")
+        Find(Of Button)(Box(pane, "EditBoxItemCategory")).PerformClick()
+        Assert.True("All Contacts\Suppliers" = Box(pane, "EditBoxItemCategory").Text, String.Join(" | ", Messages))
+        pane.IsModified = True ' as typing marks it (GenericPane.ProcessCmdKey)
+        Press(pane, "CommandSaveAndClose")
+    End Sub
+
+    <Fact>
+    Public Sub TwoContactsAreFiledUnderANewCategoryFoundAndEdited()
+        StandIn.RunAsProgram(
+            Sub()
+                UseLicence("Unregistered")
+                Using main As MainAppForm = Start()
+                    ' The account's contact categories: Add Category under the root, its name typed and entered.
+                    Dim view As CrmViewPane = Open(Of CrmViewPane)(main, "CrmViewPane", False)
+                    Dim tree As Obtavo.Windows.Forms.TreeView = Find(Of Obtavo.Windows.Forms.TreeView)(view)
+                    Assert.Equal({"All Contacts", "General"}, tree.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+                    Pick(tree, "All Contacts")
+                    Press(view, "CommandAddContactCategory")
+                    WaitFor(Function() Find(Of TextBox)(tree) IsNot Nothing AndAlso Find(Of TextBox)(tree).Visible)
+                    Find(Of TextBox)(tree).Text = "Suppliers"
+                    tree.Nodes(0).Nodes.Cast(Of TreeNode)().Single(Function(n) n.IsEditing).EndEdit(False)
+                    Application.DoEvents()
+                    ' Listed under the root when the list is opened again.
+                    Press(view, "CommandClose")
+                    view = Open(Of CrmViewPane)(main, "CrmViewPane", False)
+                    Pick(Find(Of Obtavo.Windows.Forms.TreeView)(view), "All Contacts", "Suppliers")
+                    Assert.Equal("Contacts - Suppliers", view.Title)
+
+                    ' A contact without a name is refused with the pane's message.
+                    Press(view, "CommandAdd")
+                    Dim pane As CrmPane = Shown(Of CrmPane)(main)
+                    Press(pane, "CommandSaveAndClose")
+                    Assert.Contains("The form cannot be saved", Messages.Single())
+                    Press(pane, "CommandClose")
+                    Assert.True(pane.IsDisposed, String.Join(" | ", Messages))
+                    Messages.Clear()
+
+                    view = Shown(Of CrmViewPane)(main)
+                    AddContact(main, view, "Acme Supplies", "1 Main Street", "Acme Dock")
+                    view = Shown(Of CrmViewPane)(main)
+                    AddContact(main, view, "Bolt Freight", "7 Harbour Lane", "Bolt Depot")
+                    view = Shown(Of CrmViewPane)(main)
+                    Assert.Empty(Messages)
+
+                    ' Listed under their category.
+                    Pick(Find(Of Obtavo.Windows.Forms.TreeView)(view), "All Contacts", "Suppliers")
+                    Dim grid As Obtavo.Windows.Forms.DataGrid = Find(Of Obtavo.Windows.Forms.DataGrid)(view, "ContactsDataGrid")
+                    Dim listed As Func(Of IEnumerable(Of String)) = Function() grid.GetRows().Select(Function(r) CType(r.DataRow, ContactEntity).Name).OrderBy(Function(n) n)
+                    Assert.Equal({"Acme Supplies", "Bolt Freight"}, listed())
+
+                    ' Found by the search box of its bar.
+                    Dim search As ToolStripTextBox = Bars(view).SelectMany(Function(b) b.Items.OfType(Of ToolStripTextBox)()).Single()
+                    search.Text = "Bo"
+                    Application.DoEvents()
+                    Assert.Equal({"Bolt Freight"}, listed())
+
+                    ' Reopened with its alias and edited.
+                    Press(view, "CommandEdit")
+                    pane = Shown(Of CrmPane)(main)
+                    Assert.Equal("Bolt Freight", Box(pane, "NameEditBox").Text)
+                    Assert.Equal("7 Harbour Lane", Box(pane, "AddressEditBox").Text)
+                    ShowTab(pane, "UiTabPageDetails")
+                    Assert.Equal("Purchasing", Box(pane, "DepartmentEditBox").Text)
+                    Assert.Equal(1, Find(Of Obtavo.Windows.Forms.DataGrid)(pane, "DataGridAliase").RowCount)
+                    Box(pane, "DepartmentEditBox").Text = "Logistics"
+                    pane.IsModified = True
+                    Press(pane, "CommandSaveAndClose")
+                    Shown(Of CrmViewPane)(main)
+                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                    Dim saved As ContactEntity = owner.Contacts(CType(owner.Contacts, GenericCollection).IndexOf("Bolt Freight"))
+                    saved.Load(saved.Id, True)
+                    Assert.Equal("Logistics", saved.Department)
+                    Assert.Equal("Suppliers", saved.Category.Name)
+                    Assert.Equal("Linz", saved.RealIdentity.MailingAddress.City)
                 End Using
             End Sub)
     End Sub

@@ -191,7 +191,6 @@ Public MustInherit Class GenericDBManager
         ForceDb = 4
         ' Names the callers give a plain read through the cache.
         Read = AllowCache
-        Load = AllowCache
         [ReadOnly] = AllowCache
         Initial = AllowCache
         Completed = AllowCache
@@ -211,6 +210,8 @@ Public MustInherit Class GenericDBManager
         ' The users, roles and accounts read for editing (UserEntity) are always read again.
         Config = ForceDb Or AllowCache
         Masterdata = ForceDb Or AllowCache
+        ' The account's ratios (OwnerEntity.Ratios) are queried at every read, so a new item is offered at once.
+        Load = ForceDb Or AllowCache
     End Enum
 
     Public Enum Provider As Integer
