@@ -178,16 +178,24 @@ namespace Obtavo.DataService
 
         static string Relation(string parent, string child) => parent + "_" + child;
 
+        // The type a relation hangs from: the procedure head's, but identities (aliases) belong to whichever entity
+        // holds them (manager, account or contact), whatever type the procedure names.
+        static string Parent(Call c, string part, int id) => (part == "Identities" ? Db.TypeOfId(id) : null) ?? Db.TypeFor(c.Head, null) ?? Db.TypeOfId(id);
+
         /// <summary>A_GetB: the B entities linked to the A whose id is the first parameter, or whose AId/ParentAId column holds it.</summary>
         static object Related(Call c, string part)
         {
             string first = c.Params.Count > 0 ? c.Params[0].Key : "";
             int id = c.Params.Count > 0 ? Db.Int(c.Params[0].Value) : 0;
-            string parent = Db.TypeFor(c.Head, null) ?? Db.TypeOfId(id), child = Db.TypeFor(part, parent);
+            string parent = Parent(c, part, id), child = Db.TypeFor(part, parent);
             string shortParent = parent?.Substring(0, parent.Length - "Entity".Length);
             bool byParent = id != 0 && (child == null || first == "Id" || first == "EntityId" || first == shortParent + "Id" || child != parent && Db.Column(child, first) == null);
             if (!byParent) return child == null ? new List<DataRow>() : Filter(child, Db.All(child), c, 0, part);
-            var ids = Db.Linked(Relation(parent ?? c.Head, child ?? Db.Stem(part)), id).ToList();
+            var ids = Db.Linked(Relation(parent ?? c.Head, Db.Stem(part)), id).ToList();
+            if (ids.Count == 0) ids = Db.Linked(Relation(parent ?? c.Head, child ?? Db.Stem(part)), id).ToList();
+            // One link table: with none from this side, the entities whose links name this one.
+            if (ids.Count == 0 && parent != null && child != null && parent != child)
+                ids = Db.Links.Select("Relation = '" + Relation(child, parent) + "' AND ChildId = " + id).Select(r => (int)r["ParentId"]).ToList();
             var rows = ids.Select(Db.Find).Where(r => r != null).ToList();
             if (child == null) return rows;
             foreach (var column in new[] { shortParent + "Id", "Parent" + shortParent + "Id" }.Where(col => parent != null && Db.Column(child, col) != null))
@@ -197,16 +205,18 @@ namespace Obtavo.DataService
 
         /// <summary>
         /// A_SetB: adds and deletes links from the id lists (AddIds, DeleteIds); with a TargetId (or a
-        /// second id alone, as in X_InsertY) it sets the single link.
+        /// second id alone, as in X_InsertY) it sets the single link, which A_GetB reads back first.
         /// </summary>
         static object Relate(Call c, string part)
         {
             int id = Db.Int(c.Params[0].Value);
-            string parent = Db.TypeFor(c.Head, null) ?? Db.TypeOfId(id), child = Db.TypeFor(part, parent);
+            string parent = Parent(c, part, id), child = Db.TypeFor(part, parent);
             string relation = Relation(parent ?? c.Head, child ?? Db.Stem(part));
             var lists = c.Params.Skip(1).Where(p => p.Key.EndsWith("Ids")).ToList();
             if (c.Has("TargetId") || lists.Count == 0 && c.Params.Count == 2)
             {
+                // A named single link (SourceId, TargetId) keeps a relation of its own, apart from a list of the same type.
+                if (c.Has("TargetId") && part.Length > 0) relation = Relation(parent ?? c.Head, Db.Stem(part));
                 int target = Db.Int(c.Has("TargetId") ? c["TargetId"] : c.Params[1].Value);
                 foreach (int old in Db.Linked(relation, id)) Db.Link(relation, id, old, false);
                 if (target != 0) Db.Link(relation, id, target, true);
@@ -216,7 +226,10 @@ namespace Obtavo.DataService
             foreach (var p in lists)
                 foreach (int other in Ids(p.Value))
                 {
-                    Db.Link(relation, id, other, p.Key.StartsWith("Add", StringComparison.OrdinalIgnoreCase));
+                    bool add = p.Key.StartsWith("Add", StringComparison.OrdinalIgnoreCase);
+                    Db.Link(relation, id, other, add);
+                    // A linked row that names its order (references) learns it.
+                    if (child != null && Db.Column(child, "OrderId") != null && Db.Find(other) is DataRow linked) Db.Set(linked, "OrderId", add ? (object)id : null);
                     count++;
                 }
             return new Written(count);
@@ -303,9 +316,12 @@ namespace Obtavo.DataService
                     if (ds.Tables["Info"].Rows.Find(info["EntityId"]) == null)
                     {
                         Copy(info, ds.Tables["Info"], now);
-                        // A work order item answers the quantity its entries expect.
-                        if (Db.TypeRow(info) is DataRow row && Copy(row, ds.Tables[row.Table.TableName], now) is DataRow copy && copy.Table.TableName == "WorkOrderItemEntity")
+                        // A work order item answers the quantity its entries expect, a ratio the item that links it.
+                        DataRow copy = Db.TypeRow(info) is DataRow row ? Copy(row, ds.Tables[row.Table.TableName], now) : null;
+                        if (copy?.Table.TableName == "WorkOrderItemEntity")
                             copy["Quantity"] = Stock.Quantity(info);
+                        else if (copy?.Table.TableName == "RatioEntity" && Db.Links.Select("Relation = 'ItemEntity_RatioEntity' AND ChildId = " + info["EntityId"]).FirstOrDefault() is DataRow link)
+                            copy["ItemId"] = link["ParentId"];
                     }
                     Add(ds.Tables["InfoGroups"], "GroupsId", groupId, "EntityId", info["EntityId"]);
                 }
@@ -368,7 +384,7 @@ namespace Obtavo.DataService
             switch (answer)
             {
                 case DataSet ds: return ds;
-                case List<DataRow> rows: return Shape(c, rows);
+                case List<DataRow> rows: return Shape(c, new[] { rows }.Concat(Stock.OrderParts(rows)).ToArray());
                 case Written _: return AsWritten(answer, c);
                 case DataTable table:
                     var plain = new DataSet("Results");

@@ -128,9 +128,19 @@ namespace Obtavo.DataService
             }
         }
 
+        /// <summary>Work orders come with their references and shipping references (further groups), which the client finds by OrderId.</summary>
+        internal static IEnumerable<List<DataRow>> OrderParts(List<DataRow> rows) =>
+            rows.Count == 0 || Db.TypeName(rows[0]["EntityTypeId"]) != "WorkOrderEntity" ? new List<DataRow>[0]
+            : new[] { "ReferenceEntity", "ShippingReferenceEntity" }.Select(type => rows.SelectMany(o => Db.Linked("WorkOrderEntity_" + type, (int)o["EntityId"])).Select(Db.Find).Where(r => r != null).ToList());
+
         /// <summary>A work order item's quantity: the item quantity its entries expect (ExpectedQuantity x the ratio's Ratio).</summary>
-        internal static int Quantity(DataRow item) => Db.Linked("WorkOrderItemEntity_WorkOrderEntryEntity", (int)item["EntityId"]).Select(Db.Find).Where(e => e != null)
-            .Sum(e => Db.Int(Db.Get(e, "ExpectedQuantity")) * Math.Max(1, Db.Find(Db.Int(Db.Get(e, "RatioId"))) is DataRow ratio ? Db.Int(Db.Get(ratio, "Ratio")) : 1));
+        internal static int Quantity(DataRow item)
+        {
+            var entries = Db.Linked("WorkOrderItemEntity_WorkOrderEntryEntity", (int)item["EntityId"]).Select(Db.Find).Where(e => e != null).ToList();
+            // A transfer or repackage item holds both directions: it moves (or makes) what it takes in.
+            if (entries.Select(e => Db.Int(Db.Get(e, "Direction"))).Distinct().Count() > 1) entries = entries.Where(e => Db.Int(Db.Get(e, "Direction")) == 1).ToList();
+            return entries.Sum(e => Db.Int(Db.Get(e, "ExpectedQuantity")) * Math.Max(1, Db.Find(Db.Int(Db.Get(e, "RatioId"))) is DataRow ratio ? Db.Int(Db.Get(ratio, "Ratio")) : 1));
+        }
 
         internal static object ItemEntry(DataRow entry) =>
             Db.Get(entry, "WorkOrderItemId") ?? Db.Links.Select("Relation = 'WorkOrderItemEntity_WorkOrderEntryEntity' AND ChildId = " + entry["EntityId"]).Select(r => r["ParentId"]).FirstOrDefault();
