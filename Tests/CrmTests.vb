@@ -383,6 +383,7 @@ Public Class CrmTests
         StandIn.RunAsProgram(
             Sub()
                 UseLicence("Unregistered")
+                Assert.False(LicenseManager.CurrentLicense.IsLegal("Financial"))
                 Using main As MainAppForm = Start()
                     ' The account's contact categories: Add Category under the root, its name typed and entered.
                     Dim view As CrmViewPane = Open(Of CrmViewPane)(main, "CrmViewPane", False)
