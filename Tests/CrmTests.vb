@@ -121,6 +121,7 @@ Public Class CrmTests
 
     Private Shared Sub ShowTab(ByVal pane As Control, ByVal name As String)
         Dim page As Janus.Windows.UI.Tab.UITabPage = Find(Of Janus.Windows.UI.Tab.UITabPage)(pane, name)
+        Assert.NotNull(page)
         Find(Of Janus.Windows.UI.Tab.UITab)(pane).SelectedTab = page
         Application.DoEvents()
     End Sub
@@ -172,163 +173,6 @@ Public Class CrmTests
         Application.DoEvents()
     End Sub
 
-    Private Shared Function Address(ByVal street As String, ByVal city As String) As AddressEntity
-        Dim place As New AddressEntity
-        place.Address = street
-        place.City = city
-        Return place
-    End Function
-
-    Private Shared Function AddContact(ByVal owner As OwnerEntity, ByVal name As String) As ContactEntity
-        Dim contact As New ContactEntity(owner)
-        contact.Name = name
-        contact.Category = owner.ContactCategories.Item(CategoryEntity.BuiltinCategoryType.General_Contact)
-        contact.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
-        Assert.True(contact.Update())
-        owner.Contacts.Add(contact) ' as CrmPane's Save and Close lists it
-        Return contact
-    End Function
-
-    <Fact>
-    Public Sub PriceListWithCurrencyTypeContactsAndItemsIsSavedAndReadBack()
-        StandIn.RunAsProgram(
-            Sub()
-                UseLicence("Registered", "Financial")
-                Assert.True(LicenseManager.CurrentLicense.IsLegal("Financial"))
-                Using main As MainAppForm = Start()
-                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
-                    Dim buyer As ContactEntity = AddContact(owner, "Price Buyer")
-                    Dim ratio As RatioEntity = AddItem(owner, "Hinge")
-
-                    ' Add Price List (ExplorerPane): a new price list of the account.
-                    Dim pane As PriceListAddPane = Open(Of PriceListAddPane)(main, "PriceListAddPane", True, New PriceListEntity(owner), True)
-                    Dim currency As Obtavo.Windows.Forms.ComboBox = Find(Of Obtavo.Windows.Forms.ComboBox)(pane, "CurrencyComboBox")
-                    Assert.Equal("US Dollar", currency.Text)
-                    Find(Of Janus.Windows.GridEX.EditControls.EditBox)(pane, "NameEditBox").Text = "Spring Prices"
-                    pane.IsModified = True ' as typing marks it (GenericPane.ProcessCmdKey)
-                    Find(Of Obtavo.Windows.Forms.ComboBox)(pane, "PriceListTypeComboBox").Value = 2
-                    ShowTab(pane, "ContactTabPage")
-                    Dim contacts As Obtavo.Windows.Forms.DataBoundListBoxes = Find(Of Obtavo.Windows.Forms.DataBoundListBoxes)(pane)
-                    Dim source As Obtavo.Windows.Forms.DataGrid = contacts.SourceDataGrid
-                    Assert.True(source.Find(source.RootTable.Columns("Name"), Janus.Windows.GridEX.ConditionOperator.Equal, "Price Buyer", -1, 1))
-                    Find(Of Janus.Windows.EditControls.UIButton)(contacts, "ButtonMoveRight").PerformClick()
-                    Assert.Equal(1, contacts.TargetDataGrid.RowCount)
-
-                    ' Items: Add Item opens PriceListItemAddPane, whose item list offers the account's ratios.
-                    ShowTab(pane, "ItemsTabPage")
-                    Find(Of Janus.Windows.EditControls.UIButton)(pane, "AddItemButton").PerformClick()
-                    Dim prices As PriceListItemAddPane = Shown(Of PriceListItemAddPane)(main)
-                    Dim items As Obtavo.Windows.Forms.ComboBox = Find(Of Obtavo.Windows.Forms.ComboBox)(prices, "ItemsMultiColumnCombo")
-                    items.Value = ratio.Id
-                    Dim grid As Obtavo.Windows.Forms.DataGrid = Find(Of Obtavo.Windows.Forms.DataGrid)(prices, "PricesDataGrid")
-                    Assert.Equal(1, grid.RowCount)
-                    CType(grid.GetRow(0).DataRow, PriceEntity).RatioPrice = 12.5D
-                    Press(prices, "CommandSaveAndClose")
-                    pane = Shown(Of PriceListAddPane)(main)
-                    Assert.Equal(1, Find(Of Obtavo.Windows.Forms.DataGrid)(pane, "PriceListItemsDataGrid").RowCount)
-
-                    ' Save and Close lists it in PriceListViewPane.
-                    Press(pane, "CommandSaveAndClose")
-                    Dim view As PriceListViewPane = Shown(Of PriceListViewPane)(main)
-                    Dim lists As Obtavo.Windows.Forms.DataGrid = Find(Of Obtavo.Windows.Forms.DataGrid)(view, "PriceListsDataGrid")
-                    Assert.True(lists.Find(lists.RootTable.Columns("Name"), Janus.Windows.GridEX.ConditionOperator.Equal, "Spring Prices", -1, 1))
-                    Dim saved As PriceListEntity = CType(lists.GetRow().DataRow, PriceListEntity)
-                    ' Its category tree: the account's root, and under it the Sell list holds it.
-                    Dim tree As Obtavo.Windows.Forms.TreeView = Find(Of Obtavo.Windows.Forms.TreeView)(view)
-                    Assert.Equal("All Price Lists", tree.Nodes(0).Text)
-                    tree.Nodes(0).Expand()
-                    tree.SelectedNode = tree.Nodes(0).Nodes.Cast(Of TreeNode)().Single(Function(n) n.Text = "Sell")
-                    tree.RefreshCurrentNode()
-                    Assert.Equal("Price List - Sell", view.Title)
-                    Assert.Equal(1, lists.RowCount)
-                    ' PriceListCategoryPane offers the same categories to choose from.
-                    Using chooser As PriceListCategoryPane = CType(GenericPane.CreatePane(Names & "PriceListCategoryPane", view), PriceListCategoryPane)
-                        chooser.LoadPane()
-                        Dim categories As Obtavo.Windows.Forms.TreeView = Find(Of Obtavo.Windows.Forms.TreeView)(chooser)
-                        categories.Nodes(0).Expand()
-                        categories.SelectedNode = categories.Nodes(0).Nodes.Cast(Of TreeNode)().Single(Function(n) n.Text = "Buy")
-                        categories.RefreshCurrentNode()
-                        Assert.Equal("Buy", chooser.PriceListCategory.Name)
-                    End Using
-
-                    ' Read back.
-                    Dim read As New PriceListEntity(saved.Id)
-                    Assert.Equal("Spring Prices", read.Name)
-                    Assert.Equal(2, read.Type.Id)
-                    Assert.Equal("US Dollar", read.DefaultCurrency.Name)
-                    Assert.Equal("Sell", read.Category.Name)
-                    Assert.Equal("Price Buyer", read.SearchContacts(Nothing, Nothing).Item(0).Name)
-                    Dim item As PriceListItemEntity = read.PriceListItems(0)
-                    Assert.Equal("Hinge", item.InventoryItem.Name)
-                    Assert.Equal(12.5D, CType(item.Prices(0), PriceEntity).RatioPrice)
-                End Using
-            End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub PurchaseOrderAndInvoicePanesListTheStoredContactsAddressesPriceListsAndItems()
-        StandIn.RunAsProgram(
-            Sub()
-                UseLicence("Registered", "Financial")
-                Using main As MainAppForm = Start()
-                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
-                    ' A contact with its addresses, a price list and an item, as their panes save them.
-                    Dim vendor As ContactEntity = AddContact(owner, "Dock Supplies")
-                    vendor.RealIdentity.ShippingAddress = Address("9 Dock Road", "Linz")
-                    vendor.RealIdentity.BillingAddress = Address("1 Bank Street", "Wels")
-                    Assert.True(vendor.Update())
-                    Dim list As New PriceListEntity(owner)
-                    list.Name = "Autumn Prices"
-                    Assert.True(list.Update())
-                    owner.PriceLists.Add(list) ' as PriceListViewPane lists a saved one
-                    AddItem(owner, "Latch")
-
-                    For Each name As String In {"PurchaseOrderAddPane", "InvoiceAddPane"}
-                        Dim pane As GenericPane = Open(Of GenericPane)(main, name, False)
-                        Dim combo As Func(Of String, Obtavo.Windows.Forms.ComboBox) = Function(n) Find(Of Obtavo.Windows.Forms.ComboBox)(pane, n)
-                        Dim box As Func(Of String, String) = Function(n) Find(Of Janus.Windows.GridEX.EditControls.EditBox)(pane, n).Text
-                        Choose(combo(If(name = "InvoiceAddPane", "CustomerComboBox", "VendorComboBox")), "Dock Supplies")
-                        Assert.Contains("9 Dock Road", box("VendorEditBox"))
-                        Choose(combo(If(name = "InvoiceAddPane", "BilltoComboBox", "BillToComboBox")), "Dock Supplies")
-                        Assert.Contains("1 Bank Street", box("BillToEditBox"))
-                        Choose(combo("ShipToComboBox"), "Dock Supplies")
-                        Assert.Contains("Linz", box("ShipToEditBox"))
-                        Choose(combo("ShipFromComboBox"), "Dock Supplies")
-                        Assert.Contains("9 Dock Road", box("ShipFromEditBox"))
-                        Choose(combo("PriceListComboBox"), "Autumn Prices")
-                        Assert.Equal("Autumn Prices", combo("PriceListComboBox").Text)
-                        ' The item list is searched by item code.
-                        Dim items As Obtavo.Windows.Forms.ComboBox = combo("ItemsMultiColumnCombo")
-                        Assert.Equal("ItemName", items.DisplayMember)
-                        Assert.Contains("Latch", CType(items.DataSource, RatioEntityCollection).Cast(Of RatioEntity)().Select(Function(r) r.ItemName))
-                        Assert.True(main.OpenPane(Names & "PurchaseOrderItemAddPane", pane, Nothing, False))
-                        pane.Dispose()
-                    Next
-                End Using
-            End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub PointOfSaleBarReachesItsHandler()
-        StandIn.RunAsProgram(
-            Sub()
-                UseLicence("Registered", "Financial")
-                Using main As MainAppForm = Start()
-                    AddItem(UserEntity.CurrentUser.CurrentOwner, "Clasp")
-                    ' ExplorerPane's Point of Sale item opens it; its item list is searched by item code.
-                    Dim pane As PosTransactionPane = Open(Of PosTransactionPane)(main, "PosTransactionPane", False)
-                    Dim items As Obtavo.Windows.Forms.ComboBox = Find(Of Obtavo.Windows.Forms.ComboBox)(pane, "ItemsMultiColumnCombo")
-                    Assert.Contains("Clasp", CType(items.DataSource, RatioEntityCollection).Cast(Of RatioEntity)().Select(Function(r) r.ItemName))
-                    Press(pane, "CommandRefresh")
-                    pane = Shown(Of PosTransactionPane)(main)
-                    ' Cancel closes it.
-                    Press(pane, "CommandClose")
-                    Assert.True(pane.IsDisposed)
-                    Assert.Empty(Panes(main).OfType(Of PosTransactionPane)())
-                End Using
-            End Sub)
-    End Sub
-
     Private Shared Function Box(ByVal pane As Control, ByVal name As String) As Janus.Windows.GridEX.EditControls.EditBox
         Return Find(Of Janus.Windows.GridEX.EditControls.EditBox)(pane, name)
     End Function
@@ -376,6 +220,158 @@ Public Class CrmTests
         Assert.True("All Contacts\Suppliers" = Box(pane, "EditBoxItemCategory").Text, String.Join(" | ", Messages))
         pane.IsModified = True ' as typing marks it (GenericPane.ProcessCmdKey)
         Press(pane, "CommandSaveAndClose")
+    End Sub
+
+    Private Shared Function Address(ByVal street As String, ByVal city As String) As AddressEntity
+        Dim place As New AddressEntity
+        place.Address = street
+        place.City = city
+        Return place
+    End Function
+
+    Private Shared Function AddContact(ByVal owner As OwnerEntity, ByVal name As String) As ContactEntity
+        Dim contact As New ContactEntity(owner)
+        contact.Name = name
+        contact.Category = owner.ContactCategories.Item(CategoryEntity.BuiltinCategoryType.General_Contact)
+        contact.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
+        Assert.True(contact.Update())
+        owner.Contacts.Add(contact) ' as CrmPane's Save and Close lists it
+        Return contact
+    End Function
+
+    <Fact>
+    Public Sub PriceListWithCurrencyTypeContactsAndItemsIsSavedAndReadBack()
+        StandIn.RunAsProgram(
+            Sub()
+                UseLicence("Registered", "Financial")
+                Assert.True(LicenseManager.CurrentLicense.IsLegal("Financial"))
+                Using main As MainAppForm = Start()
+                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                    AddContact(owner, "Price Buyer")
+                    Dim ratio As RatioEntity = AddItem(owner, "Hinge")
+
+                    ' Add Price List (ExplorerPane): a new price list of the account.
+                    Dim pane As PriceListAddPane = Open(Of PriceListAddPane)(main, "PriceListAddPane", True, New PriceListEntity(owner), True)
+                    Dim currency As Obtavo.Windows.Forms.ComboBox = Find(Of Obtavo.Windows.Forms.ComboBox)(pane, "CurrencyComboBox")
+                    Assert.Equal("US Dollar", currency.Text)
+                    Find(Of Janus.Windows.GridEX.EditControls.EditBox)(pane, "NameEditBox").Text = "Spring Prices"
+                    pane.IsModified = True ' as typing marks it (GenericPane.ProcessCmdKey)
+                    Find(Of Obtavo.Windows.Forms.ComboBox)(pane, "PriceListTypeComboBox").Value = 2
+                    ShowTab(pane, "ContactTabPage")
+                    Dim contacts As Obtavo.Windows.Forms.DataBoundListBoxes = Find(Of Obtavo.Windows.Forms.DataBoundListBoxes)(pane)
+                    Dim source As Obtavo.Windows.Forms.DataGrid = contacts.SourceDataGrid
+                    Assert.True(source.Find(source.RootTable.Columns("Name"), Janus.Windows.GridEX.ConditionOperator.Equal, "Price Buyer", -1, 1))
+                    Find(Of Janus.Windows.EditControls.UIButton)(contacts, "ButtonMoveRight").PerformClick()
+                    Assert.Equal(1, contacts.TargetDataGrid.RowCount)
+
+                    ' Items: Add Item opens PriceListItemAddPane, whose item list offers the account's ratios.
+                    ShowTab(pane, "ItemsTabPage")
+                    Find(Of Janus.Windows.EditControls.UIButton)(pane, "AddItemButton").PerformClick()
+                    Dim prices As PriceListItemAddPane = Shown(Of PriceListItemAddPane)(main)
+                    Dim items As Obtavo.Windows.Forms.ComboBox = Find(Of Obtavo.Windows.Forms.ComboBox)(prices, "ItemsMultiColumnCombo")
+                    items.Value = ratio.Id
+                    Dim grid As Obtavo.Windows.Forms.DataGrid = Find(Of Obtavo.Windows.Forms.DataGrid)(prices, "PricesDataGrid")
+                    Assert.Equal(1, grid.RowCount)
+                    CType(grid.GetRow(0).DataRow, PriceEntity).RatioPrice = 12.5D
+                    Press(prices, "CommandSaveAndClose")
+                    pane = Shown(Of PriceListAddPane)(main)
+                    Assert.Equal(1, Find(Of Obtavo.Windows.Forms.DataGrid)(pane, "PriceListItemsDataGrid").RowCount)
+
+                    ' Save and Close lists it in PriceListViewPane.
+                    Press(pane, "CommandSaveAndClose")
+                    Dim view As PriceListViewPane = Shown(Of PriceListViewPane)(main)
+                    Dim lists As Obtavo.Windows.Forms.DataGrid = Find(Of Obtavo.Windows.Forms.DataGrid)(view, "PriceListsDataGrid")
+                    Assert.True(lists.Find(lists.RootTable.Columns("Name"), Janus.Windows.GridEX.ConditionOperator.Equal, "Spring Prices", -1, 1))
+                    Dim saved As PriceListEntity = CType(lists.GetRow().DataRow, PriceListEntity)
+                    ' Its category tree: the account's root, and under it the Sell list holds it.
+                    Dim tree As Obtavo.Windows.Forms.TreeView = Find(Of Obtavo.Windows.Forms.TreeView)(view)
+                    Assert.Equal("All Price Lists", tree.Nodes(0).Text)
+                    Pick(tree, "All Price Lists", "Sell")
+                    Assert.Equal("Price List - Sell", view.Title)
+                    Assert.Equal(1, lists.RowCount)
+                    ' PriceListCategoryPane offers the same categories to choose from.
+                    Using chooser As PriceListCategoryPane = CType(GenericPane.CreatePane(Names & "PriceListCategoryPane", view), PriceListCategoryPane)
+                        chooser.LoadPane()
+                        Pick(Find(Of Obtavo.Windows.Forms.TreeView)(chooser), "All Price Lists", "Buy")
+                        Assert.Equal("Buy", chooser.PriceListCategory.Name)
+                    End Using
+
+                    ' Read back.
+                    Dim read As New PriceListEntity(saved.Id)
+                    Assert.Equal("Spring Prices", read.Name)
+                    Assert.Equal(2, read.Type.Id)
+                    Assert.Equal("US Dollar", read.DefaultCurrency.Name)
+                    Assert.Equal("Sell", read.Category.Name)
+                    Assert.Equal("Price Buyer", read.SearchContacts(Nothing, Nothing).Item(0).Name)
+                    Dim item As PriceListItemEntity = read.PriceListItems(0)
+                    Assert.Equal("Hinge", item.InventoryItem.Name)
+                    Assert.Equal(12.5D, CType(item.Prices(0), PriceEntity).RatioPrice)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PurchaseOrderAndInvoicePanesListTheStoredContactsAddressesPriceListsAndItems()
+        StandIn.RunAsProgram(
+            Sub()
+                UseLicence("Registered", "Financial")
+                Using main As MainAppForm = Start()
+                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                    ' A contact with its addresses, a price list and an item, as their panes save them.
+                    Dim vendor As ContactEntity = AddContact(owner, "Dock Supplies")
+                    vendor.RealIdentity.ShippingAddress = Address("9 Dock Road", "Linz")
+                    vendor.RealIdentity.BillingAddress = Address("1 Bank Street", "Wels")
+                    Assert.True(vendor.Update())
+                    Dim list As New PriceListEntity(owner)
+                    list.Name = "Autumn Prices"
+                    Assert.True(list.Update())
+                    owner.PriceLists.Add(list) ' as PriceListViewPane lists a saved one
+                    AddItem(owner, "Latch")
+
+                    For Each name As String In {"PurchaseOrderAddPane", "InvoiceAddPane"}
+                        Dim pane As GenericPane = Open(Of GenericPane)(main, name, False)
+                        Dim combo As Func(Of String, Obtavo.Windows.Forms.ComboBox) = Function(n) Find(Of Obtavo.Windows.Forms.ComboBox)(pane, n)
+                        Dim shows As Func(Of String, String) = Function(n) Box(pane, n).Text
+                        Choose(combo(If(name = "InvoiceAddPane", "CustomerComboBox", "VendorComboBox")), "Dock Supplies")
+                        Assert.Contains("9 Dock Road", shows("VendorEditBox"))
+                        Choose(combo(If(name = "InvoiceAddPane", "BilltoComboBox", "BillToComboBox")), "Dock Supplies")
+                        Assert.Contains("1 Bank Street", shows("BillToEditBox"))
+                        Choose(combo("ShipToComboBox"), "Dock Supplies")
+                        Assert.Contains("Linz", shows("ShipToEditBox"))
+                        Choose(combo("ShipFromComboBox"), "Dock Supplies")
+                        Assert.Contains("9 Dock Road", shows("ShipFromEditBox"))
+                        Choose(combo("PriceListComboBox"), "Autumn Prices")
+                        Assert.Equal("Autumn Prices", combo("PriceListComboBox").Text)
+                        ' The item list is searched by item code.
+                        Dim items As Obtavo.Windows.Forms.ComboBox = combo("ItemsMultiColumnCombo")
+                        Assert.Equal("ItemName", items.DisplayMember)
+                        Assert.Contains("Latch", CType(items.DataSource, RatioEntityCollection).Cast(Of RatioEntity)().Select(Function(r) r.ItemName))
+                        Assert.True(main.OpenPane(Names & "PurchaseOrderItemAddPane", pane, Nothing, False))
+                        pane.Dispose()
+                    Next
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PointOfSaleBarReachesItsHandler()
+        StandIn.RunAsProgram(
+            Sub()
+                UseLicence("Registered", "Financial")
+                Using main As MainAppForm = Start()
+                    AddItem(UserEntity.CurrentUser.CurrentOwner, "Clasp")
+                    ' ExplorerPane's Point of Sale item opens it; its item list is searched by item code.
+                    Dim pane As PosTransactionPane = Open(Of PosTransactionPane)(main, "PosTransactionPane", False)
+                    Dim items As Obtavo.Windows.Forms.ComboBox = Find(Of Obtavo.Windows.Forms.ComboBox)(pane, "ItemsMultiColumnCombo")
+                    Assert.Contains("Clasp", CType(items.DataSource, RatioEntityCollection).Cast(Of RatioEntity)().Select(Function(r) r.ItemName))
+                    Press(pane, "CommandRefresh")
+                    pane = Shown(Of PosTransactionPane)(main)
+                    ' Cancel closes it.
+                    Press(pane, "CommandClose")
+                    Assert.True(pane.IsDisposed)
+                    Assert.Empty(Panes(main).OfType(Of PosTransactionPane)())
+                End Using
+            End Sub)
     End Sub
 
     <Fact>
