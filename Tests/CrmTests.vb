@@ -217,9 +217,17 @@ Public Class CrmTests
                                          End Sub
         ShowTab(pane, "UiTabPage1")
         Find(Of Button)(Box(pane, "EditBoxItemCategory")).PerformClick()
-        Assert.True("All Contacts\Suppliers" = Box(pane, "EditBoxItemCategory").Text, String.Join(" | ", Messages))
+        Assert.Equal("All Contacts\Suppliers", Box(pane, "EditBoxItemCategory").Text)
         pane.IsModified = True ' as typing marks it (GenericPane.ProcessCmdKey)
         Press(pane, "CommandSaveAndClose")
+    End Sub
+
+    ' Types a name in the tree's label editor and enters it.
+    Private Shared Sub Type(ByVal tree As Obtavo.Windows.Forms.TreeView, ByVal name As String)
+        WaitFor(Function() Find(Of TextBox)(tree) IsNot Nothing AndAlso Find(Of TextBox)(tree).Visible)
+        Find(Of TextBox)(tree).Text = name
+        tree.Nodes(0).Nodes.Cast(Of TreeNode)().Single(Function(n) n.IsEditing).EndEdit(False)
+        Application.DoEvents()
     End Sub
 
     Private Shared Function Address(ByVal street As String, ByVal city As String) As AddressEntity
@@ -381,16 +389,17 @@ Public Class CrmTests
                 UseLicence("Unregistered")
                 Assert.False(LicenseManager.CurrentLicense.IsLegal("Financial"))
                 Using main As MainAppForm = Start()
-                    ' The account's contact categories: Add Category under the root, its name typed and entered.
+                    ' The account's contact categories: Add Category under the root, then Rename Category, each name
+                    ' typed and entered in the tree.
                     Dim view As CrmViewPane = Open(Of CrmViewPane)(main, "CrmViewPane", False)
                     Dim tree As Obtavo.Windows.Forms.TreeView = Find(Of Obtavo.Windows.Forms.TreeView)(view)
                     Assert.Equal({"All Contacts", "General"}, tree.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
                     Pick(tree, "All Contacts")
                     Press(view, "CommandAddContactCategory")
-                    WaitFor(Function() Find(Of TextBox)(tree) IsNot Nothing AndAlso Find(Of TextBox)(tree).Visible)
-                    Find(Of TextBox)(tree).Text = "Suppliers"
-                    tree.Nodes(0).Nodes.Cast(Of TreeNode)().Single(Function(n) n.IsEditing).EndEdit(False)
-                    Application.DoEvents()
+                    Type(tree, "Vendors")
+                    Pick(tree, "All Contacts", "Vendors")
+                    Press(view, "CommandRenameContactCategory")
+                    Type(tree, "Suppliers")
                     ' Listed under the root when the list is opened again.
                     Press(view, "CommandClose")
                     view = Open(Of CrmViewPane)(main, "CrmViewPane", False)

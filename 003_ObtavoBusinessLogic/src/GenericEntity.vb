@@ -1024,15 +1024,15 @@ Public MustInherit Class GenericEntity
     End Sub
 
     ''' <summary>
-    ''' Modified lives on the Info row. A change in an entity-table row reaches it through the
-    ''' parent relation named "Info" &amp; EntityTableName; without a parent row, no flag is
-    ''' set.
+    ''' Modified lives on the Info row: a change in it (Name, Description, Status...) flags it
+    ''' directly, a change in an entity-table row reaches it through the parent relation named
+    ''' "Info" &amp; EntityTableName; without a parent row, no flag is set.
     ''' </summary>
     Private Sub SetIsModified(ByVal row As DataRow, ByVal propertyName As String)
         Dim infoRow As DataRow = Nothing
 
         If Not Me.IsPropertyCache(propertyName) Then
-            If Not row.Table.Columns.Contains(propertyName) Then
+            If row.Table.TableName = "Info" Then
                 infoRow = row
             Else
                 Dim relationName As String = "Info" & Me.EntityTableName
