@@ -76,13 +76,13 @@ Public Class CrmTests
         Return main
     End Function
 
-    Private Shared Sub WaitFor(ByVal done As Func(Of Boolean))
+    Private Shared Sub WaitFor(ByVal done As Func(Of Boolean), Optional ByVal what As Func(Of String) = Nothing)
         Dim until As Date = Date.Now.AddSeconds(30)
         While Not done() AndAlso Date.Now < until
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         End While
-        Assert.True(done(), String.Join(" | ", Messages))
+        Assert.True(done(), If(what Is Nothing, "", what()) & " " & String.Join(" | ", Messages))
         Application.DoEvents()
     End Sub
 
@@ -101,7 +101,7 @@ Public Class CrmTests
         Return CType(Shown(main, name), T)
     End Function
 
-    ' The pane of that class the main form shows, once its data is bound.
+    ' The pane of that class the main form shows, once its data is bound and its worker done.
     Private Shared Function Shown(Of T As GenericPane)(ByVal main As MainAppForm) As T
         Return CType(Shown(main, GetType(T).Name), T)
     End Function
@@ -110,8 +110,8 @@ Public Class CrmTests
         Dim pane As GenericPane = Nothing
         WaitFor(Function()
                     pane = Panes(main).FirstOrDefault(Function(p) p.GetType().Name = name)
-                    Return pane IsNot Nothing AndAlso pane.Enabled
-                End Function)
+                    Return pane IsNot Nothing AndAlso pane.Enabled AndAlso pane.ThreadsCount = 0
+                End Function, Function() name & If(pane Is Nothing, " not shown", " enabled " & pane.Enabled & ", threads " & pane.ThreadsCount))
         Return pane
     End Function
 
@@ -167,7 +167,7 @@ Public Class CrmTests
     Private Shared Sub Choose(ByVal combo As Obtavo.Windows.Forms.ComboBox, ByVal name As String)
         combo.DroppedDown = True
         Dim list As Janus.Windows.GridEX.GridEXDropDown = combo.DropDownList
-        Assert.True(list.Find(list.RootTable.Columns(combo.DisplayMember), Janus.Windows.GridEX.ConditionOperator.Equal, name, -1, 1), name)
+        WaitFor(Function() list.Find(list.RootTable.Columns(combo.DisplayMember), Janus.Windows.GridEX.ConditionOperator.Equal, name, -1, 1))
         GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
         combo.DroppedDown = False
         Application.DoEvents()
