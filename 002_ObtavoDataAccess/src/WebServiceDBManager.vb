@@ -107,6 +107,7 @@ Public Class WebServiceDBManager
 
         Try
             rowsAffected = Command.ExecuteNonQuery
+            CacheAccessManager.CacheManager.MarkDirty(SessionManager.CurrentSession)
         Catch ex As Exception
             errMsg = New Exception("An error occurred while executing the command.", ex)
         End Try
