@@ -40,6 +40,28 @@ Public Class BusinessTests
                 Assert.Equal("2 Dock Road", listed.Address)
                 ' The alias grid reads every column: an address without a region reads an empty one.
                 Assert.Equal(String.Empty, listed.RegionDescription)
+                ' The manager read again, as the pane reopens it, lists the alias: the save dirtied its cached list.
+                Assert.Contains(New ManagerEntity(manager.Id).Identities.Cast(Of IdentityEntity)(), Function(i) i.Id = [alias].Id)
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' As WarehouseManagerPane saves the manager again in the session: the first save made the cached manager list stale, and
+    ''' that list, read again while the second save locks it, leaves the manager's unsaved edit as it is.
+    ''' </summary>
+    <Fact>
+    Public Sub AManagerSavedAgainInTheSessionKeepsItsEdit()
+        AsProgram(
+            Sub()
+                Dim manager As ManagerEntity = ManagerEntity.CurrentManager
+                Assert.True(manager.Update())
+                ' Closing the pane loads the manager again, which drops the shared manager list.
+                manager.Load(manager.Id)
+                manager.ContactName = "Jane Boss"
+                Assert.True(manager.Update())
+                Dim stored As New ManagerEntity()
+                stored.Load(manager.Id, True)
+                Assert.Equal("Jane Boss", stored.ContactName)
             End Sub)
     End Sub
 
