@@ -244,11 +244,13 @@ Namespace Forms.Panes
 
             ' Matches rows whose Item.Name contains the typed text. It runs again on every change
             ' of the text box value.
+            ' The grid's layout does not ship: its Name column, which the search reads, is the item's name.
+            InventoryViewDataGrid.RootTable.Columns("Name").DataMember = "ItemName"
             InventoryViewDataGrid.PerformSearch("Item", "Name", ConditionOperator.Contains, CommandTextBoxItem.ControlValue)
 
         End Sub
 
-        Private Sub EditItem()
+        Private Sub EditItem() Handles InventoryViewDataGrid.RowDoubleClick
             If (InventoryViewDataGrid.RowCount > 0) OrElse Not IsEmpty(InventoryViewDataGrid.GetRow().DataRow) Then
                 ' Requires both an InventoryQuantity row and a prior double-click on a record row.
                 If (TypeOf InventoryViewDataGrid.GetRow().DataRow Is InventoryQuantity) And (_IsRowSelected) Then
