@@ -321,20 +321,36 @@ namespace Obtavo.DataService
                     if (ds.Tables["Info"].Rows.Find(info["EntityId"]) == null)
                     {
                         Copy(info, ds.Tables["Info"], now);
-                        // A work order item answers the quantity its entries expect, a ratio the item that links it, a
-                        // category the path of names from its root down.
-                        DataRow copy = Db.TypeRow(info) is DataRow row ? Copy(row, ds.Tables[row.Table.TableName], now) : null;
-                        if (copy?.Table.TableName == "WorkOrderItemEntity")
-                            copy["Quantity"] = Stock.Quantity(info);
-                        else if (copy?.Table.TableName == "RatioEntity" && Db.Links.Select("Relation = 'ItemEntity_RatioEntity' AND ChildId = " + info["EntityId"]).FirstOrDefault() is DataRow link)
-                            copy["ItemId"] = link["ParentId"];
-                        else if (copy?.Table.TableName == "CategoryEntity")
-                            copy["FullPath"] = CategoryPath(info);
+                        if (Db.TypeRow(info) is DataRow row) Computed(info, Copy(row, ds.Tables[row.Table.TableName], now));
                     }
                     Add(ds.Tables["InfoGroups"], "GroupsId", groupId, "EntityId", info["EntityId"]);
                 }
             }
             return ds;
+        }
+
+        /// <summary>
+        /// The columns a row answers computed from the store: a work order item the quantity its entries expect, a ratio
+        /// the item that links it, a category its path of names from its root down, a property set its properties'
+        /// descriptions and a property its values', each joined with ", ".
+        /// </summary>
+        static void Computed(DataRow info, DataRow copy)
+        {
+            int id = (int)info["EntityId"];
+            Func<IEnumerable<int>, string> descriptions = ids => string.Join(", ", ids.Distinct().Select(Db.Find).Where(r => r != null).Select(r => Call.Text(r["Description"])));
+            switch (copy.Table.TableName)
+            {
+                case "WorkOrderItemEntity": copy["Quantity"] = Stock.Quantity(info); break;
+                case "RatioEntity":
+                    if (Db.Links.Select("Relation = 'ItemEntity_RatioEntity' AND ChildId = " + id).FirstOrDefault() is DataRow link) copy["ItemId"] = link["ParentId"];
+                    break;
+                case "CategoryEntity": copy["FullPath"] = CategoryPath(info); break;
+                case "PropertySetEntity": copy["PropertiesStringsList"] = descriptions(Db.Linked("PropertySetEntity_PropertyEntity", id)); break;
+                case "PropertyEntity":
+                    copy["PropertiesValuesStringsList"] = descriptions(Db.Linked("PropertyEntity_PropertyValueEntity", id)
+                        .Concat(Db.All("PropertyValueEntity").Where(v => Db.Int(Db.Get(v, "PropertyId")) == id).Select(v => (int)v["EntityId"])));
+                    break;
+            }
         }
 
         static void Add(DataTable table, params object[] pairs)
