@@ -139,7 +139,8 @@ namespace Obtavo.DataService
 
         /// <summary>
         /// Keeps the rows that match the parameters from position skip on: a parameter naming a column is an
-        /// equality filter, XIds a list filter on XId; "Posted"/"UnPosted" in the name split orders, items and entries (Stock.InList).
+        /// equality filter, XIds a list filter on XId, YId of an entity linked to these the ones linked to it;
+        /// "Posted"/"UnPosted" in the name split orders, items and entries (Stock.InList).
         /// </summary>
         static List<DataRow> Filter(string type, IEnumerable<DataRow> rows, Call c, int skip, string part)
         {
@@ -153,6 +154,9 @@ namespace Obtavo.DataService
                     rows = rows.Where(r => Db.Same(Db.Get(r, column), p.Value)).ToList();
                 else if (p.Key.EndsWith("Ids") && Db.Column(type, p.Key.TrimEnd('s')) is string listed)
                     rows = rows.Where(r => Ids(p.Value).Contains(Db.Int(Db.Get(r, listed)))).ToList();
+                // YId naming an entity that holds links to these (Y_SetXs): the ones linked to it.
+                else if (Db.TypeFor(p.Key, null) is string holder && holder != type && Db.Linked(Relation(holder, type), Db.Int(p.Value)).ToList() is List<int> linked && linked.Count > 0)
+                    rows = rows.Where(r => linked.Contains((int)r["EntityId"])).ToList();
                 else if (Db.Int(p.Value) != 0 && Db.Store.Tables.Cast<DataTable>().Any(t => Db.IsType(t.TableName) && t.Columns.Contains(p.Key)))
                     rows = rows.Where(r => Reaches(r, p.Key, p.Value, 2)).ToList();
             }
