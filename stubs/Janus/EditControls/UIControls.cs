@@ -20,6 +20,9 @@ namespace Janus.Windows.EditControls
         // button); the vertical margins are taken back so short buttons show their text as Janus does.
         public UIButton() { Padding = new Padding(0, -2, 0, -2); }
 
+        /// <summary>Raises Click when the button is enabled, shown or not (the code clicks hidden buttons as commands).</summary>
+        public new void PerformClick() { if (Enabled) OnClick(EventArgs.Empty); }
+
         public Janus.Windows.UI.StateManagement.StateStyleSet StateStyles { get; } = new Janus.Windows.UI.StateManagement.StateStyleSet();
         public Janus.Windows.UI.VisualStyle VisualStyle { get; set; }
         public new Janus.Windows.UI.Appearance Appearance { get; set; }
