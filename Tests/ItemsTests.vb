@@ -2,7 +2,8 @@ Imports Obtavo.BusinessLogic
 Imports Xunit
 
 ' Items and inventory through the program's own classes, against the data service stand-in: the account's category
-' tree, an item with a master carton ratio, stock after a repair, lookup lists and the manager's services.
+' tree, an item with a master carton ratio, stock after a repair, lookup lists and the manager's services, a category's
+' property set with its values and a configuration of it.
 <Collection("Data service stand-in")>
 Public Class ItemsTests
 
@@ -153,6 +154,73 @@ Public Class ItemsTests
                 ' The list read again (another manager instance, as ServicePane makes) holds it too.
                 Assert.Contains("Pallet wrapping", Names(New ManagerEntity(manager.Id).Services))
                 Assert.Contains("Pallet wrapping", Names(ManagerEntity.CurrentManager.Services))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ACategorysPropertySetWithNewValuesAndAConfigurationOfItAreSavedAndReadBack()
+        RunOnline(
+            Sub()
+                Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                Dim shirts As CategoryEntity = CategoryEntity.CreateItemCategory(owner)
+                shirts.Name = "Shirts"
+                shirts.Description = "Shirts"
+                shirts.CategoryType = CategoryEntity.BuiltinCategoryType.CustomCategory
+                owner.ItemCategories(CategoryEntity.BuiltinCategoryType.All).Categories.Add(shirts)
+                Assert.True(owner.ItemCategories(CategoryEntity.BuiltinCategoryType.All).Update())
+
+                ' PropertySetPane's save: a new set (no visibility given) with a new property and two new values.
+                Dim sizes As New PropertySetEntity
+                sizes.Name = "Sizes"
+                sizes.Description = "Sizes"
+                Dim size As New PropertyEntity
+                size.Name = "Size"
+                size.Description = "Size"
+                size.Type = PropertyEntity.PropertyType.General
+                For Each text As String In {"S", "M"}
+                    Dim value As New PropertyValueEntity
+                    value.Name = text
+                    value.Description = text
+                    value.ConfigurationProperty = size
+                    size.PropertiesValues.Add(value)
+                    value.MarkModified(True)
+                Next
+                sizes.ConfigurationProperties.Add(size)
+                size.MarkModified(True)
+                Assert.True(sizes.Update())
+                ' ItemCategoryPane's save links the set to the category as its default.
+                shirts.PropertySets.Add(New PropertySetEntity(sizes.Id))
+                shirts.DefaultPropertySet = sizes
+                shirts.PropertySets.Update()
+                Assert.True(shirts.Update())
+
+                ' The category's sets (visible ones), as the item catalog and ConfigurationPane read them.
+                Dim listed As PropertySetEntity = New CategoryEntity(shirts.Id).PropertySets.Cast(Of PropertySetEntity)().Single()
+                Assert.Equal(sizes.Id, listed.Id)
+                Dim reread As PropertyEntity = listed.ConfigurationProperties.Cast(Of PropertyEntity)().Single()
+                Assert.Equal("Size", reread.Name)
+                Assert.Equal({"M", "S"}, Names(reread.PropertiesValues).OrderBy(Function(n) n).ToArray())
+
+                ' ConfigurationPane's save: a configuration of an item in the category with the value S, read back
+                ' with its value; the same choice again finds it (GetIdenticalConfigurations) instead of a new one.
+                Dim shirt As New ItemEntity(owner)
+                shirt.Name = "SH-01"
+                shirt.Category = shirts
+                Assert.True(shirt.Update())
+                Dim small As PropertyValueEntity = reread.PropertiesValues.Cast(Of PropertyValueEntity)().Single(Function(v) v.Name = "S")
+                Dim chosen As New ConfigurationEntity(shirt)
+                chosen.PropertySet = listed
+                chosen.PropertiesValues.Add(New PropertyValueEntity(small.Id))
+                chosen.Description = "Size: S"
+                Assert.Null(ConfigurationEntity.GetIdenticalConfigurations(chosen))
+                Assert.True(chosen.Update())
+                shirt.Configurations.Add(chosen)
+                shirt.Configurations.Update()
+                Assert.Equal({"S"}, Names(New ConfigurationEntity(chosen.Id).PropertiesValues).ToArray())
+                Dim again As New ConfigurationEntity(shirt)
+                again.PropertySet = listed
+                again.PropertiesValues.Add(New PropertyValueEntity(small.Id))
+                Assert.Equal(chosen.Id, ConfigurationEntity.GetIdenticalConfigurations(again).Id)
             End Sub)
     End Sub
 
