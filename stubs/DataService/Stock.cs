@@ -49,6 +49,8 @@ namespace Obtavo.DataService
             ["Inventory_GetAllocatedItems"] = c => Db.All("WorkOrderEntryEntity")
                 .Where(e => !Posted(e) && Db.Int(Db.Get(e, "Direction")) == 2 && Keys.Skip(1).All(k => Db.Same(Db.Get(e, k), c[k])) && Db.Int(ItemEntry(e)) != Db.Int(c["WorkOrderItemId"]))
                 .Sum(e => Db.Int(Db.Get(e, "ActualQuantity"))),
+            // A ratio has activity once a posted entry used it (its own item refers to it all along).
+            ["MasterCartonRatio_HasActivity"] = c => Db.All("WorkOrderEntryEntity").Where(e => Posted(e) && Db.Same(Db.Get(e, "RatioId"), c["Id"])).Select(e => e["EntityId"]).FirstOrDefault(),
             ["WorkOrderEntry_GetInventoryItem"] = c => Db.Find(Db.Int(c["Id"])) is DataRow entry ? ItemOf(entry) : null,
             ["Activity_GetItemActivity"] = c => Entries(Db.Int(c["OwnerId"])).Where(e => Posted(e) && Db.Same(ItemOf(e), c["ItemId"]) && InDates(Db.Get(e, "ActualPostDate"), c)
                 && (Db.Empty(c["LocationId"]) || Db.Same(Db.Get(e, "LocationId"), c["LocationId"]))).ToList(),
