@@ -109,6 +109,7 @@ Public Class BusinessTests
                     path.Add(node.Text)
                 End While
                 Assert.Equal(New String() {"Aisle A", "Shelf 1", "Bin 1"}, path)
+                Assert.Equal("North Warehouse\Aisle A\Shelf 1\Bin 1", CType(node.Entity, LocationEntity).LocationPath)
 
                 ' RemoveLocation_Click refuses a location whose Locations are not empty; a leaf without activity goes.
                 Assert.NotEmpty(withChildren.Locations)

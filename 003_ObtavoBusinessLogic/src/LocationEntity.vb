@@ -180,8 +180,9 @@ Public Class LocationEntity
             Dim name As String = l.Name
             Dim result As New StringManager(l.Name)
 
-            ' If have items like "MainStorage\ShelfB" or "\ShelfB"
-            If name <> EMPTY_LOCATION AndAlso name <> String.Empty Then result.Prepend("\")
+            ' If have items like "MainStorage\ShelfB" or "\ShelfB": the leading "\" only without a saved parent,
+            ' whose name the walk below puts in front with its own "\"
+            If name <> EMPTY_LOCATION AndAlso name <> String.Empty AndAlso (IsEmpty(l.ParentLocation) OrElse l.ParentLocation.IsNew) Then result.Prepend("\")
 
             l = l.ParentLocation
             While Not IsEmpty(l) AndAlso Not l.IsNew
