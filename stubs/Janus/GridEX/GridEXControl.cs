@@ -329,7 +329,7 @@ namespace Janus.Windows.GridEX
                 List<object> items = new List<object>();
                 if (list != null)
                     foreach (object o in list)
-                        if ((RootTable.FilterCondition == null || RootTable.FilterCondition.Evaluate(this, o)) && ChildrenMatch(o)) items.Add(o);
+                        if (FiltersMatch(o)) items.Add(o);
                 if (RootTable.SortKeys.Count > 0)
                 {
                     Comparer<object> byKeys = Comparer<object>.Create((a, b) =>
@@ -371,15 +371,22 @@ namespace Janus.Windows.GridEX
         }
 
         /// <summary>
-        /// A child table's filter keeps the rows with a child that meets it: an item of one of the row's lists whose items
-        /// have the filter's column. An empty text matches all.
+        /// A table's filter whose column the row has is met by the row itself, whatever key named the table; any other
+        /// (a child table's) keeps the rows with a child that meets it: an item of one of the row's lists whose items
+        /// have the filter's column. An empty text matches all there.
         /// </summary>
-        private bool ChildrenMatch(object item)
+        private bool FiltersMatch(object item)
         {
             foreach (GridEXTable t in Tables)
             {
                 GridEXFilterCondition f = t.FilterCondition;
-                if (t == RootTable || f == null || f.Column == null || Equals(f.Value1, "")) continue;
+                if (f == null || f.Column == null) continue;
+                if (TypeDescriptor.GetProperties(item).Find(f.Column.DataMember ?? "", true) != null)
+                {
+                    if (!f.Evaluate(this, item)) return false;
+                    continue;
+                }
+                if (Equals(f.Value1, "")) continue;
                 bool any = false;
                 foreach (PropertyDescriptor pd in TypeDescriptor.GetProperties(item))
                 {
