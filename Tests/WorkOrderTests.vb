@@ -94,11 +94,18 @@ Public Class WorkOrderTests
                 Assert.True(order.Id > 0)
                 Dim listed As WorkOrderEntity = owner.UnPostedWorkOrders.FindObject(order.Id)
                 Assert.Equal(8, listed.Quantity)
+                ' Reopened, edited as WorkOrderInItemsAddEditPane edits an entry, and saved again: the listed quantity follows.
+                For Each orderItem As WorkOrderItemEntity In order.UnPostedWorkOrderItems
+                    If orderItem.InventoryItem.Id = bolts.Id Then orderItem.UnPostedEntries(0).ExpectedQuantity = 6
+                    orderItem.MarkModified(True)
+                Next
+                Assert.True(order.Update())
+                Assert.Equal(9, CType(owner.UnPostedWorkOrders.FindObject(order.Id), WorkOrderEntity).Quantity)
 
                 order.PostDash += 1
                 order.PostWorkOrder()
                 Assert.True(order.Update())
-                Assert.Equal(5, OnHand(owner, bolts))
+                Assert.Equal(6, OnHand(owner, bolts))
                 Assert.Equal(3, OnHand(owner, nuts))
 
                 Dim out As WorkOrderEntity = NewOrder(owner, 2)
@@ -108,7 +115,7 @@ Public Class WorkOrderTests
                 out.PostDash += 1
                 out.PostWorkOrder()
                 Assert.True(out.Update())
-                Assert.Equal(3, OnHand(owner, bolts))
+                Assert.Equal(4, OnHand(owner, bolts))
                 Assert.Equal(3, OnHand(owner, nuts))
                 Assert.NotNull(owner.GetPostedOrders("1,2").FindObject(order.Id))
                 Assert.NotNull(owner.GetPostedOrders("1,2").FindObject(out.Id))

@@ -836,6 +836,8 @@ Partial Public Class WorkOrderItemEntity
         collectionName = GetCollectionName(PROPERTIES_COLLECTION_OutPostedRepackageOrderEntries)
         UpdateCollection(collectionName)
 
+        ' The quantity is the server's sum of the entries saved above: read back, as a new item is.
+        If Not IsNew Then Load(Id, True)
 
         Return True
     End Function
