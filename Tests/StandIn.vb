@@ -3,6 +3,9 @@ Imports System.IO
 Imports Microsoft.Win32
 Imports Xunit
 
+' Collections run one after another: Mono's runtime has crashed (SIGSEGV) loading assemblies for several at once.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ' Test helper: one data service stand-in for the whole run, shared by the collection "Data service stand-in" as one
 ' program shares one database (the client's cache lives as long as the process), on the port Tests/App.config names
 ' for the version and feedback services, with the client's settings under the registry key that Tests/App.config
