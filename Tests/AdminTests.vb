@@ -12,14 +12,7 @@ Imports Xunit
 Public Class AdminTests
 
     Private Shared Function CreateLicense(ByVal edition As String, ByVal ParamArray features() As String) As LicenseManager
-        Dim doc As New XmlDocument
-        doc.LoadXml(LicenseAccessManager.CurrentManager.CreateLicense(edition, 7, "1.0", "00AA11BB22CC", "Ann", "Lee", "Acme"))
-        For Each name As String In features
-            Dim feature As XmlElement = doc.CreateElement("Feature")
-            feature.SetAttribute("Name", name)
-            doc.SelectSingleNode("//Features").AppendChild(feature)
-        Next
-        Return New LicenseManager(doc)
+        Return New LicenseManager(BusinessLogicTests.CreateLicense(edition, features))
     End Function
 
     ' Moves an entity between two lists as the panes' list boxes do (DataBoundListBoxes.MoveRight).

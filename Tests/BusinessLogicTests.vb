@@ -12,9 +12,15 @@ Imports Xunit
 ''' </summary>
 Public Class BusinessLogicTests
 
-    Private Shared Function CreateLicense(ByVal edition As String) As XmlDocument
+    ' A licence as LicenseAccessManager writes one, with the named features added; the other tests' licences come from here.
+    Friend Shared Function CreateLicense(ByVal edition As String, ByVal ParamArray features() As String) As XmlDocument
         Dim doc As New XmlDocument
         doc.LoadXml(LicenseAccessManager.CurrentManager.CreateLicense(edition, 7, "1.0", "00AA11BB22CC", "Ann", "Lee", "Acme"))
+        For Each name As String In features
+            Dim feature As XmlElement = doc.CreateElement("Feature")
+            feature.SetAttribute("Name", name)
+            doc.SelectSingleNode("//Features").AppendChild(feature)
+        Next
         Return doc
     End Function
 

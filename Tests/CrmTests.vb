@@ -18,13 +18,7 @@ Public Class CrmTests
 
     ' WMSmart.lic beside the program, encrypted, read again as at the program's start.
     Private Shared Sub UseLicence(ByVal edition As String, ByVal ParamArray features() As String)
-        Dim doc As New XmlDocument
-        doc.LoadXml(LicenseAccessManager.CurrentManager.CreateLicense(edition, 7, "1.0", "00AA11BB22CC", "Ann", "Lee", "Acme"))
-        For Each name As String In features
-            Dim feature As XmlElement = doc.CreateElement("Feature")
-            feature.SetAttribute("Name", name)
-            doc.SelectSingleNode("//Features").AppendChild(feature)
-        Next
+        Dim doc As XmlDocument = BusinessLogicTests.CreateLicense(edition, features)
         Dim folder As String = Path.Combine(Path.GetTempPath(), "obtavo-crm-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         File.WriteAllText(Path.Combine(folder, GenericLicenseManager.LICENSE_FileName), New SimpleEncryptionManager().Encrypt(doc.OuterXml), Text.Encoding.UTF8)
