@@ -61,6 +61,9 @@ Public Class CycleCountingPane
         InitMultiColumnCombo(Me.StatusComboBox, CType(0, String))
         InitMultiColumnCombo(Me.WarehouseComboBox, CType(0, String))
         InitMultiColumnCombo(Me.AccountComboBox, CType(0, String))
+        Me.PaneErrorBox = MainErrorBox
+        Me.PaneErrorProvider = MainErrorProvider
+        Me.PaneValidator = MainErrorTextBoxValidator
 
         ' The title gets the record name only for a named record other than the default
         ' "CycleCounting".
