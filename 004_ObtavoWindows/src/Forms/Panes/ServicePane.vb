@@ -60,7 +60,12 @@ Namespace Forms.Panes
         Private Sub LoadServiceData()
             ' Load the current service data into the form
 
-            Me.ServiceTypeComboBox.SelectedIndex = 0
+            ' A saved service shows its own type; a new one starts at the first.
+            If _Service.ServiceTypeId > 0 Then
+                Me.ServiceTypeComboBox.Value = _Service.ServiceTypeId
+            Else
+                Me.ServiceTypeComboBox.SelectedIndex = 0
+            End If
 
             Me.ServiceDescriptionEditBox.Text = _Service.Description()
             Me.ServiceNameEditBox.Text = _Service.Name()
