@@ -17,7 +17,7 @@ Public Class CrmTests
     Private Const Names As String = "Obtavo.Windows.Forms.Panes."
 
     ' WMSmart.lic beside the program, encrypted, read again as at the program's start.
-    Private Shared Sub UseLicence(ByVal edition As String, ByVal ParamArray features() As String)
+    Friend Shared Sub UseLicence(ByVal edition As String, ByVal ParamArray features() As String)
         Dim doc As XmlDocument = BusinessLogicTests.CreateLicense(edition, features)
         Dim folder As String = Path.Combine(Path.GetTempPath(), "obtavo-crm-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
@@ -28,16 +28,16 @@ Public Class CrmTests
     End Sub
 
     ' The messages the program showed, answered Yes or with their default button as they come.
-    Private Shared ReadOnly Messages As New List(Of String)
+    Friend Shared ReadOnly Messages As New List(Of String)
     ' What the user does in the next dialog that shows a pane of that class.
-    Private Shared ReadOnly Dialogs As New Dictionary(Of String, Action(Of GenericPane))
+    Friend Shared ReadOnly Dialogs As New Dictionary(Of String, Action(Of GenericPane))
 
     Private Shared Function Texts(ByVal c As Control) As String
         Return c.Text & " " & String.Join(" ", c.Controls.Cast(Of Control)().Select(AddressOf Texts))
     End Function
 
     ' Logs in to the account and shows the main form, as the program does after the login.
-    Private Shared Function Start() As MainAppForm
+    Friend Shared Function Start() As MainAppForm
         Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
         LoginManager.CurrentLogin.SelectOwner(UserEntity.CurrentUser.Owners(0))
         Messages.Clear()
@@ -49,6 +49,11 @@ Public Class CrmTests
                                         If yes.Text <> "&Yes" Then yes = CType(box.AcceptButton, Button)
                                         yes.PerformClick()
                                     Next
+                                End Sub
+        ' Dialogs are filled on a timer of their own: Mono fires no timer again while its tick runs, and a message
+        ' that a dialog's fill brings up is answered meanwhile.
+        Dim fillIn As New Timer With {.Interval = 100}
+        AddHandler fillIn.Tick, Sub()
                                     For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.Modal).ToList()
                                         For Each pane As GenericPane In Panes(dialog).Where(Function(p) Dialogs.ContainsKey(p.GetType().Name)).ToList()
                                             Dim fill As Action(Of GenericPane) = Dialogs(pane.GetType().Name)
@@ -63,14 +68,18 @@ Public Class CrmTests
                                     Next
                                 End Sub
         answer.Start()
+        fillIn.Start()
         Dim main As New MainAppForm()
-        AddHandler main.Disposed, Sub() answer.Dispose()
+        AddHandler main.Disposed, Sub()
+                                      answer.Dispose()
+                                      fillIn.Dispose()
+                                  End Sub
         main.Show()
         Application.DoEvents()
         Return main
     End Function
 
-    Private Shared Sub WaitFor(ByVal done As Func(Of Boolean), Optional ByVal what As Func(Of String) = Nothing)
+    Friend Shared Sub WaitFor(ByVal done As Func(Of Boolean), Optional ByVal what As Func(Of String) = Nothing)
         Dim until As Date = Date.Now.AddSeconds(30)
         While Not done() AndAlso Date.Now < until
             Application.DoEvents()
@@ -80,7 +89,7 @@ Public Class CrmTests
         Application.DoEvents()
     End Sub
 
-    Private Shared Function Find(Of T As Control)(ByVal parent As Control, Optional ByVal name As String = Nothing) As T
+    Friend Shared Function Find(Of T As Control)(ByVal parent As Control, Optional ByVal name As String = Nothing) As T
         For Each c As Control In parent.Controls
             If TypeOf c Is T AndAlso (name Is Nothing OrElse c.Name = name) Then Return CType(c, T)
             Dim found As T = Find(Of T)(c, name)
@@ -90,13 +99,13 @@ Public Class CrmTests
     End Function
 
     ' Opens a pane as a command of the program does (MainAppForm.OpenPane) and waits until its data is bound.
-    Private Shared Function Open(Of T As GenericPane)(ByVal main As MainAppForm, ByVal name As String, ByVal forEdit As Boolean, ByVal ParamArray args() As Object) As T
+    Friend Shared Function Open(Of T As GenericPane)(ByVal main As MainAppForm, ByVal name As String, ByVal forEdit As Boolean, ByVal ParamArray args() As Object) As T
         Assert.True(main.OpenPane(Names & name, Nothing, Nothing, forEdit, args))
         Return CType(Shown(main, name), T)
     End Function
 
     ' The pane of that class the main form shows, once its data is bound and its worker done.
-    Private Shared Function Shown(Of T As GenericPane)(ByVal main As MainAppForm) As T
+    Friend Shared Function Shown(Of T As GenericPane)(ByVal main As MainAppForm) As T
         Return CType(Shown(main, GetType(T).Name), T)
     End Function
 
@@ -121,7 +130,7 @@ Public Class CrmTests
     End Sub
 
     ' Clicks a command on one of the pane's bars.
-    Private Shared Sub Press(ByVal pane As Control, ByVal key As String)
+    Friend Shared Sub Press(ByVal pane As Control, ByVal key As String)
         For Each bar As UICommandBar In Bars(pane)
             For Each item As ToolStripItem In bar.Items
                 If TypeOf item.Tag Is UICommand AndAlso CType(item.Tag, UICommand).Key = key Then
@@ -134,7 +143,7 @@ Public Class CrmTests
         Throw New ArgumentException(key)
     End Sub
 
-    Private Shared Function Bars(ByVal parent As Control) As List(Of UICommandBar)
+    Friend Shared Function Bars(ByVal parent As Control) As List(Of UICommandBar)
         Dim found As New List(Of UICommandBar)
         For Each c As Control In parent.Controls
             If TypeOf c Is UICommandBar Then found.Add(CType(c, UICommandBar))
@@ -158,7 +167,7 @@ Public Class CrmTests
     End Function
 
     ' Chooses the row of that name in a combo's list with the mouse.
-    Private Shared Sub Choose(ByVal combo As Obtavo.Windows.Forms.ComboBox, ByVal name As String)
+    Friend Shared Sub Choose(ByVal combo As Obtavo.Windows.Forms.ComboBox, ByVal name As String)
         combo.DroppedDown = True
         Dim list As Janus.Windows.GridEX.GridEXDropDown = combo.DropDownList
         WaitFor(Function() list.Find(list.RootTable.Columns(combo.DisplayMember), Janus.Windows.GridEX.ConditionOperator.Equal, name, -1, 1))
@@ -167,7 +176,7 @@ Public Class CrmTests
         Application.DoEvents()
     End Sub
 
-    Private Shared Function Box(ByVal pane As Control, ByVal name As String) As Janus.Windows.GridEX.EditControls.EditBox
+    Friend Shared Function Box(ByVal pane As Control, ByVal name As String) As Janus.Windows.GridEX.EditControls.EditBox
         Return Find(Of Janus.Windows.GridEX.EditControls.EditBox)(pane, name)
     End Function
 
