@@ -1,13 +1,16 @@
 Imports System.IO
 Imports System.Xml
+Imports Janus.Windows.UI.CommandBars
 Imports Obtavo.BusinessLogic
 Imports Obtavo.Common
 Imports Obtavo.DataAccess
+Imports Obtavo.Windows
+Imports Obtavo.Windows.Forms.Panes
 Imports Xunit
 
 ' Administration jobs through the program's own classes, against the data service stand-in: roles, users
 ' (behind the AddUser licence gate), mail through the SMTP stand-in, counters, and currencies (behind the
-' Financial gate). The licences are written by the test, as the licence tests do.
+' Financial gate, through the main form and panes). The licences are written by the test, as the licence tests do.
 <Collection("Data service stand-in")>
 Public Class AdminTests
 
@@ -155,31 +158,65 @@ Public Class AdminTests
             End Sub)
     End Sub
 
+    ' The entry of a menu or bar of the form that runs the command of that key.
+    Private Shared Function Entry(ByVal items As IEnumerable, ByVal key As String) As ToolStripItem
+        For Each item As ToolStripItem In items
+            If TypeOf item.Tag Is UICommand AndAlso CType(item.Tag, UICommand).Key = key Then Return item
+            Dim found As ToolStripItem = If(TypeOf item Is ToolStripDropDownItem, Entry(CType(item, ToolStripDropDownItem).DropDownItems, key), Nothing)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
     <Fact>
     Public Sub CurrenciesAreAddedAndEditedBehindTheFinancialLicence()
         StandIn.RunAsProgram(
             Sub()
-                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
-                ' MainAppForm and CounterManagePane hide currencies unless the licence grants Financial.
-                Assert.False(CreateLicense("Unregistered").IsLegal("Financial"))
-                Assert.True(CreateLicense("Registered", "Financial").IsLegal("Financial"))
+                CrmTests.UseLicence("Registered", "Financial")
+                Assert.True(LicenseManager.CurrentLicense.IsLegal("Financial"))
+                Using main As MainAppForm = CrmTests.Start()
+                    ' Tools > Currency Management, which MainAppForm shows only behind the gate, opens CurrencyViewPane.
+                    Dim command As ToolStripItem = Entry(CrmTests.Bars(main).SelectMany(Function(b) b.Items.Cast(Of ToolStripItem)()), "CommandCurrencyManagement")
+                    Assert.True(command.Available)
+                    command.PerformClick()
+                    Dim view As CurrencyViewPane = CrmTests.Shown(Of CurrencyViewPane)(main)
+                    Dim grid As Obtavo.Windows.Forms.DataGrid = CrmTests.Find(Of Obtavo.Windows.Forms.DataGrid)(view, "CurrenciesDataGrid")
+                    Dim find As Func(Of String, Boolean) = Function(name) grid.Find(grid.RootTable.Columns("Name"), Janus.Windows.GridEX.ConditionOperator.Equal, name, -1, 1)
+                    Assert.True(find("US Dollar"))
 
-                ' CurrencyViewPane lists them; its Add opens CurrencyPane with a new currency, which is saved and edited.
-                Assert.True(CurrencyEntity.GetCurrencies().Contains("US Dollar"))
-                Dim euro As New CurrencyEntity()
-                euro.Description = "Euro"
-                euro.Name = "EUR"
-                euro.Symbol = "€"
-                euro.BaseRate = 0.9D
-                Assert.True(euro.Update())
-                Assert.True(euro.Id > 0)
-                euro.BaseRate = 0.95D
-                Assert.True(euro.Update())
-                Dim saved As New CurrencyEntity(euro.Id)
-                saved.Load(euro.Id, True)
-                Assert.Equal("EUR", saved.Name)
-                Assert.Equal(0.95D, saved.BaseRate)
-                Assert.False(saved.IsBaseCurrency)
+                    ' Add opens CurrencyPane with a new currency; OK saves it and lists it.
+                    CrmTests.Dialogs("CurrencyPane") =
+                        Sub(pane)
+                            CrmTests.Box(pane, "NameEditBox").Text = "Euro"
+                            CrmTests.Box(pane, "AbbreviationEditBox").Text = "EUR"
+                            CrmTests.Box(pane, "SymbolEditBox").Text = "€"
+                            CrmTests.Box(pane, "RateEditBox").Text = "0.9"
+                            CrmTests.Press(pane, "CommandSave")
+                        End Sub
+                    CrmTests.Press(view, "CommandAdd")
+                    Assert.True(find("EUR"), String.Join(" | ", CrmTests.Messages))
+                    Dim euro As CurrencyEntity = CType(grid.GetRow().DataRow, CurrencyEntity)
+
+                    ' Edit opens it again with its values; the rate is changed.
+                    Dim shown As String = Nothing
+                    CrmTests.Dialogs("CurrencyPane") =
+                        Sub(pane)
+                            shown = CrmTests.Box(pane, "NameEditBox").Text & " " & CrmTests.Box(pane, "SymbolEditBox").Text
+                            CrmTests.Box(pane, "RateEditBox").Text = "0.95"
+                            CrmTests.Press(pane, "CommandSave")
+                        End Sub
+                    CrmTests.Press(view, "CommandEdit")
+                    Assert.Empty(CrmTests.Messages)
+                    Assert.Equal("Euro €", shown)
+
+                    ' Read back.
+                    Dim saved As New CurrencyEntity(euro.Id)
+                    saved.Load(saved.Id, True)
+                    Assert.Equal("EUR", saved.Name)
+                    Assert.Equal("Euro", saved.Description)
+                    Assert.Equal(0.95D, saved.BaseRate)
+                    Assert.False(saved.IsBaseCurrency)
+                End Using
             End Sub)
     End Sub
 
