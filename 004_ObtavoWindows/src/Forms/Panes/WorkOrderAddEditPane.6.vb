@@ -223,16 +223,15 @@ Namespace Forms.Panes
                             PrintGrid(GridServicePrice, "Services")
                     End Select
 
-                ' These keys are literal strings and must match the command keys spelled exactly
-                ' as written here. They print only from the General Info tab.
-                Case "CommandPreintWOReference"
+                ' These print only from the General Info tab, where their grids are.
+                Case "CommandPrintWOReference"
                     Select Case UiTabGeneral.SelectedTab.Name
-                        Case "UiTabPageGeneralInfo"
+                        Case "GeneralInfoTabPage"
                             PrintGrid(DataGridReferences, "Work Order References")
                     End Select
-                Case "CommandPrintSipingReference"
+                Case "CommandPrintShipingReference"
                     Select Case UiTabGeneral.SelectedTab.Name
-                        Case "UiTabPageGeneralInfo"
+                        Case "GeneralInfoTabPage"
                             PrintGrid(DataGridShippingReferences, "Shipping References")
                     End Select
                 Case COMMAND_Refresh
@@ -298,12 +297,12 @@ Namespace Forms.Panes
                     End Select
                 Case "CommandWOReference"
                     Select Case UiTabGeneral.SelectedTab.Name
-                        Case "UiTabPageGeneralInfo"
+                        Case "GeneralInfoTabPage"
                             DataGridReferences.GroupByBoxVisible = Not DataGridReferences.GroupByBoxVisible
                     End Select
                 Case "CommandShippingReference"
                     Select Case UiTabGeneral.SelectedTab.Name
-                        Case "UiTabPageGeneralInfo"
+                        Case "GeneralInfoTabPage"
                             DataGridShippingReferences.GroupByBoxVisible = Not DataGridShippingReferences.GroupByBoxVisible
                     End Select
             End Select

@@ -435,11 +435,11 @@ Partial Public Class WorkOrderReadOnlyAddEditPane
 
                 End If
             Case "CommandPrintWOReferences"
-                If UiTabGeneral.SelectedTab.Name = "UiTabPageGeneralInfo" Then
+                If UiTabGeneral.SelectedTab.Name = "GeneralInfoTabPage" Then
                     PrintGrid(DataGridReferences, "Work Order References")
                 End If
             Case "CommandPrintSippingReferences"
-                If UiTabGeneral.SelectedTab.Name = "UiTabPageGeneralInfo" Then
+                If UiTabGeneral.SelectedTab.Name = "GeneralInfoTabPage" Then
                     PrintGrid(CarrierInfoDataGrid, "Shipping References")
                 End If
             Case COMMAND_Refresh
@@ -462,12 +462,12 @@ Partial Public Class WorkOrderReadOnlyAddEditPane
                 End If
 
             Case "CommandGroupByWOReferences"
-                If UiTabGeneral.SelectedTab.Name = "UiTabPageGeneralInfo" Then
+                If UiTabGeneral.SelectedTab.Name = "GeneralInfoTabPage" Then
                     DataGridReferences.GroupByBoxVisible = Not DataGridReferences.GroupByBoxVisible
                 End If
 
             Case "CommandGroupBySippingReferences"
-                If UiTabGeneral.SelectedTab.Name = "UiTabPageGeneralInfo" Then
+                If UiTabGeneral.SelectedTab.Name = "GeneralInfoTabPage" Then
                     CarrierInfoDataGrid.GroupByBoxVisible = Not CarrierInfoDataGrid.GroupByBoxVisible
                 End If
             Case COMMAND_Collapse_All
