@@ -10,7 +10,7 @@ Imports Xunit
 <Collection("Test collection for Obtavo.Tests.WindowsTests")>
 Public Class JanusBoundTests
 
-    Private Shared Function FindBar(ByVal parent As Control, ByVal name As String) As UICommandBar
+    Friend Shared Function FindBar(ByVal parent As Control, ByVal name As String) As UICommandBar
         For Each c As Control In parent.Controls
             If TypeOf c Is UICommandBar AndAlso c.Name = name Then Return CType(c, UICommandBar)
             Dim found As UICommandBar = FindBar(c, name)
@@ -19,7 +19,7 @@ Public Class JanusBoundTests
         Return Nothing
     End Function
 
-    Private Shared Function Entry(ByVal items As ToolStripItemCollection, ByVal key As String) As ToolStripMenuItem
+    Friend Shared Function Entry(ByVal items As ToolStripItemCollection, ByVal key As String) As ToolStripMenuItem
         For Each item As ToolStripItem In items
             If TypeOf item.Tag Is UICommand AndAlso CType(item.Tag, UICommand).Key = key AndAlso TypeOf item Is ToolStripMenuItem Then Return CType(item, ToolStripMenuItem)
             If TypeOf item Is ToolStripDropDownItem Then

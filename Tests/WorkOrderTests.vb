@@ -1,5 +1,7 @@
 Imports Obtavo.BusinessLogic
 Imports Obtavo.Common
+Imports Obtavo.Windows.Forms
+Imports Obtavo.Windows.Forms.Panes
 Imports Xunit
 
 ' Work orders in and out through the program's own entities, against the data service stand-in: an order is
@@ -119,6 +121,49 @@ Public Class WorkOrderTests
                 Assert.Equal(3, OnHand(owner, nuts))
                 Assert.NotNull(owner.GetPostedOrders("1,2").FindObject(order.Id))
                 Assert.NotNull(owner.GetPostedOrders("1,2").FindObject(out.Id))
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Print > Work Order References and Shipping References on the General tab of a work order opened for editing, as
+    ''' Add Work Order In opens it (MainAppForm.OpenPane: Edit, -1, type 1), preview the references grid and the carrier
+    ''' grid (GenericPane.PrintGrid).
+    ''' </summary>
+    <Fact>
+    Public Sub PrintEntriesOfAnEditedWorkOrderPreviewItsReferenceGrids()
+        StandIn.RunAsProgram(
+            Sub()
+                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                LoginManager.CurrentLogin.SelectOwner(UserEntity.CurrentUser.Owners(0))
+                Using host As New Form(),
+                      pane As GenericPane = GenericPane.CreatePane("Obtavo.Windows.Forms.Panes.WorkOrderAddEditPane", Nothing)
+                    host.Controls.Add(pane)
+                    host.Show()
+                    Dim b As New TaskBroadcaster(MessageInterpreter.Interperter)
+                    pane.SetBroadcaster(b, -1, 1)
+                    Assert.True(b.Request(pane, Nothing, Nothing, TaskBroadcaster.TaskState.Edit, -1, 1))
+                    Dim until As Date = Date.Now.AddSeconds(30)
+                    While pane.ThreadsCount > 0 AndAlso Date.Now < until
+                        Application.DoEvents()
+                    End While
+
+                    Dim previewed As New List(Of String)
+                    Dim look As New Timer() With {.Interval = 200}
+                    AddHandler look.Tick,
+                        Sub()
+                            For Each preview As PrintPreviewDialog In Application.OpenForms.OfType(Of PrintPreviewDialog)().ToList()
+                                Dim document As Janus.Windows.GridEX.GridEXPrintDocument = CType(preview.Document, Janus.Windows.GridEX.GridEXPrintDocument)
+                                previewed.Add(document.GridEX.Name & ": " & document.PageHeaderCenter)
+                                preview.Close()
+                            Next
+                        End Sub
+                    look.Start()
+                    Dim bar As Janus.Windows.UI.CommandBars.UICommandBar = JanusBoundTests.FindBar(pane, "WorkOrderCommandBar")
+                    JanusBoundTests.Entry(bar.Items, "CommandPrintWOReference").PerformClick()
+                    JanusBoundTests.Entry(bar.Items, "CommandPrintShipingReference").PerformClick()
+                    look.Dispose()
+                    Assert.Equal({"DataGridReferences: Work Order References", "DataGridShippingReferences: Shipping References"}, previewed)
+                End Using
             End Sub)
     End Sub
 
