@@ -36,6 +36,11 @@ Public Class StandIn
         Next
         If Service.HasExited Then Throw New InvalidOperationException("The data service stand-in did not start on port " & Port)
         Service.StandardOutput.BaseStream.CopyToAsync(Stream.Null)
+        ' The data managers' shared queue timer stops as the test domain unloads: Mono then aborts the domain's timer
+        ' thread, and an abort that lands while it sorts its timers reaches the runner's unhandled-exception handler,
+        ' whose exit waits on the unload for good (the run hung after "Finished").
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() CType(GetType(Obtavo.DataAccess.GenericDBManager).GetField("ExecuteQueTimer",
+            Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), Timers.Timer).Stop()
     End Sub
 
     ' The program logs in and out on its one thread: its user goes from one run to the next.
