@@ -424,7 +424,7 @@ namespace Janus.Windows.GridEX
                 vc.SortMode = DataGridViewColumnSortMode.Programmatic;
                 vc.Tag = c;
                 // A read-only member's cell is still entered where the code handles EditingCell (it picks the value itself).
-                vc.ReadOnly = Property(c) != null && Property(c).IsReadOnly && EditingCell == null && c.DropDown == null;
+                vc.ReadOnly = RootTable.FromLayout ? !c.Edit : Property(c) != null && Property(c).IsReadOnly && EditingCell == null && c.DropDown == null;
                 View.Columns.Add(vc);
                 // A grid that fills its width still keeps each caption readable; a wide list scrolls sideways.
                 vc.MinimumWidth = Math.Max(vc.MinimumWidth, TextRenderer.MeasureText(vc.HeaderText ?? "", View.ColumnHeadersDefaultCellStyle.Font ?? View.Font).Width + 10);
@@ -546,8 +546,8 @@ namespace Janus.Windows.GridEX
         private void View_CellBeginEdit(object sender, DataGridViewCellCancelEventArgs e)
         {
             GridEXColumn c = View.Columns[e.ColumnIndex].Tag as GridEXColumn;
-            if (allowEdit == InheritableBoolean.False
-                || (allowEdit == InheritableBoolean.Default && EditingCell == null && CellEdited == null && (c == null || c.DropDown == null)))
+            if (allowEdit == InheritableBoolean.False || RootTable.FromLayout && (c == null || !c.Edit)
+                || (allowEdit == InheritableBoolean.Default && !RootTable.FromLayout && EditingCell == null && CellEdited == null && (c == null || c.DropDown == null)))
             {
                 e.Cancel = true;
                 return;
@@ -731,8 +731,29 @@ namespace Janus.Windows.GridEX
         public GridEXFormatStyle SelectedInactiveFormatStyle { get; } = new GridEXFormatStyle();
         public GridEXFormatStyle FocusCellFormatStyle { get; } = new GridEXFormatStyle();
         public Janus.Windows.Common.ControlStyleSettings ControlStyle { get; } = new Janus.Windows.Common.ControlStyleSettings();
-        public GridEXLayoutCollection Layouts { get; } = new GridEXLayoutCollection();
-        public GridEXLayout DesignTimeLayout { get; set; }
+        public GridEXLayoutCollection Layouts { get { return layouts ?? (layouts = new GridEXLayoutCollection(this)); } }
+        private GridEXLayoutCollection layouts;
+
+        public GridEXLayout DesignTimeLayout
+        {
+            get { return designTimeLayout; }
+            set { designTimeLayout = value; if (value != null) ApplyLayout(value); }
+        }
+        private GridEXLayout designTimeLayout;
+
+        /// <summary>Gives the root table the layout's columns (see GridEXLayout); a layout in no form the stand-in reads changes nothing.</summary>
+        internal void ApplyLayout(GridEXLayout layout)
+        {
+            List<GridEXColumn> columns = layout.ReadColumns();
+            if (columns == null) return;
+            RootTable.Columns.ClearAll();
+            RootTable.SortKeys.SetSilently(null);
+            foreach (GridEXColumn c in columns) RootTable.Columns.AddFromLayout(c);
+            RootTable.UserColumns = true;
+            RootTable.FromLayout = true;
+            unbound.Clear();
+            Refetch();
+        }
         public VisualStyle VisualStyle { get; set; }
 
         public void BeginInit() { }

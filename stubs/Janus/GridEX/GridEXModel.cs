@@ -40,6 +40,8 @@ namespace Janus.Windows.GridEX
         internal void SetVisible(bool value) { visible = value; }
         public int Width { get { return width; } set { width = value; Changed(); } }
         public int Index { get { return Table == null ? -1 : Table.Columns.IndexOf(this); } }
+        /// <summary>In a table given by a layout, whether the user edits the column's cells.</summary>
+        internal bool Edit { get; set; }
 
         private void Changed() { if (Table != null) Table.OnStructureChanged(); }
 
@@ -79,7 +81,9 @@ namespace Janus.Windows.GridEX
             {
                 foreach (GridEXColumn c in list) if (string.Equals(c.Key, key, StringComparison.OrdinalIgnoreCase)) return c;
                 foreach (GridEXColumn c in list) if (c.Matches(key)) return c;
+                // A layout shows the columns it names: one the code names besides them reads its member unseen.
                 GridEXColumn added = new GridEXColumn(key) { Table = table };
+                if (table.FromLayout) added.SetVisible(false);
                 list.Add(added);
                 table.OnStructureChanged();
                 return added;
@@ -105,8 +109,9 @@ namespace Janus.Windows.GridEX
 
         public bool Contains(string key) { return list.Exists(c => c.Matches(key)); }
         public int IndexOf(GridEXColumn column) { return list.IndexOf(column); }
-        internal void ClearAll() { list.Clear(); }
+        internal void ClearAll() { list.Clear(); table.FromLayout = false; }
         internal void AddFromData(GridEXColumn column) { column.Table = table; column.FromData = true; list.Add(column); }
+        internal void AddFromLayout(GridEXColumn column) { column.Table = table; list.Add(column); }
         internal List<string> DataMembers() { return list.FindAll(c => c.FromData).ConvertAll(c => c.DataMember); }
         public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
     }
@@ -284,6 +289,8 @@ namespace Janus.Windows.GridEX
 
         internal GridEXControlBase Grid { get; private set; }
         internal bool UserColumns { get; set; }
+        /// <summary>True while the columns are those of a layout (until the structure is read from the data again).</summary>
+        internal bool FromLayout { get; set; }
         public string Key { get; set; }
         public string Caption { get; set; }
         public GridEXColumnCollection Columns { get; private set; }
@@ -341,23 +348,71 @@ namespace Janus.Windows.GridEX
         public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
     }
 
-    /// <summary>A saved grid layout. The layout strings live in .resx files that don't ship; the grid shows its data's columns.</summary>
+    /// <summary>
+    /// A grid layout: the root table's columns, read from LayoutString when the layout becomes the grid's current one
+    /// (DesignTimeLayout, or IsCurrentLayout in the grid's Layouts). The stand-in reads its own plain form:
+    /// <code>
+    /// &lt;GridLayout&gt;
+    ///   &lt;Column Key="Quantity" DataMember="RemainingItemQuantity" Caption="Quantity" Edit="True" Width="80" /&gt;
+    ///   &lt;Column Key="Id" Visible="False" /&gt;
+    /// &lt;/GridLayout&gt;
+    /// </code>
+    /// one Column per column in the order shown: Key (required), DataMember (default Key), Caption (default Key), Visible
+    /// (default True), Width (default 100) and Edit (default False: only columns with Edit="True" are edited by the user).
+    /// Any other string (none, or another form) leaves the grid as it is: it shows its data's columns.
+    /// </summary>
     public class GridEXLayout
     {
+        private bool isCurrentLayout;
+
         public GridEXLayout() { }
+        internal GridEXControlBase Grid { get; set; }
         public string LayoutString { get; set; }
-        public bool IsCurrentLayout { get; set; }
         public string Key { get; set; }
+        public bool IsCurrentLayout
+        {
+            get { return isCurrentLayout; }
+            set { isCurrentLayout = value; if (value && Grid != null) Grid.ApplyLayout(this); }
+        }
+
+        /// <summary>The columns the layout names, or Nothing when LayoutString is not in the stand-in's form.</summary>
+        internal List<GridEXColumn> ReadColumns()
+        {
+            if (string.IsNullOrEmpty(LayoutString)) return null;
+            System.Xml.XmlDocument doc = new System.Xml.XmlDocument();
+            try { doc.LoadXml(LayoutString); } catch (System.Xml.XmlException) { return null; }
+            if (doc.DocumentElement.Name != "GridLayout") return null;
+            List<GridEXColumn> columns = new List<GridEXColumn>();
+            foreach (System.Xml.XmlElement e in doc.DocumentElement.SelectNodes("Column"))
+            {
+                GridEXColumn c = new GridEXColumn(e.GetAttribute("Key"));
+                if (e.HasAttribute("DataMember")) c.DataMember = e.GetAttribute("DataMember");
+                if (e.HasAttribute("Caption")) c.Caption = e.GetAttribute("Caption");
+                if (e.HasAttribute("Visible")) c.Visible = bool.Parse(e.GetAttribute("Visible"));
+                if (e.HasAttribute("Width")) c.Width = int.Parse(e.GetAttribute("Width"));
+                c.Edit = e.HasAttribute("Edit") && bool.Parse(e.GetAttribute("Edit"));
+                columns.Add(c);
+            }
+            return columns;
+        }
     }
 
+    /// <summary>The grid's layouts; one added as the current layout, or made current later, gives the grid its columns.</summary>
     public class GridEXLayoutCollection : IEnumerable
     {
         private readonly List<GridEXLayout> list = new List<GridEXLayout>();
+        private readonly GridEXControlBase grid;
+        internal GridEXLayoutCollection(GridEXControlBase grid) { this.grid = grid; }
         public int Count { get { return list.Count; } }
         public GridEXLayout this[int index] { get { return list[index]; } }
         public GridEXLayout this[string key] { get { return list.Find(x => x.Key == key); } }
-        public void Add(GridEXLayout layout) { list.Add(layout); }
-        public void AddRange(GridEXLayout[] layouts) { list.AddRange(layouts); }
+        public void Add(GridEXLayout layout)
+        {
+            list.Add(layout);
+            layout.Grid = grid;
+            if (layout.IsCurrentLayout) grid.ApplyLayout(layout);
+        }
+        public void AddRange(GridEXLayout[] layouts) { foreach (GridEXLayout l in layouts) Add(l); }
         public void Clear() { list.Clear(); }
         public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
     }

@@ -89,7 +89,8 @@ namespace Janus.Windows.GridEX.EditControls
             set { dropDown.ValueMember = value; }
         }
 
-        public GridEXLayout DesignTimeLayout { get; set; }
+        /// <summary>The list's layout (see GridEXLayout): it gives the list its columns.</summary>
+        public GridEXLayout DesignTimeLayout { get { return dropDown.DesignTimeLayout; } set { dropDown.DesignTimeLayout = value; } }
         public bool SelectInDataSource { get; set; }
 
         /// <summary>Position of the chosen row in the list, -1 for none.</summary>
