@@ -253,4 +253,40 @@ Public Class WindowsFormsTests
 
 #End Region
 
+#Region " ComboBox "
+
+    ''' <summary>
+    ''' As the registration pane's Country: a value that no row has (the machine's region on a list that lacks it)
+    ''' chooses none, and the row then picked with the mouse is reported with no error.
+    ''' </summary>
+    <Fact>
+    Public Sub ARowPickedAfterAValueNoRowHasIsReported()
+        Dim countries As New DataTable
+        countries.Columns.Add("AlphaCode")
+        countries.Columns.Add("Description")
+        countries.Rows.Add("CA", "Canada")
+        countries.Rows.Add("DE", "Germany")
+        countries.DefaultView.Sort = "Description"
+        Using form As New Form, combo As New Obtavo.Windows.Forms.ComboBox
+            combo.DisplayMember = "Description"
+            combo.ValueMember = "AlphaCode"
+            form.Controls.Add(combo)
+            form.Show()
+            Dim picked As Janus.Windows.GridEX.GridEXRow = Nothing
+            AddHandler combo.ValueSelected, Sub(sender, row) picked = row
+            combo.DataSource = countries
+            combo.Value = "ZZ"
+            Assert.Null(picked)
+
+            combo.DroppedDown = True
+            combo.DropDownList.MoveTo(1)
+            GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(combo.DropDownList, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+            combo.DroppedDown = False
+            Assert.Equal("DE", picked.Cells("AlphaCode").Text)
+            Assert.Equal("DE", combo.Value)
+        End Using
+    End Sub
+
+#End Region
+
 End Class

@@ -118,7 +118,10 @@ namespace Janus.Windows.GridEX.EditControls
             set { SelectedIndex = IndexOf(r => Equals(r.DataRow, value)); }
         }
 
-        /// <summary>The chosen row's ValueMember (the row itself without one); setting it chooses the row with that value, or holds it until a list has one.</summary>
+        /// <summary>
+        /// The chosen row's ValueMember (the row itself without one); setting it chooses the row with that value. Set while
+        /// the combo has no list, the value is held until a list has it; a list that lacks it leaves none chosen.
+        /// </summary>
         public object Value
         {
             get
@@ -129,7 +132,7 @@ namespace Janus.Windows.GridEX.EditControls
             set
             {
                 bool none = value == null || value == DBNull.Value;
-                ChooseShown(none ? -1 : IndexOf(r => SameValue(ValueOf(r), value)), none ? null : value);
+                ChooseShown(none ? -1 : IndexOf(r => SameValue(ValueOf(r), value)), none || DataSource != null ? null : value);
             }
         }
 
@@ -178,8 +181,10 @@ namespace Janus.Windows.GridEX.EditControls
             finally { settingText = false; }
         }
 
+        /// <summary>Raises ValueChanged when the chosen row's value changes; a value held with no row chosen is none yet.</summary>
         private void CheckValueChanged()
         {
+            if (selectedIndex < 0 && heldValue != null) return;
             object v = Value;
             if (Equals(v, lastValue)) return;
             lastValue = v;
