@@ -25,7 +25,8 @@ namespace Janus.Windows.GridEX
     public enum HideSelection { Highlight, HighlightInactive, EmptyRows, WithoutFocus }
     public enum ImageVerticalAlignment { Center, Far, Top }
     public enum InheritableBoolean { False = 0, True = -1, Default = 1 }
-    public enum NumericEditNullBehavior { AllowDBNull }
+    /// <summary>What an empty number box holds: zero (the default; designers set AllowDBNull where the code takes DBNull), or DBNull.</summary>
+    public enum NumericEditNullBehavior { ZeroWhenEmpty, AllowDBNull }
     public enum NumericEditValueType { Decimal, Int32, GeneralNumeric, Money, UnsignedInt32 }
     public enum RowType { Record, GroupHeader }
     public enum SelectableCells { Cell }

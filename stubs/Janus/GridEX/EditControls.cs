@@ -109,7 +109,7 @@ namespace Janus.Windows.GridEX.EditControls
         public EditBox() { }
     }
 
-    /// <summary>A box holding a number of the chosen ValueType; Value is Nothing/DBNull when empty.</summary>
+    /// <summary>A box holding a number of the chosen ValueType; emptied, it holds zero, or DBNull where NullBehavior allows it.</summary>
     public class NumericEditBox : EditBase
     {
         private object value = 0m;
@@ -148,7 +148,10 @@ namespace Janus.Windows.GridEX.EditControls
         private object Convert(object v)
         {
             if (v == null || v == DBNull.Value || (v is string && ((string)v).Trim().Length == 0))
-                return NullBehavior == NumericEditNullBehavior.AllowDBNull ? (object)DBNull.Value : null;
+            {
+                if (NullBehavior == NumericEditNullBehavior.AllowDBNull) return DBNull.Value;
+                v = 0m;
+            }
             decimal d;
             if (v is string) { if (!decimal.TryParse((string)v, NumberStyles.Any, CultureInfo.CurrentCulture, out d)) return value; }
             else d = System.Convert.ToDecimal(v, CultureInfo.CurrentCulture);
