@@ -1,5 +1,6 @@
 // Stand-in for Janus.Windows.GridEX.GridEXPrintDocument (commercial Janus suite): prints the rows
-// of a grid's visible columns, page by page, with page header and footer texts.
+// of a grid's visible columns at a readable width, page by page (columns past the page's width on
+// further pages), with page header and footer texts.
 using System;
 using System.Collections.Generic;
 using System.Drawing;
@@ -10,10 +11,14 @@ namespace Janus.Windows.GridEX
     public class GridEXPrintDocument : PrintDocument
     {
         private int nextRow;
+        private int band;
+        private List<List<GridEXColumn>> bands;
+        private Dictionary<GridEXColumn, float> widths;
 
         public GridEXPrintDocument() { }
 
         public GridEX GridEX { get; set; }
+        /// <summary>SizingColumns: columns that take less than the page's width are widened to fill it.</summary>
         public FitColumnsMode FitColumns { get; set; }
         public bool PrintCollapsedRows { get; set; }
         public bool PrintHierarchical { get; set; }
@@ -26,10 +31,17 @@ namespace Janus.Windows.GridEX
         protected override void OnBeginPrint(PrintEventArgs e)
         {
             nextRow = 0;
+            band = 0;
+            bands = null;
             Page = 0;
             base.OnBeginPrint(e);
         }
 
+        /// <summary>
+        /// Prints the grid's shown columns, each as wide as its caption and values need (up to half the page), as many
+        /// side by side as the page holds: all rows under the first of these bands of columns, then under the next, on
+        /// further pages.
+        /// </summary>
         protected override void OnPrintPage(PrintPageEventArgs e)
         {
             Page++;
@@ -46,37 +58,61 @@ namespace Janus.Windows.GridEX
                 DrawBand(g, font, m.Left, m.Bottom + lineHeight, m.Width, PageFooterLeft, PageFooterCenter);
                 if (GridEX == null) { e.HasMorePages = false; return; }
 
-                List<GridEXColumn> columns = new List<GridEXColumn>();
-                int total = 0;
-                foreach (GridEXColumn c in GridEX.RootTable.Columns) if (c.Visible) { columns.Add(c); total += Math.Max(c.Width, 1); }
-                float scale = FitColumns == FitColumnsMode.SizingColumns && total > 0 ? (float)m.Width / total : 1f;
+                GridEXRow[] rows = GridEX.GetRows();
+                if (bands == null) MakeBands(g, font, bold, rows, m.Width);
+                List<GridEXColumn> columns = bands[band];
+                float total = 0;
+                foreach (GridEXColumn c in columns) total += widths[c];
+                float scale = FitColumns == FitColumnsMode.SizingColumns && bands.Count == 1 && total > 0 && total < m.Width ? m.Width / total : 1f;
 
                 float y = m.Top;
                 float x = m.Left;
-                foreach (GridEXColumn c in columns)
+                for (int i = 0; i < columns.Count; i++)
                 {
-                    float w = Math.Max(c.Width, 1) * scale;
-                    Cell(g, c.Caption, bold, x, y, w);
-                    x += w;
+                    Cell(g, columns[i].Caption, bold, x, y, widths[columns[i]] * scale);
+                    x += widths[columns[i]] * scale;
                 }
                 y += lineHeight;
-                g.DrawLine(Pens.Black, m.Left, y - 2, m.Right, y - 2);
+                g.DrawLine(Pens.Black, m.Left, y - 2, m.Left + Math.Min(x - m.Left, m.Width), y - 2);
 
-                GridEXRow[] rows = GridEX.GetRows();
                 while (nextRow < rows.Length && y + lineHeight <= m.Bottom)
                 {
                     x = m.Left;
-                    foreach (GridEXColumn c in columns)
+                    for (int i = 0; i < columns.Count; i++)
                     {
-                        float w = Math.Max(c.Width, 1) * scale;
-                        object v = rows[nextRow].Cells[c].Value;
-                        Cell(g, v == null || v == DBNull.Value ? "" : v.ToString(), font, x, y, w);
-                        x += w;
+                        Cell(g, Text(rows[nextRow], columns[i]), font, x, y, widths[columns[i]] * scale);
+                        x += widths[columns[i]] * scale;
                     }
                     y += lineHeight;
                     nextRow++;
                 }
-                e.HasMorePages = nextRow < rows.Length;
+                if (nextRow >= rows.Length) { band++; nextRow = 0; }
+                e.HasMorePages = band < bands.Count;
+            }
+        }
+
+        private static string Text(GridEXRow row, GridEXColumn column)
+        {
+            object v = row.Cells[column].Value;
+            return v == null || v == DBNull.Value ? "" : v.ToString();
+        }
+
+        /// <summary>Parts the shown columns into bands that fit the page's width, with each column's width.</summary>
+        private void MakeBands(Graphics g, Font font, Font bold, GridEXRow[] rows, float pageWidth)
+        {
+            bands = new List<List<GridEXColumn>> { new List<GridEXColumn>() };
+            widths = new Dictionary<GridEXColumn, float>();
+            float used = 0;
+            foreach (GridEXColumn c in GridEX.RootTable.Columns)
+            {
+                if (!c.Visible) continue;
+                float w = g.MeasureString(c.Caption ?? "", bold).Width;
+                foreach (GridEXRow r in rows) w = Math.Max(w, g.MeasureString(Text(r, c), font).Width);
+                w = Math.Min(w + 8, pageWidth / 2);
+                if (used > 0 && used + w > pageWidth) { bands.Add(new List<GridEXColumn>()); used = 0; }
+                bands[bands.Count - 1].Add(c);
+                widths[c] = w;
+                used += w;
             }
         }
 
