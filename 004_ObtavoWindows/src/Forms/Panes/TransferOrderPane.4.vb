@@ -264,8 +264,6 @@ Namespace Forms.Panes
             Else
                 ViewInventoryDataGrid.DataSource = _InventoryQuantities
             End If
-            ' The grid's layout does not ship: its Quantity column is the quantity chosen, RemainingItemQuantity.
-            ViewInventoryDataGrid.RootTable.Columns(COLUMN_KEY_Quantity).DataMember = "RemainingItemQuantity"
 
         End Sub
 
