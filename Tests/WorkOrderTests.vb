@@ -167,4 +167,59 @@ Public Class WorkOrderTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Add Work Order Out > Work Order Items > Add/Edit Items... (WorkOrderOutItemsAddEditPane, as WorkOrderAddEditPane
+    ''' opens it): with 50 on hand, 80 typed in the stock grid's amount column is refused with the pane's message and
+    ''' adds no entry; 15 is taken as one entry of 15 items.
+    ''' </summary>
+    <Fact>
+    Public Sub AWorkOrderOutRefusesMoreThanIsOnHandAndTakesWhatIs()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Unregistered")
+                Using main As Obtavo.Windows.MainAppForm = CrmTests.Start()
+                    Dim owner As OwnerEntity = UserEntity.CurrentUser.Owners(0)
+                    Dim location As New LocationEntity()
+                    location.Name = "Bay 7"
+                    Assert.True(location.Update())
+                    Dim washers As ItemEntity = NewItem(owner, "Out Washers")
+                    Dim receipt As WorkOrderEntity = NewOrder(owner, 1)
+                    AddEntry(receipt, washers, location, 50)
+                    owner.UnPostedWorkOrders.Add(receipt)
+                    Assert.True(receipt.Update())
+                    receipt.PostDash += 1
+                    receipt.PostWorkOrder()
+                    Assert.True(receipt.Update())
+
+                    Dim order As WorkOrderAddEditPane = CrmTests.Open(Of WorkOrderAddEditPane)(main, "WorkOrderAddEditPane", True, -1, 2)
+                    CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(order, "AddItemButton").PerformClick()
+                    Dim items As WorkOrderOutItemsAddEditPane = CrmTests.Shown(Of WorkOrderOutItemsAddEditPane)(main)
+                    CrmTests.Choose(CrmTests.Find(Of ComboBox)(items, "ItemsMultiColumnCombo"), "Out Washers")
+                    Dim stock As DataGrid = CrmTests.Find(Of DataGrid)(items, "ViewInventoryDataGrid")
+                    Dim entries As DataGrid = CrmTests.Find(Of DataGrid)(items, "DataGridWorkOrdEntries")
+                    Dim add As Janus.Windows.EditControls.UIButton = CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(items, "AddEntryButton")
+
+                    TypeIn(stock, "Quantity", "80")
+                    add.PerformClick()
+                    Assert.Contains("There are not enough available items", CrmTests.Messages.Single())
+                    Assert.Equal(0, entries.RowCount)
+
+                    TypeIn(stock, "Quantity", "15")
+                    add.PerformClick()
+                    Assert.Single(CrmTests.Messages)
+                    Assert.Equal(15D, CType(entries.GetRows().Single().DataRow, WorkOrderEntryEntity).ExpectedItemQuantity)
+                End Using
+            End Sub)
+    End Sub
+
+    ' Types into the first row's cell under that caption as the user does: the grid must let the user edit it.
+    Private Shared Sub TypeIn(ByVal grid As DataGrid, ByVal caption As String, ByVal text As String)
+        Dim view As DataGridView = grid.Controls.OfType(Of DataGridView)().Single()
+        view.CurrentCell = view.Rows(0).Cells(view.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.Visible AndAlso c.HeaderText = caption).Index)
+        Assert.True(view.BeginEdit(True))
+        view.EditingControl.Text = text
+        Assert.True(view.EndEdit())
+        Application.DoEvents()
+    End Sub
+
 End Class
