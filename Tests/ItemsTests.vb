@@ -224,4 +224,54 @@ Public Class ItemsTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ALookupEntryIsRemovedWhileUnusedAndRefusedOnceAnItemUsesIt()
+        RunOnline(
+            Sub()
+                Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                Dim makers As ManufacturerEntityCollection = owner.Manufacturers
+                Dim kinds As PackageTypeEntityCollection = PackageTypeEntity.GetPackageTypes(owner)
+                Dim entries As New List(Of GenericEntity)
+                For Each name As String In {"Spare Co", "Used Co"}
+                    Dim maker As New ManufacturerEntity(owner)
+                    maker.Name = name
+                    maker.Description = name
+                    makers.Add(maker)
+                    entries.Add(maker)
+                Next
+                For Each name As String In {"Crate", "Drum"}
+                    Dim kind As New PackageTypeEntity(owner)
+                    kind.Name = name
+                    kind.Description = name
+                    kinds.Add(kind)
+                    entries.Add(kind)
+                Next
+                Assert.True(makers.Update())
+                Assert.True(kinds.Update())
+                Dim item As New ItemEntity(owner)
+                item.Name = "LK-01"
+                item.Manufacturer = CType(entries(1), ManufacturerEntity)
+                item.PackageType = CType(entries(3), PackageTypeEntity)
+                Assert.True(item.Update())
+
+                ' ComboListViewPane: Remove asks an entity of the list's type, loaded by id, whether it can be deleted;
+                ' Save & Close takes it out of the list, saves the list, then deletes it.
+                Dim factory As New EntityFactory
+                For Each lists As GenericEntityCollection In {makers, kinds}
+                    Dim unused As GenericEntity = entries(If(lists Is makers, 0, 2))
+                    Dim used As GenericEntity = factory.CreateEntity(unused.GetType())
+                    used.Load(entries(If(lists Is makers, 1, 3)).Id)
+                    Assert.False(used.CanDelete())
+                    Dim removed As GenericEntity = factory.CreateEntity(unused.GetType())
+                    removed.Load(unused.Id)
+                    Assert.True(removed.CanDelete())
+                    lists.Remove(removed)
+                    Assert.True(lists.Update())
+                    Assert.True(removed.Delete())
+                Next
+                Assert.DoesNotContain("Spare Co", Names(New OwnerEntity(owner.Id).Manufacturers))
+                Assert.Equal({"Carton", "Drum"}, Names(PackageTypeEntity.GetPackageTypes(owner)).OrderBy(Function(n) n).ToArray())
+            End Sub)
+    End Sub
+
 End Class
