@@ -88,6 +88,7 @@ namespace Obtavo.DataService
                 return type == null ? c.Rule("plain " + c.Head, Plain(c, c.Head)) : c.Rule("load " + type, Filter(type, Db.All(type), c, 0, ""));
             if (Regex.IsMatch(verb, "^(CheckExists|DoesExist)$"))
                 return c.Rule("exists", Db.TypeName(c["TypeId"]) is string t && t != "None" ? Filter(t, Db.All(t), c, 0, "") : new List<DataRow>());
+            if (verb == "CheckUniqueness" && type != null) return c.Rule("unique " + type, Others(c, type));
             if (Regex.IsMatch(verb, "^(CanDelete|Has)")) return c.Rule("referenced", Db.ReferencedBy(Db.Int(c.Params.FirstOrDefault().Value)));
             if (Regex.IsMatch(verb, "^(Get|Search)")) return c.Rule("related", Related(c, part));
             if (Regex.IsMatch(verb, "^(Set|Insert|Update)") && c.Params.Count > 0) return c.Rule("link", Relate(c, part));
@@ -163,6 +164,23 @@ namespace Obtavo.DataService
             if (part.Contains("Posted") && (Db.Column(type, "PostTypeId") != null || type == "WorkOrderItemEntity"))
                 rows = rows.Where(r => Stock.InList(r, !part.Contains("UnPosted"))).ToList();
             return rows.ToList();
+        }
+
+        /// <summary>
+        /// X_CheckUniqueness: how many X other than CurrentId hold every value given, in the column the parameter names or,
+        /// for an id, as the entity it names linking to them (an identity's holder, a reference's work order); Nothing = any.
+        /// </summary>
+        static int Others(Call c, string type)
+        {
+            var rows = Db.All(type).Where(r => !Db.Same(r["EntityId"], c["CurrentId"]));
+            foreach (var p in c.Params.Where(p => p.Key != "CurrentId" && !Db.Empty(p.Value)))
+            {
+                string column = FilterColumn(type, p.Key);
+                if (column != null || p.Key.EndsWith("Id"))
+                    rows = rows.Where(r => column != null && Db.Same(Db.Get(r, column), p.Value)
+                        || p.Key.EndsWith("Id") && Db.Links.Select("ParentId = " + Db.Int(p.Value) + " AND ChildId = " + r["EntityId"]).Length > 0).ToList();
+            }
+            return rows.Count();
         }
 
         /// <summary>Whether the entity, or one it refers to (its ...Id columns, up to depth steps), has the value in the column.</summary>

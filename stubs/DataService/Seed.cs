@@ -55,6 +55,21 @@ namespace Obtavo.DataService
             "ConsolidatedWorkOrders|Bill of Lading|stp_Reports_BillOfLading|BillOfLading|BillOfLading|3|" + OrderParameters,
         };
 
+        // What makes an entity a duplicate of another (Entities_GetUniqueParams): class | procedure head | the parameters that
+        // X_CheckUniqueness compares; the program reads each from the property of that name unless the entity supplies it.
+        static readonly string[] Uniqueness =
+        {
+            "WarehouseEntity|Warehouses|Name", "CategoryEntity|Categories|ParentCatId,SupportedEntityTypeId,Name", "RoleEntity|Roles|Name", "UserEntity|Users|Name",
+            "OwnerEntity|Owners|ManagerId,Name", "ManagerEntity|WarehouseManagers|Name", "ContactEntity|Contacts|Name", "ItemEntity|InventoryItems|OwnerId,Name",
+            "ServiceEntity|Services|Name", "AssetEntity|Assets|Name,AssetTypeId", "AssetTypeEntity|AssetTypes|ManagerId,Name", "PriceListEntity|PriceLists|OwnerId,Name",
+            "IdentityEntity|Identity|HolderId,Name", "ReferenceEntity|References|WorkorderId,ReferenceTypeId,ReferenceNumber", "LocationEntity|Locations|ParentLocationId,Name",
+            "LocationTypeEntity|LocationTypes|Name", "RatioEntity|MasterCartonRatio|ItemId,PackageId,LengthUnitId,WeightUnitId,Ratio,Height,Width,Depth,Weight",
+            "ManufacturerEntity|Manufacturers|OwnerId,Name", "PackageTypeEntity|PackageTypes|OwnerId,Name", "ShippingMethodEntity|ShippingMethods|OwnerId,Name",
+            "PaymentMethodEntity|PaymentMethods|OwnerId,Name", "ShipmentClassEntity|ShipmentClasses|OwnerId,Name", "LengthUnitEntity|LengthUnits|OwnerId,Name",
+            "WeightUnitEntity|WeightUnits|OwnerId,Name", "CycleCountingStatusEntity|CycleCountingStatuses|ManagerId,Name", "ReferenceTypeEntity|ReferencesTypes|Name",
+            "DescriptionEntity|Descriptions|Name",
+        };
+
         // Date ranges for the report panes: sequence | text | scope (DateRangeEntity.RangeScope) | range
         static readonly string[] DateRanges =
         {
@@ -149,6 +164,10 @@ namespace Obtavo.DataService
             Db.Set(info, "DefaultWeightUnitId", units[1][0]);
             Db.Set(info, "DefaultPackageTypeId", Add("PackageTypeEntity", "Name", "Carton", "Description", "Carton", "OwnerId", owner));
         }
+
+        /// <summary>The uniqueness rules, a row a parameter after CurrentId (the entity itself, which its check leaves out).</summary>
+        public static void UniqueParams() => Plain("Entities_UniqueParams", "ClassName|dbObject|ParamName|PropertyName", Uniqueness.Select(t => t.Split('|'))
+            .SelectMany(t => ("CurrentId," + t[2]).Split(',').Select(name => t[0] + "|stp_" + t[1] + "_CheckUniqueness|" + name + "|" + name)).ToArray());
 
         public static void Fill()
         {

@@ -98,10 +98,10 @@ namespace Obtavo.DataService
                 Store.Merge(saved, false, MissingSchemaAction.Add);
             }
             else
-            {
                 Seed.Fill();
-                Save();
-            }
+            // A store kept from before the uniqueness rules gets them.
+            if (!Store.Tables.Contains("Entities_UniqueParams")) Seed.UniqueParams();
+            Save();
         }
 
         public static void Save() => Store.WriteXml(file, XmlWriteMode.WriteSchema);
