@@ -57,6 +57,28 @@ Public Class AdminTests
             End Sub)
     End Sub
 
+    ''' <summary>As UserManagementRoleEditPane's Save and Close checks the name: a second role of the name is refused, the first under its own name is not.</summary>
+    <Fact>
+    Public Sub ASecondRoleOfTheSameNameIsRefusedAndTheFirstKeepsItsName()
+        StandIn.RunAsProgram(
+            Sub()
+                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                Dim role As New RoleEntity()
+                role.Name = "Packers"
+                role.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
+                Assert.False(role.CheckUniqueness())
+                Assert.True(role.Update())
+
+                Dim second As New RoleEntity()
+                second.Name = "Packers"
+                Assert.True(second.CheckUniqueness())
+                Dim roles As RoleEntityCollection = UserEntity.GetRolesForEdit()
+                Dim stored As RoleEntity = roles(roles.IndexOf("Packers"))
+                stored.Description = "Packing line"
+                Assert.False(stored.CheckUniqueness())
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub AddUserIsRefusedByTheUnregisteredLicenceAndANewUserLogsInWithTheModulesOfHisRoles()
         StandIn.RunAsProgram(
