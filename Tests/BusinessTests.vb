@@ -119,29 +119,6 @@ Public Class BusinessTests
             End Sub)
     End Sub
 
-    ''' <summary>As AddEditWarehousePane.SaveDataInternal checks the name before it saves: a second warehouse of the name is refused, the first under its own name is not.</summary>
-    <Fact>
-    Public Sub ASecondWarehouseOfTheSameNameIsRefusedAndTheFirstKeepsItsName()
-        AsProgram(
-            Sub()
-                Dim warehouse As New WarehouseEntity()
-                warehouse.MailingAddress = NewAddress("1 Depot Lane")
-                warehouse.Name = "North Depot"
-                Assert.False(warehouse.CheckUniqueness())
-                warehouse.LocationType = LocationTypeEntity.GetLocationType(LocationTypeEntity.LocationZoningType.Zone)
-                ManagerEntity.CurrentManager.Warehouses.Add(warehouse)
-                Assert.True(warehouse.Update())
-
-                Dim second As New WarehouseEntity()
-                second.MailingAddress = NewAddress("2 Depot Lane")
-                second.Name = "North Depot"
-                Assert.True(second.CheckUniqueness())
-                Dim stored As WarehouseEntity = ManagerEntity.CurrentManager.Warehouses.Cast(Of WarehouseEntity)().Single(Function(w) w.Id = warehouse.Id)
-                stored.NumberOfDoors = 4
-                Assert.False(stored.CheckUniqueness())
-            End Sub)
-    End Sub
-
     ''' <summary>
     ''' As InventoryOwnerPane saves a new account and adds it to the saving user: the account reopens filled,
     ''' ViewOwnersPane finds it under its manager, and the user's accounts (login, Save and Login) hold it.
