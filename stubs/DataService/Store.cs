@@ -200,11 +200,24 @@ namespace Obtavo.DataService
             if (target != null) target[column] = To(value, target.Table.Columns[column].DataType);
         }
 
+        /// <summary>The highest id given (a plain table of one row): as an identity column, the store never gives a deleted entity's id again.</summary>
+        static int LastId
+        {
+            get => Store.Tables["LastEntityId"] is DataTable table && table.Rows.Count > 0 ? Int(table.Rows[0][0]) : 0;
+            set
+            {
+                var table = Store.Tables["LastEntityId"] ?? Store.Tables.Add("LastEntityId");
+                if (table.Columns.Count == 0) table.Columns.Add("EntityId");
+                if (table.Rows.Count == 0) table.Rows.Add(value); else table.Rows[0][0] = value;
+            }
+        }
+
         /// <summary>A new entity: the next id of the one id space and the next Number of its type.</summary>
         public static int Add(string type, IEnumerable<KeyValuePair<string, object>> values)
         {
             object max = Info.Compute("MAX(EntityId)", "");
-            int id = max is DBNull ? FirstId : Math.Max(FirstId, (int)max + 1);
+            int id = Math.Max(FirstId, Math.Max(max is DBNull ? 0 : (int)max, LastId) + 1);
+            LastId = id;
             var info = Info.NewRow();
             info["EntityId"] = id;
             info["EntityTypeId"] = TypeId(type);
