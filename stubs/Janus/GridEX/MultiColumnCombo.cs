@@ -252,8 +252,15 @@ namespace Janus.Windows.GridEX.EditControls
             }
             OnDropDown(EventArgs.Empty);
             if (selectedIndex >= 0) dropDown.MoveTo(selectedIndex);
+            // As wide as its shown columns' captions need, within the screen; where they are wider still, the height
+            // also holds the horizontal scroll bar, so that the rows show above it.
+            Rectangle screen = Screen.FromControl(this).WorkingArea;
+            int rowsHeight = 24 + 22 * Math.Max(1, dropDown.RowCount), needed = 2 + (rowsHeight > 200 ? SystemInformation.VerticalScrollBarWidth : 0);
+            foreach (DataGridViewColumn c in dropDown.View.Columns) if (c.Visible) needed += c.MinimumWidth;
+            int width = Math.Min(Math.Max(Math.Max(Width, 200), needed), screen.Width);
+            int height = Math.Min(200, rowsHeight) + (needed > width ? SystemInformation.HorizontalScrollBarHeight : 0);
             Point p = PointToScreen(new Point(0, Height));
-            popup.Bounds = new Rectangle(p, new Size(Math.Max(Width, 200), Math.Min(200, 24 + 22 * Math.Max(1, dropDown.RowCount))));
+            popup.Bounds = new Rectangle(new Point(Math.Max(screen.Left, Math.Min(p.X, screen.Right - width)), p.Y), new Size(width, height));
             Form owner = FindForm();
             if (owner != null && popup.Owner == null) popup.Owner = owner;
             popup.Show();
