@@ -45,12 +45,18 @@ namespace Janus.Windows.GridEX
             protected override void OnResize(EventArgs e) { Resizing = true; try { base.OnResize(e); } finally { Resizing = false; } }
             protected override void OnBindingContextChanged(EventArgs e) { KeepRow(() => base.OnBindingContextChanged(e)); }
 
+            private readonly System.Threading.Thread thread = System.Threading.Thread.CurrentThread;
+
+            /// <summary>
+            /// Only the grid's own thread moves the row back: the finalizer that tears down a form never disposed (Mono's
+            /// Form.Dispose(false) unparents it, its fonts gone at unload) moves nothing.
+            /// </summary>
             private void KeepRow(Action rebind)
             {
                 int row = grid.Row;
                 bool was = grid.filling;
                 grid.filling = true;
-                try { rebind(); grid.MoveToPosition(row); }
+                try { rebind(); if (System.Threading.Thread.CurrentThread == thread) grid.MoveToPosition(row); }
                 finally { grid.filling = was; }
             }
         }
