@@ -194,7 +194,6 @@ Public MustInherit Class GenericDBManager
         [ReadOnly] = AllowCache
         Initial = AllowCache
         Completed = AllowCache
-        Search = AllowCache
         ForSearch = AllowCache
         ForPreLoad = AllowCache
         All = AllowCache
@@ -212,6 +211,8 @@ Public MustInherit Class GenericDBManager
         Masterdata = ForceDb Or AllowCache
         ' The account's ratios (OwnerEntity.Ratios) are queried at every read, so a new item is offered at once.
         Load = ForceDb Or AllowCache
+        ' The account's items by balance (OwnerEntity.GetInventoryItems) are queried at every call, so stock a post wrote is read.
+        Search = ForceDb Or AllowCache
     End Enum
 
     Public Enum Provider As Integer
