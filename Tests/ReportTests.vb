@@ -194,4 +194,55 @@ Public Class ReportTests
             End Sub)
     End Sub
 
+    ' Item Activity as the program opens it (Common Reports): the items its Item drop-down lists.
+    Private Shared Function ItemActivity(ByVal main As MainAppForm) As InventoryItemActivityPane
+        Return CrmTests.Open(Of InventoryItemActivityPane)(main, "InventoryItemActivityPane", False)
+    End Function
+
+    Private Shared Function Listed(ByVal pane As InventoryItemActivityPane) As String()
+        Dim items As Obtavo.Windows.Forms.ComboBox = CrmTests.Find(Of Obtavo.Windows.Forms.ComboBox)(pane, "ItemsMultiColumnCombo")
+        Return items.DropDownList.GetRows().Select(Function(r) CType(r.DataRow, ItemEntity).Name).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub ItemActivityListsTheItemAPostedWorkOrderGaveStockAndShowsItsEntry()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Registered")
+                Using main As MainAppForm = CrmTests.Start()
+                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                    Dim location As New LocationEntity()
+                    location.Name = "Rack 8"
+                    Assert.True(location.Update())
+                    Dim bolt As ItemEntity = WorkOrderTests.NewItem(owner, "BOLT-M8")
+                    ' Before the post it has no stock: not listed.
+                    Dim pane As InventoryItemActivityPane = ItemActivity(main)
+                    Assert.DoesNotContain("BOLT-M8", Listed(pane))
+                    CrmTests.Press(pane, "CommandClose")
+
+                    ' A work order in of 40, posted as PrintPostWorkOrder posts it.
+                    Dim order As WorkOrderEntity = WorkOrderTests.NewOrder(owner, 1)
+                    WorkOrderTests.AddEntry(order, bolt, location, 40)
+                    owner.UnPostedWorkOrders.Add(order)
+                    Assert.True(order.Update())
+                    order.PostDash += 1
+                    order.PostWorkOrder()
+                    Assert.True(order.Update())
+
+                    pane = ItemActivity(main)
+                    Assert.Contains("BOLT-M8", Listed(pane))
+                    ' Chosen, it shows its posted entry.
+                    CrmTests.Choose(CrmTests.Find(Of Obtavo.Windows.Forms.ComboBox)(pane, "ItemsMultiColumnCombo"), "BOLT-M8")
+                    Dim activity As Obtavo.Windows.Forms.DataGrid = CrmTests.Find(Of Obtavo.Windows.Forms.DataGrid)(pane, "ActivityDataGrid")
+                    Dim until As Date = Date.Now.AddSeconds(30)
+                    While activity.RowCount = 0 AndAlso Date.Now < until
+                        System.Windows.Forms.Application.DoEvents()
+                    End While
+                    Dim entry As WorkOrderEntryEntity = CType(activity.GetRow(0).DataRow, WorkOrderEntryEntity)
+                    Assert.Equal(40, entry.ActualItemQuantity)
+                    Assert.Equal(order.Id, entry.WorkOrderId)
+                End Using
+            End Sub)
+    End Sub
+
 End Class

@@ -9,7 +9,7 @@ Imports Xunit
 Public Class WorkOrderTests
 
     ' An item as InventoryManagementPane makes one: its one-unit carton is its default and loose ratio.
-    Private Shared Function NewItem(ByVal owner As OwnerEntity, ByVal name As String) As ItemEntity
+    Friend Shared Function NewItem(ByVal owner As OwnerEntity, ByVal name As String) As ItemEntity
         Dim item As New ItemEntity(owner)
         item.Name = name
         item.Description = name
@@ -31,7 +31,7 @@ Public Class WorkOrderTests
     End Function
 
     ' A new order as WorkOrderAddEditPane.LoadPaneInternal starts it.
-    Private Shared Function NewOrder(ByVal owner As OwnerEntity, ByVal type As Integer) As WorkOrderEntity
+    Friend Shared Function NewOrder(ByVal owner As OwnerEntity, ByVal type As Integer) As WorkOrderEntity
         Dim order As New WorkOrderEntity(owner)
         order.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
         order.Name = "Name"
@@ -43,7 +43,7 @@ Public Class WorkOrderTests
     End Function
 
     ' An entry of an item put at a location, as WorkOrderInItemsAddEditPane.AddSelectedItemToGrid and SetEntry add it.
-    Private Shared Function AddEntry(ByVal order As WorkOrderEntity, ByVal item As ItemEntity, ByVal location As LocationEntity, ByVal cartons As Integer) As WorkOrderEntryEntity
+    Friend Shared Function AddEntry(ByVal order As WorkOrderEntity, ByVal item As ItemEntity, ByVal location As LocationEntity, ByVal cartons As Integer) As WorkOrderEntryEntity
         Dim owner As OwnerEntity = order.Owner
         Dim entry As New WorkOrderEntryEntity(owner, order.WOType)
         Dim orderItem As New WorkOrderItemEntity(owner, order.WOType)
