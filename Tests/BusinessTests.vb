@@ -1,6 +1,8 @@
 Imports System.Xml
 Imports Obtavo.BusinessLogic
+Imports Obtavo.Windows
 Imports Obtavo.Windows.Forms
+Imports Obtavo.Windows.Forms.Panes
 Imports Xunit
 
 ' Business management against the data service stand-in: the manager's aliases, a warehouse's location tree, the accounts.
@@ -140,6 +142,38 @@ Public Class BusinessTests
                 Assert.Equal(before + 1, user.Owners.Count)
                 Assert.Equal("7 Harbor Way", New OwnerEntity(account.Id).RealIdentity.MailingAddress.Address)
                 Assert.Contains(New ManagerEntity(ManagerEntity.CurrentManager.Id).Owners.Cast(Of OwnerEntity)(), Function(o) o.Id = account.Id)
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Edit Account (ViewOwnersPane) opens InventoryOwnerPane with the account and its manager; the name changed there
+    ''' and saved with Save and Close is the account's name when it is read again.
+    ''' </summary>
+    <Fact>
+    Public Sub ARenamedAccountKeepsItsNewName()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Registered")
+                Using main As MainAppForm = CrmTests.Start()
+                    Dim account As New OwnerEntity()
+                    account.Name = "Bolt Traders"
+                    ' As the pane saves a new account: shipping and billing the same as mailing.
+                    account.RealIdentity.MailingAddress = NewAddress("3 Quay Street")
+                    account.RealIdentity.ShippingAddress = NewAddress("3 Quay Street")
+                    account.RealIdentity.BillingAddress = NewAddress("3 Quay Street")
+                    account.RealIdentity.ShippingSameAsMailing = True
+                    account.RealIdentity.BillingSameAsMailing = True
+                    Assert.True(account.Update())
+                    Dim listed As OwnerEntity = ManagerEntity.CurrentManager.Owners.Cast(Of OwnerEntity)().Single(Function(o) o.Id = account.Id)
+                    Dim pane As InventoryOwnerPane = CrmTests.Open(Of InventoryOwnerPane)(main, "InventoryOwnerPane", True, listed, ManagerEntity.CurrentManager.Id)
+                    CrmTests.Box(pane, "NameEditBox").Text = "Bolt Traders Ltd"
+                    pane.IsModified = True
+                    CrmTests.Press(pane, "CommandSaveAndClose")
+                    CrmTests.Shown(Of ViewOwnersPane)(main)
+                    Dim stored As New OwnerEntity()
+                    stored.Load(account.Id, True)
+                    Assert.Equal("Bolt Traders Ltd", stored.Name)
+                End Using
             End Sub)
     End Sub
 

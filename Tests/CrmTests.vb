@@ -17,7 +17,7 @@ Public Class CrmTests
     Private Const Names As String = "Obtavo.Windows.Forms.Panes."
 
     ' WMSmart.lic beside the program, encrypted, read again as at the program's start.
-    Private Shared Sub UseLicence(ByVal edition As String, ByVal ParamArray features() As String)
+    Friend Shared Sub UseLicence(ByVal edition As String, ByVal ParamArray features() As String)
         Dim doc As XmlDocument = BusinessLogicTests.CreateLicense(edition, features)
         Dim folder As String = Path.Combine(Path.GetTempPath(), "obtavo-crm-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
@@ -37,7 +37,7 @@ Public Class CrmTests
     End Function
 
     ' Logs in to the account and shows the main form, as the program does after the login.
-    Private Shared Function Start() As MainAppForm
+    Friend Shared Function Start() As MainAppForm
         Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
         LoginManager.CurrentLogin.SelectOwner(UserEntity.CurrentUser.Owners(0))
         Messages.Clear()
@@ -80,7 +80,7 @@ Public Class CrmTests
         Application.DoEvents()
     End Sub
 
-    Private Shared Function Find(Of T As Control)(ByVal parent As Control, Optional ByVal name As String = Nothing) As T
+    Friend Shared Function Find(Of T As Control)(ByVal parent As Control, Optional ByVal name As String = Nothing) As T
         For Each c As Control In parent.Controls
             If TypeOf c Is T AndAlso (name Is Nothing OrElse c.Name = name) Then Return CType(c, T)
             Dim found As T = Find(Of T)(c, name)
@@ -90,13 +90,13 @@ Public Class CrmTests
     End Function
 
     ' Opens a pane as a command of the program does (MainAppForm.OpenPane) and waits until its data is bound.
-    Private Shared Function Open(Of T As GenericPane)(ByVal main As MainAppForm, ByVal name As String, ByVal forEdit As Boolean, ByVal ParamArray args() As Object) As T
+    Friend Shared Function Open(Of T As GenericPane)(ByVal main As MainAppForm, ByVal name As String, ByVal forEdit As Boolean, ByVal ParamArray args() As Object) As T
         Assert.True(main.OpenPane(Names & name, Nothing, Nothing, forEdit, args))
         Return CType(Shown(main, name), T)
     End Function
 
     ' The pane of that class the main form shows, once its data is bound and its worker done.
-    Private Shared Function Shown(Of T As GenericPane)(ByVal main As MainAppForm) As T
+    Friend Shared Function Shown(Of T As GenericPane)(ByVal main As MainAppForm) As T
         Return CType(Shown(main, GetType(T).Name), T)
     End Function
 
@@ -121,7 +121,7 @@ Public Class CrmTests
     End Sub
 
     ' Clicks a command on one of the pane's bars.
-    Private Shared Sub Press(ByVal pane As Control, ByVal key As String)
+    Friend Shared Sub Press(ByVal pane As Control, ByVal key As String)
         For Each bar As UICommandBar In Bars(pane)
             For Each item As ToolStripItem In bar.Items
                 If TypeOf item.Tag Is UICommand AndAlso CType(item.Tag, UICommand).Key = key Then
@@ -167,7 +167,7 @@ Public Class CrmTests
         Application.DoEvents()
     End Sub
 
-    Private Shared Function Box(ByVal pane As Control, ByVal name As String) As Janus.Windows.GridEX.EditControls.EditBox
+    Friend Shared Function Box(ByVal pane As Control, ByVal name As String) As Janus.Windows.GridEX.EditControls.EditBox
         Return Find(Of Janus.Windows.GridEX.EditControls.EditBox)(pane, name)
     End Function
 
