@@ -146,6 +146,31 @@ Public Class BusinessTests
     End Sub
 
     ''' <summary>
+    ''' Add Store (ExplorerPane) opens AddEditStorePane; Save and Close saves the store and shows StoreViewPane: the manager
+    ''' lists it among its stores, not among its warehouses.
+    ''' </summary>
+    <Fact>
+    Public Sub AStoreIsListedUnderStoresOnly()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Registered")
+                Using main As MainAppForm = CrmTests.Start()
+                    Dim pane As AddEditStorePane = CrmTests.Open(Of AddEditStorePane)(main, "AddEditStorePane", True)
+                    CrmTests.Box(pane, "NameEditBox").Text = "City Shop"
+                    CrmTests.Box(pane, "AddressEditBox").Text = "4 Market Square"
+                    CrmTests.Box(pane, "CityEditBox").Text = "Springfield"
+                    CrmTests.Box(pane, "ZipEditBox").Text = "12345"
+                    pane.IsModified = True ' as typing marks it (GenericPane.ProcessCmdKey)
+                    CrmTests.Press(pane, "CommandSaveAndClose")
+                    CrmTests.Shown(Of StoreViewPane)(main)
+                    Dim manager As New ManagerEntity(ManagerEntity.CurrentManager.Id)
+                    Assert.Contains(manager.Stores.Cast(Of WarehouseEntity)(), Function(w) w.Name = "City Shop")
+                    Assert.DoesNotContain(manager.Warehouses.Cast(Of WarehouseEntity)(), Function(w) w.Name = "City Shop")
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Edit Account (ViewOwnersPane) opens InventoryOwnerPane with the account and its manager; the name changed there
     ''' and saved with Save and Close is the account's name when it is read again.
     ''' </summary>

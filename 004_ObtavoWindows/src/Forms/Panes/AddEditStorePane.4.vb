@@ -390,7 +390,7 @@ Namespace Forms.Panes
 
                 ' The location type is set only after a successful uniqueness check, just before
                 ' Update.
-                warehouse.LocationType = LocationTypeEntity.GetLocationType(LocationTypeEntity.LocationZoningType.Warehouse)
+                warehouse.LocationType = LocationTypeEntity.GetLocationType(LocationTypeEntity.LocationZoningType.Store)
 
                 Dim root As DataBoundNode = DirectCast( _
                        LocationsTreeView.Nodes(0), DataBoundNode)
