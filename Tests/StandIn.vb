@@ -1,6 +1,7 @@
 Imports System.Diagnostics
 Imports System.IO
 Imports Microsoft.Win32
+Imports Obtavo.BusinessLogic
 Imports Xunit
 
 ' Collections run one after another: Mono's runtime has crashed (SIGSEGV) loading assemblies for several at once.
@@ -36,6 +37,23 @@ Public Class StandIn
         Next
         If Service.HasExited Then Throw New InvalidOperationException("The data service stand-in did not start on port " & Port)
         Service.StandardOutput.BaseStream.CopyToAsync(Stream.Null)
+        ' The first database holds neither a manager nor an account: the tests' own are made as the Quick Setup Guide's
+        ' first and third steps make them (WarehouseManagerPane, InventoryOwnerPane saves), the account for its user.
+        RunAsProgram(
+            Sub()
+                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                Dim country As CountryEntity = CountryEntity.GetCountries().Cast(Of CountryEntity)().First(Function(c) c.Description = "United States")
+                Dim manager As New ManagerEntity()
+                manager.Name = "Main Business"
+                manager.RealIdentity.MailingAddress = New AddressEntity With {.Address = "1 Main Street", .City = "Springfield", .ZipCode = "12345", .Country = country}
+                Assert.True(manager.Update())
+                Dim account As New OwnerEntity()
+                account.Name = "Main Account"
+                account.RealIdentity.MailingAddress = New AddressEntity With {.Address = "7 Harbor Way", .City = "Springfield", .ZipCode = "12345", .Country = country}
+                Assert.True(account.Update())
+                UserEntity.CurrentUser.Owners.Add(New OwnerEntity(account.Id))
+                UserEntity.CurrentUser.Owners.Update()
+            End Sub)
     End Sub
 
     ' The program logs in and out on its one thread: its user goes from one run to the next.
