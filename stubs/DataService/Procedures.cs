@@ -183,13 +183,21 @@ namespace Obtavo.DataService
             return rows.Count();
         }
 
-        /// <summary>Whether the entity, or one it refers to (its ...Id columns, up to depth steps), has the value in the column.</summary>
+        /// <summary>
+        /// Whether the nearest entities with the column hold the value in it: the entity itself, else the ones it refers to
+        /// (its ...Id columns), level by level up to depth steps; a nearer level decides (a store's own location type, not its root location's).
+        /// </summary>
         static bool Reaches(DataRow info, string column, object value, int depth)
         {
-            string type = Db.TypeName(info["EntityTypeId"]);
-            if (Db.Column(type, column) != null) return Db.Same(Db.Get(info, column), value);
-            return depth > 0 && Db.Columns(type).Where(col => col.EndsWith("Id") && col != "EntityId" && col != "EntityTypeId")
-                .Select(col => Db.Find(Db.Int(Db.Get(info, col)))).Any(other => other != null && Reaches(other, column, value, depth - 1));
+            var level = new List<DataRow> { info };
+            for (int step = 0; step <= depth && level.Count > 0; step++)
+            {
+                var having = level.Where(r => Db.Column(Db.TypeName(r["EntityTypeId"]), column) != null).ToList();
+                if (having.Count > 0) return having.Any(r => Db.Same(Db.Get(r, column), value));
+                level = level.SelectMany(r => Db.Columns(Db.TypeName(r["EntityTypeId"])).Where(col => col.EndsWith("Id") && col != "EntityId" && col != "EntityTypeId")
+                    .Select(col => Db.Find(Db.Int(Db.Get(r, col))))).Where(other => other != null).ToList();
+            }
+            return false;
         }
 
         /// <summary>The column a filter parameter names: as it is, without the type's name (ItemName), or abbreviated (CatId: CategoryId).</summary>
