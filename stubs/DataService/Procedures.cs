@@ -88,6 +88,7 @@ namespace Obtavo.DataService
                 return type == null ? c.Rule("plain " + c.Head, Plain(c, c.Head)) : c.Rule("load " + type, Filter(type, Db.All(type), c, 0, ""));
             if (Regex.IsMatch(verb, "^(CheckExists|DoesExist)$"))
                 return c.Rule("exists", Db.TypeName(c["TypeId"]) is string t && t != "None" ? Filter(t, Db.All(t), c, 0, "") : new List<DataRow>());
+            if (verb == "CheckUniqueness" && type != null) return c.Rule("unique " + type, Others(c, type));
             if (Regex.IsMatch(verb, "^(CanDelete|Has)")) return c.Rule("referenced", Db.ReferencedBy(Db.Int(c.Params.FirstOrDefault().Value)));
             if (Regex.IsMatch(verb, "^(Get|Search)")) return c.Rule("related", Related(c, part));
             if (Regex.IsMatch(verb, "^(Set|Insert|Update)") && c.Params.Count > 0) return c.Rule("link", Relate(c, part));
@@ -165,13 +166,38 @@ namespace Obtavo.DataService
             return rows.ToList();
         }
 
-        /// <summary>Whether the entity, or one it refers to (its ...Id columns, up to depth steps), has the value in the column.</summary>
+        /// <summary>
+        /// X_CheckUniqueness: how many X other than CurrentId hold every value given, in the column the parameter names or,
+        /// for an id, as the entity it names linking to them (an identity's holder, a reference's work order); Nothing = any.
+        /// </summary>
+        static int Others(Call c, string type)
+        {
+            var rows = Db.All(type).Where(r => !Db.Same(r["EntityId"], c["CurrentId"]));
+            foreach (var p in c.Params.Where(p => p.Key != "CurrentId" && !Db.Empty(p.Value)))
+            {
+                string column = FilterColumn(type, p.Key);
+                if (column != null || p.Key.EndsWith("Id"))
+                    rows = rows.Where(r => column != null && Db.Same(Db.Get(r, column), p.Value)
+                        || p.Key.EndsWith("Id") && Db.Links.Select("ParentId = " + Db.Int(p.Value) + " AND ChildId = " + r["EntityId"]).Length > 0).ToList();
+            }
+            return rows.Count();
+        }
+
+        /// <summary>
+        /// Whether the nearest entities with the column hold the value in it: the entity itself, else the ones it refers to
+        /// (its ...Id columns), level by level up to depth steps; a nearer level decides (a store's own location type, not its root location's).
+        /// </summary>
         static bool Reaches(DataRow info, string column, object value, int depth)
         {
-            string type = Db.TypeName(info["EntityTypeId"]);
-            if (Db.Column(type, column) != null) return Db.Same(Db.Get(info, column), value);
-            return depth > 0 && Db.Columns(type).Where(col => col.EndsWith("Id") && col != "EntityId" && col != "EntityTypeId")
-                .Select(col => Db.Find(Db.Int(Db.Get(info, col)))).Any(other => other != null && Reaches(other, column, value, depth - 1));
+            var level = new List<DataRow> { info };
+            for (int step = 0; step <= depth && level.Count > 0; step++)
+            {
+                var having = level.Where(r => Db.Column(Db.TypeName(r["EntityTypeId"]), column) != null).ToList();
+                if (having.Count > 0) return having.Any(r => Db.Same(Db.Get(r, column), value));
+                level = level.SelectMany(r => Db.Columns(Db.TypeName(r["EntityTypeId"])).Where(col => col.EndsWith("Id") && col != "EntityId" && col != "EntityTypeId")
+                    .Select(col => Db.Find(Db.Int(Db.Get(r, col))))).Where(other => other != null).ToList();
+            }
+            return false;
         }
 
         /// <summary>The column a filter parameter names: as it is, without the type's name (ItemName), or abbreviated (CatId: CategoryId).</summary>
