@@ -1,8 +1,9 @@
-// What the data service stand-in holds on its first start: one business manager, one account (owner),
-// each with its identity and addresses, the account's root categories, the counters that number new
-// entities, the user admin (password admin) linked to the account and to the Administrators role, the
-// modules the main window's navigator shows, the countries the runtime knows, the report types with
-// their parameters, the report date ranges, and the lookup lists.
+// What the data service stand-in holds on its first start: only what the program cannot make itself, so no
+// business manager and no account (the Quick Setup Guide makes those): the counter types and the
+// Administration counters, the user admin (password admin) linked to the Administrators role, the roles, the
+// modules the main window's navigator shows, the countries the runtime knows, the report types with their
+// parameters, the report date ranges, the uniqueness rules and the lookup lists. What a new manager or account
+// gets from the database (counters, an account's categories and units) comes with its first save (Added).
 using System.Collections.Generic;
 using System.Data;
 using System.Globalization;
@@ -99,18 +100,6 @@ namespace Obtavo.DataService
         static string Tree(string type, string collection) =>
             "<layout><node type=\"Obtavo.BusinessLogic." + type + "\"><property>" + collection + "</property></node></layout>";
 
-        // An actor's identity as the program saves one (InventoryOwnerPane): mailing, shipping and billing
-        // addresses, the last two the same as mailing; it is the actor's real and default identity.
-        static void Identity(int actor, int country)
-        {
-            var addresses = Enumerable.Range(0, 3).Select(i => Add("AddressEntity", "CountryId", country)).ToArray();
-            string name = Call.Text(Db.Find(actor)["Name"]);
-            int identity = Add("IdentityEntity", "Name", name, "BusinessName", name, "HolderId", actor, "HolderTypeId", Db.Find(actor)["EntityTypeId"],
-                "MailingAddressId", addresses[0], "ShippingAddressId", addresses[1], "BillingAddressId", addresses[2], "ShippingSameAsMailing", true, "BillingSameAsMailing", true);
-            Db.Set(Db.Find(actor), "RealIdentityId", identity);
-            Db.Set(Db.Find(actor), "DefaultIdentityId", identity);
-        }
-
         // The counters of one scope for one holder (none for Administration), each starting at 1.
         static void Counters(int scope, object holder)
         {
@@ -120,7 +109,7 @@ namespace Obtavo.DataService
         }
 
         /// <summary>
-        /// What a new entity gets from the database: a new account its categories and counters, the column defaults
+        /// What a new entity gets from the database: a new manager its counters, a new account its categories and counters, the column defaults
         /// it was saved without, an entity of a counted type its counter and the counter's next number (its
         /// holder's: the account's, else the manager's).
         /// </summary>
@@ -128,6 +117,7 @@ namespace Obtavo.DataService
         {
             var info = Db.Find(id);
             string type = Db.TypeName(info["EntityTypeId"]);
+            if (type == "ManagerEntity") Counters(1, id);
             if (type == "OwnerEntity") Account(id);
             if (Defaults.TryGetValue(type, out var column) && Db.Get(info, column.Key) == null) Db.Set(info, column.Key, column.Value);
             var line = CounterTypes.Select(t => t.Split('|')).FirstOrDefault(t => t[2] == type || t[2] == type + ":" + Call.Text(Db.Get(info, "WorkOrderTypeId")));
@@ -174,22 +164,13 @@ namespace Obtavo.DataService
             // Name is the region name CountryEntity.CurrentCountry looks for; the combos show Description.
             foreach (var region in CultureInfo.GetCultures(CultureTypes.SpecificCultures).Select(c => new RegionInfo(c.Name)).GroupBy(r => r.Name).Select(g => g.First()).OrderBy(r => r.EnglishName))
                 Add("CountryEntity", "Name", region.Name, "Description", region.EnglishName, "Alpha2Code", region.TwoLetterISORegionName, "Alpha3Code", region.ThreeLetterISORegionName);
-            int home = (int)Db.All("CountryEntity").First(c => Db.Same(c["Name"], "US"))["EntityId"];
-            int manager = Add("ManagerEntity", "Name", "Main Business", "ManagerName", "Main Business");
             foreach (var type in CounterTypes.Select(t => t.Split('|')))
                 Add("CounterTypeEntity", "Name", type[1], "Description", type[1], "ScopeId", int.Parse(type[0]));
-            Counters(1, manager);
             Counters(3, null);
-            int owner = Add("OwnerEntity", "Name", "Main Account", "ManagerId", manager);
-            Added(owner);
             int user = Add("UserEntity", "Name", "admin", "Password", "admin", "FirstName", "System", "LastName", "Administrator", "IsSystemUser", true);
             int admins = Add("RoleEntity", "Name", "Administrators", "IsSystemRole", true);
             Add("RoleEntity", "Name", "Users", "IsDefaultRole", "True", "IsSystemRole", false);
-            Link(user, owner);
             Link(user, admins);
-            Link(manager, owner);
-            Identity(manager, home);
-            Identity(owner, home);
             int sequence = 0;
             foreach (var line in Modules.Select(m => m.Split('|')))
             {
