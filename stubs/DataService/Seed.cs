@@ -183,7 +183,7 @@ namespace Obtavo.DataService
                 Add("LocationTypeEntity", "Name", type[0], "Description", type[0], "ZoningTypeId", int.Parse(type[1]), "HierarchyLevel", type[2]);
             foreach (var culture in new[] { "en-US", "fr-FR", "es-ES", "de-DE" })
                 Add("CultureEntity", "Name", culture);
-            Added(Add("CurrencyEntity", "Name", "US Dollar", "Symbol", "$", "IsBaseCurrency", 1, "IsDefaultCurrency", true, "BaseRate", 1m));
+            Added(Add("CurrencyEntity", "Name", "US Dollar", "Description", "US Dollar", "Symbol", "$", "IsBaseCurrency", 1, "IsDefaultCurrency", true, "BaseRate", 1m));
             Plain("WorkOrders_Types", "WorkOrderTypeId|WorkOrderTypeName", "1|Work Order In", "2|Work Order Out", "3|Transfer Order", "4|Repackage Order");
             Plain("WorkOrderEntry_ConditionTypes", "ConditionTypeId|ConditionTypeName|RatioType", "1|Intact|", "2|Damaged|", "3|Loose|");
             Plain("WorkOrderEntry_PostTypes", "PostTypeId|PostTypeName", "1|Complete", "2|Incomplete", "3|Posted", "4|Missing", "5|Extra");
