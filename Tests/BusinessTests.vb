@@ -189,6 +189,11 @@ Public Class BusinessTests
                     account.RealIdentity.ShippingSameAsMailing = True
                     account.RealIdentity.BillingSameAsMailing = True
                     Assert.True(account.Update())
+                    ' The pane adds a new account to the user's accounts and reads the user again.
+                    Dim user As UserEntity = UserEntity.CurrentUser
+                    user.Owners.Add(New OwnerEntity(account.Id))
+                    user.Owners.Update()
+                    user.Load(user.Id, DataAwareManager.LoadState.Reload, True)
                     Dim listed As OwnerEntity = ManagerEntity.CurrentManager.Owners.Cast(Of OwnerEntity)().Single(Function(o) o.Id = account.Id)
                     Dim pane As InventoryOwnerPane = CrmTests.Open(Of InventoryOwnerPane)(main, "InventoryOwnerPane", True, listed, ManagerEntity.CurrentManager.Id)
                     CrmTests.Box(pane, "NameEditBox").Text = "Bolt Traders Ltd"

@@ -204,16 +204,14 @@ Public MustInherit Class GenericDBManager
         CloseConnection = AllowCache
         FillOutputParameters = AllowCache
         DoNotMergeSchemaToDataSet = AllowCache
-        ' Names the callers give a read that always queries. Refresh, an entity loaded again by its id
-        ' (DataAwareManager.Load with forceDb), gives up its unsaved changes; the others read a list
-        ' again and keep the unsaved changes of the entities in it.
+        ' Names the callers give a read that always queries.
         Refresh = ForceDb Or AllowCache
-        Enforce = ForceDb
+        Enforce = ForceDb Or AllowCache
         ' The users, roles and accounts read for editing (UserEntity) are always read again.
-        Config = ForceDb
-        Masterdata = ForceDb
+        Config = ForceDb Or AllowCache
+        Masterdata = ForceDb Or AllowCache
         ' The account's ratios (OwnerEntity.Ratios) are queried at every read, so a new item is offered at once.
-        Load = ForceDb
+        Load = ForceDb Or AllowCache
     End Enum
 
     Public Enum Provider As Integer
@@ -394,12 +392,11 @@ Public MustInherit Class GenericDBManager
                     ' AddWithKey adds any tables or columns the result has and the cache
                     ' lacks, together with their primary keys, so later Rows.Find calls on
                     ' them work.
-                    ' A read the cache could have answered (a dirty command read again) or a list read
-                    ' again from the server keeps, as a cache hit would, the unsaved changes of the
-                    ' entities it brings (a save's lock list reads the lists that hold the entity saved);
-                    ' a Refresh replaces them.
+                    ' A read the cache could have answered (a dirty command read again) keeps, as a
+                    ' cache hit would, the unsaved changes of the entities it brings; ForceDb
+                    ' replaces them.
                     Dim editedRows As New List(Of System.Data.DataRow), editedValues As New List(Of Object())
-                    If state <> ExecuteState.Refresh Then
+                    If Not Basic.IsInMask(state, ExecuteState.ForceDb) Then
                         For Each table As System.Data.DataTable In ExecuteDataSet.Tables
                             If table.Columns.Contains(ENTITIES_COMMON_EntityId) AndAlso currentCache.Tables.Contains(table.TableName) Then
                                 editedRows.AddRange(currentCache.Tables(table.TableName).Select(Nothing, Nothing, System.Data.DataViewRowState.ModifiedCurrent))

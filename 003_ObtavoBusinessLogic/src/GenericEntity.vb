@@ -1119,8 +1119,16 @@ Public MustInherit Class GenericEntity
 
 #Region " Locking "
 
+    ''' <summary>
+    ''' The lists a lock list holds may be read again from the server while it is gathered (a cleared account list
+    ''' is); that read leaves this entity's unsaved values as they are, so the save sends them.
+    ''' </summary>
     Public Function FillLockListforUpdate(ByVal lda As LockedDataArrays) As LockedDataArrays
+        Dim info As DataRow = Me.GetPropertyRow("Info"), entity As DataRow = Me.GetPropertyRow(Me.EntityTableName)
+        Dim infoValues() As Object = info.ItemArray, entityValues() As Object = entity.ItemArray
         Me.FillLockListforUpdateInternal(lda)
+        info.ItemArray = infoValues
+        entity.ItemArray = entityValues
 
         Return lda
     End Function
