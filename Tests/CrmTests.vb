@@ -28,9 +28,9 @@ Public Class CrmTests
     End Sub
 
     ' The messages the program showed, answered Yes or with their default button as they come.
-    Private Shared ReadOnly Messages As New List(Of String)
+    Friend Shared ReadOnly Messages As New List(Of String)
     ' What the user does in the next dialog that shows a pane of that class.
-    Private Shared ReadOnly Dialogs As New Dictionary(Of String, Action(Of GenericPane))
+    Friend Shared ReadOnly Dialogs As New Dictionary(Of String, Action(Of GenericPane))
 
     Private Shared Function Texts(ByVal c As Control) As String
         Return c.Text & " " & String.Join(" ", c.Controls.Cast(Of Control)().Select(AddressOf Texts))
@@ -49,6 +49,11 @@ Public Class CrmTests
                                         If yes.Text <> "&Yes" Then yes = CType(box.AcceptButton, Button)
                                         yes.PerformClick()
                                     Next
+                                End Sub
+        ' Dialogs are filled on a timer of their own: Mono fires no timer again while its tick runs, and a message
+        ' that a dialog's fill brings up is answered meanwhile.
+        Dim fillIn As New Timer With {.Interval = 100}
+        AddHandler fillIn.Tick, Sub()
                                     For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.Modal).ToList()
                                         For Each pane As GenericPane In Panes(dialog).Where(Function(p) Dialogs.ContainsKey(p.GetType().Name)).ToList()
                                             Dim fill As Action(Of GenericPane) = Dialogs(pane.GetType().Name)
@@ -63,14 +68,18 @@ Public Class CrmTests
                                     Next
                                 End Sub
         answer.Start()
+        fillIn.Start()
         Dim main As New MainAppForm()
-        AddHandler main.Disposed, Sub() answer.Dispose()
+        AddHandler main.Disposed, Sub()
+                                      answer.Dispose()
+                                      fillIn.Dispose()
+                                  End Sub
         main.Show()
         Application.DoEvents()
         Return main
     End Function
 
-    Private Shared Sub WaitFor(ByVal done As Func(Of Boolean), Optional ByVal what As Func(Of String) = Nothing)
+    Friend Shared Sub WaitFor(ByVal done As Func(Of Boolean), Optional ByVal what As Func(Of String) = Nothing)
         Dim until As Date = Date.Now.AddSeconds(30)
         While Not done() AndAlso Date.Now < until
             Application.DoEvents()
@@ -134,7 +143,7 @@ Public Class CrmTests
         Throw New ArgumentException(key)
     End Sub
 
-    Private Shared Function Bars(ByVal parent As Control) As List(Of UICommandBar)
+    Friend Shared Function Bars(ByVal parent As Control) As List(Of UICommandBar)
         Dim found As New List(Of UICommandBar)
         For Each c As Control In parent.Controls
             If TypeOf c Is UICommandBar Then found.Add(CType(c, UICommandBar))
@@ -158,7 +167,7 @@ Public Class CrmTests
     End Function
 
     ' Chooses the row of that name in a combo's list with the mouse.
-    Private Shared Sub Choose(ByVal combo As Obtavo.Windows.Forms.ComboBox, ByVal name As String)
+    Friend Shared Sub Choose(ByVal combo As Obtavo.Windows.Forms.ComboBox, ByVal name As String)
         combo.DroppedDown = True
         Dim list As Janus.Windows.GridEX.GridEXDropDown = combo.DropDownList
         WaitFor(Function() list.Find(list.RootTable.Columns(combo.DisplayMember), Janus.Windows.GridEX.ConditionOperator.Equal, name, -1, 1))

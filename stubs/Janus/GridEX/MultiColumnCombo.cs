@@ -89,7 +89,8 @@ namespace Janus.Windows.GridEX.EditControls
             set { dropDown.ValueMember = value; }
         }
 
-        public GridEXLayout DesignTimeLayout { get; set; }
+        /// <summary>The list's layout (see GridEXLayout): it gives the list its columns.</summary>
+        public GridEXLayout DesignTimeLayout { get { return dropDown.DesignTimeLayout; } set { dropDown.DesignTimeLayout = value; } }
         public bool SelectInDataSource { get; set; }
 
         /// <summary>Position of the chosen row in the list, -1 for none.</summary>
@@ -117,7 +118,10 @@ namespace Janus.Windows.GridEX.EditControls
             set { SelectedIndex = IndexOf(r => Equals(r.DataRow, value)); }
         }
 
-        /// <summary>The chosen row's ValueMember (the row itself without one); setting it chooses the row with that value, or holds it until a list has one.</summary>
+        /// <summary>
+        /// The chosen row's ValueMember (the row itself without one); setting it chooses the row with that value. Set while
+        /// the combo has no list, the value is held until a list has it; a list that lacks it leaves none chosen.
+        /// </summary>
         public object Value
         {
             get
@@ -128,7 +132,7 @@ namespace Janus.Windows.GridEX.EditControls
             set
             {
                 bool none = value == null || value == DBNull.Value;
-                ChooseShown(none ? -1 : IndexOf(r => SameValue(ValueOf(r), value)), none ? null : value);
+                ChooseShown(none ? -1 : IndexOf(r => SameValue(ValueOf(r), value)), none || DataSource != null ? null : value);
             }
         }
 
@@ -177,8 +181,10 @@ namespace Janus.Windows.GridEX.EditControls
             finally { settingText = false; }
         }
 
+        /// <summary>Raises ValueChanged when the chosen row's value changes; a value held with no row chosen is none yet.</summary>
         private void CheckValueChanged()
         {
+            if (selectedIndex < 0 && heldValue != null) return;
             object v = Value;
             if (Equals(v, lastValue)) return;
             lastValue = v;
@@ -246,8 +252,15 @@ namespace Janus.Windows.GridEX.EditControls
             }
             OnDropDown(EventArgs.Empty);
             if (selectedIndex >= 0) dropDown.MoveTo(selectedIndex);
+            // As wide as its shown columns' captions need, within the screen; where they are wider still, the height
+            // also holds the horizontal scroll bar, so that the rows show above it.
+            Rectangle screen = Screen.FromControl(this).WorkingArea;
+            int rowsHeight = 24 + 22 * Math.Max(1, dropDown.RowCount), needed = 2 + (rowsHeight > 200 ? SystemInformation.VerticalScrollBarWidth : 0);
+            foreach (DataGridViewColumn c in dropDown.View.Columns) if (c.Visible) needed += c.MinimumWidth;
+            int width = Math.Min(Math.Max(Math.Max(Width, 200), needed), screen.Width);
+            int height = Math.Min(200, rowsHeight) + (needed > width ? SystemInformation.HorizontalScrollBarHeight : 0);
             Point p = PointToScreen(new Point(0, Height));
-            popup.Bounds = new Rectangle(p, new Size(Math.Max(Width, 200), Math.Min(200, 24 + 22 * Math.Max(1, dropDown.RowCount))));
+            popup.Bounds = new Rectangle(new Point(Math.Max(screen.Left, Math.Min(p.X, screen.Right - width)), p.Y), new Size(width, height));
             Form owner = FindForm();
             if (owner != null && popup.Owner == null) popup.Owner = owner;
             popup.Show();
