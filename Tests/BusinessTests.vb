@@ -1,6 +1,8 @@
 Imports System.Xml
 Imports Obtavo.BusinessLogic
+Imports Obtavo.Windows
 Imports Obtavo.Windows.Forms
+Imports Obtavo.Windows.Forms.Panes
 Imports Xunit
 
 ' Business management against the data service stand-in: the manager's aliases, a warehouse's location tree, the accounts.
@@ -140,6 +142,68 @@ Public Class BusinessTests
                 Assert.Equal(before + 1, user.Owners.Count)
                 Assert.Equal("7 Harbor Way", New OwnerEntity(account.Id).RealIdentity.MailingAddress.Address)
                 Assert.Contains(New ManagerEntity(ManagerEntity.CurrentManager.Id).Owners.Cast(Of OwnerEntity)(), Function(o) o.Id = account.Id)
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Add Store (ExplorerPane) opens AddEditStorePane; Save and Close saves the store and shows StoreViewPane: the manager
+    ''' lists it among its stores, not among its warehouses.
+    ''' </summary>
+    <Fact>
+    Public Sub AStoreIsListedUnderStoresOnly()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Registered")
+                Using main As MainAppForm = CrmTests.Start()
+                    Dim pane As AddEditStorePane = CrmTests.Open(Of AddEditStorePane)(main, "AddEditStorePane", True)
+                    CrmTests.Box(pane, "NameEditBox").Text = "City Shop"
+                    CrmTests.Box(pane, "AddressEditBox").Text = "4 Market Square"
+                    CrmTests.Box(pane, "CityEditBox").Text = "Springfield"
+                    CrmTests.Box(pane, "ZipEditBox").Text = "12345"
+                    pane.IsModified = True ' as typing marks it (GenericPane.ProcessCmdKey)
+                    CrmTests.Press(pane, "CommandSaveAndClose")
+                    CrmTests.Shown(Of StoreViewPane)(main)
+                    Dim manager As New ManagerEntity(ManagerEntity.CurrentManager.Id)
+                    Assert.Contains(manager.Stores.Cast(Of WarehouseEntity)(), Function(w) w.Name = "City Shop")
+                    Assert.DoesNotContain(manager.Warehouses.Cast(Of WarehouseEntity)(), Function(w) w.Name = "City Shop")
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Edit Account (ViewOwnersPane) opens InventoryOwnerPane with the account and its manager; the name changed there
+    ''' and saved with Save and Close is the account's name when it is read again.
+    ''' </summary>
+    <Fact>
+    Public Sub ARenamedAccountKeepsItsNewName()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Registered")
+                Using main As MainAppForm = CrmTests.Start()
+                    Dim account As New OwnerEntity()
+                    account.Name = "Bolt Traders"
+                    ' As the pane saves a new account: shipping and billing the same as mailing.
+                    account.RealIdentity.MailingAddress = NewAddress("3 Quay Street")
+                    account.RealIdentity.ShippingAddress = NewAddress("3 Quay Street")
+                    account.RealIdentity.BillingAddress = NewAddress("3 Quay Street")
+                    account.RealIdentity.ShippingSameAsMailing = True
+                    account.RealIdentity.BillingSameAsMailing = True
+                    Assert.True(account.Update())
+                    ' The pane adds a new account to the user's accounts and reads the user again.
+                    Dim user As UserEntity = UserEntity.CurrentUser
+                    user.Owners.Add(New OwnerEntity(account.Id))
+                    user.Owners.Update()
+                    user.Load(user.Id, DataAwareManager.LoadState.Reload, True)
+                    Dim listed As OwnerEntity = ManagerEntity.CurrentManager.Owners.Cast(Of OwnerEntity)().Single(Function(o) o.Id = account.Id)
+                    Dim pane As InventoryOwnerPane = CrmTests.Open(Of InventoryOwnerPane)(main, "InventoryOwnerPane", True, listed, ManagerEntity.CurrentManager.Id)
+                    CrmTests.Box(pane, "NameEditBox").Text = "Bolt Traders Ltd"
+                    pane.IsModified = True
+                    CrmTests.Press(pane, "CommandSaveAndClose")
+                    CrmTests.Shown(Of ViewOwnersPane)(main)
+                    Dim stored As New OwnerEntity()
+                    stored.Load(account.Id, True)
+                    Assert.Equal("Bolt Traders Ltd", stored.Name)
+                End Using
             End Sub)
     End Sub
 

@@ -1,6 +1,7 @@
 Imports System.Diagnostics
 Imports System.IO
 Imports Microsoft.Win32
+Imports Obtavo.BusinessLogic
 Imports Xunit
 
 ' Collections run one after another: Mono's runtime has crashed (SIGSEGV) loading assemblies for several at once.
@@ -41,6 +42,23 @@ Public Class StandIn
         ' whose exit waits on the unload for good (the run hung after "Finished").
         AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() CType(GetType(Obtavo.DataAccess.GenericDBManager).GetField("ExecuteQueTimer",
             Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), Timers.Timer).Stop()
+        ' The first database holds neither a manager nor an account: the tests' own are made as the Quick Setup Guide's
+        ' first and third steps make them (WarehouseManagerPane, InventoryOwnerPane saves), the account for its user.
+        RunAsProgram(
+            Sub()
+                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                Dim country As CountryEntity = CountryEntity.GetCountries().Cast(Of CountryEntity)().First(Function(c) c.Description = "United States")
+                Dim manager As New ManagerEntity()
+                manager.Name = "Main Business"
+                manager.RealIdentity.MailingAddress = New AddressEntity With {.Address = "1 Main Street", .City = "Springfield", .ZipCode = "12345", .Country = country}
+                Assert.True(manager.Update())
+                Dim account As New OwnerEntity()
+                account.Name = "Main Account"
+                account.RealIdentity.MailingAddress = New AddressEntity With {.Address = "7 Harbor Way", .City = "Springfield", .ZipCode = "12345", .Country = country}
+                Assert.True(account.Update())
+                UserEntity.CurrentUser.Owners.Add(New OwnerEntity(account.Id))
+                UserEntity.CurrentUser.Owners.Update()
+            End Sub)
     End Sub
 
     ' The program logs in and out on its one thread: its user goes from one run to the next.
