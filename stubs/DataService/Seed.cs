@@ -15,7 +15,7 @@ namespace Obtavo.DataService
     {
         const string Panes = "Obtavo.Windows.Forms.Panes.";
 
-        // Scope (1 Global, 2 Owner, 3 Admin) | module | start pane | child modules (name:pane, ...)
+        // Scope (1 Global, 2 Owner, 3 Admin) | module | start pane | child modules (name:pane[:the pane's load arguments], ...)
         static readonly string[] Modules =
         {
             "1|Business Management|ViewManagerPane|Manager Maintenance:WarehouseManagerPane,Warehouses:WarehousesViewPane,Stores:StoreViewPane,Accounts:ViewOwnersPane",
@@ -25,7 +25,7 @@ namespace Obtavo.DataService
             "2|Financial Management|PriceListViewPane|Price Lists:PriceListViewPane,Purchase Orders:PurchaseOrderViewPane",
             "2|Reports|InventoryReportOptionPane|Inventory Report:InventoryReportOptionPane,Item Activity:InventoryItemActivityPane,Monthly Volume:InventoryReportMonthlyVolumePane,Log History:LogHistoryReportPane,Log Forecast:LogForecastReportPane",
             "2|Point of Sale (POS)|PosTransactionPane|",
-            "3|Administration|UserManagementPane|User Management:UserManagementPane,Mail Settings:MailAdminPane,Counter Management:CounterManagePane,Currency Management:CurrencyViewPane",
+            "3|Administration|UserManagementPane|User Management:UserManagementPane,Mail Settings:MailAdminPane,Counter Management:CounterManagePane:3,Currency Management:CurrencyViewPane",
         };
 
         // Counter types: scope (1 General, 2 Account, 3 Administration) | name | the entities it numbers (type[:WorkOrderTypeId])
@@ -177,7 +177,8 @@ namespace Obtavo.DataService
                 int module = Add("ModuleEntity", "Name", line[1], "ScopeId", int.Parse(line[0]), "StartPane", Panes + line[2], "Sequence", ++sequence, "IconIndex", 0, "EditMode", 0);
                 Link(admins, module);
                 foreach (var child in line[3].Split(new[] { ',' }, System.StringSplitOptions.RemoveEmptyEntries).Select(ch => ch.Split(':')))
-                    Link(admins, Add("ModuleEntity", "Name", child[0], "ScopeId", int.Parse(line[0]), "StartPane", Panes + child[1], "Sequence", ++sequence, "IconIndex", 0, "EditMode", 0, "ParentModuleId", module));
+                    Link(admins, Add("ModuleEntity", "Name", child[0], "ScopeId", int.Parse(line[0]), "StartPane", Panes + child[1], "Sequence", ++sequence, "IconIndex", 0, "EditMode", 0, "ParentModuleId", module,
+                        "LoadArgs", child.Length > 2 ? child[2] : null));
             }
             foreach (var type in new[] { "Warehouse|1|0", "Store|2|0", "Aisle|3|1", "Shelf|3|2", "Bin|3|3" }.Select(t => t.Split('|')))
                 Add("LocationTypeEntity", "Name", type[0], "Description", type[0], "ZoningTypeId", int.Parse(type[1]), "HierarchyLevel", type[2]);
