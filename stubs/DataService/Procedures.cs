@@ -4,6 +4,7 @@
 //   A_GetB reads the B entities related to A (links, or B's AId/ParentAId column); A_SetB adds and
 //   deletes links (AddIds/DeleteIds lists) or sets the single one (SourceId/TargetId);
 //   X_CanDelete, X_HasY give the entity that still refers to the id (Nothing = free); Entities_Delete;
+//   X_CheckUniqueness counts the other X holding the values given (the rule from Entities_GetUniqueParams);
 //   lookup lists (WorkOrders_Types ...) are plain tables named after the procedure;
 //   a few procedures have handlers of their own (logins and passwords, user modules, roles).
 // Entity answers come in the client's cache shape (Commands, CommandParameters, Groups, GroupsCommands,

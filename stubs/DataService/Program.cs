@@ -65,8 +65,19 @@ namespace Obtavo.DataService
             var bytes = Encoding.UTF8.GetBytes("<?xml version=\"1.0\" encoding=\"utf-8\"?><s:Envelope xmlns:s=\"" + SoapNs +
                 "\" xmlns:xsi=\"http://www.w3.org/2001/XMLSchema-instance\" xmlns:xsd=\"http://www.w3.org/2001/XMLSchema\"><s:Body>" + body + "</s:Body></s:Envelope>");
             context.Response.ContentType = "text/xml; charset=utf-8";
-            context.Response.OutputStream.Write(bytes, 0, bytes.Length);
-            context.Response.Close();
+            // The answer goes with its length, whole: sent chunked, its last chunk followed in a write of its own, held back
+            // for each kept-alive call until the client's delayed acknowledgement, and a client left waiting on it froze.
+            context.Response.ContentLength64 = bytes.Length;
+            try
+            {
+                context.Response.OutputStream.Write(bytes, 0, bytes.Length);
+                context.Response.Close();
+            }
+            catch (IOException ex) // the client left before its answer (its program ended): the service goes on
+            {
+                Console.WriteLine(ex.Message);
+                context.Response.Abort();
+            }
         }
 
         static object Dispatch(XmlElement op)
