@@ -65,9 +65,11 @@ namespace Obtavo.DataService
             var bytes = Encoding.UTF8.GetBytes("<?xml version=\"1.0\" encoding=\"utf-8\"?><s:Envelope xmlns:s=\"" + SoapNs +
                 "\" xmlns:xsi=\"http://www.w3.org/2001/XMLSchema-instance\" xmlns:xsd=\"http://www.w3.org/2001/XMLSchema\"><s:Body>" + body + "</s:Body></s:Envelope>");
             context.Response.ContentType = "text/xml; charset=utf-8";
-            // The answer goes with its length, whole: sent chunked, its last chunk followed in a write of its own, held back
-            // for each kept-alive call until the client's delayed acknowledgement, and a client left waiting on it froze.
+            // The answer goes whole, with its length, and ends its connection: sent chunked on a kept-alive connection, its last
+            // chunk and the next call's "100 Continue" were small writes of their own that TCP held back until the client's
+            // delayed acknowledgement (40 ms a call), and a client left waiting on such a piece froze until its 100 s timeout.
             context.Response.ContentLength64 = bytes.Length;
+            context.Response.KeepAlive = false;
             try
             {
                 context.Response.OutputStream.Write(bytes, 0, bytes.Length);
