@@ -712,6 +712,8 @@ Partial Public Class MainAppForm
                 Case TaskBroadcaster.TaskState.Activated
 
                     _CurrentPane = CType(e.Task, GenericPane)
+                    ' The pane set its title while it loaded, before it was the current one.
+                    UpdateTitle()
 
                     Dim _ButtonVisible = True
 
