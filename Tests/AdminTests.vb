@@ -69,7 +69,9 @@ Public Class AdminTests
                 Assert.False(role.CheckUniqueness())
                 Assert.True(role.Update())
 
+                ' Save and Close checks the new role before SaveData gives it the name, then again with it.
                 Dim second As New RoleEntity()
+                Assert.False(second.CheckUniqueness())
                 second.Name = "Packers"
                 Assert.True(second.CheckUniqueness())
                 Dim roles As RoleEntityCollection = UserEntity.GetRolesForEdit()

@@ -169,17 +169,19 @@ namespace Obtavo.DataService
 
         /// <summary>
         /// X_CheckUniqueness: how many X other than CurrentId hold every value given, in the column the parameter names or,
-        /// for an id, as the entity it names linking to them (an identity's holder, a reference's work order); Nothing = any.
+        /// for an id, as the entity it names linking to them (an identity's holder, a reference's work order); an empty
+        /// value matches an empty column (a role checked before its name is set is compared with the unnamed ones).
         /// </summary>
         static int Others(Call c, string type)
         {
             var rows = Db.All(type).Where(r => !Db.Same(r["EntityId"], c["CurrentId"]));
-            foreach (var p in c.Params.Where(p => p.Key != "CurrentId" && !Db.Empty(p.Value)))
+            foreach (var p in c.Params.Where(p => p.Key != "CurrentId"))
             {
                 string column = FilterColumn(type, p.Key);
-                if (column != null || p.Key.EndsWith("Id"))
+                bool link = p.Key.EndsWith("Id") && !Db.Empty(p.Value);
+                if (column != null || link)
                     rows = rows.Where(r => column != null && Db.Same(Db.Get(r, column), p.Value)
-                        || p.Key.EndsWith("Id") && Db.Links.Select("ParentId = " + Db.Int(p.Value) + " AND ChildId = " + r["EntityId"]).Length > 0).ToList();
+                        || link && Db.Links.Select("ParentId = " + Db.Int(p.Value) + " AND ChildId = " + r["EntityId"]).Length > 0).ToList();
             }
             return rows.Count();
         }
