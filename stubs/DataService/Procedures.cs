@@ -4,6 +4,7 @@
 //   A_GetB reads the B entities related to A (links, or B's AId/ParentAId column); A_SetB adds and
 //   deletes links (AddIds/DeleteIds lists) or sets the single one (SourceId/TargetId);
 //   X_CanDelete, X_HasY give the entity that still refers to the id (Nothing = free); Entities_Delete;
+//   X_CheckUniqueness counts the other X holding the values given (the rule from Entities_GetUniqueParams);
 //   lookup lists (WorkOrders_Types ...) are plain tables named after the procedure;
 //   a few procedures have handlers of their own (logins and passwords, user modules, roles).
 // Entity answers come in the client's cache shape (Commands, CommandParameters, Groups, GroupsCommands,
@@ -168,17 +169,19 @@ namespace Obtavo.DataService
 
         /// <summary>
         /// X_CheckUniqueness: how many X other than CurrentId hold every value given, in the column the parameter names or,
-        /// for an id, as the entity it names linking to them (an identity's holder, a reference's work order); Nothing = any.
+        /// for an id, as the entity it names linking to them (an identity's holder, a reference's work order); an empty
+        /// value matches an empty column (a role checked before its name is set is compared with the unnamed ones).
         /// </summary>
         static int Others(Call c, string type)
         {
             var rows = Db.All(type).Where(r => !Db.Same(r["EntityId"], c["CurrentId"]));
-            foreach (var p in c.Params.Where(p => p.Key != "CurrentId" && !Db.Empty(p.Value)))
+            foreach (var p in c.Params.Where(p => p.Key != "CurrentId"))
             {
                 string column = FilterColumn(type, p.Key);
-                if (column != null || p.Key.EndsWith("Id"))
+                bool link = p.Key.EndsWith("Id") && !Db.Empty(p.Value);
+                if (column != null || link)
                     rows = rows.Where(r => column != null && Db.Same(Db.Get(r, column), p.Value)
-                        || p.Key.EndsWith("Id") && Db.Links.Select("ParentId = " + Db.Int(p.Value) + " AND ChildId = " + r["EntityId"]).Length > 0).ToList();
+                        || link && Db.Links.Select("ParentId = " + Db.Int(p.Value) + " AND ChildId = " + r["EntityId"]).Length > 0).ToList();
             }
             return rows.Count();
         }
