@@ -252,10 +252,11 @@ namespace Janus.Windows.GridEX.EditControls
             }
             OnDropDown(EventArgs.Empty);
             if (selectedIndex >= 0) dropDown.MoveTo(selectedIndex);
-            // As wide as its shown columns' captions need, within the screen; where they are wider still, the height
+            // As wide as its shown columns' captions need, within the screen, and as high as its header, rows and border (a list
+            // a little short scrolls its first row out of sight when the last is the current one); where they are wider still, the height
             // also holds the horizontal scroll bar, so that the rows show above it.
             Rectangle screen = Screen.FromControl(this).WorkingArea;
-            int rowsHeight = 24 + 22 * Math.Max(1, dropDown.RowCount), needed = 2 + (rowsHeight > 200 ? SystemInformation.VerticalScrollBarWidth : 0);
+            int rowsHeight = dropDown.View.ColumnHeadersHeight + dropDown.View.RowTemplate.Height * Math.Max(1, dropDown.RowCount) + 4, needed = 2 + (rowsHeight > 200 ? SystemInformation.VerticalScrollBarWidth : 0);
             foreach (DataGridViewColumn c in dropDown.View.Columns) if (c.Visible) needed += c.MinimumWidth;
             int width = Math.Min(Math.Max(Math.Max(Width, 200), needed), screen.Width);
             int height = Math.Min(200, rowsHeight) + (needed > width ? SystemInformation.HorizontalScrollBarHeight : 0);
