@@ -168,6 +168,36 @@ Public Class WorkOrderTests
     End Sub
 
     ''' <summary>
+    ''' Edit Work Order on a pending order, then Close without saving (PerformClosePane restores the pane's snapshot):
+    ''' the order keeps its post date (it was restored from a flag wiped before it was read, and the next save wrote
+    ''' the calendar's earliest date, 1990-02-01).
+    ''' </summary>
+    <Fact>
+    Public Sub AnEditedWorkOrderClosedWithoutSavingKeepsItsPostDate()
+        StandIn.RunAsProgram(
+            Sub()
+                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                Dim owner As OwnerEntity = UserEntity.CurrentUser.Owners(0)
+                LoginManager.CurrentLogin.SelectOwner(owner)
+                Dim order As WorkOrderEntity = NewOrder(owner, 1)
+                owner.UnPostedWorkOrders.Add(order)
+                Assert.True(order.Update())
+                Dim posted As Date = order.CustomPostDate
+                Using host As New Form(),
+                      pane As GenericPane = GenericPane.CreatePane("Obtavo.Windows.Forms.Panes.WorkOrderAddEditPane", Nothing)
+                    host.Controls.Add(pane)
+                    host.Show()
+                    Dim b As New TaskBroadcaster(MessageInterpreter.Interperter)
+                    pane.SetBroadcaster(b, order.Id)
+                    Assert.True(b.Request(pane, Nothing, Nothing, TaskBroadcaster.TaskState.Edit, order.Id))
+                    CrmTests.WaitFor(Function() pane.ThreadsCount = 0)
+                    Assert.True(pane.PerformClosePane())
+                End Using
+                Assert.Equal(posted, order.CustomPostDate)
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Add Work Order Out > Work Order Items > Add/Edit Items... (WorkOrderOutItemsAddEditPane, as WorkOrderAddEditPane
     ''' opens it): with 50 on hand, 80 typed in the stock grid's amount column is refused with the pane's message and
     ''' adds no entry; 15 is taken as one entry of 15 items.

@@ -177,10 +177,7 @@ Namespace Forms.Panes
             Me.WorkOrderTypeUiGroupBox.Visible = False
             Me.CalendarComboWorkOrderDate.Visible = True
 
-            ' The post date is recorded as a flag so that ClosePaneInternal can restore it when
-            ' the edit is cancelled.
             Me.CalendarComboCompletedDate.Value = WorkOrder.CustomPostDate
-            WorkOrder.SetFlag("CustomPostDate", WorkOrder.CustomPostDate)
             Me.UiComboBoxBillTo.Visible = True
             Me.UiComboBoxShipFrom.Visible = True
             ' Type 1 loads the inbound layout and every other type loads the outbound one. DoPost
@@ -194,6 +191,9 @@ Namespace Forms.Panes
             ' The snapshot is taken last, after LoadIn or LoadOut have flagged the attention
             ' descriptions. This way it holds the loaded state.
             Me.LoadCloseData()
+            ' The post date is recorded as a flag so that ClosePaneInternal can restore it when
+            ' the edit is cancelled; after the snapshot, whose ResetFlags clears the order's flags.
+            WorkOrder.SetFlag("CustomPostDate", WorkOrder.CustomPostDate)
         End Sub
 #End Region
 
