@@ -229,16 +229,18 @@ Public Class UserManagementRoleEditPane
 
     ''' <summary>
     ''' CheckUniqueness returning True means another role already uses this name, so the save is
-    ''' refused.
+    ''' refused, and the role keeps its former name (Save and Close checks the role before this names it).
     ''' </summary>
     Protected Overrides Function SaveDataInternal() As Boolean
 
 
+        Dim formerName As String = Me._Role.Name
         Me._Role.Name = Me.NameEditBox.Text
         Me._Role.Description = Me.DescriptionEditBox.Text
         Me._Role.Status = StatusComboBox.SelectedItem
 
         If _Role.CheckUniqueness Then
+            Me._Role.Name = formerName
             Obtavo.Windows.MessageForm.ShowMessage(Me.ParentForm, TaskBroadcaster.MessageType.Error, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1, MessageBoxDefaultButton.Button1, False, 0, "Save Role", "The role cannot be saved", New String() {"A role with the same name already exists.", "Please enter a unique name for this role."})
             Return False
         End If
