@@ -92,6 +92,11 @@ Public Class ThreadManager
             DecrementWorkerCount()
         Catch Ex As Exception
 
+        Finally
+            ' A control made on the pool thread (a report's worker makes a grid) installs a
+            ' WindowsFormsSynchronizationContext there. .NET drops it with the work item; Mono keeps
+            ' it on the pool thread, and a later web call resumed through it and waited for its timeout.
+            SynchronizationContext.SetSynchronizationContext(Nothing)
         End Try
 
     End Sub
