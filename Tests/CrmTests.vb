@@ -444,7 +444,7 @@ Public Class CrmTests
                     Assert.Equal("7 Harbour Lane", Box(pane, "AddressEditBox").Text)
                     ShowTab(pane, "UiTabPageDetails")
                     Assert.Equal("Purchasing", Box(pane, "DepartmentEditBox").Text)
-                    Assert.Equal(1, Find(Of Obtavo.Windows.Forms.DataGrid)(pane, "DataGridAliase").RowCount)
+                    WaitFor(Function() Find(Of Obtavo.Windows.Forms.DataGrid)(pane, "DataGridAliase").RowCount = 1, Function() "one alias")
                     Box(pane, "DepartmentEditBox").Text = "Logistics"
                     pane.IsModified = True
                     Press(pane, "CommandSaveAndClose")
