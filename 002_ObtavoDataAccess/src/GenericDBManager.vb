@@ -405,10 +405,14 @@ Public MustInherit Class GenericDBManager
                         Next
                         editedRows.ForEach(Sub(row) editedValues.Add(row.ItemArray))
                     End If
-                    currentCache.Merge(ExecuteDataSet, False, System.Data.MissingSchemaAction.AddWithKey)
-                    For i As Integer = 0 To editedRows.Count - 1
-                        editedRows(i).ItemArray = editedValues(i)
-                    Next
+                    ' A pane's worker merges here while the UI thread may read the cache in a pane's bind
+                    ' (GenericPane.InvokeBind): the two take turns on the cache.
+                    SyncLock currentCache
+                        currentCache.Merge(ExecuteDataSet, False, System.Data.MissingSchemaAction.AddWithKey)
+                        For i As Integer = 0 To editedRows.Count - 1
+                            editedRows(i).ItemArray = editedValues(i)
+                        Next
+                    End SyncLock
                     If SessionManager.CurrentAccessMode <> SessionManager.SessionAccessMode.Client AndAlso session.SessionId IsNot Nothing Then
                         AddSessionCommand(session)
                     End If

@@ -1011,12 +1011,12 @@ Namespace Forms.Panes
                 ' The flag is marked finished before the UI-thread bind. A RefreshData started
                 ' from inside BindDataInternal is then not rejected by the busy check.
                 Thread.VolatileWrite(_Finished, True)
-                Me.Invoke(handler, args)
+                InvokeBind(handler, args)
                 ' Re-enabling is a second, separate Invoke. If BindDataInternal throws, the Catch
                 ' returns before it and the pane stays disabled. The Finally still clears the
                 ' initializing flag.
                 handler = New BinderHandler(AddressOf BindDataForEnabled)
-                Me.Invoke(handler, args)
+                InvokeBind(handler, args)
             Catch ex As Exception
                 Return
             Finally
@@ -1042,7 +1042,7 @@ Namespace Forms.Panes
             Try
                 handler = New BinderHandler(AddressOf BindDataForEditInternal)
                 Thread.VolatileWrite(_Finished, True)
-                Me.Invoke(handler, args)
+                InvokeBind(handler, args)
             Catch ex As Exception
             Finally
                 SetIsInitializing(False)
@@ -1050,11 +1050,24 @@ Namespace Forms.Panes
             ' Unlike BindData, the re-enable runs after the Try. The pane is enabled again even
             ' when BindDataForEditInternal throws.
             handler = New BinderHandler(AddressOf BindDataForEnabled)
-            Me.Invoke(handler, args)
+            InvokeBind(handler, args)
 
 
         End Sub
         Protected Overridable Sub BindDataForEditInternal(ByVal i As IAsyncResult)
+        End Sub
+
+        ''' <summary>
+        ''' Binds on the UI thread holding the data managers' cache, which another pane's worker may
+        ''' be merging its answer into (GenericDBManager.ExecuteDataSet): a bind's reads met such a
+        ''' merge and failed it, and that pane's retrieve with it.
+        ''' </summary>
+        Private Sub InvokeBind(ByVal handler As BinderHandler, ByVal args() As Object)
+            Me.Invoke(New BinderHandler(Sub(i)
+                                            SyncLock Obtavo.DataAccess.GenericDBManager.Entities
+                                                handler(i)
+                                            End SyncLock
+                                        End Sub), args)
         End Sub
 #End Region
 
