@@ -7,7 +7,7 @@ Imports Xunit
 <Collection("Data service stand-in")>
 Public Class ItemsTests
 
-    Private Shared Sub RunOnline(ByVal steps As Action)
+    Friend Shared Sub RunOnline(ByVal steps As Action)
         StandIn.RunAsProgram(
             Sub()
                 Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))

@@ -174,11 +174,9 @@ Public Class WorkOrderTests
     ''' </summary>
     <Fact>
     Public Sub AnEditedWorkOrderClosedWithoutSavingKeepsItsPostDate()
-        StandIn.RunAsProgram(
+        ItemsTests.RunOnline(
             Sub()
-                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
-                Dim owner As OwnerEntity = UserEntity.CurrentUser.Owners(0)
-                LoginManager.CurrentLogin.SelectOwner(owner)
+                Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
                 Dim order As WorkOrderEntity = NewOrder(owner, 1)
                 owner.UnPostedWorkOrders.Add(order)
                 Assert.True(order.Update())
