@@ -559,8 +559,12 @@ Namespace Forms.Panes
                 xmlString = AppUser.GetControlLayout("CategoriesTree")
                 xmlDoc.LoadXml(xmlString)
 
-                ' Rebuilds the tree from the saved categories and leaves it collapsed before the
+                ' The parent is saved and its cached categories cleared first, so the tree is rebuilt
+                ' from the categories read again after the save; it is left collapsed before the
                 ' edited or added category is selected.
+                category.Update()
+                _CurrentCategory.ClearParentCategories(category)
+
                 CategoriesTreeView.Nodes.Clear()
                 FillNodesTree()
                 CategoriesTreeView.ExpandAll()
@@ -574,9 +578,6 @@ Namespace Forms.Panes
                     CType(CategoriesTreeView.Nodes(0), DataBoundNode), _
                     itemCategory.LocalCategory.Id, Nothing)
                 End If
-
-                category.Update()
-                _CurrentCategory.ClearParentCategories(category)
 
                 selectedNode.Collapse()
                 selectedNode.Expand()
