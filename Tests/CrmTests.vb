@@ -134,7 +134,8 @@ Public Class CrmTests
         For Each bar As UICommandBar In Bars(pane)
             For Each item As ToolStripItem In bar.Items
                 If TypeOf item.Tag Is UICommand AndAlso CType(item.Tag, UICommand).Key = key Then
-                    item.PerformClick()
+                    ' A command with a menu of its own (Post) is clicked on its button part.
+                    If TypeOf item Is ToolStripSplitButton Then CType(item, ToolStripSplitButton).PerformButtonClick() Else item.PerformClick()
                     Application.DoEvents()
                     Return
                 End If

@@ -240,6 +240,54 @@ Public Class WorkOrderTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' View Pending Work Orders (WorkOrderViewPane) opened and closed, opened again and an order in posted from it (Post,
+    ''' answered Yes): a pane opened later and its Refresh no longer list the order, View Posted Work Orders lists it.
+    ''' </summary>
+    <Fact>
+    Public Sub APostedOrderLeavesThePendingListOfLaterPanes()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Unregistered")
+                Using main As Obtavo.Windows.MainAppForm = CrmTests.Start()
+                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                    ' A warehouse of the account, as the account pane's Storage Locations give it one.
+                    Dim warehouse As New WarehouseEntity()
+                    warehouse.Name = "North Depot"
+                    warehouse.LocationType = LocationTypeEntity.GetLocationType(LocationTypeEntity.LocationZoningType.Zone)
+                    ManagerEntity.CurrentManager.Warehouses.Add(warehouse)
+                    Assert.True(warehouse.Update())
+                    owner.Warehouses.Add(CType(New EntityFactory().CreateEntity(warehouse.Id), WarehouseEntity))
+                    Assert.True(owner.Update())
+                    Dim location As New LocationEntity()
+                    location.Name = "Shelf 1"
+                    Assert.True(location.Update())
+                    Dim order As WorkOrderEntity = NewOrder(owner, 1)
+                    AddEntry(order, NewItem(owner, "Pending Bolts"), location, 5)
+                    owner.UnPostedWorkOrders.Add(order)
+                    Assert.True(order.Update())
+                    Dim listed As Func(Of GenericPane, IEnumerable(Of Integer)) =
+                        Function(pane) CrmTests.Find(Of DataGrid)(pane, "WorkOrdersInDataGrid").GetRows().Select(Function(r) r.DataRow).OfType(Of WorkOrderEntity)().Select(Function(o) o.Id)
+
+                    CrmTests.Press(CrmTests.Open(Of WorkOrderViewPane)(main, "WorkOrderViewPane", False), "CommandClose")
+                    Dim view As WorkOrderViewPane = CrmTests.Open(Of WorkOrderViewPane)(main, "WorkOrderViewPane", False)
+                    Dim grid As DataGrid = CrmTests.Find(Of DataGrid)(view, "WorkOrdersInDataGrid")
+                    grid.Row = grid.GetRows().Single(Function(r) r.DataRow Is order).Position
+                    CrmTests.Press(view, "CommandPost")
+                    view = CrmTests.Shown(Of WorkOrderViewPane)(main)
+                    Assert.Contains("Are you sure", CrmTests.Messages.Single())
+                    CrmTests.Press(view, "CommandClose")
+
+                    view = CrmTests.Open(Of WorkOrderViewPane)(main, "WorkOrderViewPane", False)
+                    Assert.DoesNotContain(order.Id, listed(view))
+                    CrmTests.Press(view, "CommandRefresh")
+                    Assert.DoesNotContain(order.Id, listed(CrmTests.Shown(Of WorkOrderViewPane)(main)))
+                    CrmTests.Press(view, "CommandClose")
+                    Assert.Contains(order.Id, listed(CrmTests.Open(Of WorkOrderViewPostedPane)(main, "WorkOrderViewPostedPane", False)))
+                End Using
+            End Sub)
+    End Sub
+
     ' Types into the first row's cell under that caption as the user does: the grid must let the user edit it.
     Private Shared Sub TypeIn(ByVal grid As DataGrid, ByVal caption As String, ByVal text As String)
         Dim view As DataGridView = grid.Controls.OfType(Of DataGridView)().Single()
