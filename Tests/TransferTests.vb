@@ -1,4 +1,5 @@
 Imports Obtavo.BusinessLogic
+Imports Obtavo.Windows.Forms.Panes
 Imports Xunit
 
 ' Transfer and repackage orders through the program's own entities, against the data service stand-in: stock is put
@@ -213,6 +214,73 @@ Public Class TransferTests
                 packed.InPostedRepackageOrderEntries(0).ExpectedQuantity = 2
                 packed.InPostedRepackageOrderEntries(0).ActualQuantity = 2
                 Assert.Empty(repackage.TestPostRepackageOrder(False))
+            End Sub)
+    End Sub
+
+    ' On-Hand Inventory > Actions > Repackage (TransferOrderPane, as InventoryViewPane opens it) of 10 of the 50 on hand:
+    ' Add Entries, Add Item Ratio 5, the entry's Ratio cell clicked lists the item's ratios, 5 is picked, OK posts the
+    ' order: 40 stay at ratio 1, 10 are on hand as cartons of 5.
+    <Fact>
+    Public Sub ARepackageFromOnHandInventoryPostsItsEntryAtTheRatioPickedForIt()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Unregistered")
+                Using main As Obtavo.Windows.MainAppForm = CrmTests.Start()
+                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                    Dim shelf As LocationEntity = NewLocation("Repack shelf")
+                    Dim widgets As ItemEntity = NewItem(owner, "Repack Widgets")
+                    owner.Items.Add(widgets) ' as InventoryManagementPane's save adds it
+                    Receive(owner, widgets, shelf, 50)
+
+                    Dim view As GenericPane = CrmTests.Open(Of GenericPane)(main, "InventoryViewPane", False)
+                    Dim stock As Obtavo.Windows.Forms.DataGrid = CrmTests.Find(Of Obtavo.Windows.Forms.DataGrid)(view, "InventoryViewDataGrid")
+                    stock.MoveTo(stock.GetRows().First(Function(r) TypeOf r.DataRow Is InventoryQuantity AndAlso CType(r.DataRow, InventoryQuantity).Item.Id = widgets.Id))
+                    Dim listed As String = Nothing
+                    CrmTests.Dialogs("TransferOrderPane") =
+                        Sub(pane)
+                            Dim inventory As Obtavo.Windows.Forms.DataGrid = CrmTests.Find(Of Obtavo.Windows.Forms.DataGrid)(pane, "ViewInventoryDataGrid")
+                            CrmTests.WaitFor(Function() inventory.RowCount > 0)
+                            WorkOrderTests.TypeIn(inventory, "Repackage Item Quantity:", "10")
+                            CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(pane, "AddEntryButton").PerformClick()
+
+                            ' Add Item Ratio: MasterCartonRatioPane, filled on a timer of its own while this one's tick waits on it.
+                            Dim ratioDialog As New Timer With {.Interval = 100}
+                            AddHandler ratioDialog.Tick,
+                                Sub()
+                                    Dim ratioPane As GenericPane = Application.OpenForms.Cast(Of Form)().Select(Function(f) CrmTests.Find(Of MasterCartonRatioPane)(f)).FirstOrDefault(Function(p) p IsNot Nothing AndAlso p.Enabled AndAlso p.ThreadsCount = 0)
+                                    If ratioPane Is Nothing Then Return
+                                    ratioDialog.Stop()
+                                    CrmTests.Find(Of Obtavo.Windows.Forms.NumericBoxControl)(ratioPane, "RatioNumericBox").Value = 5
+                                    CrmTests.Press(ratioPane, "CommandSave")
+                                End Sub
+                            ratioDialog.Start()
+                            CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(pane, "QuickRatioButton").PerformClick()
+                            ratioDialog.Dispose()
+
+                            ' The entry's Ratio cell clicked; its list shows under it.
+                            Dim cells As DataGridView = CrmTests.Find(Of Obtavo.Windows.Forms.DataGrid)(pane, "DataGridWorkOrdEntries").Controls.OfType(Of DataGridView)().Single()
+                            Dim ratioCell As DataGridViewCell = cells.Rows(0).Cells(cells.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.Visible AndAlso c.HeaderText = "Ratio").Index)
+                            cells.CurrentCell = ratioCell
+                            GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cells, {New DataGridViewCellEventArgs(ratioCell.ColumnIndex, 0)})
+                            Application.DoEvents()
+                            Dim strips As IEnumerable = CType(GetType(ToolStripManager).GetField("toolstrips", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), IEnumerable)
+                            Dim list As ContextMenuStrip = strips.Cast(Of WeakReference)().Select(Function(w) TryCast(w.Target, ContextMenuStrip)).FirstOrDefault(Function(m) m IsNot Nothing AndAlso m.Visible)
+                            If list Is Nothing Then
+                                CrmTests.Press(pane, "CommandClose")
+                                Return
+                            End If
+                            listed = String.Join(",", list.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text))
+                            GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {New ToolStripItemClickedEventArgs(list.Items.Cast(Of ToolStripItem)().Single(Function(i) i.Text = "5"))})
+                            list.Close(ToolStripDropDownCloseReason.ItemClicked)
+                            Application.DoEvents()
+                            CrmTests.Press(pane, "CommandSaveAndClose")
+                        End Sub
+                    CrmTests.Bars(view).Select(Function(b) JanusBoundTests.Entry(b.Items, "CommandRepackage")).First(Function(e) e IsNot Nothing).PerformClick()
+
+                    Assert.Equal("1,5", listed)
+                    Dim five As RatioEntity = widgets.MasterCartonRatios.Cast(Of RatioEntity)().Single(Function(r) r.Ratio = 5)
+                    Assert.Equal({40, 10}, {OnHand(owner, widgets, shelf, widgets.DefaultRatio), OnHand(owner, widgets, shelf, five)})
+                End Using
             End Sub)
     End Sub
 

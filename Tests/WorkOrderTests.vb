@@ -241,7 +241,7 @@ Public Class WorkOrderTests
     End Sub
 
     ' Types into the first row's cell under that caption as the user does: the grid must let the user edit it.
-    Private Shared Sub TypeIn(ByVal grid As DataGrid, ByVal caption As String, ByVal text As String)
+    Friend Shared Sub TypeIn(ByVal grid As DataGrid, ByVal caption As String, ByVal text As String)
         Dim view As DataGridView = grid.Controls.OfType(Of DataGridView)().Single()
         view.CurrentCell = view.Rows(0).Cells(view.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.Visible AndAlso c.HeaderText = caption).Index)
         Assert.True(view.BeginEdit(True))
