@@ -236,8 +236,10 @@ Public Class TransferTests
                     Dim stock As Obtavo.Windows.Forms.DataGrid = CrmTests.Find(Of Obtavo.Windows.Forms.DataGrid)(view, "InventoryViewDataGrid")
                     stock.MoveTo(stock.GetRows().First(Function(r) TypeOf r.DataRow Is InventoryQuantity AndAlso CType(r.DataRow, InventoryQuantity).Item.Id = widgets.Id))
                     Dim listed As String = Nothing
+                    Dim repackage As GenericPane = Nothing
                     CrmTests.Dialogs("TransferOrderPane") =
                         Sub(pane)
+                            repackage = pane
                             Dim inventory As Obtavo.Windows.Forms.DataGrid = CrmTests.Find(Of Obtavo.Windows.Forms.DataGrid)(pane, "ViewInventoryDataGrid")
                             CrmTests.WaitFor(Function() inventory.RowCount > 0)
                             WorkOrderTests.TypeIn(inventory, "Repackage Item Quantity:", "10")
@@ -276,6 +278,7 @@ Public Class TransferTests
                             CrmTests.Press(pane, "CommandSaveAndClose")
                         End Sub
                     CrmTests.Bars(view).Select(Function(b) JanusBoundTests.Entry(b.Items, "CommandRepackage")).First(Function(e) e IsNot Nothing).PerformClick()
+                    repackage.Dispose() ' here, not by its finalizer, which lays out the grid it disposes off the UI thread
 
                     Assert.Equal("1,5", listed)
                     Dim five As RatioEntity = widgets.MasterCartonRatios.Cast(Of RatioEntity)().Single(Function(r) r.Ratio = 5)
