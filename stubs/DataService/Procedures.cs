@@ -359,6 +359,12 @@ namespace Obtavo.DataService
                     Add(ds.Tables["InfoGroups"], "GroupsId", groupId, "EntityId", info["EntityId"]);
                 }
             }
+            // A column no stored row of its type holds (one the client keeps out of its saves, as an identity's holder) is
+            // not answered: the client's merge then keeps its own value, where an empty one would overwrite it.
+            foreach (var table in ds.Tables.Cast<DataTable>().Where(t => t.Rows.Count > 0 && Db.IsType(t.TableName)))
+                foreach (var column in table.Columns.Cast<DataColumn>().Where(col => col.ColumnName != "EntityId"
+                    && table.Rows.Cast<DataRow>().Concat(Db.Store.Tables[table.TableName].Rows.Cast<DataRow>()).All(r => r[col.ColumnName] is DBNull)).ToList())
+                    table.Columns.Remove(column);
             return ds;
         }
 
