@@ -347,21 +347,27 @@ Public MustInherit Class GenericDBManager
 
         ExecuteDataSet = Nothing
 
+        ' The cache's reads and writes here take turns with another thread's merge (SyncLock below): a worker's read
+        ' met the UI thread's merge and failed, and the pane's swallowed retrieve left its lists empty.
         If Basic.IsInMask(state, ExecuteState.AllowCache) AndAlso Not Basic.IsInMask(state, ExecuteState.ForceDb) Then
 
             ' Search if the current request has already been made
-            commandId = FindCommand(Command)
-            If Not Basic.IsEmpty(commandId) Then
-                If Not Me.IsDirtyCommand(commandId) Then
-                    ExecuteDataSet = CreateFilteredDataSet(commandId, session, False)
+            SyncLock Entities
+                commandId = FindCommand(Command)
+                If Not Basic.IsEmpty(commandId) Then
+                    If Not Me.IsDirtyCommand(commandId) Then
+                        ExecuteDataSet = CreateFilteredDataSet(commandId, session, False)
+                    End If
                 End If
-            End If
+            End SyncLock
         End If
 
         If Basic.IsEmpty(ExecuteDataSet) OrElse Basic.IsInMask(state, ExecuteState.ForceDb) Then
             ExecuteDataSet = ExecuteDataSetInternal(timeout, state, schemaPath)
             If SessionManager.CurrentAccessMode <> SessionManager.SessionAccessMode.Client Then ' Uses FlushCache instead
-                ExecuteDataSet = ProcessEntities(ExecuteDataSet, session, state, Command)
+                SyncLock Entities
+                    ExecuteDataSet = ProcessEntities(ExecuteDataSet, session, state, Command)
+                End SyncLock
             End If
         End If
 
@@ -396,26 +402,26 @@ Public MustInherit Class GenericDBManager
                     ' A read the cache could have answered (a dirty command read again) keeps, as a
                     ' cache hit would, the unsaved changes of the entities it brings; ForceDb
                     ' replaces them.
-                    Dim editedRows As New List(Of System.Data.DataRow), editedValues As New List(Of Object())
-                    If Not Basic.IsInMask(state, ExecuteState.ForceDb) Then
-                        For Each table As System.Data.DataTable In ExecuteDataSet.Tables
-                            If table.Columns.Contains(ENTITIES_COMMON_EntityId) AndAlso currentCache.Tables.Contains(table.TableName) Then
-                                editedRows.AddRange(currentCache.Tables(table.TableName).Select(Nothing, Nothing, System.Data.DataViewRowState.ModifiedCurrent))
-                            End If
-                        Next
-                        editedRows.ForEach(Sub(row) editedValues.Add(row.ItemArray))
-                    End If
                     ' A pane's worker merges here while the UI thread may read the cache in a pane's bind
                     ' (GenericPane.InvokeBind): the two take turns on the cache.
                     SyncLock currentCache
+                        Dim editedRows As New List(Of System.Data.DataRow), editedValues As New List(Of Object())
+                        If Not Basic.IsInMask(state, ExecuteState.ForceDb) Then
+                            For Each table As System.Data.DataTable In ExecuteDataSet.Tables
+                                If table.Columns.Contains(ENTITIES_COMMON_EntityId) AndAlso currentCache.Tables.Contains(table.TableName) Then
+                                    editedRows.AddRange(currentCache.Tables(table.TableName).Select(Nothing, Nothing, System.Data.DataViewRowState.ModifiedCurrent))
+                                End If
+                            Next
+                            editedRows.ForEach(Sub(row) editedValues.Add(row.ItemArray))
+                        End If
                         currentCache.Merge(ExecuteDataSet, False, System.Data.MissingSchemaAction.AddWithKey)
                         For i As Integer = 0 To editedRows.Count - 1
                             editedRows(i).ItemArray = editedValues(i)
                         Next
+                        If SessionManager.CurrentAccessMode <> SessionManager.SessionAccessMode.Client AndAlso session.SessionId IsNot Nothing Then
+                            AddSessionCommand(session)
+                        End If
                     End SyncLock
-                    If SessionManager.CurrentAccessMode <> SessionManager.SessionAccessMode.Client AndAlso session.SessionId IsNot Nothing Then
-                        AddSessionCommand(session)
-                    End If
                 End If
 
             End If
@@ -711,11 +717,14 @@ Public MustInherit Class GenericDBManager
     ''' sequence 1.
     ''' </summary>
     Public Function RetrieveGroupGuids(ByVal index As Integer) As String
-        Dim commandId As String = FindCommand(Command)
+        ' Read as ExecuteDataSet reads the cache, in turn with another thread's merge.
+        SyncLock Entities
+            Dim commandId As String = FindCommand(Command)
 
-        Dim groupId As String = ProcessPropertiesFindGroup(commandId, index + 1)
+            Dim groupId As String = ProcessPropertiesFindGroup(commandId, index + 1)
 
-        Return groupId
+            Return groupId
+        End SyncLock
     End Function
 
     Public Function RetrieveOutputValue(ByVal parameterName As String) As Object
