@@ -84,6 +84,46 @@ Public Class AdminTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' As the Users &amp; Roles pane's worker reads the roles (UserEntity.GetRolesForEdit: stp_Roles_GetAllRoles, then its
+    ''' answer's group) while another thread merges an answer into the cache (the navigator's modules, on the UI thread):
+    ''' each read finds its group (a read that met the merge failed, and the pane's swallowed retrieve left its grids unbound).
+    ''' </summary>
+    <Fact>
+    Public Sub TheRolesReadWhileAnotherThreadMergesAnAnswerFindTheirGroup()
+        StandIn.RunAsProgram(
+            Sub()
+                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                Dim read As Func(Of String, String) = Function(command)
+                                                          Dim db As GenericDBManager = GenericDBManager.CreateDBManager()
+                                                          db.CreateCommand(command)
+                                                          db.AddParameter("Status", DBNull.Value)
+                                                          db.ExecuteDataSet(GenericDBManager.ExecuteState.Config)
+                                                          Return db.RetrieveGroupGuids(0)
+                                                      End Function
+                Dim done As Boolean = False, failure As Exception = Nothing
+                Dim other As New Threading.Thread(Sub()
+                                                      Try
+                                                          While Not Threading.Volatile.Read(done)
+                                                              read("stp_Users_LoadById")
+                                                          End While
+                                                      Catch ex As Exception
+                                                          failure = ex
+                                                      End Try
+                                                  End Sub)
+                other.Start()
+                Try
+                    For round As Integer = 1 To 300
+                        Assert.NotEmpty(read("stp_Roles_GetAllRoles"))
+                    Next
+                Finally
+                    Threading.Volatile.Write(done, True)
+                    other.Join()
+                End Try
+                Assert.Null(failure)
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub AddUserIsRefusedByTheUnregisteredLicenceAndANewUserLogsInWithTheModulesOfHisRoles()
         StandIn.RunAsProgram(

@@ -48,6 +48,39 @@ Public Class BusinessTests
     End Sub
 
     ''' <summary>
+    ''' The manager's pane as the start page's Manager Maintenance opens it (MainAppForm.LoadModule: the current manager),
+    ''' Details, Add Alias: the alias AliasPane saves joins the list with no error, and a second one of its name is refused.
+    ''' </summary>
+    <Fact>
+    Public Sub AnAliasAddedInTheManagersPaneIsListedAndASecondOfItsNameRefused()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Registered")
+                Using main As MainAppForm = CrmTests.Start()
+                    Dim pane As WarehouseManagerPane = CrmTests.Open(Of WarehouseManagerPane)(main, "WarehouseManagerPane", True, ManagerEntity.CurrentManager)
+                    CrmTests.ShowTab(pane, "UiTabPageDetails")
+                    Dim grid As Obtavo.Windows.Forms.DataGrid = CrmTests.Find(Of Obtavo.Windows.Forms.DataGrid)(pane, "DataGridAlias")
+                    Dim count As Integer = grid.RowCount
+                    For Each street As String In {"5 North Quay", "9 Dock Lane"}
+                        CrmTests.Dialogs("AliasPane") = Sub(dialog)
+                                                            CrmTests.Box(dialog, "NameEditBox").Text = "Hansa North"
+                                                            CrmTests.Box(dialog, "AddressEditBox").Text = street
+                                                            CrmTests.Box(dialog, "CityEditBox").Text = "Wels"
+                                                            CrmTests.Box(dialog, "ZipEditBox").Text = "4600"
+                                                            CrmTests.Choose(CrmTests.Find(Of Obtavo.Windows.Forms.ComboBox)(dialog, "CountryComboBox"), "Austria")
+                                                            CrmTests.Press(dialog, "CommandSave")
+                                                            If street = "9 Dock Lane" Then CrmTests.Press(dialog, "CommandCancel")
+                                                        End Sub
+                        CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(pane, "AddAliasButton").PerformClick()
+                        CrmTests.Shown(Of WarehouseManagerPane)(main) ' the list refreshed
+                    Next
+                    Assert.Equal(count + 1, grid.RowCount)
+                    Assert.Single(CrmTests.Messages, Function(m) m.Contains("A alias with the same paramaters already exists."))
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' As WarehouseManagerPane saves the manager again in the session: the first save made the cached manager list stale, and
     ''' that list, read again while the second save locks it, leaves the manager's unsaved edit as it is.
     ''' </summary>

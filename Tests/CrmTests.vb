@@ -122,7 +122,7 @@ Public Class CrmTests
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) If(TypeOf c Is GenericPane, {CType(c, GenericPane)}, Panes(c)))
     End Function
 
-    Private Shared Sub ShowTab(ByVal pane As Control, ByVal name As String)
+    Friend Shared Sub ShowTab(ByVal pane As Control, ByVal name As String)
         Dim page As Janus.Windows.UI.Tab.UITabPage = Find(Of Janus.Windows.UI.Tab.UITabPage)(pane, name)
         Assert.NotNull(page)
         Find(Of Janus.Windows.UI.Tab.UITab)(pane).SelectedTab = page
