@@ -109,7 +109,8 @@ namespace Obtavo.DataService
         }
 
         /// <summary>
-        /// What a new entity gets from the database: a new manager its counters, a new account its categories and counters, the column defaults
+        /// What a new entity gets from the database: a new manager its counters (the first, the business manager, is also the one
+        /// the Manager Maintenance module opens: its load arguments), a new account its categories and counters, the column defaults
         /// it was saved without, an entity of a counted type its counter and the counter's next number (its
         /// holder's: the account's, else the manager's).
         /// </summary>
@@ -117,7 +118,12 @@ namespace Obtavo.DataService
         {
             var info = Db.Find(id);
             string type = Db.TypeName(info["EntityTypeId"]);
-            if (type == "ManagerEntity") Counters(1, id);
+            if (type == "ManagerEntity")
+            {
+                Counters(1, id);
+                foreach (var module in Db.All("ModuleEntity").Where(m => Db.Same(m["Name"], "Manager Maintenance") && Db.Get(m, "LoadArgs") == null))
+                    Db.Set(module, "LoadArgs", id);
+            }
             if (type == "OwnerEntity") Account(id);
             if (Defaults.TryGetValue(type, out var column) && Db.Get(info, column.Key) == null) Db.Set(info, column.Key, column.Value);
             var line = CounterTypes.Select(t => t.Split('|')).FirstOrDefault(t => t[2] == type || t[2] == type + ":" + Call.Text(Db.Get(info, "WorkOrderTypeId")));
