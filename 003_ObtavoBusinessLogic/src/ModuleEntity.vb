@@ -92,7 +92,9 @@ Public Class ModuleEntity
                 With Database
                     .CreateCommand("stp_Modules_GetModules")
                     .AddParameter("ModuleId", Me.Id)
-                    Dim ds As CommonDataSet = .ExecuteDataSet()
+                    ' Read again for each module read (the navigator's tree, built again after the business manager's
+                    ' save, which gives Manager Maintenance its load arguments), not served from an earlier answer.
+                    Dim ds As CommonDataSet = .ExecuteDataSet(GenericDBManager.ExecuteState.Refresh)
                     ' Keeps only the modules whose ParentModuleId is this module, so just the
                     ' direct children are listed.
                     Dim filterCondition As New FilterCondition(PROPERTIES_ENTITY_ParentModuleId, FilterCondition.EqualityCondition.EqualsCondition, Me.Id)
