@@ -81,6 +81,24 @@ Public Class BusinessTests
     End Sub
 
     ''' <summary>
+    ''' The navigator's Business Management > Manager Maintenance opens the business manager's pane with the module's load
+    ''' argument (MainAppForm.NavigationTreeView_EntitySelected), as the start page hands it the current manager; twice.
+    ''' </summary>
+    <Fact>
+    Public Sub TheNavigatorsManagerMaintenanceOpensTheBusinessManager()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Registered")
+                Using main As MainAppForm = CrmTests.Start()
+                    For round As Integer = 1 To 2
+                        CrmTests.Pick(CrmTests.Find(Of Obtavo.Windows.Forms.TreeView)(main, "GeneralActivityTreeView"), "Business Management", "Manager Maintenance")
+                        Assert.Equal(ManagerEntity.CurrentManager.Id, CrmTests.Shown(Of WarehouseManagerPane)(main).Manager.Id)
+                    Next
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' As WarehouseManagerPane saves the manager again in the session: the first save made the cached manager list stale, and
     ''' that list, read again while the second save locks it, leaves the manager's unsaved edit as it is.
     ''' </summary>

@@ -181,7 +181,7 @@ Public Class CrmTests
     End Function
 
     ' Chooses a node of the tree as a click does.
-    Private Shared Sub Pick(ByVal tree As Obtavo.Windows.Forms.TreeView, ByVal ParamArray path() As String)
+    Friend Shared Sub Pick(ByVal tree As Obtavo.Windows.Forms.TreeView, ByVal ParamArray path() As String)
         Dim nodes As TreeNodeCollection = tree.Nodes
         Dim node As TreeNode = Nothing
         For Each name As String In path
