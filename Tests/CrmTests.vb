@@ -122,7 +122,7 @@ Public Class CrmTests
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) If(TypeOf c Is GenericPane, {CType(c, GenericPane)}, Panes(c)))
     End Function
 
-    Private Shared Sub ShowTab(ByVal pane As Control, ByVal name As String)
+    Friend Shared Sub ShowTab(ByVal pane As Control, ByVal name As String)
         Dim page As Janus.Windows.UI.Tab.UITabPage = Find(Of Janus.Windows.UI.Tab.UITabPage)(pane, name)
         Assert.NotNull(page)
         Find(Of Janus.Windows.UI.Tab.UITab)(pane).SelectedTab = page
@@ -182,7 +182,7 @@ Public Class CrmTests
     End Function
 
     ' Chooses a node of the tree as a click does.
-    Private Shared Sub Pick(ByVal tree As Obtavo.Windows.Forms.TreeView, ByVal ParamArray path() As String)
+    Friend Shared Sub Pick(ByVal tree As Obtavo.Windows.Forms.TreeView, ByVal ParamArray path() As String)
         Dim nodes As TreeNodeCollection = tree.Nodes
         Dim node As TreeNode = Nothing
         For Each name As String In path
