@@ -241,8 +241,6 @@ Partial Public Class ItemsListPane
 
         Select Case e.Command.Key
             Case COMMAND_Expand_All
-                ' Both tab flags start False, so these commands do nothing until the tab has been
-                ' changed once.
                 If (_ItemListSelected) Then
                     InventoryItemsDataGrid.ExpandRecords()
                 ElseIf (_PropertySetSelected) Then

@@ -78,10 +78,9 @@ Namespace Forms.Panes
         Private _IsAddingNewCategory As Boolean = False
 
         ''' <summary>
-        ''' Both flags start False, so neither tab counts as selected at construction. The explicit
-        ''' False matches the Boolean default and changes nothing.
+        ''' The item list is the tab shown first, so it starts as the selected one.
         ''' </summary>
-        Private _ItemListSelected As Boolean = False
+        Private _ItemListSelected As Boolean = True
         Private _PropertySetSelected As Boolean = False
 
 #Region " Constructors "
