@@ -78,7 +78,14 @@ namespace Janus.Windows.GridEX
             View.EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2;
             Controls.Add(View);
 
-            View.CellDoubleClick += (s, e) => { if (e.RowIndex >= 0) OnRowDoubleClick(new RowActionEventArgs(rows[e.RowIndex])); };
+            View.CellDoubleClick += (s, e) =>
+            {
+                if (e.RowIndex < 0) return;
+                if (rows[e.RowIndex].RowType == RowType.Record) OnRowDoubleClick(new RowActionEventArgs(rows[e.RowIndex]));
+                else if (!signClicked) Toggle(rows[e.RowIndex]);
+            };
+            View.MouseClick += View_MouseClick;
+            View.Paint += View_Paint;
             View.SelectionChanged += (s, e) => { if (!filling) OnSelectionChanged(EventArgs.Empty); };
             View.CurrentCellChanged += (s, e) => { if (!filling) OnCurrentCellChanged(EventArgs.Empty); };
             View.ColumnHeaderMouseClick += View_ColumnHeaderMouseClick;
@@ -316,6 +323,7 @@ namespace Janus.Windows.GridEX
         {
             GridEXRow current = GetRow();
             object currentItem = current == null ? null : current.DataRow;
+            string currentGroup = current == null ? null : current.GroupKey;
             if (list is ArrayList && !(dataSource is IList) || properties == null || properties.Count == 0)
             {
                 IBindingList bl = list as IBindingList;
@@ -332,10 +340,11 @@ namespace Janus.Windows.GridEX
             try
             {
                 rows.Clear();
-                List<object> items = new List<object>();
+                // The rows' items by their index in the list.
+                List<int> items = new List<int>();
                 if (list != null)
-                    foreach (object o in list)
-                        if (FiltersMatch(o)) items.Add(o);
+                    for (int i = 0; i < list.Count; i++)
+                        if (FiltersMatch(list[i])) items.Add(i);
                 if (RootTable.SortKeys.Count > 0)
                 {
                     Comparer<object> byKeys = Comparer<object>.Create((a, b) =>
@@ -347,33 +356,136 @@ namespace Janus.Windows.GridEX
                         }
                         return 0;
                     });
-                    items = System.Linq.Enumerable.ToList(System.Linq.Enumerable.OrderBy(items, x => x, byKeys));
+                    items = System.Linq.Enumerable.ToList(System.Linq.Enumerable.OrderBy(items, x => list[x], byKeys));
                 }
-                DataRelation relation = ChildRelation();
-                foreach (object item in items)
-                {
-                    GridEXRow r = new GridEXRow(this, item, rows.Count);
-                    rows.Add(r);
-                    if (relation != null && item is DataRowView)
-                        foreach (DataRowView child in ((DataRowView)item).CreateChildView(relation))
-                            rows.Add(new GridEXRow(this, child, rows.Count) { Table = RootTable.ChildTables[0], Parent = r });
-                }
+                AddRows(items, 0, "", ChildRelation());
                 BuildView();
                 if (rows.Count != lastRowCount) { lastRowCount = rows.Count; RowCountChanged?.Invoke(this, EventArgs.Empty); }
                 int columns = RootTable.Columns.Count;
                 foreach (GridEXRow r in rows)
                 {
+                    if (r.RowType != RowType.Record) continue;
                     LoadingRow?.Invoke(this, new RowLoadEventArgs(r));
                     FormattingRow?.Invoke(this, new RowLoadEventArgs(r));
                     if (RootTable.Columns.Count == columns) RefreshRow(r);
                 }
                 if (RootTable.Columns.Count != columns) BuildView();
-                int again = currentItem == null ? -1 : rows.FindIndex(r => r.DataRow == currentItem
+                int again = currentItem == null ? rows.FindIndex(r => currentGroup != null && r.GroupKey == currentGroup) : rows.FindIndex(r => r.DataRow == currentItem
                     || r.DataRow is DataRowView && currentItem is DataRowView && ((DataRowView)r.DataRow).Row == ((DataRowView)currentItem).Row);
                 MoveToPosition(again >= 0 ? again : (rows.Count > 0 ? 0 : -1));
             }
             finally { filling = false; }
             Refetched?.Invoke(this, EventArgs.Empty);
+        }
+
+        /// <summary>
+        /// Adds the rows of the items: under the root table's groups one header row for each value of the group's column,
+        /// in that column's order, followed by its rows while it is open; a Hierarchical grid's child rows follow their row.
+        /// </summary>
+        private void AddRows(List<int> items, int level, string parentKey, DataRelation relation)
+        {
+            if (level < RootTable.Groups.Count)
+            {
+                GridEXColumn column = RootTable.Groups[level].Column;
+                items = System.Linq.Enumerable.ToList(System.Linq.Enumerable.OrderBy(items, x => ReadValue(list[x], column),
+                    Comparer<object>.Create(GridEXFilterCondition.CompareValues)));
+                for (int i = 0, j; i < items.Count; i = j)
+                {
+                    object value = ReadValue(list[items[i]], column);
+                    for (j = i + 1; j < items.Count && GridEXFilterCondition.CompareValues(ReadValue(list[items[j]], column), value) == 0; j++) { }
+                    List<int> members = items.GetRange(i, j - i);
+                    string text = Convert.ToString(Display(value));
+                    GridEXRow header = new GridEXRow(this, null, rows.Count) { RowType = RowType.GroupHeader, RowIndex = -1, GroupKey = parentKey + "\n" + text, Level = level };
+                    header.Caption = column.Caption + ": " + text + " (" + members.Count + (members.Count == 1 ? " item)" : " items)") + Totals(members);
+                    rows.Add(header);
+                    if (header.Expanded) AddRows(members, level + 1, header.GroupKey, relation);
+                }
+                return;
+            }
+            foreach (int index in items)
+            {
+                object item = list[index];
+                GridEXRow r = new GridEXRow(this, item, rows.Count) { RowIndex = index };
+                rows.Add(r);
+                if (relation != null && item is DataRowView)
+                    foreach (DataRowView child in ((DataRowView)item).CreateChildView(relation))
+                        rows.Add(new GridEXRow(this, child, rows.Count) { Table = RootTable.ChildTables[0], Parent = r });
+            }
+        }
+
+        /// <summary>The root table's group header totals over a group's rows: each sums its column over the rows that meet its filter.</summary>
+        private string Totals(List<int> members)
+        {
+            string text = "";
+            foreach (GridEXGroupHeaderTotal t in RootTable.GroupHeaderTotals)
+            {
+                decimal sum = 0;
+                bool any = false;
+                foreach (int m in members)
+                {
+                    if (t.FilterCondition != null && !t.FilterCondition.Evaluate(this, list[m])) continue;
+                    any = true;
+                    object v = ReadValue(list[m], t.Column);
+                    if (v != null && v != DBNull.Value) sum += Convert.ToDecimal(v);
+                }
+                if (any) text += t.TotalPrefix + sum + t.TotalSuffix;
+            }
+            return text;
+        }
+
+        /// <summary>Open or closed by key (a header's value after those of the headers above it); ExpandRecords and CollapseRecords set all.</summary>
+        private readonly Dictionary<string, bool> groupsOpen = new Dictionary<string, bool>();
+        private bool? allGroupsOpen;
+
+        /// <summary>A group not opened or closed yet is closed when the grid's GroupMode is Collapsed, else open.</summary>
+        internal bool IsGroupOpen(string key)
+        {
+            bool open;
+            if (groupsOpen.TryGetValue(key, out open)) return open;
+            return allGroupsOpen ?? !(this is GridEX && ((GridEX)this).GroupMode == GroupMode.Collapsed);
+        }
+
+        internal void SetGroupOpen(string key, bool open)
+        {
+            if (IsGroupOpen(key) == open) return;
+            groupsOpen[key] = open;
+            if (!filling) Refetch();
+        }
+
+        internal virtual void OnGroupsChanged() { Refetch(); }
+
+        /// <summary>A click on a group header's sign opens or closes it (a double click on the rest of the header does too).</summary>
+        private bool signClicked;
+        private void View_MouseClick(object sender, MouseEventArgs e)
+        {
+            if (e.Clicks != 1) return;
+            DataGridView.HitTestInfo hit = View.HitTest(e.X, e.Y);
+            signClicked = hit.RowIndex >= 0 && hit.RowIndex < rows.Count && rows[hit.RowIndex].RowType == RowType.GroupHeader
+                && e.X < View.GetRowDisplayRectangle(hit.RowIndex, false).X + HeaderIndent(rows[hit.RowIndex]) + 24;
+            if (signClicked) Toggle(rows[hit.RowIndex]);
+        }
+
+        /// <summary>Opens or closes a group once the grid's mouse event is done with its rows.</summary>
+        private void Toggle(GridEXRow header) { BeginInvoke(new Action(() => header.Expanded = !header.Expanded)); }
+
+        private int HeaderIndent(GridEXRow header) { return (View.RowHeadersVisible ? View.RowHeadersWidth : 0) + 4 + 16 * header.Level; }
+
+        /// <summary>Draws each group header shown across its row: its sign, the column's caption, the value, the count and the totals.</summary>
+        private void View_Paint(object sender, PaintEventArgs e)
+        {
+            GridEX grid = this as GridEX;
+            Color back = grid != null && !grid.GroupRowFormatStyle.BackColor.IsEmpty ? grid.GroupRowFormatStyle.BackColor : SystemColors.ControlLight;
+            foreach (GridEXRow r in rows)
+            {
+                if (r.RowType != RowType.GroupHeader || r.Position >= View.Rows.Count) continue;
+                Rectangle b = View.GetRowDisplayRectangle(r.Position, false);
+                if (b.Height == 0) continue;
+                bool selected = View.Rows[r.Position].Selected;
+                using (SolidBrush brush = new SolidBrush(selected ? SystemColors.Highlight : back)) e.Graphics.FillRectangle(brush, b.X, b.Y, b.Width, b.Height - 1);
+                Rectangle text = new Rectangle(b.X + HeaderIndent(r), b.Y, Math.Max(b.Width - HeaderIndent(r), 0), b.Height);
+                TextRenderer.DrawText(e.Graphics, (r.Expanded ? "[-]  " : "[+]  ") + r.Caption, View.Font, text, selected ? SystemColors.HighlightText : SystemColors.ControlText,
+                    TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix);
+            }
         }
 
         /// <summary>
@@ -451,6 +563,7 @@ namespace Janus.Windows.GridEX
         private object[] Values(GridEXRow r)
         {
             object[] values = new object[RootTable.Columns.Count];
+            if (r.RowType == RowType.GroupHeader) return values;
             if (r.Table != RootTable)
             {
                 // A child row shows its table's i-th shown column under the root's i-th shown column, indented.
@@ -498,9 +611,10 @@ namespace Janus.Windows.GridEX
             if (r.Position >= View.Rows.Count) return;
             DataGridViewCellStyle style = View.Rows[r.Position].DefaultCellStyle;
             Janus.Windows.Common.FormatStyleBase applied = r.RowStyle;
-            foreach (GridEXFormatCondition fc in RootTable.FormatConditions)
-                if (fc.Column != null && r.Table == RootTable && GridEXFilterCondition.Compare(ReadValue(r.DataRow, fc.Column), fc.ConditionOperator, fc.Value1))
-                    applied = fc.FormatStyle;
+            if (r.RowType == RowType.Record)
+                foreach (GridEXFormatCondition fc in RootTable.FormatConditions)
+                    if (fc.Column != null && r.Table == RootTable && GridEXFilterCondition.Compare(ReadValue(r.DataRow, fc.Column), fc.ConditionOperator, fc.Value1))
+                        applied = fc.FormatStyle;
             if (applied == null) return;
             if (!applied.ForeColor.IsEmpty) style.ForeColor = applied.ForeColor;
             if (!applied.BackColor.IsEmpty) style.BackColor = applied.BackColor;
@@ -536,7 +650,7 @@ namespace Janus.Windows.GridEX
         private void View_ColumnHeaderMouseClick(object sender, DataGridViewCellMouseEventArgs e)
         {
             GridEXColumn c = View.Columns[e.ColumnIndex].Tag as GridEXColumn;
-            if (c == null) return;
+            if (c == null || InGroupByBox(Control.MousePosition)) return;
             ColumnHeaderClick?.Invoke(this, new ColumnActionEventArgs(c));
             SortOrder order = SortOrder.Ascending;
             if (RootTable.SortKeys.Count > 0 && RootTable.SortKeys[0].Column == c && RootTable.SortKeys[0].SortOrder == SortOrder.Ascending)
@@ -552,7 +666,7 @@ namespace Janus.Windows.GridEX
         private void View_CellBeginEdit(object sender, DataGridViewCellCancelEventArgs e)
         {
             GridEXColumn c = View.Columns[e.ColumnIndex].Tag as GridEXColumn;
-            if (allowEdit == InheritableBoolean.False || RootTable.FromLayout && (c == null || !c.Edit)
+            if (rows[e.RowIndex].RowType == RowType.GroupHeader || allowEdit == InheritableBoolean.False || RootTable.FromLayout && (c == null || !c.Edit)
                 || (allowEdit == InheritableBoolean.Default && !RootTable.FromLayout && EditingCell == null && CellEdited == null && (c == null || c.DropDown == null)))
             {
                 e.Cancel = true;
@@ -651,7 +765,7 @@ namespace Janus.Windows.GridEX
             int step = direction < 0 ? -1 : 1;
             int i = startRow < 0 ? (step > 0 ? 0 : rows.Count - 1) : startRow;
             for (; i >= 0 && i < rows.Count; i += step)
-                if (rows[i].Table == (column.Table ?? RootTable) && GridEXFilterCondition.Compare(ReadValue(rows[i].DataRow, column), conditionOperator, value))
+                if (rows[i].RowType == RowType.Record && rows[i].Table == (column.Table ?? RootTable) && GridEXFilterCondition.Compare(ReadValue(rows[i].DataRow, column), conditionOperator, value))
                 {
                     MoveToPosition(i);
                     return true;
@@ -695,9 +809,19 @@ namespace Janus.Windows.GridEX
 
         internal void ClearSelection() { View.ClearSelection(); }
 
-        /// <summary>Groups are shown plain, so there is nothing to collapse or expand.</summary>
-        public void CollapseRecords() { }
-        public void ExpandRecords() { }
+        /// <summary>Closes or opens every group.</summary>
+        public void CollapseRecords() { SetAllGroups(false); }
+        public void ExpandRecords() { SetAllGroups(true); }
+
+        private void SetAllGroups(bool open)
+        {
+            groupsOpen.Clear();
+            allGroupsOpen = open;
+            Refetch();
+        }
+
+        /// <summary>Whether a point of the screen is in the grid's group-by box.</summary>
+        internal virtual bool InGroupByBox(Point screen) { return false; }
         #endregion
 
         #region Appearance and behaviour
@@ -771,8 +895,62 @@ namespace Janus.Windows.GridEX
     public class GridEX : GridEXControlBase
     {
         private bool alternatingColors;
+        private bool groupByBoxVisible;
+        private readonly FlowLayoutPanel groupByBox = new FlowLayoutPanel { Dock = DockStyle.Top, Height = 30, Visible = false, BackColor = SystemColors.ControlDark, Padding = new Padding(4) };
+        private GridEXColumn dragged;
 
-        public GridEX() { }
+        /// <summary>
+        /// The group-by box is a strip above the rows: a column header dragged into it groups the rows by that column, and a
+        /// column dragged out of it groups them no more.
+        /// </summary>
+        public GridEX()
+        {
+            Controls.Add(groupByBox);
+            ShowGroups();
+            View.MouseDown += (s, e) =>
+            {
+                DataGridView.HitTestInfo hit = View.HitTest(e.X, e.Y);
+                dragged = groupByBoxVisible && e.Button == MouseButtons.Left && hit.Type == DataGridViewHitTestType.ColumnHeader ? View.Columns[hit.ColumnIndex].Tag as GridEXColumn : null;
+            };
+            View.MouseUp += (s, e) =>
+            {
+                GridEXColumn c = dragged;
+                dragged = null;
+                bool grouped = false;
+                foreach (GridEXGroup g in RootTable.Groups) grouped |= g.Column == c;
+                if (c != null && !grouped && InGroupByBox(Control.MousePosition)) BeginInvoke(new Action(() => RootTable.Groups.Add(new GridEXGroup(c))));
+            };
+        }
+
+        public bool GroupByBoxVisible
+        {
+            get { return groupByBoxVisible; }
+            set { groupByBoxVisible = value; groupByBox.Visible = value; }
+        }
+
+        internal override bool InGroupByBox(Point screen) { return groupByBoxVisible && groupByBox.RectangleToScreen(groupByBox.ClientRectangle).Contains(screen); }
+
+        internal override void OnGroupsChanged()
+        {
+            base.OnGroupsChanged();
+            ShowGroups();
+        }
+
+        /// <summary>Shows the columns grouped by in the box, or how to group when there are none.</summary>
+        private void ShowGroups()
+        {
+            foreach (Control old in new List<Control>(System.Linq.Enumerable.Cast<Control>(groupByBox.Controls))) old.Dispose();
+            foreach (GridEXGroup g in RootTable.Groups)
+            {
+                GridEXGroup group = g;
+                Label label = new Label { Text = g.Column.Caption, AutoSize = true, BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle, BackColor = SystemColors.Control, Padding = new Padding(2) };
+                label.MouseDown += (s, e) => label.Capture = true;
+                label.MouseUp += (s, e) => { if (!InGroupByBox(Control.MousePosition)) BeginInvoke(new Action(() => ((IList)RootTable.Groups).Remove(group))); };
+                groupByBox.Controls.Add(label);
+            }
+            if (RootTable.Groups.Count == 0)
+                groupByBox.Controls.Add(new Label { Text = "Drag a column header here to group by that column.", AutoSize = true, ForeColor = SystemColors.ControlLightLight, Padding = new Padding(2) });
+        }
 
         public event DropDownHideEventHandler DropDownHide;
         protected virtual void OnDropDownHide(DropDownHideEventArgs e) { DropDownHide?.Invoke(this, e); }
@@ -819,7 +997,6 @@ namespace Janus.Windows.GridEX
         }
 
         public new BorderStyle BorderStyle { get; set; }
-        public bool GroupByBoxVisible { get; set; }
         public bool Hierarchical { get; set; }
         public bool RecordNavigator { get; set; }
         public bool RepeatHeaders { get; set; }

@@ -218,7 +218,7 @@ namespace Janus.Windows.GridEX
         public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
     }
 
-    /// <summary>A total shown in group headers (kept; the stand-in shows no groups).</summary>
+    /// <summary>A total shown in group headers: the sum of its column over the group's rows that meet its filter.</summary>
     public class GridEXGroupHeaderTotal
     {
         public AggregateFunction AggregateFunction { get; set; }
@@ -244,10 +244,16 @@ namespace Janus.Windows.GridEX
         public GridEXGroupHeaderTotalCollection GroupHeaderTotals { get; } = new GridEXGroupHeaderTotalCollection();
     }
 
+    /// <summary>The columns a table's rows are grouped by; the grid shows its rows again when they change.</summary>
     public class GridEXGroupCollection : CollectionBase
     {
+        private readonly GridEXTable table;
+        internal GridEXGroupCollection(GridEXTable table) { this.table = table; }
         public GridEXGroup this[int index] { get { return (GridEXGroup)List[index]; } }
         public int Add(GridEXGroup group) { return List.Add(group); }
+        protected override void OnInsertComplete(int index, object value) { table.OnGroupsChanged(); }
+        protected override void OnRemoveComplete(int index, object value) { table.OnGroupsChanged(); }
+        protected override void OnClearComplete() { table.OnGroupsChanged(); }
     }
 
     public class GridEXColumnSet
@@ -285,6 +291,7 @@ namespace Janus.Windows.GridEX
             Columns = new GridEXColumnCollection(this);
             SortKeys = new GridEXSortKeyCollection(this);
             FormatConditions = new GridEXFormatConditionCollection(this);
+            Groups = new GridEXGroupCollection(this);
         }
 
         internal GridEXControlBase Grid { get; private set; }
@@ -297,7 +304,7 @@ namespace Janus.Windows.GridEX
         public GridEXSortKeyCollection SortKeys { get; private set; }
         public GridEXFormatConditionCollection FormatConditions { get; private set; }
         public GridEXGroupHeaderTotalCollection GroupHeaderTotals { get; } = new GridEXGroupHeaderTotalCollection();
-        public GridEXGroupCollection Groups { get; } = new GridEXGroupCollection();
+        public GridEXGroupCollection Groups { get; private set; }
         public GridEXColumnSetCollection ColumnSets { get; } = new GridEXColumnSetCollection();
         public GridEXTableCollection ChildTables { get { return childTables ?? (childTables = new GridEXTableCollection(Grid)); } }
         private GridEXTableCollection childTables;
@@ -309,6 +316,7 @@ namespace Janus.Windows.GridEX
         }
 
         internal void OnStructureChanged() { if (Grid != null) Grid.OnStructureChanged(); }
+        internal void OnGroupsChanged() { if (Grid != null && Grid.RootTable == this) Grid.OnGroupsChanged(); }
         internal void OnSortChanged() { if (Grid != null && Grid.RootTable == this) Grid.OnSortKeysChanged(); }
     }
 
@@ -448,7 +456,7 @@ namespace Janus.Windows.GridEX
     {
         internal GridEXRow(GridEXControlBase grid, object item, int position)
         {
-            Grid = grid; DataRow = item; Position = position; Table = grid.RootTable;
+            Grid = grid; DataRow = item; Position = position; RowIndex = position; Table = grid.RootTable;
             Cells = new GridEXCellCollection(this);
         }
 
@@ -457,10 +465,23 @@ namespace Janus.Windows.GridEX
         public GridEXTable Table { get; internal set; }
         public object DataRow { get; private set; }
         public int Position { get; internal set; }
-        public int RowIndex { get { return Position; } }
-        public RowType RowType { get { return RowType.Record; } }
+        /// <summary>A record's index in the bound list (a child row's position); -1 for a group header.</summary>
+        public int RowIndex { get; internal set; }
+        public RowType RowType { get; internal set; }
         public GridEXRow Parent { get; internal set; }
-        public bool Expanded { get; set; }
+
+        /// <summary>A group header's key (its value after those of the headers above it), its level and the text it shows.</summary>
+        internal string GroupKey { get; set; }
+        internal int Level { get; set; }
+        internal string Caption { get; set; }
+
+        /// <summary>Setting a group header's Expanded opens or closes its group; a record row keeps the value.</summary>
+        public bool Expanded
+        {
+            get { return RowType == RowType.GroupHeader ? Grid.IsGroupOpen(GroupKey) : expanded; }
+            set { if (RowType == RowType.GroupHeader) Grid.SetGroupOpen(GroupKey, value); else expanded = value; }
+        }
+        private bool expanded;
         public bool Selected { get { return Grid.IsSelected(Position); } }
         public GridEXCellCollection Cells { get; private set; }
         public GridEXFormatStyle RowStyle { get; set; }
@@ -475,7 +496,7 @@ namespace Janus.Windows.GridEX
         private readonly GridEXControlBase grid;
         internal GridEXSelectedItem(GridEXControlBase grid, int position) { this.grid = grid; Position = position; }
         public int Position { get; private set; }
-        public RowType RowType { get { return RowType.Record; } }
+        public RowType RowType { get { GridEXRow r = grid.GetRow(Position); return r == null ? RowType.Record : r.RowType; } }
         public GridEXRow GetRow() { return grid.GetRow(Position); }
     }
 
