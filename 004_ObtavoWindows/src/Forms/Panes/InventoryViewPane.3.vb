@@ -181,6 +181,7 @@ Namespace Forms.Panes
         Private Sub LoadInventoryGrid()
 
             InventoryViewDataGrid.DataSource = _InventoryQuantities
+            GridGroupHeaderTotals()
 
             If InventoryViewDataGrid.RowCount <= 0 Then
                 InventoryViewDataGrid.EmptyMessage = GRID_EMPTY_MESSAGE
