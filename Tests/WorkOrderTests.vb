@@ -2,6 +2,8 @@ Imports Obtavo.BusinessLogic
 Imports Obtavo.Common
 Imports Obtavo.Windows.Forms
 Imports Obtavo.Windows.Forms.Panes
+Imports Janus.Windows.GridEX
+Imports Janus.Windows.UI.CommandBars
 Imports Xunit
 
 ' Work orders in and out through the program's own entities, against the data service stand-in: an order is
@@ -248,6 +250,67 @@ Public Class WorkOrderTests
         view.EditingControl.Text = text
         Assert.True(view.EndEdit())
         Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' On-Hand Inventory, as Inventory Management opens it: Group By shows its grid's group-by box; grouped by the item
+    ''' (the column the user drags into the box), the groups start closed under one header row each, with the package
+    ''' totals the pane gives the table; Expand All shows each item's rows under its header, Collapse All closes them,
+    ''' and Repackage on a header row opens it and asks for an item instead.
+    ''' </summary>
+    <Fact>
+    Public Sub OnHandInventoryIsGroupedByItemUnderHeaderRowsThatCloseAndOpen()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Unregistered")
+                Using main As Obtavo.Windows.MainAppForm = CrmTests.Start()
+                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                    Dim bay As New LocationEntity()
+                    bay.Name = "Bay 1"
+                    Assert.True(bay.Update())
+                    Dim shelf As New LocationEntity()
+                    shelf.Name = "Shelf 2"
+                    Assert.True(shelf.Update())
+                    Dim bolts As ItemEntity = NewItem(owner, "Bolts")
+                    Dim order As WorkOrderEntity = NewOrder(owner, 1)
+                    AddEntry(order, bolts, bay, 5)
+                    AddEntry(order, bolts, shelf, 2)
+                    AddEntry(order, NewItem(owner, "Nuts"), bay, 3)
+                    owner.UnPostedWorkOrders.Add(order)
+                    Assert.True(order.Update())
+                    order.PostDash += 1
+                    order.PostWorkOrder()
+                    Assert.True(order.Update())
+
+                    Dim view As InventoryViewPane = CrmTests.Open(Of InventoryViewPane)(main, "InventoryViewPane", False)
+                    Dim grid As DataGrid = CrmTests.Find(Of DataGrid)(view, "InventoryViewDataGrid")
+                    Assert.Equal(3, grid.RowCount)
+                    Assert.Equal(1, grid.RootTable.GroupHeaderTotals.Count)
+                    Dim bar As UICommandBar = JanusBoundTests.FindBar(view, "CollapseExpandCommandBar")
+                    Dim press As Action(Of String) = Sub(key) bar.Items.Cast(Of ToolStripItem)().Single(Function(i) CType(i.Tag, UICommand).Key = key).PerformClick()
+                    press("CommandViewGroupBy")
+                    Assert.True(grid.GroupByBoxVisible)
+                    grid.RootTable.Groups.Add(New GridEXGroup(grid.RootTable.Columns("Name")))
+                    Assert.Equal(2, grid.RowCount)
+                    Assert.All(grid.GetRows(), Sub(r) Assert.Equal(RowType.GroupHeader, r.RowType))
+
+                    press("CommandExpand")
+                    Dim names As List(Of String) = grid.GetRows().Select(Function(r) If(r.RowType = RowType.GroupHeader, "+", CType(r.DataRow, InventoryQuantity).ItemName)).ToList()
+                    Assert.Equal({"+", "Bolts", "Bolts", "+", "Nuts"}, names)
+                    Assert.Equal(-1, grid.GetRow(3).RowIndex)
+                    press("CommandCollapse")
+                    Assert.Equal(2, grid.RowCount)
+
+                    grid.MoveTo(1)
+                    CrmTests.Messages.Clear()
+                    JanusBoundTests.Entry(JanusBoundTests.FindBar(view, "UiCommandBarSearch").Items, "CommandRepackage").PerformClick()
+                    CrmTests.WaitFor(Function() CrmTests.Messages.Count > 0)
+                    Assert.Contains("Please select an item to repackge.", CrmTests.Messages(0))
+                    Assert.Equal(RowType.GroupHeader, grid.GetRow().RowType)
+                    Assert.True(grid.GetRow().Expanded)
+                    Assert.Equal(3, grid.RowCount)
+                End Using
+            End Sub)
     End Sub
 
 End Class
