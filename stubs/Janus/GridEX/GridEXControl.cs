@@ -150,6 +150,14 @@ namespace Janus.Windows.GridEX
             Refetch();
         }
 
+        /// <summary>A disposed grid no longer listens to its list (a change made later must not reach it).</summary>
+        protected override void Dispose(bool disposing)
+        {
+            IBindingList bl = list as IBindingList;
+            if (disposing && bl != null) bl.ListChanged -= List_ListChanged;
+            base.Dispose(disposing);
+        }
+
         /// <summary>Gets the list behind the data source and the members of its items.</summary>
         private void ReadList()
         {
