@@ -90,6 +90,8 @@ namespace Janus.Windows.GridEX
             View.CurrentCellChanged += (s, e) => { if (!filling) OnCurrentCellChanged(EventArgs.Empty); };
             View.ColumnHeaderMouseClick += View_ColumnHeaderMouseClick;
             View.CellBeginEdit += View_CellBeginEdit;
+            // A cell of a column with a drop-down opens its list on a click, as GridEX's drop-down cells do.
+            View.CellClick += (s, e) => { if (e.RowIndex >= 0 && e.ColumnIndex >= 0 && this is GridEX && View.Columns[e.ColumnIndex].Tag is GridEXColumn c && c.DropDown != null) View.BeginEdit(false); };
             View.CellEndEdit += View_CellEndEdit;
             View.Scroll += (s, e) => { if (!filling && !((GridView)View).Resizing) OnScroll(e); };
             View.MouseDown += (s, e) => OnMouseDown(e);
