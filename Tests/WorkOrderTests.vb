@@ -2,6 +2,8 @@ Imports Obtavo.BusinessLogic
 Imports Obtavo.Common
 Imports Obtavo.Windows.Forms
 Imports Obtavo.Windows.Forms.Panes
+Imports Janus.Windows.GridEX
+Imports Janus.Windows.UI.CommandBars
 Imports Xunit
 
 ' Work orders in and out through the program's own entities, against the data service stand-in: an order is
@@ -296,6 +298,72 @@ Public Class WorkOrderTests
         view.EditingControl.Text = text
         Assert.True(view.EndEdit())
         Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' On-Hand Inventory, as Inventory Management opens it: Group By shows its grid's group-by box; grouped by the item
+    ''' (the column the user drags into the box), the groups start closed under one header row each, with the package
+    ''' totals the pane gives the table; Expand All shows each item's rows under its header, Collapse All closes them,
+    ''' and Repackage on a header row opens it and asks for an item instead.
+    ''' </summary>
+    <Fact>
+    Public Sub OnHandInventoryIsGroupedByItemUnderHeaderRowsThatCloseAndOpen()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Unregistered")
+                Using main As Obtavo.Windows.MainAppForm = CrmTests.Start()
+                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                    Dim bay As New LocationEntity()
+                    bay.Name = "Bay 1"
+                    Assert.True(bay.Update())
+                    Dim shelf As New LocationEntity()
+                    shelf.Name = "Shelf 2"
+                    Assert.True(shelf.Update())
+                    Dim boltsItem As ItemEntity = NewItem(owner, "Grouped Bolts")
+                    Dim order As WorkOrderEntity = NewOrder(owner, 1)
+                    AddEntry(order, boltsItem, bay, 5)
+                    AddEntry(order, boltsItem, shelf, 2)
+                    AddEntry(order, NewItem(owner, "Grouped Nuts"), bay, 3)
+                    owner.UnPostedWorkOrders.Add(order)
+                    Assert.True(order.Update())
+                    order.PostDash += 1
+                    order.PostWorkOrder()
+                    Assert.True(order.Update())
+
+                    Dim view As InventoryViewPane = CrmTests.Open(Of InventoryViewPane)(main, "InventoryViewPane", False)
+                    Dim grid As DataGrid = CrmTests.Find(Of DataGrid)(view, "InventoryViewDataGrid")
+                    Dim stock As List(Of InventoryQuantity) = grid.GetRows().Select(Function(r) CType(r.DataRow, InventoryQuantity)).ToList()
+                    Dim items As Integer = stock.Select(Function(q) q.ItemName).Distinct().Count()
+                    Assert.Equal(stock.Select(Function(q) q.PackageName).Distinct().OrderBy(Function(n) n), grid.RootTable.GroupHeaderTotals.Cast(Of GridEXGroupHeaderTotal)().Select(Function(t) t.Key).OrderBy(Function(n) n))
+                    Dim bar As UICommandBar = JanusBoundTests.FindBar(view, "CollapseExpandCommandBar")
+                    Dim press As Action(Of String) = Sub(key) bar.Items.Cast(Of ToolStripItem)().Single(Function(i) CType(i.Tag, UICommand).Key = key).PerformClick()
+                    press("CommandViewGroupBy")
+                    Assert.True(grid.GroupByBoxVisible)
+                    grid.RootTable.Groups.Add(New GridEXGroup(grid.RootTable.Columns("Name")))
+                    Assert.Equal(items, grid.RowCount)
+                    Assert.All(grid.GetRows(), Sub(r) Assert.Equal(RowType.GroupHeader, r.RowType))
+
+                    press("CommandExpand")
+                    Assert.Equal(stock.Count + items, grid.RowCount)
+                    Dim names As List(Of String) = grid.GetRows().Select(Function(r) If(r.RowType = RowType.GroupHeader, "+", CType(r.DataRow, InventoryQuantity).ItemName)).ToList()
+                    Dim header As Integer = names.IndexOf("Grouped Bolts") - 1
+                    Dim bolts As Integer = stock.Where(Function(q) q.ItemName = "Grouped Bolts").Count()
+                    Assert.Equal(RowType.GroupHeader, grid.GetRow(header).RowType)
+                    Assert.All(names.Skip(header + 1).Take(bolts), Sub(n) Assert.Equal("Grouped Bolts", n))
+                    Assert.Equal(-1, grid.GetRow(header).RowIndex)
+                    press("CommandCollapse")
+                    Assert.Equal(items, grid.RowCount)
+
+                    grid.MoveTo(names.Take(header).Count(Function(n) n = "+"))
+                    CrmTests.Messages.Clear()
+                    JanusBoundTests.Entry(JanusBoundTests.FindBar(view, "UiCommandBarSearch").Items, "CommandRepackage").PerformClick()
+                    CrmTests.WaitFor(Function() CrmTests.Messages.Count > 0)
+                    Assert.Contains("Please select an item to repackge.", CrmTests.Messages(0))
+                    Assert.Equal(RowType.GroupHeader, grid.GetRow().RowType)
+                    Assert.True(grid.GetRow().Expanded)
+                    Assert.Equal(items + bolts, grid.RowCount)
+                End Using
+            End Sub)
     End Sub
 
 End Class
