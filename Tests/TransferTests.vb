@@ -40,7 +40,7 @@ Public Class TransferTests
         Return item
     End Function
 
-    Private Shared Function NewLocation(ByVal name As String) As LocationEntity
+    Friend Shared Function NewLocation(ByVal name As String) As LocationEntity
         Dim location As New LocationEntity()
         location.Name = name
         Assert.True(location.Update())

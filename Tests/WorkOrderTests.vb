@@ -261,9 +261,7 @@ Public Class WorkOrderTests
                     Assert.True(warehouse.Update())
                     owner.Warehouses.Add(CType(New EntityFactory().CreateEntity(warehouse.Id), WarehouseEntity))
                     Assert.True(owner.Update())
-                    Dim location As New LocationEntity()
-                    location.Name = "Shelf 1"
-                    Assert.True(location.Update())
+                    Dim location As LocationEntity = TransferTests.NewLocation("Shelf 1")
                     Dim order As WorkOrderEntity = NewOrder(owner, 1)
                     AddEntry(order, NewItem(owner, "Pending Bolts"), location, 5)
                     owner.UnPostedWorkOrders.Add(order)
@@ -313,12 +311,8 @@ Public Class WorkOrderTests
                 CrmTests.UseLicence("Unregistered")
                 Using main As Obtavo.Windows.MainAppForm = CrmTests.Start()
                     Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
-                    Dim bay As New LocationEntity()
-                    bay.Name = "Bay 1"
-                    Assert.True(bay.Update())
-                    Dim shelf As New LocationEntity()
-                    shelf.Name = "Shelf 2"
-                    Assert.True(shelf.Update())
+                    Dim bay As LocationEntity = TransferTests.NewLocation("Bay 1")
+                    Dim shelf As LocationEntity = TransferTests.NewLocation("Shelf 2")
                     Dim boltsItem As ItemEntity = NewItem(owner, "Grouped Bolts")
                     Dim order As WorkOrderEntity = NewOrder(owner, 1)
                     AddEntry(order, boltsItem, bay, 5)
