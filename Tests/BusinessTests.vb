@@ -80,6 +80,72 @@ Public Class BusinessTests
             End Sub)
     End Sub
 
+    ' The program started again: the client's cache, which lives as long as the process, begins empty.
+    Private Shared Sub Restart()
+        GetType(Obtavo.DataAccess.GenericDBManager).GetField("_Entities", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' A manager's aliases read from the store after a restart, edited through AliasPane as the manager's pane opens it (Edit
+    ''' Alias): the edit is saved with no error; the other alias renamed to the first's name is refused by the service's rule.
+    ''' </summary>
+    <Fact>
+    Public Sub AStoredAliasIsEditedAfterARestartAndRefusedTheOtherAliasName()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Registered")
+                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                Dim manager As New ManagerEntity()
+                manager.Name = "Hansa Logistics"
+                ' As the pane saves a new manager: shipping and billing the same as mailing.
+                manager.RealIdentity.MailingAddress = NewAddress("1 Harbour Street")
+                manager.RealIdentity.ShippingAddress = NewAddress("1 Harbour Street")
+                manager.RealIdentity.BillingAddress = NewAddress("1 Harbour Street")
+                manager.RealIdentity.ShippingSameAsMailing = True
+                manager.RealIdentity.BillingSameAsMailing = True
+                Assert.True(manager.Update())
+                For Each name As String In {"Hansa North", "Hansa South"}
+                    Dim [alias] As New IdentityEntity(manager)
+                    [alias].Name = name
+                    [alias].MailingAddress = NewAddress("2 Quay")
+                    Assert.True([alias].Update())
+                    manager.Identities.Add([alias])
+                Next
+                Assert.True(manager.Update())
+                Dim renamed As IdentityEntity = Nothing
+                For Each edit As String() In {({"Hansa North", "Hansa North", "Flensburg"}), ({"Hansa South", "Hansa North", "Springfield"})}
+                    Restart()
+                    Using main As MainAppForm = CrmTests.Start()
+                        Dim pane As WarehouseManagerPane = CrmTests.Open(Of WarehouseManagerPane)(main, "WarehouseManagerPane", True, New ManagerEntity(manager.Id))
+                        CrmTests.ShowTab(pane, "UiTabPageDetails")
+                        Dim grid As Obtavo.Windows.Forms.DataGrid = CrmTests.Find(Of Obtavo.Windows.Forms.DataGrid)(pane, "DataGridAlias")
+                        Assert.True(grid.Find(grid.RootTable.Columns("Name"), Janus.Windows.GridEX.ConditionOperator.Equal, edit(0), -1, 1))
+                        CrmTests.Dialogs("AliasPane") = Sub(dialog)
+                                                            CrmTests.Box(dialog, "NameEditBox").Text = edit(1)
+                                                            CrmTests.Box(dialog, "CityEditBox").Text = edit(2)
+                                                            CrmTests.Press(dialog, "CommandSave")
+                                                            renamed = CType(dialog, AliasPane).Identity
+                                                            If edit(0) <> edit(1) Then CrmTests.Press(dialog, "CommandCancel")
+                                                        End Sub
+                        CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(pane, "EditAliasButton").PerformClick()
+                        pane = CrmTests.Shown(Of WarehouseManagerPane)(main) ' the list refreshed
+                        If edit(0) = edit(1) Then
+                            Assert.Empty(CrmTests.Messages)
+                            CrmTests.Press(pane, "CommandSaveAndClose")
+                            CrmTests.Shown(Of ViewManagerPane)(main)
+                        End If
+                    End Using
+                Next
+                Assert.Single(CrmTests.Messages, Function(m) m.Contains("A alias with the same paramaters already exists."))
+                ' Not the pane's own list alone: the service finds the manager's other alias of that name.
+                Assert.True(renamed.CheckUniqueness())
+                Restart()
+                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                Dim stored As IdentityEntity = New ManagerEntity(manager.Id).Identities.Cast(Of IdentityEntity)().Single(Function(i) i.Name = "Hansa North")
+                Assert.Equal("Flensburg", stored.City)
+            End Sub)
+    End Sub
+
     ''' <summary>
     ''' The navigator's Business Management > Manager Maintenance opens the business manager's pane with the module's load
     ''' argument (MainAppForm.NavigationTreeView_EntitySelected), as the start page hands it the current manager; twice.

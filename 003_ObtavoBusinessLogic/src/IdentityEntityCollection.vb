@@ -50,8 +50,6 @@ Partial Public Class IdentityEntityCollection
     Protected Friend Sub New(ByVal parent As DataAwareManager, ByVal holder As GenericEntity, ByVal commandName As String, ByVal parentParameterName As String, ByVal addedParameterName As String, ByVal removedParameterName As String, ByVal guidId As String)
 
         MyBase.New(parent, commandName, parentParameterName, addedParameterName, removedParameterName, guidId)
-        ' The holder is set after the base constructor has finished. Rows loaded through the
-        ' other constructor are created while _Holder is still unset.
         _Holder = holder
 
 
@@ -59,8 +57,9 @@ Partial Public Class IdentityEntityCollection
 
     Protected Friend Sub New(ByVal parent As DataAwareManager, ByVal newProperties As CommonDataSet, ByVal condition As FilterCondition, ByVal holder As GenericEntity, ByVal commandName As String, ByVal parentParameterName As String, ByVal addedParameterName As String, ByVal removedParameterName As String, ByVal guidId As String)
 
-        MyBase.New(parent, newProperties, condition, commandName, parentParameterName, addedParameterName, removedParameterName, guidId)
-        _Holder = holder
+        Me.New(parent, holder, commandName, parentParameterName, addedParameterName, removedParameterName, guidId)
+        ' The holder is set before Initialize loads the rows, so CreateTypedManager hands it on.
+        Me.Initialize(parent, newProperties, condition, guidId)
 
     End Sub
 
