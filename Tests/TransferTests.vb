@@ -287,4 +287,43 @@ Public Class TransferTests
             End Sub)
     End Sub
 
+    ' On-Hand Inventory > Actions > Add Transfer Order, Add Item: the item list, sorted by Name, shows the item made last
+    ' above the one made first; the one clicked is the item taken, and its stock is listed.
+    <Fact>
+    Public Sub TheItemClickedInTheTransferOrdersSortedItemListIsTheItemTaken()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Unregistered")
+                Using main As Obtavo.Windows.MainAppForm = CrmTests.Start()
+                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                    Dim dock As LocationEntity = NewLocation("Pick dock")
+                    Dim widgets As ItemEntity = NewItem(owner, "Pick WID-100"), bolts As ItemEntity = NewItem(owner, "Pick BOLT-M8")
+                    owner.Items.Add(widgets)
+                    owner.Items.Add(bolts)
+                    Receive(owner, widgets, dock, 5)
+                    Receive(owner, bolts, dock, 10)
+
+                    Dim view As GenericPane = CrmTests.Open(Of GenericPane)(main, "InventoryViewPane", False)
+                    CrmTests.Bars(view).Select(Function(b) JanusBoundTests.Entry(b.Items, "CommandAddTransaferOrder")).First(Function(e) e IsNot Nothing).PerformClick()
+                    CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(CrmTests.Shown(Of TransferOrderAddEditPane)(main), "AddItemButton").PerformClick()
+                    Dim pane As TransferOrderPane = CrmTests.Shown(Of TransferOrderPane)(main)
+                    Dim combo As Obtavo.Windows.Forms.ComboBox = CrmTests.Find(Of Obtavo.Windows.Forms.ComboBox)(pane, "ItemsMultiColumnCombo")
+
+                    ' A click on the row: the list's current row moves to it, the mouse is released, the cell is clicked.
+                    combo.DroppedDown = True
+                    Dim shown As List(Of Integer) = combo.DropDownList.GetRows().Select(Function(r) CType(r.DataRow, ItemEntity).Id).ToList()
+                    Assert.True(shown.IndexOf(bolts.Id) < shown.IndexOf(widgets.Id))
+                    combo.DropDownList.MoveTo(shown.IndexOf(bolts.Id))
+                    GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(combo.DropDownList, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                    Dim cells As DataGridView = combo.DropDownList.Controls.OfType(Of DataGridView)().Single()
+                    GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cells, {New DataGridViewCellEventArgs(cells.CurrentCell.ColumnIndex, shown.IndexOf(bolts.Id))})
+                    CrmTests.WaitFor(Function() Not combo.DroppedDown)
+
+                    Assert.Equal({"Pick BOLT-M8", "Pick BOLT-M8"}, {combo.Text, CType(combo.SelectedItem, ItemEntity).Name})
+                    Dim inventory As Obtavo.Windows.Forms.DataGrid = CrmTests.Find(Of Obtavo.Windows.Forms.DataGrid)(pane, "ViewInventoryDataGrid")
+                    Assert.Equal({bolts.Id}, inventory.GetRows().Select(Function(r) CType(r.DataRow, InventoryQuantity).Item.Id).Distinct())
+                End Using
+            End Sub)
+    End Sub
+
 End Class

@@ -102,7 +102,7 @@ Public Class MultiColumnComboBox
         ' no current row clears it to -1.
         If Not IsEmpty(Me.DropDownList.GetRow) Then
             If Me.DropDownList.GetRow.RowType = Janus.Windows.GridEX.RowType.Record Then
-                Me.SelectedIndex = Me.DropDownList.GetRow.RowIndex
+                Me.SelectedIndex = Me.DropDownList.GetRow.Position
                 _IsSelected = True
             End If
         Else
@@ -120,7 +120,7 @@ Public Class MultiColumnComboBox
         ' focus does not move.
         If msg.WParam.ToInt32 = Keys.Tab Then
             If Not IsEmpty(Me.DropDownList.GetRow) Then
-                Me.SelectedIndex = Me.DropDownList.GetRow.RowIndex
+                Me.SelectedIndex = Me.DropDownList.GetRow.Position
                 Me.DroppedDown = True
                 _IsTab = True
                 Me.DroppedDown = False : Me._IsTab = False

@@ -275,7 +275,7 @@ namespace Janus.Windows.GridEX.EditControls
             if (!DroppedDown) return;
             popup.Hide();
             bool chosen = commit && dropDown.GetRow() != null;
-            if (chosen) SelectedIndex = dropDown.GetRow().RowIndex;
+            if (chosen) SelectedIndex = dropDown.Row;
             OnDropDownHide(new ComboDropDownHideEventArgs(chosen));
             if (CanFocus) Box.Focus();
         }
