@@ -884,7 +884,7 @@ namespace Janus.Windows.GridEX
         /// <summary>Gives the root table the layout's columns (see GridEXLayout); a layout in no form the stand-in reads changes nothing.</summary>
         internal void ApplyLayout(GridEXLayout layout)
         {
-            List<GridEXColumn> columns = layout.ReadColumns();
+            List<GridEXColumn> columns = layout.ReadColumns(this is GridEX ? ((GridEX)this).DropDowns : null);
             if (columns == null) return;
             RootTable.Columns.ClearAll();
             RootTable.SortKeys.SetSilently(null);

@@ -366,7 +366,8 @@ namespace Janus.Windows.GridEX
     /// &lt;/GridLayout&gt;
     /// </code>
     /// one Column per column in the order shown: Key (required), DataMember (default Key), Caption (default Key), Visible
-    /// (default True), Width (default 100) and Edit (default False: only columns with Edit="True" are edited by the user).
+    /// (default True), Width (default 100), Edit (default False: only columns with Edit="True" are edited by the user) and
+    /// DropDown (default none: DropDown="N" makes the grid's DropDowns(N) the column's drop-down, which a click on its cell opens).
     /// Any other string (none, or another form) leaves the grid as it is: it shows its data's columns.
     /// </summary>
     public class GridEXLayout
@@ -384,7 +385,7 @@ namespace Janus.Windows.GridEX
         }
 
         /// <summary>The columns the layout names, or Nothing when LayoutString is not in the stand-in's form.</summary>
-        internal List<GridEXColumn> ReadColumns()
+        internal List<GridEXColumn> ReadColumns(GridEXDropDownCollection dropDowns)
         {
             if (string.IsNullOrEmpty(LayoutString)) return null;
             System.Xml.XmlDocument doc = new System.Xml.XmlDocument();
@@ -399,6 +400,7 @@ namespace Janus.Windows.GridEX
                 if (e.HasAttribute("Visible")) c.Visible = bool.Parse(e.GetAttribute("Visible"));
                 if (e.HasAttribute("Width")) c.Width = int.Parse(e.GetAttribute("Width"));
                 c.Edit = e.HasAttribute("Edit") && bool.Parse(e.GetAttribute("Edit"));
+                if (e.HasAttribute("DropDown") && dropDowns != null) c.DropDown = dropDowns[int.Parse(e.GetAttribute("DropDown"))];
                 columns.Add(c);
             }
             return columns;
