@@ -368,6 +368,8 @@ namespace Janus.Windows.GridEX
     /// one Column per column in the order shown: Key (required), DataMember (default Key), Caption (default Key), Visible
     /// (default True), Width (default 100), Edit (default False: only columns with Edit="True" are edited by the user) and
     /// DropDown (default none: DropDown="N" makes the grid's DropDowns(N) the column's drop-down, which a click on its cell opens).
+    /// A DropDown element (&lt;DropDown Index="N"&gt;&lt;Column Key="Name" /&gt;&lt;/DropDown&gt;) gives the grid's DropDowns(N) the
+    /// Column elements it holds as a layout of its own: its columns are those, whatever list it is bound to later.
     /// Any other string (none, or another form) leaves the grid as it is: it shows its data's columns.
     /// </summary>
     public class GridEXLayout
@@ -384,7 +386,7 @@ namespace Janus.Windows.GridEX
             set { isCurrentLayout = value; if (value && Grid != null) Grid.ApplyLayout(this); }
         }
 
-        /// <summary>The columns the layout names, or Nothing when LayoutString is not in the stand-in's form.</summary>
+        /// <summary>The columns the layout names, or Nothing when LayoutString is not in the stand-in's form; its DropDown elements go to the drop-downs.</summary>
         internal List<GridEXColumn> ReadColumns(GridEXDropDownCollection dropDowns)
         {
             if (string.IsNullOrEmpty(LayoutString)) return null;
@@ -403,6 +405,9 @@ namespace Janus.Windows.GridEX
                 if (e.HasAttribute("DropDown") && dropDowns != null) c.DropDown = dropDowns[int.Parse(e.GetAttribute("DropDown"))];
                 columns.Add(c);
             }
+            if (dropDowns != null)
+                foreach (System.Xml.XmlElement e in doc.DocumentElement.SelectNodes("DropDown"))
+                    dropDowns[int.Parse(e.GetAttribute("Index"))].ApplyLayout(new GridEXLayout { LayoutString = "<GridLayout>" + e.InnerXml + "</GridLayout>" });
             return columns;
         }
     }
