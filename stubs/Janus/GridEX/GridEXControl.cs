@@ -25,13 +25,16 @@ namespace Janus.Windows.GridEX
         private readonly Dictionary<object, Dictionary<GridEXColumn, object>> unbound = new Dictionary<object, Dictionary<GridEXColumn, object>>();
         private int lastRowCount;
         private bool leaveCell;
+        /// <summary>True while the stand-in moves the current row: the Scroll Mono's grid raises then is no user's.</summary>
+        private bool moving;
         private InheritableBoolean allowEdit = InheritableBoolean.Default;
         private InheritableBoolean columnHeaders = InheritableBoolean.Default;
         private bool columnAutoResize;
 
         /// <summary>
         /// The view; Mono's grid moves to its first row when its window is made or it joins a form, so it is put back on
-        /// the current row, quietly; and it raises Scroll when it is resized, which is not passed on.
+        /// the current row, quietly; and it raises Scroll when it is resized, which is not passed on (nor the one it raises when the
+        /// stand-in moves the current row).
         /// </summary>
         private class GridView : DataGridView
         {
@@ -93,7 +96,7 @@ namespace Janus.Windows.GridEX
             // A cell of a column with a drop-down opens its list on a click, as GridEX's drop-down cells do.
             View.CellClick += (s, e) => { if (e.RowIndex >= 0 && e.ColumnIndex >= 0 && this is GridEX && View.Columns[e.ColumnIndex].Tag is GridEXColumn c && c.DropDown != null) View.BeginEdit(false); };
             View.CellEndEdit += View_CellEndEdit;
-            View.Scroll += (s, e) => { if (!filling && !((GridView)View).Resizing) OnScroll(e); };
+            View.Scroll += (s, e) => { if (!filling && !moving && !((GridView)View).Resizing) OnScroll(e); };
             View.MouseDown += (s, e) => OnMouseDown(e);
             View.MouseUp += (s, e) => OnMouseUp(e);
             View.MouseMove += (s, e) => OnMouseMove(e);
@@ -753,7 +756,9 @@ namespace Janus.Windows.GridEX
                 for (col = 0; col < View.Columns.Count && !View.Columns[col].Visible; col++) { }
             if (col < View.Columns.Count)
             {
-                View.CurrentCell = View.Rows[position].Cells[col];
+                moving = true;
+                try { View.CurrentCell = View.Rows[position].Cells[col]; }
+                finally { moving = false; }
                 View.Rows[position].Selected = true;
             }
         }
