@@ -127,6 +127,26 @@ Public Class WorkOrderTests
     End Sub
 
     ''' <summary>
+    ''' An entry given no configuration (the account's empty one, as WorkOrderInItemsAddEditPane.AddSelectedItemToGrid gives
+    ''' it) has it again when its order is reopened, and no configuration text (the account had no empty configuration: the
+    ''' entry was saved with a temporary id, read back with none, and its configuration text threw).
+    ''' </summary>
+    <Fact>
+    Public Sub AnEntryGivenNoConfigurationIsReopenedWithTheAccountsEmptyOne()
+        ItemsTests.RunOnline(
+            Sub()
+                Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                Dim order As WorkOrderEntity = NewOrder(owner, 1)
+                AddEntry(order, NewItem(owner, "Plain Bolts"), TransferTests.NewLocation("Bay 9"), 4)
+                owner.UnPostedWorkOrders.Add(order)
+                Assert.True(order.Update())
+                Dim entry As WorkOrderEntryEntity = New WorkOrderEntity(order.Id).UnPostedWorkOrderItems.Cast(Of WorkOrderItemEntity)().Single().UnPostedEntries(0)
+                Assert.Equal(owner.EmptyConfiguration.Id, entry.Configuration.Id)
+                Assert.Equal("", entry.MultyLinedConfigurationDescription)
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Print > Work Order References and Shipping References on the General tab of a work order opened for editing, as
     ''' Add Work Order In opens it (MainAppForm.OpenPane: Edit, -1, type 1), preview the references grid and the carrier
     ''' grid (GenericPane.PrintGrid).

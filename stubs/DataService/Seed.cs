@@ -83,6 +83,7 @@ namespace Obtavo.DataService
         {
             ["WorkOrderEntity"] = new KeyValuePair<string, object>("PostTypeId", 0), // Pending
             ["PropertySetEntity"] = new KeyValuePair<string, object>("Visibility", 1), // Visible
+            ["OwnerEntity"] = new KeyValuePair<string, object>("EmptyPropertySetId", null), // given with the account's first save (Account)
         };
 
         static int Add(string type, params object[] pairs) =>
@@ -141,10 +142,11 @@ namespace Obtavo.DataService
 
         // What an account holds from its start: the root categories of its items and contacts (All, Uncategorized) and
         // of its price lists (All, with the system categories Buy and Sell under it),
-        // its counters, its length and weight units and package type "Carton", the first of each its default.
+        // its counters, its length and weight units and package type "Carton", the first of each its default, and its empty configuration.
         static void Account(int owner)
         {
             Counters(2, owner);
+            EmptyConfiguration(owner);
             foreach (var category in new[] { "ItemEntity|1|All Items", "ItemEntity|2|Unclassified", "ContactEntity|1|All Contacts", "ContactEntity|2|General" }.Select(t => t.Split('|')))
                 Add("CategoryEntity", "Name", category[2], "Description", category[2], "FullPath", category[2], "OwnerId", owner,
                     "SupportedEntityTypeId", Db.TypeId(category[0]), "CategoryTypeId", int.Parse(category[1]));
@@ -159,6 +161,17 @@ namespace Obtavo.DataService
             Db.Set(info, "DefaultLengthUnitId", units[0][0]);
             Db.Set(info, "DefaultWeightUnitId", units[1][0]);
             Db.Set(info, "DefaultPackageTypeId", Add("PackageTypeEntity", "Name", "Carton", "Description", "Carton", "OwnerId", owner));
+        }
+
+        /// <summary>
+        /// An account's empty property set (hidden, EmptyPropertySetId) and the configuration of it without values that
+        /// Owner_GetEmptyConfiguration answers: the configuration of the entries and stock given none.
+        /// </summary>
+        public static void EmptyConfiguration(int owner)
+        {
+            int set = Add("PropertySetEntity", "Name", "Empty", "Description", "Empty", "OwnerId", owner, "Visibility", 0);
+            Db.Set(Db.Find(owner), "EmptyPropertySetId", set);
+            Db.Link("OwnerEntity_EmptyConfiguration", owner, Add("ConfigurationEntity", "PropertySetId", set), true);
         }
 
         /// <summary>The uniqueness rules, a row a parameter after CurrentId (the entity itself, which its check leaves out).</summary>

@@ -99,8 +99,10 @@ namespace Obtavo.DataService
             }
             else
                 Seed.Fill();
-            // A store kept from before the uniqueness rules gets them.
+            // A store kept from before the uniqueness rules gets them,
             if (!Store.Tables.Contains("Entities_UniqueParams")) Seed.UniqueParams();
+            // and its accounts their empty configurations.
+            foreach (var owner in All("OwnerEntity").Where(o => Get(o, "EmptyPropertySetId") == null)) Seed.EmptyConfiguration((int)owner["EntityId"]);
             Save();
         }
 
