@@ -13,7 +13,7 @@ Public Class TransferTests
         Return StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
     End Function
 
-    Private Shared Function NewRatio(ByVal item As ItemEntity, ByVal ratio As Integer) As RatioEntity
+    Friend Shared Function NewRatio(ByVal item As ItemEntity, ByVal ratio As Integer) As RatioEntity
         Dim carton As New RatioEntity(item.Owner)
         carton.Name = "Box of " & ratio
         carton.Ratio = ratio
@@ -260,21 +260,11 @@ Public Class TransferTests
                             ratioDialog.Dispose()
 
                             ' The entry's Ratio cell clicked; its list shows under it.
-                            Dim cells As DataGridView = CrmTests.Find(Of Obtavo.Windows.Forms.DataGrid)(pane, "DataGridWorkOrdEntries").Controls.OfType(Of DataGridView)().Single()
-                            Dim ratioCell As DataGridViewCell = cells.Rows(0).Cells(cells.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.Visible AndAlso c.HeaderText = "Ratio").Index)
-                            cells.CurrentCell = ratioCell
-                            GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cells, {New DataGridViewCellEventArgs(ratioCell.ColumnIndex, 0)})
-                            Application.DoEvents()
-                            Dim strips As IEnumerable = CType(GetType(ToolStripManager).GetField("toolstrips", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), IEnumerable)
-                            Dim list As ContextMenuStrip = strips.Cast(Of WeakReference)().Select(Function(w) TryCast(w.Target, ContextMenuStrip)).FirstOrDefault(Function(m) m IsNot Nothing AndAlso m.Visible)
-                            If list Is Nothing Then
+                            listed = WorkOrderTests.PickInCell(CrmTests.Find(Of Obtavo.Windows.Forms.DataGrid)(pane, "DataGridWorkOrdEntries"), "Ratio", "5")
+                            If listed Is Nothing Then
                                 CrmTests.Press(pane, "CommandClose")
                                 Return
                             End If
-                            listed = String.Join(",", list.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text))
-                            GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {New ToolStripItemClickedEventArgs(list.Items.Cast(Of ToolStripItem)().Single(Function(i) i.Text = "5"))})
-                            list.Close(ToolStripDropDownCloseReason.ItemClicked)
-                            Application.DoEvents()
                             CrmTests.Press(pane, "CommandSaveAndClose")
                         End Sub
                     CrmTests.Bars(view).Select(Function(b) JanusBoundTests.Entry(b.Items, "CommandRepackage")).First(Function(e) e IsNot Nothing).PerformClick()

@@ -69,6 +69,17 @@ Public Class WorkOrderTests
         Return entry
     End Function
 
+    ' A warehouse of the account, as the account pane's Storage Locations give it one.
+    Friend Shared Sub AddWarehouse(ByVal owner As OwnerEntity, ByVal name As String)
+        Dim warehouse As New WarehouseEntity()
+        warehouse.Name = name
+        warehouse.LocationType = LocationTypeEntity.GetLocationType(LocationTypeEntity.LocationZoningType.Zone)
+        ManagerEntity.CurrentManager.Warehouses.Add(warehouse)
+        Assert.True(warehouse.Update())
+        owner.Warehouses.Add(CType(New EntityFactory().CreateEntity(warehouse.Id), WarehouseEntity))
+        Assert.True(owner.Update())
+    End Sub
+
     Private Shared Function OnHand(ByVal owner As OwnerEntity, ByVal item As ItemEntity) As Integer
         Dim total As Integer = 0
         For Each quantity As InventoryQuantity In owner.GetInventoryQuantitiesByItem(item)
@@ -253,14 +264,7 @@ Public Class WorkOrderTests
                 CrmTests.UseLicence("Unregistered")
                 Using main As Obtavo.Windows.MainAppForm = CrmTests.Start()
                     Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
-                    ' A warehouse of the account, as the account pane's Storage Locations give it one.
-                    Dim warehouse As New WarehouseEntity()
-                    warehouse.Name = "North Depot"
-                    warehouse.LocationType = LocationTypeEntity.GetLocationType(LocationTypeEntity.LocationZoningType.Zone)
-                    ManagerEntity.CurrentManager.Warehouses.Add(warehouse)
-                    Assert.True(warehouse.Update())
-                    owner.Warehouses.Add(CType(New EntityFactory().CreateEntity(warehouse.Id), WarehouseEntity))
-                    Assert.True(owner.Update())
+                    AddWarehouse(owner, "North Depot")
                     Dim location As LocationEntity = TransferTests.NewLocation("Shelf 1")
                     Dim order As WorkOrderEntity = NewOrder(owner, 1)
                     AddEntry(order, NewItem(owner, "Pending Bolts"), location, 5)
@@ -287,6 +291,112 @@ Public Class WorkOrderTests
                 End Using
             End Sub)
     End Sub
+
+    ''' <summary>
+    ''' Add Work Order In > Add/Edit Items (WorkOrderInItemsAddEditPane, as WorkOrderAddEditPane opens it) of an item with a
+    ''' ratio of 12 whose category's property set gives Material: Steel: the entry's Ratio cell clicked lists the item's
+    ''' ratios and 12 is picked, its Configuration cell opens ConfigurationPane where Steel is chosen; 3 cartons of it,
+    ''' saved and posted, are on hand as 36 items at ratio 12 in that configuration.
+    ''' </summary>
+    <Fact>
+    Public Sub AWorkOrderInEntryIsPostedAtTheRatioAndConfigurationPickedInItsCells()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Unregistered")
+                Using main As Obtavo.Windows.MainAppForm = CrmTests.Start()
+                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                    ' A category whose default set Tool Specs has the property Material with the value Steel (ItemCategoryPane,
+                    ' PropertySetPane), and an item of it with a carton of 12.
+                    Dim specs As New PropertySetEntity With {.Name = "Tool Specs", .Description = "Tool Specs"}
+                    Dim material As New PropertyEntity With {.Name = "Material", .Description = "Material", .Type = PropertyEntity.PropertyType.General}
+                    Dim steel As New PropertyValueEntity With {.Name = "Steel", .Description = "Steel", .ConfigurationProperty = material}
+                    material.PropertiesValues.Add(steel)
+                    steel.MarkModified(True)
+                    specs.ConfigurationProperties.Add(material)
+                    material.MarkModified(True)
+                    Assert.True(specs.Update())
+                    Dim tools As CategoryEntity = CategoryEntity.CreateItemCategory(owner)
+                    tools.Name = "Hand Tools"
+                    tools.Description = "Hand Tools"
+                    tools.CategoryType = CategoryEntity.BuiltinCategoryType.CustomCategory
+                    owner.ItemCategories(CategoryEntity.BuiltinCategoryType.All).Categories.Add(tools)
+                    Assert.True(owner.ItemCategories(CategoryEntity.BuiltinCategoryType.All).Update())
+                    tools.PropertySets.Add(New PropertySetEntity(specs.Id))
+                    tools.DefaultPropertySet = specs
+                    tools.PropertySets.Update()
+                    Assert.True(tools.Update())
+                    Dim hammers As ItemEntity = NewItem(owner, "HAM-001")
+                    hammers.Category = tools
+                    Dim twelve As RatioEntity = TransferTests.NewRatio(hammers, 12)
+                    Assert.True(hammers.Update())
+                    owner.Items.Add(hammers)
+                    AddWarehouse(owner, "Tool Depot")
+                    Dim location As LocationEntity = TransferTests.NewLocation("Tool shelf")
+
+                    Dim order As WorkOrderAddEditPane = CrmTests.Open(Of WorkOrderAddEditPane)(main, "WorkOrderAddEditPane", True, -1, 1)
+                    CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(order, "AddItemButton").PerformClick()
+                    Dim items As WorkOrderInItemsAddEditPane = CrmTests.Shown(Of WorkOrderInItemsAddEditPane)(main)
+                    CrmTests.Choose(CrmTests.Find(Of ComboBox)(items, "ItemMultiColumnComboBox"), "HAM-001")
+                    Dim entries As DataGrid = CrmTests.Find(Of DataGrid)(items, "DataGridWorkOrdEntries")
+                    CrmTests.WaitFor(Function() entries.RowCount = 1)
+                    Dim entry As WorkOrderEntryEntity = CType(entries.GetRows().Single().DataRow, WorkOrderEntryEntity)
+                    entry.Location = location ' as the Location cell's WorkOrderLocationPane sets it
+
+                    Assert.Equal("1,12", PickInCell(entries, "Ratio", "12"))
+                    CrmTests.Dialogs("ConfigurationPane") =
+                        Sub(pane)
+                            CrmTests.WaitFor(Function() CrmTests.Find(Of DataGrid)(pane, "ConfigurationsDataGrid").RowCount = 1)
+                            ' Set Value on the Material row: ConfigurationPropertyValuePane, filled on a timer of its own.
+                            Dim valueDialog As New Timer With {.Interval = 100}
+                            AddHandler valueDialog.Tick,
+                                Sub()
+                                    Dim valuePane As GenericPane = Application.OpenForms.Cast(Of Form)().Select(Function(f) CrmTests.Find(Of ConfigurationPropertyValuePane)(f)).FirstOrDefault(Function(p) p IsNot Nothing AndAlso p.Enabled AndAlso p.ThreadsCount = 0)
+                                    If valuePane Is Nothing Then Return
+                                    valueDialog.Stop()
+                                    CrmTests.Choose(CrmTests.Find(Of ComboBox)(valuePane, "PropertyValuesComboBox"), "Steel")
+                                    CrmTests.Press(valuePane, "CommandSave")
+                                End Sub
+                            valueDialog.Start()
+                            CrmTests.Press(pane, "CommandChooseValue")
+                            valueDialog.Dispose()
+                            CrmTests.Press(pane, "CommandSave")
+                        End Sub
+                    ' F2 on the entry's Configuration cell.
+                    Dim cells As DataGridView = entries.Controls.OfType(Of DataGridView)().Single()
+                    cells.CurrentCell = cells.Rows(0).Cells(cells.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.Visible AndAlso c.HeaderText = "Configuration").Index)
+                    cells.BeginEdit(True)
+                    Application.DoEvents()
+                    Assert.Equal("Material: Steel", entry.Configuration.Description)
+                    TypeIn(entries, "Expected Packages", "3")
+                    CrmTests.Press(items, "CommandSaveAndClose")
+                    CrmTests.Press(order, "CommandPost")
+
+                    ' Post, answered Yes: the post runs as a task of its own.
+                    CrmTests.WaitFor(Function() owner.GetInventoryQuantitiesByItem(hammers).Count > 0)
+                    Dim onHand As InventoryQuantity = owner.GetInventoryQuantitiesByItem(hammers).Cast(Of InventoryQuantity)().Single()
+                    Assert.Equal({twelve.Id, 3, 36}, {onHand.Ratio.Id, onHand.CartonQuantity, onHand.ItemsQuantity})
+                    Assert.Equal("Material: Steel", onHand.ConfigurationDescription)
+                End Using
+            End Sub)
+    End Sub
+
+    ' Clicks the first row's cell under that caption as the user does and, where its list shows under it, picks the entry of
+    ' that text: returns the list's entries, or Nothing when the click opened no list.
+    Friend Shared Function PickInCell(ByVal grid As DataGrid, ByVal caption As String, ByVal text As String) As String
+        Dim cells As DataGridView = grid.Controls.OfType(Of DataGridView)().Single()
+        Dim cell As DataGridViewCell = cells.Rows(0).Cells(cells.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.Visible AndAlso c.HeaderText = caption).Index)
+        cells.CurrentCell = cell
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cells, {New DataGridViewCellEventArgs(cell.ColumnIndex, 0)})
+        Application.DoEvents()
+        Dim strips As IEnumerable = CType(GetType(ToolStripManager).GetField("toolstrips", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), IEnumerable)
+        Dim list As ContextMenuStrip = strips.Cast(Of WeakReference)().Select(Function(w) TryCast(w.Target, ContextMenuStrip)).FirstOrDefault(Function(m) m IsNot Nothing AndAlso m.Visible)
+        If list Is Nothing Then Return Nothing
+        Dim listed As String = String.Join(",", list.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text))
+        GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {New ToolStripItemClickedEventArgs(list.Items.Cast(Of ToolStripItem)().Single(Function(i) i.Text = text))})
+        list.Close(ToolStripDropDownCloseReason.ItemClicked)
+        Application.DoEvents()
+        Return listed
+    End Function
 
     ' Types into the first row's cell under that caption as the user does: the grid must let the user edit it.
     Friend Shared Sub TypeIn(ByVal grid As DataGrid, ByVal caption As String, ByVal text As String)

@@ -417,8 +417,6 @@ Partial Public Class TransferOrderPane
         Me.DataGridWorkOrdEntries.DropDowns(0).SetDataBinding(woItem.InventoryItem.MasterCartonRatios, "")
         Me.DataGridWorkOrdEntries.DropDowns(1).SetDataBinding(WorkOrderEntryPostType.GetWorkOrderEntryPostTypesForDisplay(), "")
         Me.DataGridWorkOrdEntries.DropDowns(2).SetDataBinding(WorkOrderEntryConditionType.GetWorkOrderEntryConditionTypes(), "")
-        ' The grid's layout in the .resx links no drop-downs: an entry's ratio is picked from the first list.
-        Me.DataGridWorkOrdEntries.RootTable.Columns(COLUMN_KEY_Ratio).DropDown = Me.DataGridWorkOrdEntries.DropDowns(0)
 
 
         If Not woItem.InventoryItem.IsNew Then
