@@ -295,8 +295,9 @@ Public Class WorkOrderTests
     ''' <summary>
     ''' Add Work Order In > Add/Edit Items (WorkOrderInItemsAddEditPane, as WorkOrderAddEditPane opens it) of an item with a
     ''' ratio of 12 whose category's property set gives Material: Steel: the entry's Ratio cell clicked lists the item's
-    ''' ratios and 12 is picked, its Configuration cell opens ConfigurationPane where Steel is chosen; 3 cartons of it,
-    ''' saved and posted, are on hand as 36 items at ratio 12 in that configuration.
+    ''' ratios and 12 is picked, its Configuration cell opens ConfigurationPane where Steel is chosen, its Condition cell lists
+    ''' the conditions and Damaged is picked (kept when Add/Edit Items opens again); 3 cartons of it, saved and posted, are on
+    ''' hand as 36 damaged items at ratio 12 in that configuration.
     ''' </summary>
     <Fact>
     Public Sub AWorkOrderInEntryIsPostedAtTheRatioAndConfigurationPickedInItsCells()
@@ -368,13 +369,19 @@ Public Class WorkOrderTests
                     Application.DoEvents()
                     Assert.Equal("Material: Steel", entry.Configuration.Description)
                     TypeIn(entries, "Expected Packages", "3")
+                    Assert.Equal("Intact,Damaged,Loose", PickInCell(entries, "Condition", "Damaged"))
+                    CrmTests.Press(items, "CommandSaveAndClose")
+                    ' Add/Edit Items again: the entry keeps the condition picked (it went back to Intact).
+                    CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(order, "AddItemButton").PerformClick()
+                    items = CrmTests.Shown(Of WorkOrderInItemsAddEditPane)(main)
+                    Assert.Equal("Damaged", CType(CrmTests.Find(Of DataGrid)(items, "DataGridWorkOrdEntries").GetRows().Single().DataRow, WorkOrderEntryEntity).ConditionTypeName)
                     CrmTests.Press(items, "CommandSaveAndClose")
                     CrmTests.Press(order, "CommandPost")
 
                     ' Post, answered Yes: the post runs as a task of its own.
                     CrmTests.WaitFor(Function() owner.GetInventoryQuantitiesByItem(hammers).Count > 0)
                     Dim onHand As InventoryQuantity = owner.GetInventoryQuantitiesByItem(hammers).Cast(Of InventoryQuantity)().Single()
-                    Assert.Equal({twelve.Id, 3, 36}, {onHand.Ratio.Id, onHand.CartonQuantity, onHand.ItemsQuantity})
+                    Assert.Equal({twelve.Id, 3, 36, 2}, {onHand.Ratio.Id, onHand.CartonQuantity, onHand.ItemsQuantity, onHand.ConditionType.Id})
                     Assert.Equal("Material: Steel", onHand.ConfigurationDescription)
                 End Using
             End Sub)

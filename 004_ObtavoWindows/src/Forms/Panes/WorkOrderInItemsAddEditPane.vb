@@ -604,10 +604,10 @@ Namespace Forms.Panes
         End Sub
 
         ''' <summary>
-        ''' This applies the defaults of an inbound entry. Every call resets the post type and
-        ''' condition to id 1, matching POST_TYPE_Complete and CONDITION_TYPE_COMPLETE, and the
-        ''' creation date to now; BindWorkOrderInData calls it for every entry, loaded ones
-        ''' included. Without a parent item the item texts are left blank.
+        ''' This applies the defaults of an inbound entry. An entry with no post type or condition
+        ''' gets id 1, matching POST_TYPE_Complete and CONDITION_TYPE_COMPLETE, and every call
+        ''' resets the creation date to now; BindWorkOrderInData calls it for every entry, loaded
+        ''' ones included. Without a parent item the item texts are left blank.
         ''' </summary>
         Private Sub SetEntry(ByVal entry As WorkOrderEntryEntity)
 
@@ -621,8 +621,8 @@ Namespace Forms.Panes
             entry.EntryCreationDate = DateTime.Now
             entry.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
             entry.IsPosted = False
-            entry.PostType = New WorkOrderEntryPostType(1)
-            entry.ConditionType = New WorkOrderEntryConditionType(1)
+            If entry.PostTypeId = 0 Then entry.PostType = New WorkOrderEntryPostType(1)
+            If entry.ConditionTypeId = 0 Then entry.ConditionType = New WorkOrderEntryConditionType(1)
 
             If Not IsEmpty(entry.Parent) AndAlso Not IsEmpty(entry.Parent.Parent) Then
 
