@@ -346,7 +346,7 @@ Public Class WorkOrderTests
                     Assert.Equal("1,12", PickInCell(entries, "Ratio", "12"))
                     CrmTests.Dialogs("ConfigurationPane") =
                         Sub(pane)
-                            CrmTests.WaitFor(Function() CrmTests.Find(Of DataGrid)(pane, "ConfigurationsDataGrid").RowCount = 1)
+                            CrmTests.WaitFor(Function() CrmTests.Find(Of DataGrid)(pane, "ConfigurationsDataGrid").GetRow() IsNot Nothing)
                             ' Set Value on the Material row: ConfigurationPropertyValuePane, filled on a timer of its own.
                             Dim valueDialog As New Timer With {.Interval = 100}
                             AddHandler valueDialog.Tick,
