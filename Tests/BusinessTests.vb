@@ -22,6 +22,15 @@ Public Class BusinessTests
             .Country = ManagerEntity.CurrentManager.RealIdentity.MailingAddress.Country}
     End Function
 
+    ' As the manager's and the account's panes save a new one: shipping and billing the same as mailing.
+    Private Shared Sub GiveAddresses(ByVal identity As IdentityEntity, ByVal street As String)
+        identity.MailingAddress = NewAddress(street)
+        identity.ShippingAddress = NewAddress(street)
+        identity.BillingAddress = NewAddress(street)
+        identity.ShippingSameAsMailing = True
+        identity.BillingSameAsMailing = True
+    End Sub
+
     ''' <summary>As WarehouseManagerPane.AddAlias adds an AliasPane identity and SaveDataInternal saves the manager.</summary>
     <Fact>
     Public Sub AnAliasAddedToTheManagerIsSavedWithIt()
@@ -97,12 +106,7 @@ Public Class BusinessTests
                 Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
                 Dim manager As New ManagerEntity()
                 manager.Name = "Hansa Logistics"
-                ' As the pane saves a new manager: shipping and billing the same as mailing.
-                manager.RealIdentity.MailingAddress = NewAddress("1 Harbour Street")
-                manager.RealIdentity.ShippingAddress = NewAddress("1 Harbour Street")
-                manager.RealIdentity.BillingAddress = NewAddress("1 Harbour Street")
-                manager.RealIdentity.ShippingSameAsMailing = True
-                manager.RealIdentity.BillingSameAsMailing = True
+                GiveAddresses(manager.RealIdentity, "1 Harbour Street")
                 Assert.True(manager.Update())
                 For Each name As String In {"Hansa North", "Hansa South"}
                     Dim [alias] As New IdentityEntity(manager)
@@ -299,12 +303,7 @@ Public Class BusinessTests
                 Using main As MainAppForm = CrmTests.Start()
                     Dim account As New OwnerEntity()
                     account.Name = "Bolt Traders"
-                    ' As the pane saves a new account: shipping and billing the same as mailing.
-                    account.RealIdentity.MailingAddress = NewAddress("3 Quay Street")
-                    account.RealIdentity.ShippingAddress = NewAddress("3 Quay Street")
-                    account.RealIdentity.BillingAddress = NewAddress("3 Quay Street")
-                    account.RealIdentity.ShippingSameAsMailing = True
-                    account.RealIdentity.BillingSameAsMailing = True
+                    GiveAddresses(account.RealIdentity, "3 Quay Street")
                     Assert.True(account.Update())
                     ' The pane adds a new account to the user's accounts and reads the user again.
                     Dim user As UserEntity = UserEntity.CurrentUser

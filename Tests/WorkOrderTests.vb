@@ -383,9 +383,9 @@ Public Class WorkOrderTests
                             CrmTests.Press(pane, "CommandSave")
                         End Sub
                     ' F2 on the entry's Configuration cell.
-                    Dim cells As DataGridView = entries.Controls.OfType(Of DataGridView)().Single()
-                    cells.CurrentCell = cells.Rows(0).Cells(cells.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.Visible AndAlso c.HeaderText = "Configuration").Index)
-                    cells.BeginEdit(True)
+                    Dim configurationCell As DataGridViewCell = FirstRowCell(entries, "Configuration")
+                    configurationCell.DataGridView.CurrentCell = configurationCell
+                    configurationCell.DataGridView.BeginEdit(True)
                     Application.DoEvents()
                     Assert.Equal("Material: Steel", entry.Configuration.Description)
                     TypeIn(entries, "Expected Packages", "3")
@@ -410,10 +410,9 @@ Public Class WorkOrderTests
     ' Clicks the first row's cell under that caption as the user does and, where its list shows under it, picks the entry of
     ' that text: returns the list's entries, or Nothing when the click opened no list.
     Friend Shared Function PickInCell(ByVal grid As DataGrid, ByVal caption As String, ByVal text As String) As String
-        Dim cells As DataGridView = grid.Controls.OfType(Of DataGridView)().Single()
-        Dim cell As DataGridViewCell = cells.Rows(0).Cells(cells.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.Visible AndAlso c.HeaderText = caption).Index)
-        cells.CurrentCell = cell
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cells, {New DataGridViewCellEventArgs(cell.ColumnIndex, 0)})
+        Dim cell As DataGridViewCell = FirstRowCell(grid, caption)
+        cell.DataGridView.CurrentCell = cell
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cell.DataGridView, {New DataGridViewCellEventArgs(cell.ColumnIndex, 0)})
         Application.DoEvents()
         Dim strips As IEnumerable = CType(GetType(ToolStripManager).GetField("toolstrips", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), IEnumerable)
         Dim list As ContextMenuStrip = strips.Cast(Of WeakReference)().Select(Function(w) TryCast(w.Target, ContextMenuStrip)).FirstOrDefault(Function(m) m IsNot Nothing AndAlso m.Visible)
@@ -425,10 +424,16 @@ Public Class WorkOrderTests
         Return listed
     End Function
 
+    ' The first row's cell under that caption, as the grid shows it.
+    Private Shared Function FirstRowCell(ByVal grid As DataGrid, ByVal caption As String) As DataGridViewCell
+        Dim view As DataGridView = grid.Controls.OfType(Of DataGridView)().Single()
+        Return view.Rows(0).Cells(view.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.Visible AndAlso c.HeaderText = caption).Index)
+    End Function
+
     ' Types into the first row's cell under that caption as the user does: the grid must let the user edit it.
     Friend Shared Sub TypeIn(ByVal grid As DataGrid, ByVal caption As String, ByVal text As String)
         Dim view As DataGridView = grid.Controls.OfType(Of DataGridView)().Single()
-        view.CurrentCell = view.Rows(0).Cells(view.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.Visible AndAlso c.HeaderText = caption).Index)
+        view.CurrentCell = FirstRowCell(grid, caption)
         Assert.True(view.BeginEdit(True))
         view.EditingControl.Text = text
         Assert.True(view.EndEdit())
