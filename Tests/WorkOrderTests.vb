@@ -366,7 +366,8 @@ Public Class WorkOrderTests
                     Assert.Equal("1,12", PickInCell(entries, "Ratio", "12"))
                     CrmTests.Dialogs("ConfigurationPane") =
                         Sub(pane)
-                            CrmTests.WaitFor(Function() CrmTests.Find(Of DataGrid)(pane, "ConfigurationsDataGrid").GetRow() IsNot Nothing)
+                            ' Its property set's rows bound (the pane's worker done), one of them current.
+                            CrmTests.WaitFor(Function() pane.Enabled AndAlso pane.ThreadsCount = 0 AndAlso CrmTests.Find(Of DataGrid)(pane, "ConfigurationsDataGrid").GetRow() IsNot Nothing)
                             ' Set Value on the Material row: ConfigurationPropertyValuePane, filled on a timer of its own.
                             Dim valueDialog As New Timer With {.Interval = 100}
                             AddHandler valueDialog.Tick,
