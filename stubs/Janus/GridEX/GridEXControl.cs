@@ -98,6 +98,12 @@ namespace Janus.Windows.GridEX
             View.CellEndEdit += View_CellEndEdit;
             View.Scroll += (s, e) => { if (!filling && !moving && !((GridView)View).Resizing) OnScroll(e); };
             View.MouseDown += (s, e) => OnMouseDown(e);
+            // A press on a record row's header makes that row the current one, as a press on one of its cells does.
+            View.MouseDown += (s, e) =>
+            {
+                DataGridView.HitTestInfo hit = View.HitTest(e.X, e.Y);
+                if (hit.Type == DataGridViewHitTestType.RowHeader && hit.RowIndex >= 0 && hit.RowIndex < rows.Count && rows[hit.RowIndex].RowType == RowType.Record) MoveToPosition(hit.RowIndex);
+            };
             View.MouseUp += (s, e) => OnMouseUp(e);
             View.MouseMove += (s, e) => OnMouseMove(e);
             View.Click += (s, e) => OnClick(e);
@@ -968,6 +974,7 @@ namespace Janus.Windows.GridEX
         }
 
         public event DropDownHideEventHandler DropDownHide;
+        private ContextMenuStrip openList;
         protected virtual void OnDropDownHide(DropDownHideEventArgs e) { DropDownHide?.Invoke(this, e); }
 
         /// <summary>
@@ -980,7 +987,9 @@ namespace Janus.Windows.GridEX
             GridEXColumn shown = null;
             foreach (GridEXColumn c in dd.RootTable.Columns)
                 if (shown == null && c.Visible || !string.IsNullOrEmpty(dd.DisplayMember) && c.Matches(dd.DisplayMember)) shown = c;
-            ContextMenuStrip list = new ContextMenuStrip();
+            // One list at a time: the one still open (a second click on a cell) closes.
+            if (openList != null) openList.Close();
+            ContextMenuStrip list = openList = new ContextMenuStrip();
             foreach (GridEXRow r in dd.GetRows()) list.Items.Add(Convert.ToString(dd.ReadValue(r.DataRow, shown)));
             int picked = -1;
             list.ItemClicked += (s, e) => picked = list.Items.IndexOf(e.ClickedItem);
