@@ -97,13 +97,13 @@ namespace Janus.Windows.GridEX
             View.CellClick += (s, e) => { if (e.RowIndex >= 0 && e.ColumnIndex >= 0 && this is GridEX && View.Columns[e.ColumnIndex].Tag is GridEXColumn c && c.DropDown != null) View.BeginEdit(false); };
             View.CellEndEdit += View_CellEndEdit;
             View.Scroll += (s, e) => { if (!filling && !moving && !((GridView)View).Resizing) OnScroll(e); };
-            View.MouseDown += (s, e) => OnMouseDown(e);
             // A press on a record row's header makes that row the current one, as a press on one of its cells does.
             View.MouseDown += (s, e) =>
             {
                 DataGridView.HitTestInfo hit = View.HitTest(e.X, e.Y);
                 if (hit.Type == DataGridViewHitTestType.RowHeader && hit.RowIndex >= 0 && hit.RowIndex < rows.Count && rows[hit.RowIndex].RowType == RowType.Record) MoveToPosition(hit.RowIndex);
             };
+            View.MouseDown += (s, e) => OnMouseDown(e);
             View.MouseUp += (s, e) => OnMouseUp(e);
             View.MouseMove += (s, e) => OnMouseMove(e);
             View.Click += (s, e) => OnClick(e);
