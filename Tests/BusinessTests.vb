@@ -94,6 +94,56 @@ Public Class BusinessTests
         GetType(Obtavo.DataAccess.GenericDBManager).GetField("_Entities", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, Nothing)
     End Sub
 
+    ' A manager of that name stored with two aliases, Hansa North and Hansa South.
+    Private Shared Function ManagerWithAliases(ByVal name As String) As ManagerEntity
+        CrmTests.UseLicence("Registered")
+        Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+        Dim manager As New ManagerEntity()
+        manager.Name = name
+        GiveAddresses(manager.RealIdentity, "1 Harbour Street")
+        Assert.True(manager.Update())
+        For Each aliasName As String In {"Hansa North", "Hansa South"}
+            Dim [alias] As New IdentityEntity(manager)
+            [alias].Name = aliasName
+            [alias].MailingAddress = NewAddress("2 Quay")
+            Assert.True([alias].Update())
+            manager.Identities.Add([alias])
+        Next
+        Assert.True(manager.Update())
+        Return manager
+    End Function
+
+    ''' <summary>
+    ''' The manager's pane as Manager Maintenance opens it, Details: a click on the second alias's row header makes that alias
+    ''' the current row, so Edit Alias opens it.
+    ''' </summary>
+    <Fact>
+    Public Sub EditAliasOpensTheAliasWhoseRowHeaderWasClicked()
+        StandIn.RunAsProgram(
+            Sub()
+                Dim manager As ManagerEntity = ManagerWithAliases("Hansa Holding")
+                Using main As MainAppForm = CrmTests.Start()
+                    Dim pane As WarehouseManagerPane = CrmTests.Open(Of WarehouseManagerPane)(main, "WarehouseManagerPane", True, New ManagerEntity(manager.Id))
+                    CrmTests.ShowTab(pane, "UiTabPageDetails")
+                    Dim grid As Obtavo.Windows.Forms.DataGrid = CrmTests.Find(Of Obtavo.Windows.Forms.DataGrid)(pane, "DataGridAlias")
+                    ' The user's click in the grid's left margin beside the second row.
+                    Dim view As DataGridView = grid.Controls.OfType(Of DataGridView)().Single()
+                    Dim header As Drawing.Rectangle = view.GetRowDisplayRectangle(1, False)
+                    Dim click As New MouseEventArgs(MouseButtons.Left, 1, view.RowHeadersWidth \ 2, header.Y + header.Height \ 2, 0)
+                    For Each [step] As String In {"OnMouseDown", "OnMouseUp"}
+                        GetType(DataGridView).GetMethod([step], Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(view, {click})
+                    Next
+                    Dim opened As String = Nothing
+                    CrmTests.Dialogs("AliasPane") = Sub(dialog)
+                                                        opened = CrmTests.Box(dialog, "NameEditBox").Text
+                                                        CrmTests.Press(dialog, "CommandCancel")
+                                                    End Sub
+                    CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(pane, "EditAliasButton").PerformClick()
+                    Assert.Equal(CType(grid.GetRow(1).DataRow, IdentityEntity).Name, opened)
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>
     ''' A manager's aliases read from the store after a restart, edited through AliasPane as the manager's pane opens it (Edit
     ''' Alias): the edit is saved with no error; the other alias renamed to the first's name is refused by the service's rule.
@@ -102,20 +152,7 @@ Public Class BusinessTests
     Public Sub AStoredAliasIsEditedAfterARestartAndRefusedTheOtherAliasName()
         StandIn.RunAsProgram(
             Sub()
-                CrmTests.UseLicence("Registered")
-                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
-                Dim manager As New ManagerEntity()
-                manager.Name = "Hansa Logistics"
-                GiveAddresses(manager.RealIdentity, "1 Harbour Street")
-                Assert.True(manager.Update())
-                For Each name As String In {"Hansa North", "Hansa South"}
-                    Dim [alias] As New IdentityEntity(manager)
-                    [alias].Name = name
-                    [alias].MailingAddress = NewAddress("2 Quay")
-                    Assert.True([alias].Update())
-                    manager.Identities.Add([alias])
-                Next
-                Assert.True(manager.Update())
+                Dim manager As ManagerEntity = ManagerWithAliases("Hansa Logistics")
                 Dim renamed As IdentityEntity = Nothing
                 For Each edit As String() In {({"Hansa North", "Hansa North", "Flensburg"}), ({"Hansa South", "Hansa North", "Springfield"})}
                     Restart()
