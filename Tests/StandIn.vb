@@ -66,7 +66,7 @@ Public Class StandIn
 
     ''' <summary>Runs the steps on a thread of their own, as the program does (a pool thread gets a new data manager at every use).</summary>
     Public Shared Sub RunAsProgram(ByVal steps As Action)
-        Dim failure As Exception = Nothing
+        Dim failure As Exception = Nothing, busy As Integer = BusyWorkers()
         Dim ui As New Threading.Thread(
             Sub()
                 If User IsNot Nothing Then Threading.Thread.CurrentPrincipal = User
@@ -75,12 +75,26 @@ Public Class StandIn
                 Catch ex As Exception
                     failure = ex
                 End Try
+                ' A pane's worker still running binds on this thread (Control.Invoke): it is served before the thread ends, or the
+                ' worker waits for ever and the run's unload with it.
+                Dim until As Date = Date.Now.AddSeconds(10)
+                While BusyWorkers() > busy AndAlso Date.Now < until
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(10)
+                End While
                 User = Threading.Thread.CurrentPrincipal
             End Sub)
         ui.Start()
         ui.Join()
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
+
+    Private Shared Function BusyWorkers() As Integer
+        Dim most, free, ports As Integer
+        Threading.ThreadPool.GetMaxThreads(most, ports)
+        Threading.ThreadPool.GetAvailableThreads(free, ports)
+        Return most - free
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not Service.HasExited Then Service.Kill()
