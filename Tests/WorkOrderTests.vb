@@ -433,8 +433,9 @@ Public Class WorkOrderTests
 
     ' Types into the first row's cell under that caption as the user does: the grid must let the user edit it.
     Friend Shared Sub TypeIn(ByVal grid As DataGrid, ByVal caption As String, ByVal text As String)
-        Dim view As DataGridView = grid.Controls.OfType(Of DataGridView)().Single()
-        view.CurrentCell = FirstRowCell(grid, caption)
+        Dim cell As DataGridViewCell = FirstRowCell(grid, caption)
+        Dim view As DataGridView = cell.DataGridView
+        view.CurrentCell = cell
         Assert.True(view.BeginEdit(True))
         view.EditingControl.Text = text
         Assert.True(view.EndEdit())
