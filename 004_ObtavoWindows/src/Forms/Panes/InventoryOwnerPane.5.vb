@@ -211,7 +211,7 @@ Namespace Forms.Panes
             Dim paneName As String = "Obtavo.Windows.Forms.Panes.AliasPane"
             aliasPane = CType(GenericPane.CreatePane(paneName, ParentPane), AliasPane)
             'Create new identity
-            newIdentity = New IdentityEntity(AppUser.CurrentOwner)
+            newIdentity = New IdentityEntity(_InventoryOwner)
             identityCollection = _InventoryOwner.Identities
             defaultIdentity = _InventoryOwner.DefaultIdentity
             ' Ensures defaultIdentity.Id passed to the pane below is never read from Nothing. The
