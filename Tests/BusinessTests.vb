@@ -329,6 +329,51 @@ Public Class BusinessTests
     End Sub
 
     ''' <summary>
+    ''' The account's pane as the Quick Setup Guide's account step opens it (a new account of the current manager), no account
+    ''' logged in yet, Details, Add Alias: the alias AliasPane saves is listed with no error. The account saved and logged in
+    ''' to, a second account's alias of the first's alias name is not refused: each alias is checked against its own account.
+    ''' </summary>
+    <Fact>
+    Public Sub AnAccountsNewAliasIsListedWithNoAccountLoggedInAndNotCheckedAgainstTheLoggedInAccount()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Registered")
+                Using main As MainAppForm = CrmTests.Start()
+                    UserEntity.CurrentUser.CurrentOwner = Nothing ' as before the guide's Log In step
+                    For Each account As String In {"Acme Grocers", "Baltic Traders"}
+                        Dim pane As InventoryOwnerPane = CrmTests.Open(Of InventoryOwnerPane)(main, "InventoryOwnerPane", True, Nothing, ManagerEntity.CurrentManager.Id)
+                        CrmTests.Box(pane, "NameEditBox").Text = account
+                        CrmTests.Box(pane, "AddressEditBox").Text = "1 Harbour Street"
+                        CrmTests.Box(pane, "CityEditBox").Text = "Bristol"
+                        CrmTests.Box(pane, "ZipEditBox").Text = "BS1 4DJ"
+                        CrmTests.Choose(CrmTests.Find(Of Obtavo.Windows.Forms.ComboBox)(pane, "CountryComboBox"), "Austria")
+                        CrmTests.ShowTab(pane, "UiTabPageDetails")
+                        Dim grid As Obtavo.Windows.Forms.DataGrid = CrmTests.Find(Of Obtavo.Windows.Forms.DataGrid)(pane, "DataGridAliase")
+                        Dim count As Integer = grid.RowCount
+                        CrmTests.Messages.Clear() ' the first account's save asked about its warehouses
+                        CrmTests.Dialogs("AliasPane") = Sub(dialog)
+                                                            CrmTests.Box(dialog, "NameEditBox").Text = "Acme West"
+                                                            CrmTests.Box(dialog, "AddressEditBox").Text = "7 West Road"
+                                                            CrmTests.Box(dialog, "CityEditBox").Text = "Bristol"
+                                                            CrmTests.Box(dialog, "ZipEditBox").Text = "BS1 4DJ"
+                                                            CrmTests.Choose(CrmTests.Find(Of Obtavo.Windows.Forms.ComboBox)(dialog, "CountryComboBox"), "Austria")
+                                                            CrmTests.Press(dialog, "CommandSave")
+                                                            If CrmTests.Messages.Any() Then CrmTests.Press(dialog, "CommandCancel")
+                                                        End Sub
+                        CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(pane, "UiButtonAddAlias").PerformClick()
+                        CrmTests.Shown(Of InventoryOwnerPane)(main)
+                        Assert.Empty(CrmTests.Messages)
+                        Assert.Equal(count + 1, grid.RowCount)
+                        CrmTests.Press(pane, "CommandSaveAndClose")
+                        CrmTests.Shown(Of ViewOwnersPane)(main)
+                        Dim owners As OwnerEntityCollection = UserEntity.CurrentUser.Owners
+                        LoginManager.CurrentLogin.SelectOwner(owners(owners.IndexOf(account)))
+                    Next
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Edit Account (ViewOwnersPane) opens InventoryOwnerPane with the account and its manager; the name changed there
     ''' and saved with Save and Close is the account's name when it is read again.
     ''' </summary>
