@@ -565,7 +565,7 @@ Namespace Forms.Panes
         ''' </summary>
         Private Sub AddAlias()
             Dim pane As AliasPane = CType(GenericPane.CreatePane("Obtavo.Windows.Forms.Panes.AliasPane", ParentPane), AliasPane)
-            Dim tempIdentity As New IdentityEntity(AppUser.CurrentOwner)
+            Dim tempIdentity As New IdentityEntity(_Contact)
 
             Dim newIdentity As IdentityEntity = _Contact.DefaultIdentity
             If newIdentity Is Nothing Then
