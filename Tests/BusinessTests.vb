@@ -331,15 +331,25 @@ Public Class BusinessTests
     ''' <summary>
     ''' The account's pane as the Quick Setup Guide's account step opens it (a new account of the current manager), no account
     ''' logged in yet, Details, Add Alias: the alias AliasPane saves is listed with no error. The account saved and logged in
-    ''' to, a second account's alias of the first's alias name is not refused: each alias is checked against its own account.
+    ''' to, a second account's alias, and then a new contact's, of the first's alias name is not refused: each alias is checked
+    ''' against its own holder.
     ''' </summary>
     <Fact>
-    Public Sub AnAccountsNewAliasIsListedWithNoAccountLoggedInAndNotCheckedAgainstTheLoggedInAccount()
+    Public Sub ANewAliasIsListedWithNoAccountLoggedInAndNotCheckedAgainstTheLoggedInAccount()
         StandIn.RunAsProgram(
             Sub()
                 CrmTests.UseLicence("Registered")
                 Using main As MainAppForm = CrmTests.Start()
                     UserEntity.CurrentUser.CurrentOwner = Nothing ' as before the guide's Log In step
+                    Dim fill As Action(Of GenericPane) = Sub(dialog)
+                                                             CrmTests.Box(dialog, "NameEditBox").Text = "Acme West"
+                                                             CrmTests.Box(dialog, "AddressEditBox").Text = "7 West Road"
+                                                             CrmTests.Box(dialog, "CityEditBox").Text = "Bristol"
+                                                             CrmTests.Box(dialog, "ZipEditBox").Text = "BS1 4DJ"
+                                                             CrmTests.Choose(CrmTests.Find(Of Obtavo.Windows.Forms.ComboBox)(dialog, "CountryComboBox"), "Austria")
+                                                             CrmTests.Press(dialog, "CommandSave")
+                                                             If CrmTests.Messages.Any() Then CrmTests.Press(dialog, "CommandCancel")
+                                                         End Sub
                     For Each account As String In {"Acme Grocers", "Baltic Traders"}
                         Dim pane As InventoryOwnerPane = CrmTests.Open(Of InventoryOwnerPane)(main, "InventoryOwnerPane", True, Nothing, ManagerEntity.CurrentManager.Id)
                         CrmTests.Box(pane, "NameEditBox").Text = account
@@ -351,15 +361,7 @@ Public Class BusinessTests
                         Dim grid As Obtavo.Windows.Forms.DataGrid = CrmTests.Find(Of Obtavo.Windows.Forms.DataGrid)(pane, "DataGridAliase")
                         Dim count As Integer = grid.RowCount
                         CrmTests.Messages.Clear() ' the first account's save asked about its warehouses
-                        CrmTests.Dialogs("AliasPane") = Sub(dialog)
-                                                            CrmTests.Box(dialog, "NameEditBox").Text = "Acme West"
-                                                            CrmTests.Box(dialog, "AddressEditBox").Text = "7 West Road"
-                                                            CrmTests.Box(dialog, "CityEditBox").Text = "Bristol"
-                                                            CrmTests.Box(dialog, "ZipEditBox").Text = "BS1 4DJ"
-                                                            CrmTests.Choose(CrmTests.Find(Of Obtavo.Windows.Forms.ComboBox)(dialog, "CountryComboBox"), "Austria")
-                                                            CrmTests.Press(dialog, "CommandSave")
-                                                            If CrmTests.Messages.Any() Then CrmTests.Press(dialog, "CommandCancel")
-                                                        End Sub
+                        CrmTests.Dialogs("AliasPane") = fill
                         CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(pane, "UiButtonAddAlias").PerformClick()
                         CrmTests.Shown(Of InventoryOwnerPane)(main)
                         Assert.Empty(CrmTests.Messages)
@@ -369,6 +371,14 @@ Public Class BusinessTests
                         Dim owners As OwnerEntityCollection = UserEntity.CurrentUser.Owners
                         LoginManager.CurrentLogin.SelectOwner(owners(owners.IndexOf(account)))
                     Next
+                    ' A contact's new alias (CrmPane, as Add Contact opens it) is checked against the contact too.
+                    Dim contact As CrmPane = CrmTests.Open(Of CrmPane)(main, "CrmPane", True)
+                    CrmTests.ShowTab(contact, "UiTabPageDetails")
+                    CrmTests.Messages.Clear()
+                    CrmTests.Dialogs("AliasPane") = fill
+                    CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(contact, "AddAliasButton").PerformClick()
+                    Assert.Empty(CrmTests.Messages)
+                    Assert.Equal(1, CrmTests.Find(Of Obtavo.Windows.Forms.DataGrid)(contact, "DataGridAliase").RowCount)
                 End Using
             End Sub)
     End Sub
