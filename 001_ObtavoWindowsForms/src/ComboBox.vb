@@ -104,8 +104,8 @@ Public Class ComboBox
         ' handlers report selections.
         If Not _IsInitialized Then
             If Not _WasSelected Then
-                _WasSelected = True
                 If Not IsEmpty(DropDownList.GetRow) Then
+                    _WasSelected = True
                     _SelectedObject = DropDownList.GetRow.DataRow
                     RaiseEvent ValueSelected(Me, DropDownList.GetRow)
                     ' Leaves _IsInitialized False, so the next change is still checked and is
@@ -189,15 +189,17 @@ Public Class ComboBox
                     Me.DroppedDown = True
                 End If
             End If
-            If keyData = Keys.Delete AndAlso Me.DroppedDown AndAlso Me.AllowDelete Then
+            If keyData = Keys.Delete AndAlso Me.DroppedDown AndAlso Me.AllowDelete AndAlso Not IsEmpty(DropDownList.GetRow) Then
                 ' The list must be bound to DataAwareManager objects, because CType throws
                 ' InvalidCastException otherwise.
                 RaiseEvent DeleteValue(Me, CType(DropDownList.GetRow.DataRow, DataAwareManager))
                 ' True marks Delete as handled, so it does not also edit the text.
                 Return True
             End If
+            ' Enter and Escape with the list open belong to the list, not to the form.
+            If Me.DroppedDown AndAlso (keyData = Keys.Enter OrElse keyData = Keys.Escape) Then Return False
         End If
-        Return False
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub ComboBox_DropDownMouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -258,7 +260,7 @@ Public Class ComboBox
         ' The tooltip is shown only when the pencil image is present. It is also set on
         ' EditControl, which receives the mouse over the text area.
         If Not IsNull(Me.Image) Then
-            _ToolTip = New ToolTip
+            If _ToolTip Is Nothing Then _ToolTip = New ToolTip
             _ToolTip.Active = True
             _ToolTip.ShowAlways = True
 
