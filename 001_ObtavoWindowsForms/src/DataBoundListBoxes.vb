@@ -296,10 +296,10 @@ Public Class DataBoundListBoxes
     ''' Enables each button only when the grid it moves from has rows.
     ''' </summary>
     Private Sub SetButtonStates()
-        ButtonMoveLeft.Enabled = (TargetGrid.RowCount > 0)
-        ButtonMoveRight.Enabled = (SourceGrid.RowCount > 0)
-        ButtonMoveRightAll.Enabled = (SourceGrid.RowCount > 0)
-        ButtonMoveLeftAll.Enabled = (TargetGrid.RowCount > 0)
+        ButtonMoveLeft.Enabled = Not IsReadOnly AndAlso (TargetGrid.RowCount > 0)
+        ButtonMoveRight.Enabled = Not IsReadOnly AndAlso (SourceGrid.RowCount > 0)
+        ButtonMoveRightAll.Enabled = Not IsReadOnly AndAlso (SourceGrid.RowCount > 0)
+        ButtonMoveLeftAll.Enabled = Not IsReadOnly AndAlso (TargetGrid.RowCount > 0)
     End Sub
 
     ''' <summary>
