@@ -183,6 +183,7 @@ Public Class DataBoundNode
 
         Dim path As String = "//node[@type='" & _Entity.ObjectTypeName & "']"
         Dim Elements As XmlNodeList = XmlElements(path)
+        If Basic.IsNull(Elements) Then Return New GenericCollection() {}
         Dim entityCollectons(Elements.Count - 1) As GenericCollection
 
         Dim entityTypeOfThisNode As Type = _Entity.ObjectType
