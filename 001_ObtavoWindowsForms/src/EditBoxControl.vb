@@ -8,7 +8,7 @@ Public Class EditBoxControl
 #Region "Private Properties"
 
     Private _EditableBackColor As Color
-    Private _ReadOnlyBackColor As Color
+    Private _ReadOnlyBackColor As Color = Color.WhiteSmoke
 
 #End Region
 
@@ -47,7 +47,7 @@ Public Class EditBoxControl
     ''' Background color to use when the text box is in Read-only mode
     ''' </summary>
     ''' <remarks></remarks>
-    <System.ComponentModel.DefaultValueAttribute("WhiteSmoke")> _
+    <System.ComponentModel.DefaultValueAttribute(GetType(Color), "WhiteSmoke")> _
     Public Property ReadOnlyBackColor() As Color
         Get
             Return _ReadOnlyBackColor
@@ -66,6 +66,7 @@ Public Class EditBoxControl
         End Get
         Set(ByVal value As Boolean)
             _InternalEditBox.ReadOnly = value
+            UpdateBackColor()
         End Set
     End Property
 
