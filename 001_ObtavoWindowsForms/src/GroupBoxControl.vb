@@ -4,7 +4,7 @@ Imports System.ComponentModel
 
 ''' <summary>
 ''' Collapsible group box. Collapsed, only a 16-pixel header strip shows. Expanding restores the
-''' height the control had right after construction.
+''' height the control had right before it was collapsed.
 ''' </summary>
 Public Class GroupBoxControl
 
@@ -18,8 +18,8 @@ Public Class GroupBoxControl
     Private _Title As String
     Private _Expanded As Boolean = True
     ''' <summary>
-    ''' Height to restore on expand. It is captured once in the constructor (156 from the designer
-    ''' layout), so later resizing is not remembered.
+    ''' Height to restore on expand. It starts at the designer layout height in the constructor
+    ''' and is captured again each time the control collapses.
     ''' </summary>
     Private _GroupBoxHeight As Integer
     Private _ButtonStyle As Janus.Windows.UI.VisualStyle
@@ -50,7 +50,7 @@ Public Class GroupBoxControl
         Me.CollapseButton.VisualStyle = Me.ButtonStyle
         Me.ExpandButton.VisualStyle = Me.ButtonStyle
 
-        Me.GeneralGroupBox.FrameStyle = Me.FrameStyle
+        _FrameStyle = Me.GeneralGroupBox.FrameStyle
 
         ' Expanded is always True at this point, since nothing can set it before the constructor
         ' runs.
@@ -84,8 +84,9 @@ Public Class GroupBoxControl
             Return _Title
         End Get
         Set(ByVal value As String)
-            ' Stored only. The header text is built from this value in the constructor.
+            ' The header text is built from this value, with room left for the button.
             _Title = value
+            Me.GeneralGroupBox.Text = "  " & value
         End Set
     End Property
 
@@ -96,6 +97,13 @@ Public Class GroupBoxControl
         End Get
         Set(ByVal value As Boolean)
             _Expanded = value
+            If value = Me.ExpandButton.Enabled Then
+                If value Then
+                    ExpandButton_Click(Me, EventArgs.Empty)
+                Else
+                    CollapseButton_Click(Me, EventArgs.Empty)
+                End If
+            End If
         End Set
     End Property
 
@@ -116,6 +124,7 @@ Public Class GroupBoxControl
         End Get
         Set(ByVal value As Janus.Windows.EditControls.FrameStyle)
             _FrameStyle = value
+            Me.GeneralGroupBox.FrameStyle = value
         End Set
     End Property
 
@@ -126,6 +135,7 @@ Public Class GroupBoxControl
 
     Private Sub CollapseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CollapseButton.Click
 
+        _GroupBoxHeight = Me.Height
         Me.Height = GROUPBOX_MIN_Height
         Me.CollapseButton.Enabled = False
         Me.ExpandButton.Enabled = True
