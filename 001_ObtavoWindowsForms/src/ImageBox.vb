@@ -144,7 +144,10 @@ Public Class ImageBox
 
             ' Set the flag to mark the animation as being started
             _IsAnimating = True
+            System.Drawing.ImageAnimator.Animate(img, New EventHandler(AddressOf Image_FrameChanged))
 
+        Else
+            _IsAnimating = False
         End If
 
     End Sub
