@@ -44,6 +44,7 @@ Public Class MessageSummary
 
         'Add any initialization after the InitializeComponent() call
         _VisibilityTimer = New Timer()
+        _VisibilityTimer.Interval = 1000
 
         ExpandedHeight = 84
         CollapsedHeight = 24
@@ -351,6 +352,7 @@ Public Class MessageSummary
                 MessageListBox.Items.Insert(e.NewIndex, Messages.Item(e.NewIndex))
                 MessageListBox.Cursor = Cursors.Hand
                 MessageIconImage.Image = ErrorImage
+                Visible = True
             Case ComponentModel.ListChangedType.ItemDeleted
                 MessageListBox.Items.RemoveAt(e.NewIndex)
         End Select
