@@ -59,6 +59,7 @@ Public Class NumericBoxControl
         End Get
         Set(ByVal Value As Boolean)
             Me.InternalNumericEditBox.ReadOnly = Value
+            Me.UpdateBackColor()
         End Set
     End Property
 
@@ -122,7 +123,7 @@ Public Class NumericBoxControl
     End Property
 
     ''' <summary>
-    ''' Recomputed by the constructor and the two colour setters, and applied to both the control
+    ''' Recomputed by the constructor, the two colour setters and the ReadOnly setter, and applied to both the control
     ''' and the inner box.
     ''' </summary>
     Private Sub UpdateBackColor()
