@@ -17,7 +17,11 @@ Public Class PrintEngine
         g = Graphics.FromImage(b)
         ' Text is centred horizontally on x = 203 with its top at y = 53, in 24-point italic Arial
         ' Black.
-        g.DrawString(Data, New Font("arial black", 24, FontStyle.Italic), Brushes.Black, 203, 53, drfmt)
+        Dim fnt As New Font("arial black", 24, FontStyle.Italic)
+        g.DrawString(Data, fnt, Brushes.Black, 203, 53, drfmt)
+        fnt.Dispose()
+        drfmt.Dispose()
+        g.Dispose()
     End Sub
 
 End Class
