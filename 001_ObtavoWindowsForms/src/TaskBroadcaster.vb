@@ -289,9 +289,9 @@ Public Class TaskBroadcaster
 				End If
 
 				If bAllowed And pane = True Then
-                       ' Pushed only after the nested Open succeeds, so a refused open leaves the
-                       ' edit stack unchanged.
-                       If Me.Request(sender, node, messageName, TaskState.Open, args) Then
+                       ' Pushed only after the nested Open succeeds and registers this very task (not a
+                       ' disposed duplicate), so a refused open leaves the edit stack unchanged.
+                       If Me.Request(sender, node, messageName, TaskState.Open, args) AndAlso Me.GetRegisteredTask(task) Is task Then
 						Me._EditStack.Push(task)
 						RaiseEvent Broadcast(sender, e)
 					End If
@@ -306,9 +306,11 @@ Public Class TaskBroadcaster
 				End If
 
 				If bAllowed And pane = True Then
-                       If Me.Request(sender, node, messageName, TaskState.Open, args) Then
-						Me._ModalStack.Push(task)
+					Me._ModalStack.Push(task)
+                       If Me.Request(sender, node, messageName, TaskState.Open, args) AndAlso Me.GetRegisteredTask(task) Is task Then
 						RaiseEvent Broadcast(sender, e)
+					Else
+						Me._ModalStack.Pop()
 					End If
 				End If
 
