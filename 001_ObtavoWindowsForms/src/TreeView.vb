@@ -12,10 +12,6 @@ Partial Public Class [TreeView]
    Public Sub New(ByVal Container As System.ComponentModel.IContainer)
      MyClass.New()
      Container.Add(Me)
-     _ExpandTimer = New System.Windows.Forms.Timer
-     ' The hover pause before a target opens is 500 ms.
-     _ExpandTimer.Interval = 500
-     _ExpandTimer.Enabled = False
      Me.Sorted = False
    End Sub
 
@@ -28,6 +24,10 @@ Partial Public Class [TreeView]
      'Add any initialization after the InitializeComponent() call
      Me.SelectedNode = Nothing
      Sorted = False
+     _ExpandTimer = New System.Windows.Forms.Timer
+     ' The hover pause before a target opens is 500 ms.
+     _ExpandTimer.Interval = 500
+     _ExpandTimer.Enabled = False
    End Sub
 
 #Region " New Properties & Methods "
