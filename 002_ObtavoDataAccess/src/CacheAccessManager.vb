@@ -154,11 +154,13 @@ Public Class CacheAccessManager
                 ElseIf Not row("IsLockedForUpdate") = sessionId Then
                     bResult = False
                 End If
-                ' On failure EndEdit is skipped, leaving the row in edit mode; UndoLock's
-                ' CancelEdit discards pending values only on rows still in that state.
+                ' On failure the edit is cancelled, so the row leaves edit mode without
+                ' this session's id.
                 If bResult Then
                     row("IsLockedForUpdate") = sessionId
                     row.EndEdit()
+                Else
+                    row.CancelEdit()
                 End If
             End If
             ' The index advances only on success, so a failed entity ends the loop on that
@@ -208,9 +210,12 @@ Public Class CacheAccessManager
                     bResult = False
                 End If
 
-                ' Exiting here skips both the lock write and EndEdit, so the failed group
-                ' keeps its edit open without this session's id.
-                If Not bResult Then Exit While
+                ' On failure the edit is cancelled and the loop exits without writing
+                ' this session's id.
+                If Not bResult Then
+                    row.CancelEdit()
+                    Exit While
+                End If
                 row("IsLockedForUpdate") = sessionId
                 row.EndEdit()
             End If
@@ -394,17 +399,19 @@ Public Class CacheAccessManager
     ''' </summary>
     Public Sub UndoLock(ByVal entitiesRows() As DataRow, ByVal groupsRows() As DataRow)
         Dim row As DataRow
-        ' CancelEdit only discards proposed values of rows still being edited; rows that
-        ' already ended their edit keep their values. A Nothing array is ignored.
+        ' CancelEdit discards proposed values of rows still being edited, and the lock
+        ' column is then cleared on every given row. A Nothing array is ignored.
         If Not entitiesRows Is Nothing Then
             For Each row In entitiesRows
                 row.CancelEdit()
+                row("IsLockedForUpdate") = String.Empty
             Next
         End If
 
         If Not groupsRows Is Nothing Then
             For Each row In groupsRows
                 row.CancelEdit()
+                row("IsLockedForUpdate") = String.Empty
             Next
         End If
     End Sub
