@@ -9,7 +9,7 @@ Public Class MailDataManager
 
 
     ''' <summary>
-    ''' Shared staging file for serialized file data. SaveFile moves it to the TEMP folder for
+    ''' Shared staging path; each save writes its own file in this path's folder. SaveFile moves it to the TEMP folder for
     ''' the web-service provider, and because it is Shared that path stays in effect for later
     ''' calls in the process.
     ''' </summary>
@@ -193,12 +193,18 @@ Public Class MailDataManager
             Return False
         End If
         Dim serializer As New GenericSerializer
-        serializer.SerializeBinary(_SerializableDataPath, fileData)
+        Dim stagingPath As String = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(_SerializableDataPath), System.Guid.NewGuid().ToString("N") & ".dat")
+        serializer.SerializeBinary(stagingPath, fileData)
 
         Dim webfs As Global.Obtavo.DataAccess.Obtavo.DataServices.MailReference.MailServiceWse = CreateMailService()
         ' Unlike the local save, +1 drops the backslash, so only the bare file name is sent.
         Dim destName As String = fileToSave.Substring(fileToSave.LastIndexOf("\") + 1)
-        Dim data As Object() = InternalDataFile(_SerializableDataPath)
+        Dim data As Object() = Nothing
+        Try
+            data = InternalDataFile(stagingPath)
+        Finally
+            System.IO.File.Delete(stagingPath)
+        End Try
         If IsEmpty(data) Then
             Return False
         End If
