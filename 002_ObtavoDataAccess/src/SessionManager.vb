@@ -39,7 +39,7 @@ Public Class SessionManager
 
         Dim sessionDr As DataRow = sessionTable.Rows.Find(_SessionId)
 
-        If Not sessionDr Is Nothing Then
+        If Not sessionDr Is Nothing AndAlso Not sessionDr.IsNull("ClientComputerName") Then
           retVal = sessionDr("ClientComputerName")
         End If
 
@@ -57,7 +57,7 @@ Public Class SessionManager
       If Not sessionTable Is Nothing AndAlso Not sessionTable.Rows Is Nothing Then
         Dim sessionDr As DataRow = sessionTable.Rows.Find(_SessionId)
 
-        If Not sessionDr Is Nothing Then
+        If Not sessionDr Is Nothing AndAlso Not sessionDr.IsNull("MachineIP") Then
           retVal = sessionDr("MachineIP")
         End If
 
@@ -152,7 +152,7 @@ Public Class SessionManager
     ' generated one.
     SetSessionId(retVal)
 
-    Return retVal
+    Return _SessionId
   End Function
 
   Public Function SetSessionOwner(ByVal ownerId As Integer) As Boolean
