@@ -89,10 +89,10 @@ Public Class AssetTypeEntityCollection
         MyBase.CopyTo(array, index)
     End Sub
 
-    Public Shadows Function [Select](ByVal filter As FilterCondition) As AssetEntityCollection
+    Public Shadows Function [Select](ByVal filter As FilterCondition) As AssetTypeEntityCollection
         Dim compCon As FilterCondition = CreateCompositeFilter(filter)
-        Return New AssetEntityCollection( _
-            Parent, Properties, compCon, CommandName, ParentParameterName, _
+        Return New AssetTypeEntityCollection( _
+            Parent, Properties, compCon, Manager, CommandName, ParentParameterName, _
             AddedParameterName, RemovedParameterName, Id)
     End Function
 
