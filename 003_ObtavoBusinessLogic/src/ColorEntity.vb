@@ -48,6 +48,8 @@ Public Class ColorEntity
             g.Clear(System.Drawing.Color.FromArgb(Me.Argb))
 
             g.DrawRectangle(ColorPen, rectangle)
+            ColorPen.Dispose()
+            g.Dispose()
 
             Return newBitmap
         End Get
