@@ -23,6 +23,7 @@ Public Class ConfigurationEntity
 
     Private _PropertySet As PropertySetEntity
     Private _Holder As GenericEntity
+    Private Shared _ConfigurationsPropertySetId As Integer
 
 #Region "   Constructors    "
     Public Sub New(ByVal holder As GenericEntity)
@@ -117,6 +118,7 @@ Public Class ConfigurationEntity
                 End If
                 ' Stores the result in _PropertySet either way, so later reads skip the lookup.
                 InitializePropertySet(ps)
+                ps = _PropertySet
             End If
             Return ps
         End Get
@@ -307,8 +309,8 @@ Public Class ConfigurationEntity
 
     ''' <summary>
     ''' Returns the first configuration in the shared list whose values match the given one's, or
-    ''' Nothing. The list is cached under one fixed name and is reloaded only after
-    ''' PostUpdateInternal clears it.
+    ''' Nothing. The list is cached under one fixed name and is reloaded after PostUpdateInternal
+    ''' clears it or when the configuration's property set is another than the cached list's.
     ''' </summary>
     Public Shared Function GetIdenticalConfigurations(ByVal configuration As ConfigurationEntity) As ConfigurationEntity
 
@@ -317,7 +319,7 @@ Public Class ConfigurationEntity
         Dim colname As String = GetCollectionName(PROPERTIES_COLLECTION_PropertySet_Configurations)
         Dim configurationCol As GenericEntityCollection = GetEntityCollection(colname)
 
-        If IsNull(configurationCol) Then
+        If IsNull(configurationCol) OrElse _ConfigurationsPropertySetId <> configuration.PropertySet.Id Then
             Dim gdbm As GenericDBManager = GenericDBManager.CreateDBManager
             gdbm.CreateCommand("stp_Configuration_LoadById")
             gdbm.AddParameter("@PropertySetId", configuration.PropertySet.Id)
@@ -326,6 +328,7 @@ Public Class ConfigurationEntity
             configurationCol = New ConfigurationEntityCollection(Nothing, cds, Nothing, _
                                                 Nothing, Nothing, Nothing, Nothing, dbgrpguid)
             GenericEntity.SetEntityCollection(colname, configurationCol)
+            _ConfigurationsPropertySetId = configuration.PropertySet.Id
         End If
 
 
