@@ -208,10 +208,10 @@ Public Class CounterEntity
     ''' -----------------------------------------------------------------------------
     Protected Overrides Function GetParametersExcludeList() As ArrayList
         Dim arItems As ArrayList = MyBase.GetParametersExcludeList()
-        ' MaxNumber and CounterTypeName come back from the load procedure but are not columns
+        ' MaxNumber, IsInUse and CounterTypeName come back from the load procedure but are not columns
         ' of the counter table. Leaving them out of this list would send them as parameters to
         ' stp_Counters_Set.
-        Dim items() As String = {PROPERTIES_ENTITY_MaxNumber, PROPERTIES_ENTITY_CounterTypeName}
+        Dim items() As String = {PROPERTIES_ENTITY_MaxNumber, PROPERTIES_ENTITY_IsInUse, PROPERTIES_ENTITY_CounterTypeName}
         arItems.AddRange(items)
         Return arItems
     End Function
