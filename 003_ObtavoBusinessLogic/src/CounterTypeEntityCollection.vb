@@ -107,7 +107,7 @@ Public Class CounterTypeEntityCollection
     End Function
 
     Protected Overrides Function CreateTypedManager(ByVal id As Integer) As DataAwareManager
-        Return New CounterEntity(id)
+        Return New CounterTypeEntity(id)
     End Function
 
 #End Region
