@@ -92,12 +92,13 @@ Public Class CultureEntity
         ' The culture list is built once on the first call and reused for the life of the
         ' process.
         If _CulturesList Is Nothing Then
-            _CulturesList = New ArrayList
+            tempList = New ArrayList
             For Each culture In CultureInfo.GetCultures(CultureTypes.InstalledWin32Cultures)
                 '** Add only to the list the Cultures that are installed
                 '** since these are the Cultures that can be applied
-                _CulturesList.Add(culture)
+                tempList.Add(culture)
             Next
+            _CulturesList = tempList
         End If
 
         If excludeList.Length > 0 Then
