@@ -128,6 +128,7 @@ Public Class CycleCountingEntity
         Set(ByVal Value As CycleCountingStatusEntity)
             If Value Is Nothing Then
                 SetPropertyValue(PROPERTIES_ENTITY_TypeId, Nothing)
+                _CycleCountingStatus = Nothing
             Else
                 SetPropertyValue(PROPERTIES_ENTITY_TypeId, Value.Id)
                 _CycleCountingStatus = Value
@@ -236,9 +237,9 @@ Public Class CycleCountingEntity
         AddLockedDatum(lda, Me)
         Dim entity As GenericEntity
         entity = _Warehouse
-        AddLockedDatum(lda, Me)
+        AddLockedDatum(lda, entity)
         entity = _Account
-        AddLockedDatum(lda, Me)
+        AddLockedDatum(lda, entity)
         Return lda
     End Function
 
