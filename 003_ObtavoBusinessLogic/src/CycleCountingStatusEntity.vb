@@ -97,13 +97,13 @@ Public Class CycleCountingStatusEntity
         db.AddParameter(PROPERTIES_ENTITY_ManagerId, Manager.Id)
     End Sub
     ''' <summary>
-    ''' Besides this status, the whole status group loaded for ManagerEntity.CurrentManager is
+    ''' Besides this status, the whole status group loaded for this status's own manager is
     ''' locked, because a new name has to be unique among all of that manager's statuses.
     ''' </summary>
     Protected Overrides Function FillLockListforUpdateInternal(ByVal lda As LockedDataArrays) As LockedDataArrays
         AddLockedDatum(lda, Me)
 
-        Dim resources As GenericEntityCollection = GetCycleCountingStatusTypes(ManagerEntity.CurrentManager)
+        Dim resources As GenericEntityCollection = GetCycleCountingStatusTypes(Manager)
 
         AddLockedGroupsDatum(lda, resources)
 
