@@ -544,6 +544,7 @@ Partial Public MustInherit Class DataAwareManager
 
     If retVal = False Then
       Me.SetIsUpdating(True)
+      Try
 
       ' A LogicallyLoaded manager is never written. It still gets AcceptChanges, and the method
       ' returns False.
@@ -570,7 +571,9 @@ Partial Public MustInherit Class DataAwareManager
 
       ' Runs with the id just assigned, so an override sees the saved id.
       Me.AcceptChanges(Me.Id)
+      Finally
       Me.SetIsUpdating(False)
+      End Try
 
     End If
 
