@@ -318,6 +318,7 @@ Partial Public MustInherit Class GenericCollection
 		' Every id is recorded as removed while the list still holds the items.
 		For Each Manager In Me.List
 			RemoveId(Manager.Id)
+			Manager.SetParent(Nothing)
 		Next
 
 		' List.Clear goes through OnClear rather than OnRemoveComplete, so no ItemDeleted
@@ -359,24 +360,11 @@ Partial Public MustInherit Class GenericCollection
 	End Sub
 
 	Public Sub CopyTo(ByVal array() As DataAwareManager, ByVal index As Integer)
-		Dim newSize = array.Length + Count
-		Dim newArray(newSize) As DataAwareManager
-		Dim i, j As Integer
-
-		For i = 0 To index - 1
-			newArray(i) = array(index)
-		Next
+		Dim j As Integer
 
 		For j = 0 To Count - 1
-			newArray(i) = CType(List(j), DataAwareManager)
-			i += 1
+			array(index + j) = CType(List(j), DataAwareManager)
 		Next
-
-		Do While index < array.Length
-			newArray(i) = array(index)
-			index += 1
-			i += 1
-		Loop
 	End Sub
 
 	Public Overridable Function Update() As Boolean
@@ -575,6 +563,7 @@ Partial Public MustInherit Class GenericCollection
 		Dim Manager As DataAwareManager = CType(value, DataAwareManager)
 		RemoveHandler Manager.CancelAddNew, AddressOf Me.CancelAddNew
 		If Remove Then
+			RemoveId(Manager.Id)
 			Me.List.Remove(value)
 		End If
 	End Sub
