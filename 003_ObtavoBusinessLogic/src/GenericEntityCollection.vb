@@ -45,6 +45,7 @@ Partial Public MustInherit Class GenericEntityCollection
         Get
             If Not IsEmpty(Me.GetPropertyRow("Groups", Me.Id)) Then
                 Dim retval As DateTime = AsDate(Me.GetPropertyValue("RetrievedTimeStamp"))
+                Return retval
             End If
             Return DateTime.Now
         End Get
@@ -549,8 +550,8 @@ Partial Public MustInherit Class GenericEntityCollection
 
         Dim retval As DataRow = Nothing
         Dim newProperties As CommonDataSet = Me.Properties
-        Dim groupsTable As DataTable = newProperties.Tables("Groups")
-        ' Rows.Find searches by primary key, so the Groups table must have one, or
+        Dim groupsTable As DataTable = newProperties.Tables(tableName)
+        ' Rows.Find searches by primary key, so the named table must have one, or
         ' MissingPrimaryKeyException is thrown. When no row matches, Nothing is returned.
         retval = groupsTable.Rows.Find(id)
 
