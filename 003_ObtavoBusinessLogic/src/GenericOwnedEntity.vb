@@ -114,7 +114,7 @@ Public MustInherit Class GenericOwnedEntity
 
 		value = dba.ExecuteScalar()
 
-		Return (value <= 0)
+		Return (value > 0)
 
 	End Function
 #End Region
