@@ -165,6 +165,7 @@ Public Class IdentityEntity
 			Dim addressId As Object = ExtractIdForProperty(value)
 			SetPropertyValue(PROPERTIES_ENTITY_MailingAddressId, addressId)
 			_MailingAddress = value
+			_RegionDescription = Nothing
 		End Set
 	End Property
 
@@ -222,9 +223,10 @@ Public Class IdentityEntity
 	''' <summary>Gets the address line of the mailing address.</summary>
 	Public ReadOnly Property Address() As String
 		Get
-			' The field is overwritten on every read, so it does not cache. MailingAddress
-			' must not be Nothing, and it is Nothing when no mailing address ID is stored.
-			_Address = MailingAddress.Address
+			' The field is overwritten on every read, so it does not cache. Without a stored
+			' mailing address ID, MailingAddress is Nothing and the value is empty.
+			_Address = Nothing
+			If MailingAddress IsNot Nothing Then _Address = MailingAddress.Address
 			Return AsString(_Address)
 		End Get
 	End Property
@@ -232,7 +234,8 @@ Public Class IdentityEntity
 	''' <summary>Gets the city of the mailing address.</summary>
 	Public ReadOnly Property City() As String
 		Get
-			_City = MailingAddress.City
+			_City = Nothing
+			If MailingAddress IsNot Nothing Then _City = MailingAddress.City
 			Return AsString(_City)
 		End Get
 	End Property
@@ -240,8 +243,9 @@ Public Class IdentityEntity
 	''' <summary>Gets the country of the mailing address.</summary>
 	Public ReadOnly Property Country() As String
 		Get
-			' Needs both a mailing address and a country on it.
-			_Country = MailingAddress.Country.Description
+			' Needs a country on the mailing address, when there is one.
+			_Country = Nothing
+			If MailingAddress IsNot Nothing Then _Country = MailingAddress.Country.Description
 			Return AsString(_Country)
 		End Get
 	End Property
@@ -249,7 +253,8 @@ Public Class IdentityEntity
 	''' <summary>Gets the zip code of the mailing address.</summary>
 	Public ReadOnly Property ZipCode() As String
 		Get
-			_ZipCode = MailingAddress.ZipCode
+			_ZipCode = Nothing
+			If MailingAddress IsNot Nothing Then _ZipCode = MailingAddress.ZipCode
 			Return AsString(_ZipCode)
 		End Get
 	End Property
@@ -257,7 +262,8 @@ Public Class IdentityEntity
 	''' <summary>Gets the phone number of the mailing address.</summary>
 	Public ReadOnly Property Phone() As String
 		Get
-			_Phone = MailingAddress.PhoneNumber
+			_Phone = Nothing
+			If MailingAddress IsNot Nothing Then _Phone = MailingAddress.PhoneNumber
 			Return AsString(_Phone)
 		End Get
 	End Property
@@ -267,7 +273,7 @@ Public Class IdentityEntity
 		Get
 			Dim regionText As String = _RegionDescription
 			' Unlike the other address-derived values, the region text is cached after the
-			' first read. It is cleared only by InitializeEntityInternal.
+			' first read. It is cleared by InitializeEntityInternal and when MailingAddress is set.
 			If IsNull(regionText) Then
 				Dim state As StateEntity = MailingAddress.Region
 				If Not IsNull(state) Then regionText = state.Description
@@ -440,6 +446,7 @@ Public Class IdentityEntity
 		updatedAddress = SetRequiredFieldsToAddresses(Me.MailingAddress)
            updatedAddress.Update(False)
            Me.MailingAddress = updatedAddress
+		Return True
 	End Function
 
 	''' <inheritdoc/>
@@ -543,7 +550,8 @@ Public Class IdentityEntity
 	Public Shared Function CreateActor(ByVal actorId As Integer, ByVal actorEntityType As GenericDBManager.EntityType) As IActor
 		Dim actor As Obtavo.BusinessLogic.IActor = Nothing
 		' Attempt to automatically cast to an actor entity if possible.
-		Dim CurrentOwner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+		Dim CurrentOwner As OwnerEntity = Nothing
+		If UserEntity.CurrentUser IsNot Nothing Then CurrentOwner = UserEntity.CurrentUser.CurrentOwner
            Select Case actorEntityType
                ' Only contacts are bound to an owner, namely the current user's current owner.
                Case GenericDBManager.EntityType.ContactEntity : actor = New ContactEntity(actorId, CurrentOwner)
