@@ -185,12 +185,12 @@ Public Class InventoryQuantity : Inherits DataAwareManager
 
 
     ''' <summary>
-    ''' Reads the field, not the Item property, so an item must have been assigned or read
-    ''' through Item first, or this throws NullReferenceException.
+    ''' Reads through the Item property, so an item is created for the current Owner if none
+    ''' has been assigned or read yet.
     ''' </summary>
     Public ReadOnly Property CounterText As String
         Get
-            Return _Item.CounterText
+            Return Item.CounterText
         End Get
     End Property
 
@@ -321,12 +321,13 @@ Public Class InventoryQuantity : Inherits DataAwareManager
     End Property
 
     ''' <summary>
-    ''' Replaces, not adds to, the committed figures. Until the working carton count is set
-    ''' again, AlocatedCartonQuantity reads it twice: 4 allocated then committed reads 8.
+    ''' Replaces, not adds to, the committed figures. The working carton count is then cleared,
+    ''' so AlocatedCartonQuantity reads it once: 4 allocated then committed reads 4.
     ''' </summary>
     Public Sub CommitAllocated()
         _AllocatedItemCommited = _AllocatedItemQuantity
         _AllocatedCartonCommited = _AllocatedCartonQuantity
+        _AllocatedCartonQuantity = 0
     End Sub
 
     Public Property DisplaySelected As Boolean
