@@ -117,6 +117,11 @@ Public Class LoginManager
     ''' </remarks>
     Private _PreLoadCounter As Int32 = 0
 
+    ''' <summary>
+    ''' Indicates whether loading any item failed during the current PreLoadData run.
+    ''' </summary>
+    Private _PreLoadFailed As Boolean = False
+
 	''' <summary>
 	''' Object for the control of callback during the multi-thread instance of PreLoadData.
 	''' </summary>
@@ -347,13 +352,14 @@ Public Class LoginManager
     Public Function SelectOwner(ByVal owner As OwnerEntity) As Boolean
         UserEntity.CurrentUser.CurrentOwner = owner
 
-        Dim result As Boolean
+        Dim result As Boolean = True
         If GenericDBManager.DBProvider = GenericDBManager.Provider.SQLServer Then
             result = SessionManager.CurrentSession.SetSessionOwner(owner.Id)
         End If
 
         Me.SetLastOwner(owner.Name)
         Me.SetState(LoginState.OwnerSelected)
+        Return result
     End Function
 
     ''' <summary>
@@ -380,6 +386,7 @@ Public Class LoginManager
 
             Dim callBack As New AsyncCallback(AddressOf Me.PreLoadCallBack)
 
+            Me._PreLoadFailed = False
             Me.SetPreLoadCounter(1)
             ThreadManager.ThreadStart(Nothing, Nothing, multiThreadPreLoad, callBack, preLoadList)
         Else
@@ -596,7 +603,7 @@ Public Class LoginManager
                             Case PRELOAD_OwnersConfigurations
                         End Select
                     Catch ex As Exception
-
+                        Me._PreLoadFailed = True
                     End Try
                 Next
             End If
@@ -636,7 +643,11 @@ Public Class LoginManager
 		Me._AutoResetEvent.Set()
 
         If Thread.VolatileRead(Me._PreLoadCounter) = 0 Then
-            RaiseEvent PreLoadSucceeded(Me, EventArgs.Empty)
+            If Me._PreLoadFailed Then
+                RaiseEvent PreLoadFailed(Me, EventArgs.Empty)
+            Else
+                RaiseEvent PreLoadSucceeded(Me, EventArgs.Empty)
+            End If
 
             IsLoadApplication = False
         End If
