@@ -661,6 +661,7 @@ Partial Public Class ManagerEntity
         _CurrentManager = Nothing
 
         ClearCollection(PROPERTIES_COLLECTION_Managers, True)
+        ClearCollection(PROPERTIES_COLLECTION_Counters, True)
 
         Return True
     End Function
