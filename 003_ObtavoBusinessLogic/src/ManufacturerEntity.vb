@@ -117,8 +117,8 @@ Public Class ManufacturerEntity
         objData = Me
         AddLockedDatum(lda, objData)
 
-        ' The group comes from OwnerEntity.CurrentOwner, not from this entity's own Owner.
-        colGroups = OwnerEntity.CurrentOwner.Manufacturers
+        ' The group comes from this entity's own Owner.
+        colGroups = Owner.Manufacturers
         AddLockedGroupsDatum(lda, colGroups)
 
         Return lda
