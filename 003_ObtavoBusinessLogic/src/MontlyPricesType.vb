@@ -121,7 +121,7 @@ Public Class MontlyPricesType
       Me.Price = AsDecimal(row(FIELD_Price))
       Me.ChargeMaximum = AsDecimal(row(FIELD_MaxCharge))
       Me.ChargeMinimum = AsDecimal(row(FIELD_MinCharge))
-      Me.Discount = AsInteger(row(FIELD_Discount))
+      Me.Discount = AsDecimal(row(FIELD_Discount))
     Else
       Me.Price = -1D
       Me.ChargeMaximum = -1D
