@@ -2167,6 +2167,9 @@ Public Class OwnerEntity
         ClearCollection(PROPERTIES_COLLECTION_DefaultProperties, False)
         ClearCollection(PROPERTIES_COLLECTION_Manufacturers, False)
         ClearCollection(PROPERTIES_COLLECTION_GetAllLocations, False)
+        ClearCollection(PROPERTIES_COLLECTION_AllCateoriesForPreLoad, True)
+        ClearCollection(PROPERTIES_COLLECTION_Counters, True)
+        ClearCollection(PROPERTIES_COLLECTION_PriceListCategories, True)
         ' All lazy caches go back to Nothing or 0. Their getters treat that as "not loaded
         ' yet" and rebuild on the next read.
         _Manager = Nothing
@@ -2180,6 +2183,11 @@ Public Class OwnerEntity
         _OwnerContact = Nothing
         _ManagerContact = Nothing
         _AnonymousContact = Nothing
+        _EmptyPropertySet = Nothing
+        _EmptyConfiguration = Nothing
+        _GenericBuyPriceList = Nothing
+        _GenericSellPriceList = Nothing
+        _RegionDescription = Nothing
         Return True
     End Function
 
