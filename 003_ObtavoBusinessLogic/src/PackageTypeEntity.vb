@@ -71,12 +71,12 @@ Public Class PackageTypeEntity
 
     ''' <summary>
     ''' Locks this record and the whole package type list. The list is read for
-    ''' OwnerEntity.CurrentOwner, which need not be this entity's owner.
+    ''' this entity's owner.
     ''' </summary>
     Protected Overrides Function FillLockListforUpdateInternal(ByVal lda As DataAccess.LockedDataArrays) As DataAccess.LockedDataArrays
         AddLockedDatum(lda, Me)
 
-        Dim packageTypes As GenericEntityCollection = PackageTypeEntity.GetPackageTypes(OwnerEntity.CurrentOwner)
+        Dim packageTypes As GenericEntityCollection = PackageTypeEntity.GetPackageTypes(Me.Owner)
         AddLockedGroupsDatum(lda, packageTypes)
 
         Return lda
