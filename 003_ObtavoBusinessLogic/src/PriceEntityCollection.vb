@@ -101,12 +101,12 @@ Public Class PriceEntityCollection
 
     End Sub
 
-    Public Overloads Sub Remove(ByVal value As PriceListEntity)
+    Public Overloads Sub Remove(ByVal value As PriceEntity)
 
         MyBase.Remove(value)
     End Sub
 
-    Public Overloads Sub CopyTo(ByVal array() As PriceListEntity, ByVal index As Integer)
+    Public Overloads Sub CopyTo(ByVal array() As PriceEntity, ByVal index As Integer)
         MyBase.CopyTo(array, index)
     End Sub
 
