@@ -302,7 +302,7 @@ Public Class PriceListEntity
 
 #Region "Enhancement Methods"
     Protected Overrides Function InitializeEntityInternal(ByVal id As Integer) As Boolean
-        Dim collName As String = PriceListEntity.PROPERTIES_COLLECTION_PriceListItems
+        Dim collName As String = GenericEntity.GetCollectionName(PriceListEntity.PROPERTIES_COLLECTION_PriceListItems)
         ' Drops cached items and contacts so the next read reloads them for the new id.
         Me.ClearCollection(collName, False)
         ClearCollection(PriceListEntity.PROPERTIES_COLLECTION_Contacts, False)
@@ -314,12 +314,12 @@ Public Class PriceListEntity
 
     ''' <summary>
     ''' Runs after the list itself is saved. Each cached item is pointed at this list, and then the
-    ''' items are saved. When no item collection was loaded, nothing is assigned and the function
-    ''' returns False, the Boolean default.
+    ''' items are saved. When no item collection was loaded, the function returns True.
     ''' </summary>
     Protected Overrides Function PostUpdateInternal() As Boolean
         Dim collName As String = GenericEntity.GetCollectionName(PriceListEntity.PROPERTIES_COLLECTION_PriceListItems)
         Dim coll As GenericEntityCollection = Me.GetCollection(collName)
+        PostUpdateInternal = True
         If Not Common.Basic.IsEmpty(coll) Then
             Dim item As PriceListItemEntity
             For Each item In coll
