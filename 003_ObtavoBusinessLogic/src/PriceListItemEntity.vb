@@ -100,8 +100,8 @@ Public Class PriceListItemEntity
       Dim collName As String = GetCollectionName(PROPERTIES_COLLECTION_Prices)
       Dim eColl As GenericEntityCollection = GetCollection(collName)
 
-      ' Load the prices from the database only if the Prices collection is empty or null
-      If (IsEmpty(eColl)) Then
+      ' Load the prices from the database only if the Prices collection is not yet cached
+      If eColl Is Nothing Then
         ' The prices are loaded once per collection name. The group GUIDs returned with the data
         ' set go to the collection so its rows can join the lock list on update.
         Dim db As GenericDBManager = Database
@@ -219,7 +219,7 @@ Public Class PriceListItemEntity
     Dim collName As String = GetCollectionName(PROPERTIES_COLLECTION_Prices)
     Dim eprices As GenericEntityCollection = GetCollection(collName)
 
-    Dim returnValue As Boolean
+    Dim returnValue As Boolean = True
 
     If Not IsEmpty(eprices) Then
       ' Each price is pointed back at this item before saving, so prices added before the item
