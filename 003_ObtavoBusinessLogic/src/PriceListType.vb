@@ -23,7 +23,7 @@ Public Class PriceListType
   End Sub
 
   Public Sub New(ByVal id As Integer, ByVal name As String, ByVal description As String)
-    MyBase.New(id, name, Nothing)
+    MyBase.New(id, name, description)
   End Sub
 
 #End Region
