@@ -61,8 +61,8 @@ Public Class PropertyEntity
       Dim collName As String = GetCollectionName(PROPERTIES_COLLECTION_PropertiesValues)
       Dim eColl As GenericEntityCollection = GetCollection(collName)
 
-      ' Load the property values from the database only if the collection is empty or null
-      If (IsEmpty(eColl)) Then
+      ' Load the property values from the database only if the collection is null
+      If (eColl Is Nothing) Then
         Dim db As GenericDBManager = Database
 
         db.CreateCommand("stp_Properties_GetPropertiesValues")
@@ -183,6 +183,7 @@ Public Class PropertyEntity
     If Not OwnerProperties.Contains(Me) Then
       OwnerProperties.Add(New PropertyEntity(Id))
     End If
+    Return True
   End Function
 
   Protected Overrides Function FillLockListforUpdateInternal(ByVal lda As LockedDataArrays) As LockedDataArrays
