@@ -43,9 +43,10 @@ Public Class PropertyValueEntity
       Return _ConfigurationProperty
     End Get
     Set(ByVal Value As PropertyEntity)
-      ' Assigning Nothing stores PropertyId 0 but leaves any cached property object in place.
+      ' Assigning Nothing stores PropertyId 0 and drops any cached property object.
       If Value Is Nothing Then
         SetPropertyValue(PROPERTIES_ENTITY_PropertyId, 0)
+        _ConfigurationProperty = Nothing
       Else
         SetPropertyValue(PROPERTIES_ENTITY_PropertyId, Value.Id)
         _ConfigurationProperty = Value
