@@ -469,7 +469,9 @@ Public Class RatioEntity
     Public ReadOnly Property GenericCurrencyName() As Object
         Get
             ' Returns an empty string when the currency name is empty.
-            Return AsString(Me.GenericCurrency.Name, String.Empty)
+            Dim objCurrency As CurrencyEntity = Me.GenericCurrency
+            If IsNothing(objCurrency) Then Return String.Empty
+            Return AsString(objCurrency.Name, String.Empty)
         End Get
     End Property
 
@@ -607,7 +609,7 @@ Public Class RatioEntity
         If Description = Nothing Then
             Description = PackageTypeName & " of " & Ratio.ToString()
         End If
-
+        Return True
     End Function
 
     '------------------------------------------------------------------------------
