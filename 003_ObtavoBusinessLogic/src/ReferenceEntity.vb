@@ -79,7 +79,9 @@ Public Class ReferenceEntity
 
     Public ReadOnly Property ReferenceTypeName() As String
         Get
-            Return AsString(ReferenceType.Name)
+            Dim objReferenceType As ReferenceTypeEntity = ReferenceType
+            If objReferenceType Is Nothing Then Return AsString(Nothing)
+            Return AsString(objReferenceType.Name)
         End Get
     End Property
 
@@ -149,7 +151,7 @@ Public Class ReferenceEntity
             Case "WorkorderId"
                 Return WorkOrder.Id
             Case PROPERTIES_ENTITY_ReferenceTypeId
-                Return ReferenceType.Id
+                Return AsInteger(GetPropertyValue(PROPERTIES_ENTITY_ReferenceTypeId), 0)
         End Select
         Return MyBase.CheckUniquenessGetParameterValue(parameterRow, parameterName)
     End Function
@@ -160,7 +162,7 @@ Public Class ReferenceEntity
     ''' </summary>
     Protected Overrides Function CheckUniquenessInternal() As Boolean
         For Each ref As ReferenceEntity In _WorkOrder.References
-            If ref.Id <> Id AndAlso ref.ReferenceNumber = ReferenceNumber AndAlso ref.ReferenceType.Id = ReferenceType.Id Then Return False
+            If ref.Id <> Id AndAlso ref.ReferenceNumber = ReferenceNumber AndAlso AsInteger(ref.GetPropertyValue(PROPERTIES_ENTITY_ReferenceTypeId), 0) = AsInteger(GetPropertyValue(PROPERTIES_ENTITY_ReferenceTypeId), 0) Then Return False
         Next
         Return True
     End Function
