@@ -168,6 +168,7 @@ Public Class RoleEntity
                 SetPropertyValue(PROPERTIES_ENTITY_IsSystemRole, False)
             End If
         End If
+        Return True
     End Function
 
     ''' <summary>
@@ -182,19 +183,19 @@ Public Class RoleEntity
         db = Database
 
         ' Update AdminModules
-        collection = GetCollection(PROPERTIES_COLLECTION_AdminModules)
+        collection = GetCollection(GetCollectionName(PROPERTIES_COLLECTION_AdminModules))
         If Not IsEmpty(collection) Then
             collection.Update()
         End If
 
         ' Update OwnerModules
-        collection = GetCollection(PROPERTIES_COLLECTION_OwnerModules)
+        collection = GetCollection(GetCollectionName(PROPERTIES_COLLECTION_OwnerModules))
         If Not IsEmpty(collection) Then
             collection.Update()
         End If
 
         ' Update GlobalModules
-        collection = GetCollection(PROPERTIES_COLLECTION_GlobalModules)
+        collection = GetCollection(GetCollectionName(PROPERTIES_COLLECTION_GlobalModules))
         If Not IsEmpty(collection) Then
             collection.Update()
         End If
@@ -209,11 +210,11 @@ Public Class RoleEntity
     Protected Overrides Function FillLockListforUpdateInternal(ByVal lda As LockedDataArrays) As LockedDataArrays
         Me.AddLockedDatum(lda, Me)
         Dim collection As GenericCollection
-        collection = GetCollection(PROPERTIES_COLLECTION_AdminModules)
+        collection = GetCollection(GetCollectionName(PROPERTIES_COLLECTION_AdminModules))
         AddLockedGroupsDatum(lda, collection)
-        collection = GetCollection(PROPERTIES_COLLECTION_OwnerModules)
+        collection = GetCollection(GetCollectionName(PROPERTIES_COLLECTION_OwnerModules))
         AddLockedGroupsDatum(lda, collection)
-        collection = GetCollection(PROPERTIES_COLLECTION_GlobalModules)
+        collection = GetCollection(GetCollectionName(PROPERTIES_COLLECTION_GlobalModules))
         AddLockedGroupsDatum(lda, collection)
         Return lda
     End Function
