@@ -146,7 +146,7 @@ Public Class ShipmentClassEntity
         Dim condition As FilterCondition
         Dim table As DataTable
 
-        condition = New FilterCondition("ShipmentClassTypeId", FilterCondition.EqualityCondition.Equals, Me.Id)
+        condition = New FilterCondition("ShipmentClassTypeId", FilterCondition.EqualityCondition.Equal, Me.Id)
         table = GetPropertyTable("PurchaseShipment")
         Return table.Select(AsString(condition)).Length = 0
     End Function
