@@ -54,7 +54,7 @@ Public Class ShippingMethodEntity
 
     Protected Overrides ReadOnly Property CommonCanDeleteCommandName() As String
         Get
-            Return "stp_Manufacturers_CanDelete"
+            Return "stp_ShippingMethods_CanDelete"
         End Get
     End Property
 
