@@ -112,6 +112,10 @@ Public Class SupportManager
         Dim xmlDoc As New Xml.XmlDocument
         Dim requestInfoText As String = RequestInfo(customerId, sessionMode)
         Dim responseText As String = WebAccess.SubmitBugReport(requestXml, requestInfoText)
+        xmlDoc.LoadXml(responseText)
+        Dim feedbackStatusPath As String = "FeedbackStatus"
+        Dim feebackNode As Xml.XmlNode = xmlDoc.DocumentElement.SelectSingleNode(feedbackStatusPath)
+        successful = CBool(feebackNode.Attributes("SubmitSuccess").Value)
         Return successful
     End Function
 #End Region
