@@ -151,7 +151,7 @@ Public Class UpdateManager
         Dim result As String = String.Empty
         xmlDoc.Schemas.Add(
             "http://schemas.obtavo.com/VersionRequest", _
-            "VersionRequest.xsd")
+            schemaUri)
         Dim response As New UpdateManager(xmlDoc)
         response.ValidateXmlNode(ROOT_LICENSE_REQUEST_Table)
 
