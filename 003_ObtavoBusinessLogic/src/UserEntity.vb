@@ -636,6 +636,7 @@ Public Class UserEntity
             End If
         End If
 
+        Return True
     End Function
     ''' <summary>
     ''' Only collections that were loaded and are not empty are saved. Contacts and AdminModules
