@@ -100,12 +100,12 @@ Partial Public Class WarehouseEntity
         End Get
         Set(ByVal value As LocationEntity)
             ' Passing Nothing keeps the current root location, creating one if none is loaded.
-            ' Only the id is stored here; _RootLocation is left as it was, so the getter keeps
-            ' returning the cached object until the entity is reinitialized.
+            ' The id is stored and the cached _RootLocation is replaced by the assigned object.
             If value Is Nothing Then
                 value = RootLocation
             End If
             SetPropertyValue(PROPERTIES_ENTITY_RootLocationId, value.Id)
+            _RootLocation = value
         End Set
     End Property
 
@@ -452,13 +452,14 @@ Partial Public Class WarehouseEntity
 
         End Get
         Set(ByVal Value As LocationTypeEntity)
-            ' Nothing clears StorageLocationTypeId. The cached _LocationType is not reset here.
+            ' Nothing clears StorageLocationTypeId. The cached _LocationType is replaced by Value.
             Dim newId As Object = Nothing
 
             If Value IsNot Nothing Then
                 newId = Value.Id
             End If
             SetPropertyValue(PROPERTIES_ENTITY_StorageLocationTypeId, newId)
+            _LocationType = Value
         End Set
     End Property
 
@@ -537,6 +538,7 @@ Partial Public Class WarehouseEntity
         _Addresses = Nothing
         _Assets = Nothing
         _LocationType = Nothing
+        _MailingAddress = Nothing
         Return True
     End Function
 
