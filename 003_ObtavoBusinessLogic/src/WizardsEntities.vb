@@ -199,9 +199,15 @@ Public Class WizardStepEntity
             Return result
         End Get
         Set(ByVal value As String())
-            ' String.Join writes a Nothing element as an empty string, not as {NULL}, so that
-            ' element reads back as "" rather than Nothing.
-            SetPropertyValue(PROPERTIES_ENTITY_LoadArgs, String.Join(",", value))
+            ' A Nothing element is written as {NULL}, so that element reads back as Nothing.
+            Dim parts As String() = CType(value.Clone(), String())
+            Dim index As Integer
+            For index = 0 To parts.Length - 1
+                If parts(index) Is Nothing Then
+                    parts(index) = "{NULL}"
+                End If
+            Next
+            SetPropertyValue(PROPERTIES_ENTITY_LoadArgs, String.Join(",", parts))
         End Set
     End Property
 
@@ -230,12 +236,13 @@ Public Class WizardStepEntity
         End Get
         Set(ByVal value As WizardStepEntity)
             ' Setting Nothing stores -1, which the getter treats as no parent. This setter writes
-            ' only the id and leaves any cached _ParentStep in place.
+            ' the id and replaces any cached _ParentStep.
             Dim stepId As Integer = -1
             If Not value Is Nothing Then
                 stepId = value.Id
             End If
             SetPropertyValue(PROPERTIES_ENTITY_ParentStepId, stepId)
+            _ParentStep = value
         End Set
     End Property
 
