@@ -85,6 +85,7 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
 
 
     Private _CustomBroker As ContactEntity
+    Private _CustomBrokerSet As Boolean
     Private _ShipToContact As ContactEntity
     Private _ShipFromContact As ContactEntity
     Private _BillToContact As ContactEntity
@@ -527,6 +528,7 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
         Set(ByVal Value As ContactEntity)
             ' Only replaces the cached broker; nothing is stored until the order is saved.
             _CustomBroker = Value
+            _CustomBrokerSet = True
         End Set
     End Property
 
@@ -1369,6 +1371,7 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
         Dim key As String
         Dim col As GenericEntityCollection
         Dim broker As ContactEntity = _CustomBroker
+        If Not _CustomBrokerSet Then broker = Me.CustomBroker
 
 
         ' Update the collections
@@ -1414,8 +1417,8 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
         key = GetCollectionName(PROPERTIES_COLLECTION_ShippingClasses)
         MyBase.UpdateCollection(key)
 
-        ' _CustomBroker is read directly, not through CustomBroker, so a broker that was never
-        ' loaded or set counts as empty and the second procedure runs. Exactly one of the two
+        ' A broker that was never set is read through CustomBroker, so a stored link is kept;
+        ' a broker set to Nothing counts as empty and the second procedure runs. Exactly one of the two
         ' procedures runs per save, so setting CustomBroker to Nothing changes which one runs
         ' next time.
         If Not IsEmpty(broker) Then
