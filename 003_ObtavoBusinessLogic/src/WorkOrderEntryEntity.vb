@@ -446,7 +446,10 @@ Public Class WorkOrderEntryEntity
     Public ReadOnly Property DescriptionText() As String
         Get
 
-            Dim st As String = Me.Configuration.MultyLinedConfigurationDescription()
+            Dim st As String = String.Empty
+            If Not Basic.IsEmpty(Me.Configuration) Then
+                st = Me.Configuration.MultyLinedConfigurationDescription()
+            End If
 
             If st = String.Empty Then
                 st = "* Click to set details *"
@@ -1268,7 +1271,7 @@ Public Class WorkOrderEntryEntity
         additionalEntry.EntryDirection = Me.EntryDirection
         additionalEntry.Dash = PostDash
         additionalEntry.MasterCarton = Me.MasterCarton
-        additionalEntry.Name = Me.PROPERTIES_COMMON_Name
+        additionalEntry.Name = Me.Name
         additionalEntry.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
         additionalEntry.WOType = Me.WOType
         additionalEntry.ConditionType = Me.ConditionType
