@@ -759,6 +759,8 @@ Partial Public Class WorkOrderItemEntity
         DB.RemoveCommand()
         _PostedEntries = Nothing
         _UnPostedEntries = Nothing
+        ClearCollection(PROPERTIES_COLLECTION_PostedEntries, False)
+        ClearCollection(PROPERTIES_COLLECTION_UnPostedEntries, False)
     End Sub
 
     Public Sub ResetRepackageOrderItem()
@@ -907,13 +909,13 @@ Partial Public Class WorkOrderItemEntity
         ' is cloned.
         If Not Basic.IsEmpty(Me.InventoryItem) Then NewWorkOrderItem._InventoryItem = CType(_InventoryItem.Clone(), ItemEntity)
         If Not Basic.IsEmpty(Me.Entries) Then NewWorkOrderItem._Entries = _Entries.Clone(mgr, owner, Nothing)
-        If Not Basic.IsEmpty(Me.PostedEntries) Then NewWorkOrderItem._PostedEntries = _PostedEntries.Clone(mgr, owner, Nothing)
-        If Not Basic.IsEmpty(Me.UnPostedEntries) Then NewWorkOrderItem._UnPostedEntries = _UnPostedEntries.Clone(mgr, owner, Nothing)
-        If Not Basic.IsEmpty(Me.InTransferOrderEntries) Then NewWorkOrderItem._InTransferOrderEntries = _InTransferOrderEntries.Clone(mgr, owner, Nothing)
-        If Not Basic.IsEmpty(Me.InPostedRepackageOrderEntries) Then NewWorkOrderItem._InRepackageOrderEntries = _InRepackageOrderEntries.Clone(mgr, owner, Nothing)
-        If Not Basic.IsEmpty(Me.OutPostedRepackageOrderEntries) Then NewWorkOrderItem._OutRepackageOrderEntries = _OutRepackageOrderEntries.Clone(mgr, owner, Nothing)
-        If Not Basic.IsEmpty(Me.OutTransferOrderEntries) Then NewWorkOrderItem._OutTransferOrderEntries = _OutTransferOrderEntries.Clone(mgr, owner, Nothing)
-        If Not Basic.IsEmpty(Me.TempUnPostedEntries) Then NewWorkOrderItem._TempUnPostedEntries = _TempUnPostedEntries.Clone(mgr, owner, Nothing)
+        If Not Basic.IsEmpty(Me.PostedEntries) Then NewWorkOrderItem._PostedEntries = Me.PostedEntries.Clone(mgr, owner, Nothing)
+        If Not Basic.IsEmpty(Me.UnPostedEntries) Then NewWorkOrderItem._UnPostedEntries = Me.UnPostedEntries.Clone(mgr, owner, Nothing)
+        If Not Basic.IsEmpty(Me.InTransferOrderEntries) Then NewWorkOrderItem._InTransferOrderEntries = Me.InTransferOrderEntries.Clone(mgr, owner, Nothing)
+        If Not Basic.IsEmpty(Me.InPostedRepackageOrderEntries) Then NewWorkOrderItem._InRepackageOrderEntries = Me.InPostedRepackageOrderEntries.Clone(mgr, owner, Nothing)
+        If Not Basic.IsEmpty(Me.OutPostedRepackageOrderEntries) Then NewWorkOrderItem._OutRepackageOrderEntries = Me.OutPostedRepackageOrderEntries.Clone(mgr, owner, Nothing)
+        If Not Basic.IsEmpty(Me.OutTransferOrderEntries) Then NewWorkOrderItem._OutTransferOrderEntries = Me.OutTransferOrderEntries.Clone(mgr, owner, Nothing)
+        If Not Basic.IsEmpty(Me.TempUnPostedEntries) Then NewWorkOrderItem._TempUnPostedEntries = CType(_TempUnPostedEntries.Clone(), ArrayList)
 
         Return NewWorkOrderItem
     End Function
