@@ -228,9 +228,10 @@ Public Class ShippingReferenceEntity
 
     ''' <summary>
     ''' Re-enables the carrier lookup after an assignment. A carrier already held in _Carrier is
-    ''' kept, because the lookup runs only while _Carrier is empty.
+    ''' dropped, so the next read looks up the carrier of the entity now initialized.
     ''' </summary>
     Protected Overrides Function InitializeEntityInternal(ByVal id As Integer) As Boolean
+        _Carrier = Nothing
         _GetCarrierFromDB = True
         Return True
     End Function
