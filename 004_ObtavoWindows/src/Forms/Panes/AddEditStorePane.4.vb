@@ -407,13 +407,13 @@ Namespace Forms.Panes
                         Obtavo.BusinessLogic.ManagerEntity.CurrentManager.Stores
 
                 ' Editing an existing store must not add it to the manager's Stores a second time.
-                If Not stores.Contains(warehouse) Then
+                If result AndAlso Not stores.Contains(warehouse) Then
                     stores.Add(warehouse)
                 End If
 
                 ' Permissions are refreshed only when at least one store exists and AppUser has no
                 ' current owner.
-                If stores.Count > 0 AndAlso Basic.IsEmpty(AppUser.CurrentOwner) Then
+                If result AndAlso stores.Count > 0 AndAlso Basic.IsEmpty(AppUser.CurrentOwner) Then
                     AppForm.RefreshUserPermisionsToModules()
                 End If
 
