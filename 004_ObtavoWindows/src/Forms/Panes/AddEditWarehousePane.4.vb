@@ -14,7 +14,6 @@ Namespace Forms.Panes
 #Region "Locations"
 
         Private Sub RemoveLocation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveLocationButton.Click
-            Me.IsModified = True
             If Me.LocationsTreeView.SelectedNode Is Nothing Then
                 MessageForm.ShowWarning(MyBase.ParentForm, MessageForm.MessageTypes.RemoveLocation, MessageForm.MessageKeys.NoLocationSelected)
             Else
@@ -45,6 +44,7 @@ Namespace Forms.Panes
                             , MessageForm.MessageKeys.HasActivities)
 
                     Else
+                        Me.IsModified = True
                         CurrentLocationEntity.MarkAllParentLocationModified(True)
                         ParentLocationEntity.Locations.Remove(CurrentLocationEntity)
                         ' The removed entity is kept here so it is still known after it leaves its
