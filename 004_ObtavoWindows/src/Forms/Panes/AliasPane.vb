@@ -142,8 +142,8 @@ Partial Public Class AliasPane
 
         ' Check uniqueness, by trying to validate against the db.
         ' If an identity entity collection is provided to validate against, validate it shallowly.
-        If Not Basic.IsEmpty(_IdentityColl) AndAlso _
-           (currentIdentity.CheckUniqueness() Or CheckUniquenessLocal(_IdentityColl, currentIdentity)) Then
+        If currentIdentity.CheckUniqueness() Or _
+           (Not Basic.IsEmpty(_IdentityColl) AndAlso CheckUniquenessLocal(_IdentityColl, currentIdentity)) Then
             ' Check failed
             MessageForm.ShowMessage(Me.ParentForm, TaskBroadcaster.MessageType.Validation, _
                                     MessageBoxButtons.OK, MessageBoxDefaultButton.Button1, _
@@ -154,8 +154,7 @@ Partial Public Class AliasPane
             Return False
         End If
 
-        ' With no collection supplied, neither the database check nor the local check runs and the
-        ' save always succeeds.
+        ' With no collection supplied, only the database check runs before the save succeeds.
         Return True
     End Function
 
