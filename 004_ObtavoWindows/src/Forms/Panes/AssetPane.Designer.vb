@@ -254,6 +254,7 @@ Partial Class AssetPane
         Me.ExpirationDateCalendarCombo.Location = New System.Drawing.Point(106, 99)
         Me.ExpirationDateCalendarCombo.MinDate = New Date(1900, 2, 1, 0, 0, 0, 0)
         Me.ExpirationDateCalendarCombo.Name = "ExpirationDateCalendarCombo"
+        Me.ExpirationDateCalendarCombo.Nullable = True
         Me.ExpirationDateCalendarCombo.ShowNullButton = True
         Me.ExpirationDateCalendarCombo.Size = New System.Drawing.Size(180, 20)
         Me.ExpirationDateCalendarCombo.TabIndex = 7
