@@ -69,7 +69,7 @@ Public Class AssetPane
 
         End If
 
-        If loadArgs.Length > 1 Then
+        If loadArgs IsNot Nothing AndAlso loadArgs.Length > 1 Then
             If Not Basic.IsEmpty(loadArgs(1)) Then
                 _CurrManagerId = CType(loadArgs(1), Integer)
             End If
@@ -128,7 +128,7 @@ Public Class AssetPane
     ''' must only copy _Asset into the controls.
     ''' </summary>
     Private Sub LoadAssetData()
-        _Warehouses = ManagerEntity.CurrentManager.Warehouses
+        If Not Basic.IsEmpty(ManagerEntity.CurrentManager) Then _Warehouses = ManagerEntity.CurrentManager.Warehouses
         ' The type is shown only when the entity exists and has a name. Otherwise the placeholder
         ' text is shown.
         If Not _Asset.AssetTypeEntity Is Nothing AndAlso Not Basic.IsEmpty(_Asset.AssetTypeEntity.Name) Then
@@ -241,7 +241,7 @@ Public Class AssetPane
 
         Else
 
-            If TypeOf loadArgs(0) Is WarehouseEntity Then
+            If TypeOf loadArgs(0) Is AssetEntity Then
                 ass = CType(loadArgs(0), AssetEntity)
                 Return "ASSET_" & ass.UpdateId.ToString
 
