@@ -59,9 +59,11 @@ Public Class AssetViewPane
 
     Private Sub LoadAssetGrid()
         ' This tests the manager's live Assets, not the fetched _ManagerAssets. When it is empty,
-        ' the grid keeps whatever DataSource it had before.
+        ' the grid's DataSource is cleared.
         If Not Obtavo.Common.Basic.IsEmpty(_WarehouseManager.Assets) Then
             AssetDataGrid.DataSource = _ManagerAssets
+        Else
+            AssetDataGrid.DataSource = Nothing
         End If
 
     End Sub
