@@ -36,8 +36,16 @@ Namespace Forms.Panes
 
             Dim supportManager As New Obtavo.BusinessLogic.SupportManager
 
-            supportManager.SubmitBugReport(messageDocument.OuterXml)
-            ' If the submit throws, the image stays shown and none of the steps below run.
+            Try
+                supportManager.SubmitBugReport(messageDocument.OuterXml)
+            Catch ex As Exception
+                Me.PictureBox1.Visible = False
+                Me.PictureBox1.SendToBack()
+                Me.DetailsTextBox.Text = "Report could not be sent: " & ex.Message
+                Me.Refresh()
+                Return
+            End Try
+            ' If the submit throws, the image is hidden and none of the steps below run.
             Me.PictureBox1.Visible = False
             Me.PictureBox1.SendToBack()
 
