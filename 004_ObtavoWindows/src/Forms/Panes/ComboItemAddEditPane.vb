@@ -243,8 +243,11 @@ SkipIteration:
             taskForm.Width = _FormWidth
             taskForm.Height = _FormHeight
             taskForm.Close()
+        Else
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End If
 
+        Return True
     End Function
 
 End Class
