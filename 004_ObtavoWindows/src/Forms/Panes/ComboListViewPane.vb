@@ -74,7 +74,9 @@ Public Class ComboListViewPane
                 _entityCollection = CType(loadArgs(1), GenericEntityCollection)
                 _entityUserName = CStr(loadArgs(2))
                 _collectionUserName = CStr(loadArgs(3))
-                _entitySelected = CType(loadArgs(4), GenericEntity)
+                If loadArgs.Length > 4 Then
+                    _entitySelected = CType(loadArgs(4), GenericEntity)
+                End If
             End If
         End If
         Title = "Edit " & _collectionUserName
