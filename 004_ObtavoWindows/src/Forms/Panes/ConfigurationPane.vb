@@ -512,7 +512,9 @@ Public Class ConfigurationPane
 
 
             Case COMMAND_KEY_ChooseValue
-                SetSelectedPropertyValue()
+                If ConfigurationsDataGrid.RowCount > 0 Then
+                    SetSelectedPropertyValue()
+                End If
 
         End Select
     End Sub
