@@ -176,11 +176,10 @@ Namespace Forms.Panes
                     '' when in edit mode. The chosen Work Order will show at the top.
                     Dim currentWorkOrderIndex As Integer = Me.WorkOrderBoundListboxes.SourceCollection.IndexOf(_CurrentWorkOrder.Id)
                     If currentWorkOrderIndex >= 0 Then
-                        ' The row index is counted from the end of the source collection, not from
-                        ' its start. With 10 work orders and the chosen one at index 2, row 7 is
-                        ' selected. An IndexOf result below zero means the work order is not in
-                        ' the list, and nothing is selected.
-                        Me.WorkOrderBoundListboxes.SelectRow(0) = Me.WorkOrderBoundListboxes.SourceCollection.Count - 1 - currentWorkOrderIndex
+                        ' The grid is sorted, so the row showing this work order is looked up. An
+                        ' IndexOf result below zero means the work order is not in the list, and
+                        ' nothing is selected.
+                        Me.WorkOrderBoundListboxes.SelectRow(0) = Array.FindIndex(Me.WorkOrderBoundListboxes.SourceDataGrid.GetRows(), Function(row) row.DataRow Is Me.WorkOrderBoundListboxes.SourceCollection(currentWorkOrderIndex))
                     End If
 
                 Else
@@ -365,6 +364,8 @@ Namespace Forms.Panes
                     End If
                 End If
             Catch ex As Exception
+                AppForm.SuspendProgressBar()
+                Throw
             End Try
 
         End Sub
@@ -787,7 +788,7 @@ Namespace Forms.Panes
 
 
                 ' "Fill" adds only items that no existing entry already matches. "Empty" removes
-                ' the order's own items whether or not they matched.
+                ' the order's own items that were merged.
                 For reference As Integer = 0 To currentWorkOrder.References.Count - 1
 
                     ' Check if the reference was already loaded
@@ -801,10 +802,24 @@ Namespace Forms.Panes
                         End If
                     End If
 
-                    If changedStatus = "Empty" Then
+                    If changedStatus = "Empty" AndAlso _WOReference.Contains(currentWorkOrder.References.Item(reference).Id) Then
                         _WOReference.Remove(currentWorkOrder.References.Item(reference))
                     End If
                 Next
+
+                ' References still needed by the remaining work orders are loaded again.
+                If changedStatus = "Empty" Then
+                    For Each otherWorkOrder As WorkOrderEntity In WorkOrderBoundListboxes.TargetCollection
+                        If otherWorkOrder IsNot currentWorkOrder Then
+                            For otherReference As Integer = 0 To otherWorkOrder.References.Count - 1
+                                If Not ContainReference(otherWorkOrder.References.Item(otherReference)) Then
+                                    otherWorkOrder.References.Item(otherReference).SetParent(Nothing)
+                                    _WOReference.Add(otherWorkOrder.References.Item(otherReference))
+                                End If
+                            Next
+                        End If
+                    Next
+                End If
 
 
                 ' checking if the selected Shipping Reference is already loaded
@@ -822,7 +837,7 @@ Namespace Forms.Panes
                         End If
                     End If
 
-                    If changedStatus = "Empty" Then
+                    If changedStatus = "Empty" AndAlso _WOShippingReference.Contains(currentWorkOrder.ShippingReferences.Item(shippingReference).Id) Then
                         _WOShippingReference.Remove(currentWorkOrder.ShippingReferences.Item(shippingReference))
                     End If
                 Next
@@ -844,13 +859,17 @@ Namespace Forms.Panes
                         End If
                     End If
 
-                    If changedStatus = "Empty" Then
+                    If changedStatus = "Empty" AndAlso _WOShippingClasses.Contains(currentWorkOrder.ShippingClasses.Item(shippingClass).Id) Then
                         _WOShippingClasses.Remove(currentWorkOrder.ShippingClasses.Item(shippingClass))
                     End If
                 Next
 
-                ' This line runs for every call that reaches it, whatever changedStatus is.
-                _NumberOfPallets = _NumberOfPallets + currentWorkOrder.NumberOfPallets
+                ' "Empty" subtracts the order's pallets; any other status adds them.
+                If changedStatus = "Empty" Then
+                    _NumberOfPallets = _NumberOfPallets - currentWorkOrder.NumberOfPallets
+                Else
+                    _NumberOfPallets = _NumberOfPallets + currentWorkOrder.NumberOfPallets
+                End If
 
             End If
 
