@@ -1047,7 +1047,7 @@ Partial Class ConsolidatedWorkOrderPane
         Me.CommandSaveAndClose.Image = CType(resources.GetObject("CommandSaveAndClose.Image"), System.Drawing.Image)
         Me.CommandSaveAndClose.Key = Me.COMMAND_Save_and_Close
         Me.CommandSaveAndClose.Name = Me.COMMAND_Save_and_Close
-        Me.CommandSaveAndClose.Shortcut = System.Windows.Forms.Shortcut.CtrlS
+        Me.CommandSaveAndClose.Shortcut = System.Windows.Forms.Shortcut.None
         Me.CommandSaveAndClose.Text = "&Save and Close"
         'CommandRefresh
         Me.CommandRefresh.Image = CType(resources.GetObject("CommandRefresh.Image"), System.Drawing.Image)
