@@ -271,7 +271,7 @@ Partial Public Class ConsolidatedWorkOrderPane
         Dim _woEntity As New WorkOrderEntity(AppUser.CurrentOwner)
         _woEntity.WOType = _woType
 
-        Dim paneResult As DialogResult = OpenModalPane(editReferencePane, referenceEntity, New WorkOrderEntity(AppUser.CurrentOwner))
+        Dim paneResult As DialogResult = OpenModalPane(editReferencePane, referenceEntity, _woEntity)
         If paneResult = DialogResult.OK Then
             DataGridReferences.Refresh()
         Else
@@ -392,9 +392,12 @@ Partial Public Class ConsolidatedWorkOrderPane
 
         Dim numberPallets As Integer = 0
         If Not Me.NumberOfPalletsEditBox.Text.Equals(String.Empty) Then
-            ' An empty box counts as 0 pallets. CInt throws on text that is not numeric and rounds
+            ' An empty box or text that is not numeric counts as 0 pallets. CInt rounds
             ' decimals, so "12.6" becomes 13.
-            numberPallets = CInt(Me.NumberOfPalletsEditBox.Text)
+            Dim parsedPallets As Double
+            If Double.TryParse(Me.NumberOfPalletsEditBox.Text, parsedPallets) Then
+                numberPallets = CInt(parsedPallets)
+            End If
         End If
         CType(reportTypeEntity.ConsolidatedWorkOrderDS, DataSet).Tables("Table3").Rows(0).Item("NumberOfPallets") = _
             numberPallets
