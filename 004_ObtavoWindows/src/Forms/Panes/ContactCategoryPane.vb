@@ -130,12 +130,15 @@ Public Class ContactCategoryPane
                 pane.SetModalResult(System.Windows.Forms.DialogResult.OK)
                 pane.Close()
             End If
+            Return True
         ElseIf keyData = Keys.Escape Then
             Dim pane As TaskForm = CType(Me.ParentForm, TaskForm)
 
             pane.SetModalResult(System.Windows.Forms.DialogResult.Cancel)
             pane.Close()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
 End Class
