@@ -112,7 +112,7 @@ Public Class CounterManagePane
     Protected Overrides Function SaveDataInternal() As Boolean
         ' This uses the collection that RetrieveDataInternal filled; when no fetch ran it is
         ' Nothing.
-        _CountersCollection.Update()
+        If _CountersCollection IsNot Nothing Then _CountersCollection.Update()
         Return True
     End Function
 
@@ -159,7 +159,8 @@ Public Class CounterManagePane
         OpenPane("Obtavo.Windows.Forms.Panes.CounterSuffixPrefixEditPane", Me.ParentPane, Me.ActiveNode, True, i.Id, i.Category)
     End Sub
     ''' <summary>
-    ''' Returns True only in General scope with no active manager, after showing the message. The
+    ''' Returns True in General scope with no active manager or Account scope with no active
+    ''' account, after showing the message. The
     ''' caller then leaves the grid unbound. Every other path returns the default False.
     ''' </summary>
     Private Function SetTitleAndMessage() As Boolean
@@ -178,7 +179,7 @@ Public Class CounterManagePane
                 Case ModuleEntity.ModuleScope.Account
                     If Basic.IsEmpty(Holder) Then
                         MessageForm.ShowMessage(Me.ParentForm, TaskBroadcaster.MessageType.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1, MessageBoxDefaultButton.Button1, False, 0, "Counter Management", "There are no available account counters", "An active account has not been defined.", "Please log in to an account before editing its counters.")
-                        Exit Function
+                        Return True
                     End If
                     Me.Title = "Account Counters - " & Holder.Name
 
