@@ -30,8 +30,8 @@ Public Class CounterSuffixPrefixEditPane
 
         ' The lists must be bound before the stored separators are applied.
         FillComboBox()
-        PrefixSeparatorComboBox.SelectedText = Counter.PrefixSeparator.ToString
-        SuffixSeparatorComboBox.SelectedText = Counter.SuffixSeparator.ToString
+        PrefixSeparatorComboBox.Text = Counter.PrefixSeparator.ToString
+        SuffixSeparatorComboBox.Text = Counter.SuffixSeparator.ToString
 
         If Counter.ShowLeadingZeroes = True Then
             YesRadioButton.Checked = True
@@ -78,7 +78,7 @@ Public Class CounterSuffixPrefixEditPane
         SuffixSeparatorComboBox.DisplayMember = "Text"
         SuffixSeparatorComboBox.ValueMember = "Value"
 
-        PrefixSeparatorComboBox.DataSource = ListItem
+        PrefixSeparatorComboBox.DataSource = ListItem.Clone()
         PrefixSeparatorComboBox.DisplayMember = "Name"
         PrefixSeparatorComboBox.DisplayMember = "Text"
         PrefixSeparatorComboBox.ValueMember = "Value"
