@@ -230,7 +230,8 @@ Namespace Forms.Panes
             ' No exit from the loop, so if two categories share the name the last match wins; if
             ' none matches, the contact keeps its current category.
             For Each tempcategory In currentContact.Owner.ContactCategories
-                If tempcategory.Name = EditBoxItemCategory.Text Then
+                If tempcategory.FullPath = EditBoxItemCategory.Text OrElse _
+                    (Basic.IsEmpty(tempcategory.FullPath) AndAlso tempcategory.Name = EditBoxItemCategory.Text) Then
                     currentContact.Category = tempcategory
                 End If
             Next
