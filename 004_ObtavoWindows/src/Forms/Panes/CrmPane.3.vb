@@ -287,7 +287,7 @@ Partial Public Class CrmPane
 
                 If Basic.IsEmpty(ShippingCountryComboBox.Value) OrElse ShippingCountryComboBox.NotInList Then
                     If Not Basic.IsEmpty(ShippingStateComboBox.DataSource) Then
-                        ShippingStateComboBox.DataSource.Clear()
+                        ShippingStateComboBox.DataSource = Nothing
                     End If
                 Else
                     oStates = StateEntity.GetStates(CType(sender.SelectedItem, CountryEntity))
@@ -308,7 +308,7 @@ Partial Public Class CrmPane
 
                 If Basic.IsEmpty(BillingCountryComboBox.Value) OrElse BillingCountryComboBox.NotInList Then
                     If Not Basic.IsEmpty(BillingStateComboBox.DataSource) Then
-                        BillingStateComboBox.DataSource.Clear()
+                        BillingStateComboBox.DataSource = Nothing
                     End If
                 Else
                     oStates = StateEntity.GetStates(CType(sender.SelectedItem, CountryEntity))
