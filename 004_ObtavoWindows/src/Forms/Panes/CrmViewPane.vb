@@ -681,12 +681,16 @@ Public Class CrmViewPane
         Handles ContactCategoryTreeView.AfterLabelEdit
         ' To Rename Category 
 
-        If ((e.Label = String.Empty) AndAlso (Basic.IsEmpty(_RenameNode))) Then
+        If Basic.IsEmpty(_RenameNode) Then
 
             ' A cancelled edit gives a Nothing label, and in Visual Basic Nothing compares equal
-            ' to String.Empty. So both a cancelled and an empty label reach this point when no add
-            ' or rename is pending, and editing is reopened.
-            Me.ContactCategoryTreeView.SelectedNode.BeginEdit()
+            ' to String.Empty. So both a cancelled and an empty label reopen editing when no add
+            ' or rename is pending; a name typed without one is not kept.
+            If e.Label = String.Empty Then
+                Me.ContactCategoryTreeView.SelectedNode.BeginEdit()
+            Else
+                e.CancelEdit = True
+            End If
             Exit Sub
         End If
 
@@ -716,6 +720,8 @@ Public Class CrmViewPane
                 "A category with the same name already exists on the same level on the tree.", _
                 "Please enter a unique name for this category or use the existing one.")
 
+            _Category.Name = _RenameNode.Text
+            e.CancelEdit = True
             _RenameNode.BeginEdit()
             Exit Sub
         End If
@@ -846,6 +852,7 @@ Public Class CrmViewPane
         If _IsLeftMouseClick AndAlso (Me.ContactsDataGrid.RowCount > 0 And Not Me.ContactsDataGrid.GetRow.DataRow Is Nothing) Then
             Me.EditContactClick(Me.ContactsDataGrid.GetRow.DataRow)
         End If
+        _IsLeftMouseClick = False
     End Sub
 
     Private Sub SearchTextBox_ControlValueChanged(ByVal sender As Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles SearchTextBox.ControlValueChanged
@@ -886,6 +893,7 @@ Public Class CrmViewPane
             End If
         End If
 
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 End Class
 End Namespace
