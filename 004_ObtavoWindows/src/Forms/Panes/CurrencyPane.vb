@@ -107,13 +107,14 @@ Public Class CurrencyPane
 
 #Region "Control Events"
     Private Sub IsBaseCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IsBaseCheckBox.CheckedChanged
-        Dim lRate As Decimal = 0
+        Static lRate As Decimal = 0
         If Me.IsBaseCheckBox.Checked = True Then
-            lRate = Decimal.Parse(Me.RateEditBox.Text.ToString)
+            Decimal.TryParse(Me.RateEditBox.Text.ToString, lRate)
             ' The base currency's rate against itself is one.
-            Me.RateEditBox.Text = "1.000"
+            Me.RateEditBox.Text = (1D).ToString("F3")
             Me.RateEditBox.ReadOnly = True
         Else
+            Me.RateEditBox.Text = CStr(lRate)
             Me.RateEditBox.ReadOnly = False
         End If
     End Sub
