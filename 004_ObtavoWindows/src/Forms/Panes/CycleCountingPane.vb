@@ -141,6 +141,7 @@ Public Class CycleCountingPane
             End If
 
         Catch ex As Exception
+            Throw
 
         End Try
     End Sub
@@ -149,7 +150,12 @@ Public Class CycleCountingPane
     ''' The id is keyed on UpdateId, so an UpdateId of 42 gives "CYCLECOUNTING_42".
     ''' </summary>
     Protected Overrides Function GetTaskIdentifier(ByVal loadArgs() As Object) As String
-        Dim _CC As CycleCountingEntity = CType(loadArgs(0), CycleCountingEntity)
+        Dim _CC As CycleCountingEntity
+        If loadArgs IsNot Nothing AndAlso loadArgs.Length > 0 AndAlso Not Basic.IsEmpty(loadArgs(0)) Then
+            _CC = CType(loadArgs(0), CycleCountingEntity)
+        Else
+            _CC = New CycleCountingEntity()
+        End If
         Return "CYCLECOUNTING_" & _CC.UpdateId.ToString()
     End Function
 
@@ -172,7 +178,7 @@ Public Class CycleCountingPane
 
             warehouse = CType(Me.WarehouseComboBox.SelectedItem, WarehouseEntity)
             owner = CType(Me.AccountComboBox.SelectedItem, OwnerEntity)
-            If Not owner.Warehouses.Contains(warehouse) Then
+            If warehouse IsNot Nothing AndAlso Not owner.Warehouses.Contains(warehouse) Then
                 MessageForm.ShowMessage(Me.ParentForm, _
                 TaskBroadcaster.MessageType.Information, _
                 MessageBoxButtons.OK, _
@@ -213,7 +219,10 @@ Public Class CycleCountingPane
         _CycleCounting.CycleCountingStatus = CType(UpdateComboData(Me.StatusComboBox, New CycleCountingStatusEntity(criteria)), CycleCountingStatusEntity)
         ' The record is added to the manager's list only after a successful update, and only when
         ' its Id is not already there. This keeps repeated edits from adding it twice.
-        If Me._CycleCounting.Update() AndAlso Not criteria.CycleCountings.Contains(Me._CycleCounting.Id) Then
+        If Not Me._CycleCounting.Update() Then
+            Return False
+        End If
+        If Not criteria.CycleCountings.Contains(Me._CycleCounting.Id) Then
             Me._CycleCounting.MarkModified(True)
             criteria.CycleCountings.Add(Me._CycleCounting)
             criteria.CycleCountings.Update()
@@ -282,12 +291,15 @@ Public Class CycleCountingPane
                     .Close()
                 End With
             End If
+            Return True
         ElseIf keyData = Keys.Escape Then
             With CType(Me.ParentForm, TaskForm)
                 .SetModalResult(DialogResult.Cancel)
                 .Close()
             End With
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
 #End Region
