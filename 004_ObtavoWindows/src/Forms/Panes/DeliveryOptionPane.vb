@@ -22,8 +22,8 @@ Public Class DeliveryOptionPane
     Private _SendedFormat As SendedFormat = SendedFormat.PdfFormat
     Private _DefaultSubject As String
     ''' <summary>
-    ''' Starts True so that the first CheckedChanged only clears the flag. Every later change swaps
-    ''' the panels and reloads the fields.
+    ''' Starts True so that a CheckedChanged raised during load only clears the flag, and load clears
+    ''' it at its end. Every later change swaps the panels and reloads the fields.
     ''' </summary>
     Private _IsPostBack As Boolean = True
     Private _DescriptionButton As String
@@ -58,9 +58,9 @@ Public Class DeliveryOptionPane
         _DeliveryOptions = CType(loadArgs(DELIVERY_OPTION_FOR_CURRENT_Pane), DeliveryOptions)
         Dim printerIndex As Integer = _DeliveryOptions.SelectedPrinter
         _PrinterInstalled = _DeliveryOptions.IsPrinterInstalled
-        ' Skipped when the printer list is empty or the stored index lies past its last item.
-        If Not Basic.IsEmpty(_DeliveryOptions.PrinterList) AndAlso printerIndex <= _DeliveryOptions.PrinterList.Length - 1 Then
-            _DeliveryOptions.SelectedPrinter = printerIndex
+        ' When the stored index lies past the last item of a non-empty list, the first printer is selected.
+        If Not Basic.IsEmpty(_DeliveryOptions.PrinterList) AndAlso printerIndex > _DeliveryOptions.PrinterList.Length - 1 Then
+            _DeliveryOptions.SelectedPrinter = 0
         End If
         Me.PaneValidator = Me.MainErrorTextBoxValidator
         _ReportViewStatus = CType(loadArgs(REPORT_VIEW_FOR_CURRENT_Pane), ReportViewStatus)
@@ -92,6 +92,7 @@ Public Class DeliveryOptionPane
             Me.Size = New Size(Me.Width, 239)
         End If
         LoadDeliveryData()
+        _IsPostBack = False
     End Sub
     Protected Overrides Sub RetrieveDataInternal(ByVal args() As Object)
     End Sub
@@ -176,6 +177,7 @@ Public Class DeliveryOptionPane
                     _DeliveryOptions.IsSendByMailPreview = PreviewSendCheckBox.Checked
                     _DeliveryOptions.SendMailSubject = SubjectEditBox.Text
                     _DeliveryOptions.IsSendByMail = MailRadioButton.Checked
+                    If MailRadioButton.Checked Then _DeliveryOptions.EmailAddress = EmailEditBox.Text
                     If PdfRadioButton.Checked Then
                         _DeliveryOptions.DocumentSendedFormat = DeliveryOptions.SendedFormat.PdfFormat
                     ElseIf WordRadioButton.Checked Then
@@ -215,13 +217,22 @@ Public Class DeliveryOptionPane
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
 
         If keyData = Keys.Enter Then
-            If Me.SaveData Then
+            Dim username As Object = Basic.RegConfig.Settings("SmtpUserName")
+            Dim server As Object = Basic.RegConfig.Settings("SmtpServer")
+            Dim password As Object = Basic.RegConfig.Settings("SmtpPassword")
+            Dim outPort As Object = Basic.RegConfig.Settings("SmtpOutPort")
+            Dim fromAddress As Object = Basic.RegConfig.Settings("SmtpFromAddress")
+            If (username = String.Empty OrElse server = String.Empty OrElse password = String.Empty OrElse outPort = String.Empty OrElse fromAddress = String.Empty) AndAlso Not ReportRadioButton.Checked Then
+                MessageForm.ShowMessage(Me.ParentForm, TaskBroadcaster.MessageType.Failed, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1, MessageBoxDefaultButton.Button1, False, 0, "Send Report by Email", "Unable to send the report by email", "The email settings have not been configured for the application.", "The email settings must be configured in the Mail Administration form available to administrative users before WMSmart can send out email.")
+                ReportRadioButton.Checked = True
+            ElseIf Me.SaveData Then
                 _DeliveryOptions.SelectedPrinter = PrinterNameComboBox.SelectedIndex
                 _DeliveryOptions.CopiesNumber = CopiesNumberComboBoxIntegerUpDown.Value
                 _DeliveryOptions.IsPrintReportPreview = PreviewPrintCheckBox.Checked
                 _DeliveryOptions.IsSendByMailPreview = PreviewSendCheckBox.Checked
                 _DeliveryOptions.SendMailSubject = SubjectEditBox.Text
                 _DeliveryOptions.IsSendByMail = MailRadioButton.Checked
+                If MailRadioButton.Checked Then _DeliveryOptions.EmailAddress = EmailEditBox.Text
                 If PdfRadioButton.Checked Then
                     _DeliveryOptions.DocumentSendedFormat = DeliveryOptions.SendedFormat.PdfFormat
                 ElseIf WordRadioButton.Checked Then
@@ -243,11 +254,14 @@ Public Class DeliveryOptionPane
                 ownerForm.SetModalResult(DialogResult.OK)
                 ownerForm.Close()
             End If
+            Return True
         ElseIf keyData = Keys.Escape Then
             Dim ownerForm As TaskForm = CType(Me.ParentForm, TaskForm)
             ownerForm.SetModalResult(DialogResult.Cancel)
             ownerForm.Close()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Private Sub ReportRadioButton_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReportRadioButton.CheckedChanged
 
