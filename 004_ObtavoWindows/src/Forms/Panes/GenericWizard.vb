@@ -94,7 +94,7 @@ Public Class GenericWizard
         _CurrentStep = currentStep
 
         Dim pane As GenericPane = GenericPane.CreatePane(currentStep.Pane, Me)
-        pane.SetBroadcaster(Me._WizardBroadcaster)
+        If pane IsNot Nothing Then pane.SetBroadcaster(Me._WizardBroadcaster)
 
         stepArgs = currentStep.LoadArgs
 
@@ -107,6 +107,10 @@ Public Class GenericWizard
             ' LoadPaneInternal opens the wizard from this value.
             wizard.CurrentStep = currentStep
             wizard.Update()
+            If _CurrentPane IsNot Nothing Then
+                Me.ContentPanelContainer.Controls.Remove(_CurrentPane)
+                _CurrentPane.Dispose()
+            End If
             Me.ContentPanelContainer.Controls.Add(pane)
             pane.Dock = DockStyle.Fill
             _CurrentPane = pane
