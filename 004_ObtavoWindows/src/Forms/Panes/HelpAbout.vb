@@ -52,7 +52,7 @@ Public Class HelpAbout
                     strItem = arlEditions(0).ToString()
                     strAvailableEditions = strItem
                 Else
-                    For intCounter = 0 To arlEditions.Count - 2 Step 2
+                    For intCounter = 0 To arlEditions.Count - 2
                         arlEditions(intCounter) = arlEditions(intCounter) + ","
                     Next
                     Dim objItem As Object
@@ -140,7 +140,7 @@ Public Class HelpAbout
     Private Sub ObtavoLink_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         'On the Link click, go to the vendor website
 
-        System.Diagnostics.Process.Start("http:\\www.vendor.example")
+        System.Diagnostics.Process.Start("http://www.vendor.example")
     End Sub
 
 
