@@ -329,22 +329,22 @@ Namespace Forms.Panes
             If Not FirstFocusControl Is Nothing AndAlso TypeOf FirstFocusControl Is ComboBox Then
                 CType(FirstFocusControl, ComboBox).SelectAll()
             End If
-            _ToolTip = New ToolTip
+            If _ToolTip Is Nothing Then _ToolTip = New ToolTip
             _ToolTip.Active = True
             _ToolTip.ShowAlways = True
             _ToolTip.SetToolTip(BalancedRadioButton, TOOLTIP_TEXT_Balanced)
 
-            _ToolTip = New ToolTip
+            If _ToolTip Is Nothing Then _ToolTip = New ToolTip
             _ToolTip.Active = True
             _ToolTip.ShowAlways = True
             _ToolTip.SetToolTip(ZeroBalanceRadioButton, TOOLTIP_TEXT_ZeroBalanced)
 
-            _ToolTip = New ToolTip
+            If _ToolTip Is Nothing Then _ToolTip = New ToolTip
             _ToolTip.Active = True
             _ToolTip.ShowAlways = True
             _ToolTip.SetToolTip(NewRadioButton, TOOLTIP_TEXT_New)
 
-            _ToolTip = New ToolTip
+            If _ToolTip Is Nothing Then _ToolTip = New ToolTip
             _ToolTip.Active = True
             _ToolTip.ShowAlways = True
             _ToolTip.SetToolTip(AllRadioButton, TOOLTIP_TEXT_All)
@@ -488,6 +488,7 @@ Namespace Forms.Panes
                     End If
                 End If
             Catch ex As Exception
+                MessageForm.ShowMessage(Me.ParentForm, TaskBroadcaster.MessageType.Error, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1, MessageBoxDefaultButton.Button1, False, 0, REPORT_NAME, "Unable to show the item activity", ex.Message)
 
             End Try
         End Sub
