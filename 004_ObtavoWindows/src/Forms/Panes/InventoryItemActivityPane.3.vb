@@ -28,7 +28,7 @@ Partial Public Class InventoryItemActivityPane
         _Item = CType(ItemsMultiColumnCombo.SelectedItem, ItemEntity)
         LoadItemData()
         ' Locations become usable only once an item has been chosen.
-        ActivityLocationsComboBox.Enabled = True
+        ActivityLocationsComboBox.Enabled = Not Basic.IsEmpty(ItemsMultiColumnCombo.SelectedItem)
         If Not Basic.IsEmpty(ItemsMultiColumnCombo.SelectedItem) Then
             _SelectedItemIndex = ItemsMultiColumnCombo.SelectedIndex
         End If
