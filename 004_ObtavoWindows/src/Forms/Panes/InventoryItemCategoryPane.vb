@@ -172,6 +172,27 @@ Public Class InventoryItemCategoryPane
         Next
     End Sub
 
+    ''' <summary>
+    ''' Follows the ids of a node and its ancestors, top first, down the rebuilt tree, opening each
+    ''' level on the way. Returns Nothing when one of them is no longer there.
+    ''' </summary>
+    Private Function FindNodeByIds(ByVal nodes As TreeNodeCollection, ByVal ids As ArrayList) As DataBoundNode
+        Dim found As DataBoundNode = Nothing
+        For Each id As Integer In ids
+            found = Nothing
+            For Each child As TreeNode In nodes
+                If TypeOf child Is DataBoundNode AndAlso CType(child, DataBoundNode).Entity.Id = id Then
+                    found = CType(child, DataBoundNode)
+                    Exit For
+                End If
+            Next
+            If found Is Nothing Then Exit For
+            found.Expand()
+            nodes = found.Nodes
+        Next
+        Return found
+    End Function
+
     Private Sub AddEditCategory(ByVal stateCategory As GenericPane.CategoryState, ByVal title As String, ByVal subTitle As String)
         If CheckSelectedCategoryIsLegal(stateCategory, title, subTitle) Then
 
@@ -190,12 +211,23 @@ Public Class InventoryItemCategoryPane
             If result = System.Windows.Forms.DialogResult.OK AndAlso (stateCategory <> GenericPane.CategoryState.None) Then
                 ' The tree is rebuilt from the owner's categories so that changes made in the
                 ' modal pane are shown.
+                ' The rebuilt tree holds new nodes and entities, so the node is found again by the ids of
+                ' its path.
+                Dim ids As New ArrayList
+                Dim up As TreeNode = node
+                Do While up IsNot Nothing
+                    ids.Insert(0, CType(up, DataBoundNode).Entity.Id)
+                    up = up.Parent
+                Loop
                 CategoriesTreeView.Nodes.Clear()
                 FillNodesTree()
                 Cat = node.Entity
+                node = FindNodeByIds(CategoriesTreeView.Nodes, ids)
 
-                node.Collapse()
-                node.Expand()
+                If node IsNot Nothing Then
+                    node.Collapse()
+                    node.Expand()
+                End If
                 _Category = Cat
                 CategoriesTreeView.SelectedNode = node
             End If
