@@ -75,8 +75,8 @@ Namespace Forms.Panes
                     End If
 
                 Else
-                    ' A new or absent item always starts with the owner's default currency.
-                    Me._Item.GenericCurrency = Me._Owner.DefaultCurrency
+                    ' A new item always starts with the owner's default currency.
+                    If Not Basic.IsNull(Me._Item) Then Me._Item.GenericCurrency = Me._Owner.DefaultCurrency
                     Me.GenericCurrencyComboBox.Value = Me._Owner.DefaultCurrency.Id
                 End If
             End If
@@ -374,7 +374,9 @@ Namespace Forms.Panes
                 ' from a path relative to the working directory. If that also fails, there is no
                 ' image.
                 lFile = New System.IO.FileStream(lPathWithPictureName, System.IO.FileMode.Open)
-                lPicture = Image.FromStream(lFile, True)
+                Using lStreamPicture As Image = Image.FromStream(lFile, True)
+                    lPicture = New Bitmap(lStreamPicture)
+                End Using
                 Me.RemovePictureButton.Enabled = True
             Catch
                 Try
@@ -597,14 +599,14 @@ Namespace Forms.Panes
                 lOneRatioCarton.LengthUnit = New LengthUnitEntity(CInt(Me.UiComboBoxMeasurmentUnits.Value), Me._Owner)
                 If Me._FinancialEnabled Then
 
-                    ' Existing price objects are updated from the item's prices. Without them, the
-                    ' values come from the edit boxes.
-                    If Not Basic.IsNull(lOneRatioCarton.GenericSellPrice) Then
+                    ' Existing price objects are updated from the item's prices when the item has
+                    ' them. Otherwise, the values come from the edit boxes.
+                    If Not Basic.IsNull(lOneRatioCarton.GenericSellPrice) AndAlso Not Basic.IsNull(lItem.GenericSellPrice) Then
                         lOneRatioCarton.GenericSellPrice.RatioPrice = lItem.GenericSellPrice.RatioPrice
                     Else
                         lOneRatioCarton.GenericSellPriceValue = CDec(Me.GenericSellPriceNumericEditBox.Value)
                     End If
-                    If Not Basic.IsNull(lOneRatioCarton.GenericBuyPrice) Then
+                    If Not Basic.IsNull(lOneRatioCarton.GenericBuyPrice) AndAlso Not Basic.IsNull(lItem.GenericBuyPrice) Then
                         lOneRatioCarton.GenericBuyPrice.RatioPrice = lItem.GenericBuyPrice.RatioPrice
                     Else
                         lOneRatioCarton.GenericBuyPriceValue = CDec(Me.GenericBuyPriceNumericEditBox.Value)
