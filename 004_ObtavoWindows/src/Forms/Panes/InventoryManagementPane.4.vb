@@ -82,7 +82,7 @@ Namespace Forms.Panes
 
 
             ' new ratio for the item
-            If (IsNull(sellPrice) AndAlso IsNull(buyPrice)) OrElse ((sellPrice.IsNew) AndAlso (buyPrice.IsNew)) Then
+            If IsNull(sellPrice) OrElse IsNull(buyPrice) OrElse ((sellPrice.IsNew) AndAlso (buyPrice.IsNew)) Then
                 Dim gBuyPrice As New PriceEntity(Me._Owner)
                 Dim gSellPrice As New PriceEntity(Me._Owner)
                 Dim buyListItem As New PriceListItemEntity(Me._Owner)
@@ -152,7 +152,7 @@ Namespace Forms.Panes
                 If Not buyListItem.Prices.Contains(gBuyPrice) Then
                     buyListItem.Prices.Add(gBuyPrice)
                 End If
-                If Not buyListItem.Prices.Contains(gSellPrice) Then
+                If Not sellListItem.Prices.Contains(gSellPrice) Then
                     sellListItem.Prices.Add(gSellPrice)
                 End If
 
@@ -161,7 +161,7 @@ Namespace Forms.Panes
                 If Not Me._Owner.GenericBuyPriceList.PriceListItems.Contains(buyListItem) Then
                     Me._Owner.GenericBuyPriceList.PriceListItems.Add(buyListItem)
                 End If
-                If Not Me._Owner.GenericSellPriceList.PriceListItems.Contains(buyListItem) Then
+                If Not Me._Owner.GenericSellPriceList.PriceListItems.Contains(sellListItem) Then
                     Me._Owner.GenericSellPriceList.PriceListItems.Add(sellListItem)
                 End If
 
@@ -189,6 +189,7 @@ Namespace Forms.Panes
             Dim currencyR As CurrencyEntity = Nothing
             Dim currencyI As CurrencyEntity = Me._Owner.DefaultCurrency
             Dim ratioAvailable As Boolean = False
+            Dim sellAvailable As Boolean = False
 
 
             ' get the currency of the selected ratio stored in arraylist
@@ -270,19 +271,19 @@ Namespace Forms.Panes
                                 plItemS.Prices.Add(sellPrice)
                             End If
                             plItemS.Update()
-                            ratioAvailable = True
+                            sellAvailable = True
                         End If
                     Next
 
-                    ' The fresh price list items are attached only when no existing entry for the
-                    ' item was found in either list.
+                    ' Each fresh price list item is attached only when no existing entry for the
+                    ' item was found in its own list.
                     If Not ratioAvailable Then
                         priceListItemBuy.Prices.Add(buyPrice)
-                        priceListItemSell.Prices.Add(sellPrice)
-
                         Me._Owner.GenericBuyPriceList.PriceListItems.Add(priceListItemBuy)
+                    End If
+                    If Not sellAvailable Then
+                        priceListItemSell.Prices.Add(sellPrice)
                         Me._Owner.GenericSellPriceList.PriceListItems.Add(priceListItemSell)
-
                     End If
 
                     ' Adding to PriceListItems only changes the collection in memory. The lists
