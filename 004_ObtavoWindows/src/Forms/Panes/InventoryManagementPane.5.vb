@@ -77,7 +77,11 @@ Namespace Forms.Panes
         ''' </summary>
         Private Sub DeleteRatio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UiButtonDeleteRatio.Click
             Me.IsModified = True
-            _CurrentMasterCartonRatio = CType(ItemRatioDataGrid.GetRow().DataRow, RatioEntity)
+            If Basic.IsEmpty(ItemRatioDataGrid.GetRow()) Then
+                _CurrentMasterCartonRatio = Nothing
+            Else
+                _CurrentMasterCartonRatio = CType(ItemRatioDataGrid.GetRow().DataRow, RatioEntity)
+            End If
             ' Covers clicking Delete when no record row is current.
             If Basic.IsEmpty(_CurrentMasterCartonRatio) Then
                 ' Empty item was selected.
@@ -113,14 +117,18 @@ Namespace Forms.Panes
             className = "Obtavo.Windows.Forms.Panes.InventoryItemCategoryPane"
             pane = CType(GenericPane.CreatePane(className, ParentPane), InventoryItemCategoryPane)
             result = Me.OpenModalPane(pane)
-            ' On cancel only the text is cleared. ItemCategory keeps whatever value it had before.
+            ' On cancel ItemCategory keeps whatever value it had before, and the text shows it again.
             If result = System.Windows.Forms.DialogResult.OK Then
                 ' Set the current inventory item category in the editbox.
                 Me.ItemCategory = pane.Category
                 EditBoxItemCategory.Text = pane.Category.FullPath
             Else
-                ' Clear the editbox.
-                EditBoxItemCategory.Text = String.Empty
+                ' Show the stored category in the editbox.
+                If Basic.IsNull(Me.ItemCategory) Then
+                    EditBoxItemCategory.Text = String.Empty
+                Else
+                    EditBoxItemCategory.Text = Me.ItemCategory.FullPath
+                End If
 
             End If
         End Sub
