@@ -83,7 +83,7 @@ Partial Public Class InventoryManagementPane
     Me.MaskedEditBoxEntryDate.DropDownCalendar.Size = New System.Drawing.Size(164, 167)
     Me.MaskedEditBoxEntryDate.DropDownCalendar.TabIndex = 0
     Me.MaskedEditBoxEntryDate.DropDownCalendar.VisualStyle = Janus.Windows.CalendarCombo.VisualStyle.Office2003
-    Me.MaskedEditBoxEntryDate.FlatBorderColor = System.Drawing.Color.FromArgb((CType(255, Byte)), (CType(192, Byte)), Me.HEIGHT_DESCRIPTION)
+    Me.MaskedEditBoxEntryDate.FlatBorderColor = System.Drawing.Color.FromArgb((CType(255, Byte)), (CType(192, Byte)), (CType(128, Byte)))
     Me.MaskedEditBoxEntryDate.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
     Me.MaskedEditBoxEntryDate.Location = New System.Drawing.Point(92, 28)
     Me.MaskedEditBoxEntryDate.MinDate = New Date(1989, 7, 3, 0, 0, 0, 0)
@@ -188,7 +188,7 @@ Partial Public Class InventoryManagementPane
     Me.MainErrorTextBoxValidator.SetDataType(Me.AssembledInComboBox, Obtavo.Windows.Forms.DataTypeConstants.String)
     GridEXLayout4.LayoutString = resources.GetString("GridEXLayout4.LayoutString")
     Me.AssembledInComboBox.DesignTimeLayout = GridEXLayout4
-    Me.AssembledInComboBox.DisplayMember = "Id"
+    Me.AssembledInComboBox.DisplayMember = "DisplayName"
     Me.MainErrorTextBoxValidator.SetDisplayName(Me.AssembledInComboBox, "General==>Assembled In")
     Me.MainErrorTextBoxValidator.SetEmptyText(Me.AssembledInComboBox, Me.EMPTYCOMBO_TEXT)
     Me.AssembledInComboBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
