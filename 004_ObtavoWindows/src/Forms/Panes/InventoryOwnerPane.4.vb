@@ -139,7 +139,7 @@ Namespace Forms.Panes
                 Counter.Load(Counter.Id)
                 Me.RefreshData()
                 Me.Refetch()
-                Me.UiButtonAddAlias.Enabled = Me.DataGridAliase.RowCount <> 0
+                Me.UiButtonEditAlias.Enabled = Me.DataGridAliase.RowCount <> 0
             End If
         End Sub
 
