@@ -89,8 +89,8 @@ Partial Public Class InventoryReportMonthlyVolumePane
         If (AsDecimal(value) < decimal.Zero) Then
             _reportTypeEntity.SetParameterValue(filtrTipe, Nothing)
         Else
-            ' The text must parse as a decimal here; decimal.Parse throws on anything else.
-            _reportTypeEntity.SetParameterValue(filtrTipe, decimal.Parse(value))
+            ' The text is converted with the same lenient converter used for the check above.
+            _reportTypeEntity.SetParameterValue(filtrTipe, AsDecimal(value))
         End If
     End Sub
 
