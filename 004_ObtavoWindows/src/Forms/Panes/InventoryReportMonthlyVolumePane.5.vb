@@ -172,7 +172,7 @@ Namespace Forms.Panes
                     ' the notice below appears before sending finishes.
                     ThreadManager.ThreadStart(Me, Me.AppForm, workHandler, asyncCallback, reportView)
 
-                    MessageForm.ShowMessage(ParentForm, TaskBroadcaster.MessageType.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1, MessageBoxDefaultButton.Button1, False, 0, CStr(MESSAGE_SHOW_Timeout), "Email Report", "The report is being sent.", "It may take up to a few minutes for the report to reach its destination.")
+                    MessageForm.ShowMessage(ParentForm, TaskBroadcaster.MessageType.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1, MessageBoxDefaultButton.Button1, False, MESSAGE_SHOW_Timeout, "Email Report", "The report is being sent.", "It may take up to a few minutes for the report to reach its destination.")
 
                 End If
             End If
