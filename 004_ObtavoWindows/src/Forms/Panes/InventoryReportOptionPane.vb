@@ -890,8 +890,8 @@ Namespace Forms.Panes
             Dim _Viewer As ReportViewer = _Args(0)
             Dim _ReportTypeEntity As ReportTypeEntity = _Args(1)
 
-            'Remove handles for ReportResultView from Close event. 
-            RemoveHandler _Viewer.Closed, AddressOf ReportResultView
+            'Remove handles for ReportResultView from Disposed event. 
+            RemoveHandler _Viewer.Disposed, AddressOf ReportResultView
             If _DeliveryOptions.IsSendByMail = True AndAlso _
                     _DeliveryOptions.IsSendByMailPreview = True _
                         Then
