@@ -231,7 +231,7 @@ Namespace Forms.Panes
         End Function
 
         Private Sub LoadInventoryManagementPane()
-            If IsEmpty(InventoryViewDataGrid.GetRow()) Or InventoryViewDataGrid.GetRow().RowIndex = -1 Then
+            If IsEmpty(InventoryViewDataGrid.GetRow()) OrElse InventoryViewDataGrid.GetRow().RowIndex = -1 OrElse IsEmpty(InventoryViewDataGrid.GetRow().DataRow) Then
                 ShowMessage(Me.ParentForm, TaskBroadcaster.MessageType.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1, MessageBoxDefaultButton.Button1, False, 0, "Edit Item", "Please select an item to edit")
                 Exit Sub
             End If
@@ -252,7 +252,7 @@ Namespace Forms.Panes
         End Sub
 
         Private Sub EditItem() Handles InventoryViewDataGrid.RowDoubleClick
-            If (InventoryViewDataGrid.RowCount > 0) OrElse Not IsEmpty(InventoryViewDataGrid.GetRow().DataRow) Then
+            If (InventoryViewDataGrid.RowCount > 0) AndAlso Not IsEmpty(InventoryViewDataGrid.GetRow().DataRow) Then
                 ' Requires both an InventoryQuantity row and a prior double-click on a record row.
                 If (TypeOf InventoryViewDataGrid.GetRow().DataRow Is InventoryQuantity) And (_IsRowSelected) Then
                     Dim selectedInventoryQuantity As InventoryQuantity = InventoryViewDataGrid.GetRow().DataRow
@@ -274,9 +274,11 @@ Namespace Forms.Panes
             filterCondition.Value2 = 0
 
 
-            For Each childGroup As GridEXGroup In grid.Tables(0).Groups
-                AggregateGroupTotals(grid, childGroup)
-            Next
+            If IsEmpty(group) Then
+                For Each childGroup As GridEXGroup In grid.Tables(0).Groups
+                    AggregateGroupTotals(grid, childGroup)
+                Next
+            End If
 
         End Sub
 
