@@ -25,7 +25,7 @@ Namespace Forms.Panes
             CurrencyComboBox.DataSource = CurrencyEntity.GetCurrencies
             CurrencyComboBox.DisplayMember = "Symbol"
             CurrencyComboBox.ValueMember = "Id"
-            CurrencyComboBox.SelectedItem = -1
+            CurrencyComboBox.SelectedIndex = -1
 
             Call SetItemMultiComboBoxDataSource()
             Call SetShippingInfoDataSource()
@@ -66,8 +66,8 @@ Namespace Forms.Panes
             Dim pricelists As PriceListEntityCollection = currentOwner.PriceLists
             PriceListComboBox.DataSource = pricelists
             PriceListComboBox.DisplayMember = "Name"
-            ItemsMultiColumnCombo.ValueMember = "Id"
-            ItemsMultiColumnCombo.Text = EMPTYCOMBO_TEXT
+            PriceListComboBox.ValueMember = "Id"
+            PriceListComboBox.Text = EMPTYCOMBO_TEXT
 
         End Sub
 
