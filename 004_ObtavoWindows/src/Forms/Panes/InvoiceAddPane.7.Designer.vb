@@ -411,7 +411,7 @@ Partial Public Class InvoiceAddPane
         Me.CommandDeliveryOptions1.Image = CType(resources.GetObject("CommandDeliveryOptions1.Image"), System.Drawing.Image)
         Me.CommandDeliveryOptions1.Key = COMMAND_DeliverOptions
         Me.CommandDeliveryOptions1.Name = "CommandDeliveryOptions1"
-        Me.CommandDeliveryOptions1.Shortcut = System.Windows.Forms.Shortcut.CtrlO
+        Me.CommandDeliveryOptions1.Shortcut = System.Windows.Forms.Shortcut.None
         Me.CommandDeliveryOptions1.Text = "Delivery &Options"
         Me.CommandDeliveryOptions1.ToolTipText = "Set Delivery Method And Settings"
         '
