@@ -288,7 +288,7 @@ Partial Public Class ItemCategoryPane
     End Function
 
     Protected Overrides Function GetTaskIdentifier(ByVal loadArgs As Object()) As String
-        Return "CATEGORY_" & AsString(CType(loadArgs(0), CategoryEntity).Id)
+        Return "CATEGORY_" & AsString(CType(loadArgs(1), CategoryEntity).Id)
     End Function
 
 #End Region
