@@ -282,7 +282,7 @@ Partial Public Class ItemsListPane
 #Region " Other Methods "
 
     ''' <summary>
-    ''' There is no Return statement, so the function returns False and the key still gets normal
+    ''' The key is then passed to the base implementation, so it still gets normal
     ''' processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
@@ -297,6 +297,7 @@ Partial Public Class ItemsListPane
                 AddHandler CategoriesTreeView.AfterLabelEdit, New System.Windows.Forms.NodeLabelEditEventHandler(AddressOf Me.CategoriesTreeView_AfterLabelEdit)
             End If
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub ItemsUiTab_SelectedTabChanged(ByVal sender As Object, ByVal e As Janus.Windows.UI.Tab.TabEventArgs) Handles ItemsUiTab.SelectedTabChanged
