@@ -97,16 +97,18 @@ Namespace Forms.Panes
 
         ''' <summary>
         ''' Releases the designer container only on an explicit Dispose call. The tree view panel is
-        ''' disposed on every call, even when the container is Nothing, and before the base class so
+        ''' disposed on an explicit Dispose call when it exists, even when the container is Nothing, and before the base class so
         ''' it is gone before the base releases the pane's own handle.
         ''' </summary>
         Protected Overrides Sub Dispose(ByVal disposing As Boolean)
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
-            ' This panel is disposed here directly, on both the disposing and the finalizer path.
+            ' This panel is disposed here directly, on the disposing path only, once it was created.
             ' Removing the line leaves its disposal to whatever else owns it.
-            uiPanelTreeView.Dispose()
+            If disposing AndAlso uiPanelTreeView IsNot Nothing Then
+                uiPanelTreeView.Dispose()
+            End If
             ' The base call comes last, so the pane's own fields are released while the base
             ' object is still intact.
             MyBase.Dispose(disposing)
