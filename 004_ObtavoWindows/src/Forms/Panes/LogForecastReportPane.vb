@@ -191,8 +191,10 @@ Partial Public Class LogForecastReportPane
                 WorkOrderState.ReportTitle = "Transfer Order"
                 _WorkOrders = .UnPostedTransferOrders()
             Else
-                ' This branch does not touch WorkOrderState, so the type, direction and title from
-                ' the last branch that ran still apply.
+                ' Repackage orders cover both directions, like transfers.
+                WorkOrderState.WorkOrderTypeId = WorkOrderType.OrderType.Repackage
+                WorkOrderState.DirectionId = CStr(1) & "," & CStr(2)
+                WorkOrderState.ReportTitle = "Repackage Order"
                 _WorkOrders = .GetPostedOrders(WorkOrderType.OrderType.Repackage)
             End If
         End With
@@ -333,7 +335,7 @@ Partial Public Class LogForecastReportPane
             ' Or (Not mail And print preview). Both preview modes attach ReportLoaded before
             ' retrieving the data.
             If _IsViewReport And _DeliveryOptions.IsSendByMail And _DeliveryOptions.IsSendByMailPreview _
-                    Or (Not _DeliveryOptions.IsSendByMail And _DeliveryOptions.IsPrintReportPreview) Then
+                    Or (_IsViewReport And Not _DeliveryOptions.IsSendByMail And _DeliveryOptions.IsPrintReportPreview) Then
                 AddHandler viewer.ReportLoaded, AddressOf ReportViewer_ReportLoaded
                 viewer.RetrieveReportData(_DeliveryOptions)
 
@@ -513,11 +515,11 @@ Partial Public Class LogForecastReportPane
             _ReportEndDate = EndDateCalendarCombo.Value
 
             If PreDefinedDatesComboBox.DropDownList.GetRow.Cells("Scope").Value = DateRangeEntity.DateRangeScope.CustomSelection Then
-                StartDateCalendarCombo.Enabled = False
-                EndDateCalendarCombo.Enabled = False
-            Else
                 StartDateCalendarCombo.Enabled = True
                 EndDateCalendarCombo.Enabled = True
+            Else
+                StartDateCalendarCombo.Enabled = False
+                EndDateCalendarCombo.Enabled = False
             End If
         End If
     End Sub
