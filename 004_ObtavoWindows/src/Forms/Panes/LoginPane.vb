@@ -87,10 +87,10 @@ Public Class LoginPane : Inherits GenericPane
             'If a login has failed, then the Password is wiped out and the focus is set to the Password TextBox.
             'However, if the Username is empty, then the focus is set to the Username TextBox.
             If Not valid Then
-                Me.MainErrorBox.Caption = "Login failed. Please try again."
-
                 ' The password is cleared after any failed attempt, whatever the cause.
                 Me.PasswordEditBox.Text = String.Empty
+
+                Me.MainErrorBox.Caption = "Login failed. Please try again."
 
                 Dim focusTextBox As Janus.Windows.GridEX.EditControls.EditBox = Me.PasswordEditBox
                 ' An empty username takes focus first, because the password alone cannot succeed
