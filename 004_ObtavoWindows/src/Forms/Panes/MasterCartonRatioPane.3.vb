@@ -97,13 +97,13 @@ Namespace Forms.Panes
             PackageTypeCombo.DisplayMember = "Name"
             PackageTypeCombo.ValueMember = "Id"
 
-            If loadArgs.Length > 2 AndAlso TypeOf loadArgs(3) Is String Then
+            If loadArgs.Length > 3 AndAlso TypeOf loadArgs(3) Is String Then
                 _ComboText = CType(loadArgs(3), String)
             End If
 
             ' Visibility changes only when entry 4 is a Boolean. Otherwise the designer settings
             ' stay.
-            If loadArgs(4) IsNot Nothing AndAlso TypeOf (loadArgs(4)) Is Boolean Then
+            If loadArgs.Length > 4 AndAlso loadArgs(4) IsNot Nothing AndAlso TypeOf (loadArgs(4)) Is Boolean Then
                 DefaultCheckBox.Visible = CType(loadArgs(4), Boolean)
                 MessageEditBox.Visible = CType(loadArgs(4), Boolean)
             End If
@@ -130,7 +130,7 @@ Namespace Forms.Panes
         ''' <param name="i">Object that contains the result of the asynchronous call.</param>
         ''' <remarks>Replace BindData() with this override to call code asynchronously.</remarks>
         Protected Overrides Sub BindDataInternal(ByVal i As IAsyncResult)
-            ' A passed-in package name is matched against _PackageList by exact name. With no
+            ' A passed-in package name is matched against the combo's package list by exact name. With no
             ' match the index stays -1 and the text is kept, so SaveDataInternal treats it as a
             ' new package type.
             If Not Basic.IsEmpty(_ComboText) Then
@@ -141,9 +141,10 @@ Namespace Forms.Panes
                     Dim inputText As String = PackageTypeCombo.Text
                     Dim selectedIndex As Integer = -1
 
+                    Dim comboList As PackageTypeEntityCollection = CType(PackageTypeCombo.DataSource, PackageTypeEntityCollection)
                     Dim j As Integer
-                    For j = 0 To _PackageList.Count - 1
-                        If inputText = _PackageList(j).Name Then
+                    For j = 0 To comboList.Count - 1
+                        If inputText = comboList(j).Name Then
                             selectedIndex = j
                             Exit For
                         End If
@@ -463,9 +464,9 @@ Namespace Forms.Panes
             If IsInitializing Then Exit Sub
             ' Any change to height, width or depth discards a typed total. For example, 10 x 12 x
             ' 14.4 gives 1728, and the CF box then shows 1.
-            _TotalCartonSizeIsUserDefined = False
             Dim tcs As Decimal = CDec(HeightNumericEditBox.Value * WidthNumericEditBox.Value * DepthNumericEditBox.Value)
             TotalCartonSizeNumEditBox.Value = tcs
+            _TotalCartonSizeIsUserDefined = False
             TotalCartonSizeCFEditBox.Value = tcs / 1728
 
         End Sub
