@@ -66,8 +66,10 @@ Namespace Forms.Panes
             Dim tempBaseServiceId As Integer
             Dim tempBaseService As New ServiceEntity
 
-            tempBaseServiceId = CInt(ServiceNameComboBox.Value)
-            Service.Name = ServiceNameComboBox.Text
+            If Not Basic.IsEmpty(ServiceNameComboBox.Value) Then
+                tempBaseServiceId = CInt(ServiceNameComboBox.Value)
+                Service.Name = ServiceNameComboBox.Text
+            End If
             _Service.Value = DiscountNumericEditBox.Value
 
             ' With no type selected, the entity keeps its existing ServiceTypeId and TypeName.
@@ -75,8 +77,10 @@ Namespace Forms.Panes
                 Service.ServiceTypeId = CInt(ServiceTypeComboBox.Value)
                 Service.TypeName = Service.ServiceTypeName
             End If
-            tempBaseService.Load(tempBaseServiceId)
-            Service.BaseService = tempBaseService
+            If Not Basic.IsEmpty(ServiceNameComboBox.Value) Then
+                tempBaseService.Load(tempBaseServiceId)
+                Service.BaseService = tempBaseService
+            End If
             ' When the discount text parses as a number, it overrides the Value assigned above.
             If Basic.IsNumericValue(DiscountNumericEditBox.Text) = True Then
 
