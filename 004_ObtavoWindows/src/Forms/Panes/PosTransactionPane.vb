@@ -315,8 +315,8 @@ Namespace Forms.Panes
                     ' When more than one entry matches, the last one wins for both the item and
                     ' the price. When the collection is empty, both lookups are skipped and a new
                     ' item is always built.
-                    If (Me._PriceListItems.Count > 0) Then
-                        For Each _plitem As PriceListItemEntity In Me._PriceListItems
+                    If (Me._PriceList.PriceListItems.Count > 0) Then
+                        For Each _plitem As PriceListItemEntity In Me._PriceList.PriceListItems
                             If (_plitem.InventoryItem.Id = inventoryItemId) Then
                                 PriceListItemExists = True
                                 nPriceListItem = _plitem
@@ -356,6 +356,7 @@ Namespace Forms.Panes
                 ' ArrayList, which raises no list-change notifications of its own.
                 Me.PosDataGrid.DataSource = Nothing
                 Me.PosDataGrid.DataSource = Me._Prices
+                Me.CreateDropDowns()
                 Me.PosDataGrid.Refresh()
                 ' Focus moves to the grid on the timer tick (15 ms), after the combo has finished
                 ' handling its own selection.
