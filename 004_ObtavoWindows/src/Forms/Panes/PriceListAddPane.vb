@@ -148,8 +148,9 @@ Namespace Forms.Panes
             Dim pricecurrency As CurrencyEntity = CurrencyComboBox.SelectedItem
 
             ' With no currency chosen, or an unsaved one, the owner's default currency Id is used
-            ' instead.
-            If IsEmpty(pricecurrency) OrElse pricecurrency.IsNew Then
+            ' instead when the owner has one.
+            If (IsEmpty(pricecurrency) OrElse pricecurrency.IsNew) AndAlso _
+               Not IsEmpty(AppUser.CurrentOwner.DefaultCurrency) Then
                 pricecurrency = New CurrencyEntity(AppUser.CurrentOwner.DefaultCurrency.Id)
             End If
 
@@ -195,8 +196,13 @@ Namespace Forms.Panes
             _PriceList.Name = NameEditBox.Text
             _PriceList.Type = selectedtype
             _PriceList.Remarks = RemarkBox.Text
-            _PriceList.StartDate = StartDateCombo.Value
-            _PriceList.EndDate = EndDateCombo.Value
+            If AllwaysRadioButton.Checked Then
+                _PriceList.StartDate = Date.MinValue
+                _PriceList.EndDate = Date.MinValue
+            Else
+                _PriceList.StartDate = StartDateCombo.Value
+                _PriceList.EndDate = EndDateCombo.Value
+            End If
             _PriceList.DefaultCurrency = pricecurrency
             If _PriceList.IsGeneric Then
                 _PriceList.IsGeneric = True
@@ -221,6 +227,17 @@ Namespace Forms.Panes
                 )
                 Return False
             Else
+                ' Items removed from the list while editing are deleted from the store here.
+                Dim removeditem As PriceListItemEntity
+                Dim deleteditemids As New ArrayList()
+                For Each removeditem In _DeletedParentEntries
+                    If Not _PriceList.PriceListItems.Contains(removeditem.Id) AndAlso _
+                       Not deleteditemids.Contains(removeditem.Id) Then
+                        removeditem.Delete(removeditem.Id)
+                        deleteditemids.Add(removeditem.Id)
+                    End If
+                Next
+
                 _PriceList.Update()
                 If Not _PriceList.Category Is Nothing Then
                     ' The category is reloaded by its Id after the update.
@@ -371,6 +388,7 @@ Namespace Forms.Panes
                 Else
 
                     StartDateCombo.Value = _PriceList.StartDate
+                    DurationRadioButton.Checked = True
                 End If
 
                 If _PriceList.EndDate = Date.MinValue Then
@@ -378,6 +396,7 @@ Namespace Forms.Panes
                     EndDateCombo.IsNullDate = True
                 Else
                     EndDateCombo.Value = _PriceList.EndDate
+                    DurationRadioButton.Checked = True
                 End If
             End If
 
@@ -456,7 +475,7 @@ Namespace Forms.Panes
                 Dim mainpricelistitem As PriceListItemEntity
 
                 ' Removing an item row records it so a cancel can put it back, then takes it out
-                ' of the list and deletes it.
+                ' of the list; it is deleted on save.
                 If TypeOf (PriceListItemsDataGrid.GetRow.DataRow) Is PriceListItemEntity Then
 
                     pricelistitem = PriceListItemsDataGrid.GetRow.DataRow
@@ -465,7 +484,6 @@ Namespace Forms.Panes
 
                         _DeletedParentEntries.Add(pricelistitem)
                         priceitems.Remove(pricelistitem)
-                        pricelistitem.Delete(pricelistitem.Id)
 
                     End If
 
@@ -477,8 +495,8 @@ Namespace Forms.Panes
                     If priceitems.Count > 0 AndAlso priceitems.Contains(mainpricelistitem.Id) Then
 
                         ' Removing a price row records both the price and its grandparent item. It
-                        ' then takes the whole item out of the list and unloads it;
-                        ' ClosePaneInternal rebuilds the item from these records on cancel.
+                        ' then takes the price out of its item;
+                        ' ClosePaneInternal puts the price back from these records on cancel.
                         _DeletedEntries.Add(pricefromgrid)
 
                         If Not IsEmpty(pricefromgrid.Parent) Then
@@ -493,8 +511,7 @@ Namespace Forms.Panes
                             End If
                         End If
 
-                        priceitems.Remove(mainpricelistitem)
-                        mainpricelistitem.Unload(mainpricelistitem.Id)
+                        mainpricelistitem.Prices.Remove(pricefromgrid)
 
                     End If
 
