@@ -82,6 +82,7 @@ Public Class PriceListItemAddPane
             Next
         Else
             _PriceList = New PriceListEntity(_Owner)
+            _PriceListItems = _PriceList.PriceListItems
         End If
         AddHandler Me.ItemsMultiColumnCombo.DropDownList.RowDoubleClick, AddressOf ItemsDropDown_DoubleClick
 
@@ -92,11 +93,11 @@ Public Class PriceListItemAddPane
     End Sub
 
     Protected Overrides Sub BindDataInternal(ByVal i As System.IAsyncResult)
-        ' The grid is bound and its currency drop-down built only when there are prices.
+        ' The grid is bound only when there are prices; its currency drop-down is always built.
         If Not IsEmpty(_Prices) Then
             Me.PricesDataGrid.DataSource = _Prices
-            CreateDropDowns()
         End If
+        CreateDropDowns()
 
         SetItemMultiComboBoxDataSource()
         CreateSearchOptions()
@@ -145,9 +146,9 @@ Public Class PriceListItemAddPane
         Dim _Price As PriceEntity
         Dim _PriceListItem As PriceListItemEntity
 
-        ' Rollback runs only when the first argument is the Boolean True and at least one price is
-        ' listed. Cancel passes True; Save and Close passes no argument, so its changes are kept.
-        If If(CBool(i) AndAlso CBool(args(0)) AndAlso _Prices.Count > 0, True, False) Then
+        ' Rollback runs only when the first argument is the Boolean True.
+        ' Cancel passes True; Save and Close passes no argument, so its changes are kept.
+        If If(CBool(i) AndAlso CBool(args(0)), True, False) Then
             If _DeletedEntries.Count > 0 Then
                 ' An item is added here once for each price removed from it, so it can appear more
                 ' than once; the Contains checks keep a repeat from restoring a price or item
@@ -442,6 +443,7 @@ Public Class PriceListItemAddPane
 
             If Not IsEmpty(_Price) Then
                 _Prices.Remove(_Price)
+                _Price.ItemRatio.Condition = False
 
                 For Each _PriceListItem In _PriceListItems
                     If _PriceListItem.Id = _ID Then
