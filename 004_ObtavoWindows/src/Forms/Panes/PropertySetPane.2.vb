@@ -71,7 +71,7 @@ Partial Public Class PropertySetPane
         _PropertiesDataTable.Columns.Add(New DataColumn(TABLES_PROPERTIES_Id, Type.GetType("System.Int32")))
         _PropertiesDataTable.Columns.Add(New DataColumn(TABLES_PROPERTIES_Description, Type.GetType("System.String")))
         _PropertiesDataTable.Columns.Add(New DataColumn(TABLES_PROPERTIES_ValueType, Type.GetType("System.Int32")))
-        _PropertiesDataTable.Columns.Add(New DataColumn(TABLES_PROPERTIES_Edited, GetType(PropertyEntity.PropertyType)))
+        _PropertiesDataTable.Columns.Add(New DataColumn(TABLES_PROPERTIES_Edited, Type.GetType("System.Boolean")))
 
         _PropertiesValuesDataTable = New DataTable(TABLES_PropertiesValues)
         _PropertiesValuesDataTable.Columns.Add(New DataColumn(TABLES_PROPERTIESVALUES_Id, Type.GetType("System.Int32")))
