@@ -150,7 +150,7 @@ Namespace Forms.Panes
                 Dim selectedRow As DataRow = DirectCast(PropertiesDataGrid.GetRow.DataRow, DataRowView).Row
                 If selectedRow.Table.TableName = TABLES_Properties Then
                     EditSelectedProperty(selectedRow)
-                    Me.SelectPropertiesDataGridColumn(PropertiesDataGrid.RootTable.ChildTables(0).Columns(TABLES_PROPERTIESVALUES_Id), selectedRow(TABLES_PROPERTIES_Id))
+                    Me.SelectPropertiesDataGridColumn(PropertiesDataGrid.RootTable.Columns(TABLES_PROPERTIES_Id), selectedRow(TABLES_PROPERTIES_Id))
                 Else
                     EditSelectedPropertyValue(selectedRow)
                     Me.SelectPropertiesDataGridColumn(PropertiesDataGrid.RootTable.ChildTables(0).Columns(TABLES_PROPERTIESVALUES_Id), selectedRow(TABLES_PROPERTIESVALUES_Id))
