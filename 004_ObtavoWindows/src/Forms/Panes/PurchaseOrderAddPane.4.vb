@@ -48,7 +48,7 @@ Namespace Forms.Panes
             CurrencyComboBox.DataSource = CurrencyEntity.GetCurrencies()
             CurrencyComboBox.DisplayMember = "Symbol"
             CurrencyComboBox.ValueMember = "Id"
-            CurrencyComboBox.SelectedItem = -1
+            CurrencyComboBox.SelectedIndex = -1
 
             Me.SetItemMultiComboBoxDataSource()
             Me.SetShippingInfoDataSource()
@@ -140,8 +140,8 @@ Namespace Forms.Panes
             Dim priceListCollection As PriceListEntityCollection = AppUser.CurrentOwner.PriceLists
             PriceListComboBox.DataSource = priceListCollection
             PriceListComboBox.DisplayMember = "Name"
-            ItemsMultiColumnCombo.ValueMember = "Id"
-            ItemsMultiColumnCombo.Text = EMPTYCOMBO_TEXT
+            PriceListComboBox.ValueMember = "Id"
+            PriceListComboBox.Text = EMPTYCOMBO_TEXT
         End Sub
 
 #End Region
