@@ -350,7 +350,7 @@ Partial Public Class PurchaseOrderAddPane
         Me.CommandPost1.Enabled = Janus.Windows.UI.InheritableBoolean.True
         Me.CommandPost1.Key = COMMAND_Post
         Me.CommandPost1.Name = "CommandPost1"
-        Me.CommandPost1.Shortcut = System.Windows.Forms.Shortcut.CtrlS
+        Me.CommandPost1.Shortcut = System.Windows.Forms.Shortcut.None
         Me.CommandPost1.Text = "Po&st Purchase Order"
         Me.CommandPost1.ToolTipText = "Post Selected Purchase Order"
         '
@@ -388,7 +388,7 @@ Partial Public Class PurchaseOrderAddPane
         Me.CommandPrintGrid1.Enabled = Janus.Windows.UI.InheritableBoolean.True
         Me.CommandPrintGrid1.Key = COMMAND_PrintGrid
         Me.CommandPrintGrid1.Name = "CommandPrintGrid1"
-        Me.CommandPrintGrid1.Shortcut = System.Windows.Forms.Shortcut.CtrlP
+        Me.CommandPrintGrid1.Shortcut = System.Windows.Forms.Shortcut.None
         Me.CommandPrintGrid1.ToolTipText = "Print Table"
         '
         'Separator4
