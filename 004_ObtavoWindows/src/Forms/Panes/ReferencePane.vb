@@ -134,7 +134,11 @@ Namespace Forms.Panes
             IsModified = True
         End Sub
         Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-            If (keyData = Keys.Enter) Then Save()
+            If (keyData = Keys.Enter) AndAlso Not RefTypeMultiComboBox.ContainsFocus Then
+                Save()
+                Return True
+            End If
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End Function
         Private Sub RefTypeMultiComboBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RefTypeMultiComboBox.KeyUp
             ' Enter is ignored for the first half second after the pane is created, so a key
