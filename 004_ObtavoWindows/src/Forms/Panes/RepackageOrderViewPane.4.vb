@@ -394,7 +394,7 @@ Namespace Forms.Panes
                     Me._PrintRepackageOrderTimer = New System.Windows.Forms.Timer
                     Me.CommandPrint1.Enabled = Janus.Windows.UI.InheritableBoolean.False
 
-                    If Basic.IsEmpty(Me.DataGridWorkOrders.RowCount = 0) Then
+                    If Me.DataGridWorkOrders.RowCount = 0 Then
                         MessageForm.ShowMessage(Me.ParentForm, TaskBroadcaster.MessageType.Code_Message, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1, MessageBoxDefaultButton.Button1, False, Nothing, "Repackage Order", "There are no Repackage orders to " & Me._ActionDescription)
                     Else
                         If Basic.IsEmpty(Me.DataGridWorkOrders.GetRow) Then
