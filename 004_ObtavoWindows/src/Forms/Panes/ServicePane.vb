@@ -63,7 +63,7 @@ Namespace Forms.Panes
             ' A saved service shows its own type; a new one starts at the first.
             If _Service.ServiceTypeId > 0 Then
                 Me.ServiceTypeComboBox.Value = _Service.ServiceTypeId
-            Else
+            ElseIf Me.ServiceTypeComboBox.DataSource IsNot Nothing Then
                 Me.ServiceTypeComboBox.SelectedIndex = 0
             End If
 
