@@ -107,7 +107,8 @@ Public Class ServicesViewPane
                                     "Please add a service")
             Exit Sub
         End If
-        Dim index As Integer = DataGridServices.GetRow.RowIndex
+        Dim index As Integer = -1
+        If DataGridServices.GetRow IsNot Nothing Then index = DataGridServices.GetRow.RowIndex
         If index = -1 Then
             MessageForm.ShowMessage(Me.ParentForm, MessageType.Warning, , , , , , "Edit Service", _
                                     "Please select a service to edit")
