@@ -124,11 +124,12 @@ Namespace Forms.Panes
         'Calls Save() when user presses the Enter key.
         'Instead of calling Me.ParentForm.SetModalResult in BindData, call SetModalResult in Save handler.
         Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-            ' No Return is reached, so this always returns False and the key is never marked as
-            ' handled.
-            If keyData = Keys.Enter Then
+            ' Enter in the class combo is left to its KeyUp handler, which saves.
+            If keyData = Keys.Enter AndAlso Not ClassNameComboBox.ContainsFocus Then
                 Save()
+                Return True
             End If
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End Function
 
         Private Sub Save()
