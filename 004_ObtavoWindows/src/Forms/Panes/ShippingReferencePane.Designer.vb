@@ -170,7 +170,7 @@ Partial Class ShippingReferencePane
         Me.MainErrorTextBoxValidator.SetConstrainToList(Me.RemarksEditBox, False)
         Me.MainErrorTextBoxValidator.SetCustomValidationEnabled(Me.RemarksEditBox, True)
         Me.MainErrorTextBoxValidator.SetDataType(Me.RemarksEditBox, Obtavo.Windows.Forms.DataTypeConstants.NoDataType)
-        Me.MainErrorTextBoxValidator.SetDisplayName(Me.RemarksEditBox, "Bill of Lading Instructions")
+        Me.MainErrorTextBoxValidator.SetDisplayName(Me.RemarksEditBox, "Remarks")
         Me.MainErrorTextBoxValidator.SetEmptyText(Me.RemarksEditBox, "")
         Me.RemarksEditBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.RemarksEditBox.Location = New System.Drawing.Point(136, 341)
