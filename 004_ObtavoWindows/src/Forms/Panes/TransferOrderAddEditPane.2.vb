@@ -221,6 +221,7 @@ Namespace Forms.Panes
             ' element must be a ReportViewer, as RetrieveReportDataInternal also expects.
             Dim args() As Object = CType(_IAsyncResult.AsyncState(3), Object())
             Dim viewer As ReportViewer = CType(args(0), ReportViewer)
+            RemoveHandler viewer.ReportLoaded, AddressOf Me.ReportViewer_ReportLoaded
             AddHandler viewer.ReportLoaded, AddressOf Me.ReportViewer_ReportLoaded
 
             'close the stack if the post function not performed.
@@ -411,7 +412,7 @@ Namespace Forms.Panes
 
                     ' An open item pane anywhere on the edit stack keeps this pane open. Returning
                     ' False cancels the close before any reload takes place.
-                    If TypeOf child Is WorkOrderInPane = True Or TypeOf child Is WorkOrderOutPane = True Then
+                    If TypeOf child Is WorkOrderInPane = True Or TypeOf child Is WorkOrderOutPane = True Or TypeOf child Is TransferOrderPane Then
 
                         MessageForm.ShowMessage(Me.ParentForm, TaskBroadcaster.MessageType.Error_, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1, MessageBoxDefaultButton.Button1, False, 0, _
                                                     "Close Window", "The window cannot be closed", New String() {"Please close the Transfer Order Item window and then try again."})
@@ -665,9 +666,9 @@ Namespace Forms.Panes
             Me.EditBoxRemarks.Visible = True
             Me.CalendarComboWorkOrderDate.Visible = True
 
-            ' The completed date box is never filled from the order. SaveDataInternal therefore
-            ' writes back the current time unless the user changes it, even for an existing order.
-            Me.CalendarComboCompletedDate.Value = Date.Now()
+            ' The completed date box is filled from the order, so SaveDataInternal writes back
+            ' the stored date unless the user changes it.
+            Me.CalendarComboCompletedDate.Value = _TransferOrder.CustomPostDate
 
             Me.UiGroupBoxWorkOrderData.Visible = True
             ' The type group stays hidden because this pane never edits the order type.
