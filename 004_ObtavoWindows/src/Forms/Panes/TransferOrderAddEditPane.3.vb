@@ -179,8 +179,8 @@ Namespace Forms.Panes
                 _BillingAttention.IdentityId = _TransferOrder.BillToContact.RealIdentity.Id
             End If
 
-            _ShippingAttention.Description = AttentionShipToEditBox.Text
-            _MailingAttention.Description = AttentionShippedFromEditBox.Text
+            _ShippingAttention.Description = AttentionShippedFromEditBox.Text
+            _MailingAttention.Description = AttentionShipToEditBox.Text
             _BillingAttention.Description = AttentionBillingInfoEditBox.Text
 
             _ShippingAttention.Update()
