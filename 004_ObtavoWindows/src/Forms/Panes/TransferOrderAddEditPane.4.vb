@@ -179,7 +179,7 @@ Namespace Forms.Panes
 			Else
 				' Cancel reloads the class by its Id so edits the pane made to the entity shown in
 				' the grid are discarded.
-				ShippingClassPane.ShippingClass.Load(ShippingClassPane.ShippingClass.Id)
+				ShippingClassPane.ShippingClass.Load(oldId)
 			End If
 			Me.SetShippingClassesButtons()
 			ClassesDataGrid.DataSource = _TransferOrder.ShippingClasses
@@ -331,7 +331,7 @@ Namespace Forms.Panes
 				If TypeOf e.Row.DataRow Is WorkOrderItemEntity Then
 					Dim workOrderItem As WorkOrderItemEntity = DirectCast(e.Row.DataRow, WorkOrderItemEntity)
 					If workOrderItem.HasErrors Then
-						If IsEmpty(workOrderItem.TestPostWorkOrderItem(False).Count = 0) Then
+						If workOrderItem.TestPostWorkOrderItem(False).Count = 0 Then
 							workOrderItem.HasErrors = False
 						End If
 					End If
