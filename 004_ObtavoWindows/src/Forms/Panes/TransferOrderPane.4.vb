@@ -37,6 +37,9 @@ Namespace Forms.Panes
                     Exit For
                 End If
             Next
+            If inv Is Nothing Then
+                Return False
+            End If
             For Each enty As WorkOrderEntryEntity In _WorkOrderItem.InTransferOrderEntries
                 If enty.Location.Id = entry.Location.Id And _
                     enty.InventoryItem.Id = entry.InventoryItem.Id And _
@@ -115,8 +118,8 @@ Namespace Forms.Panes
 
                     Me._WorkOrderItem.InventoryItem.MasterCartonRatios.Update()
                     Me.CreateDropDowns(Me._WorkOrderItem)
-                    If masterRowIndex > 0 Then
-                        Me.DataGridWorkOrdEntries.DropDowns(0).GetRow(masterRowIndex)
+                    If masterRowIndex >= 0 Then
+                        Me.DataGridWorkOrdEntries.DropDowns(0).Row = masterRowIndex
                     End If
                     MessageForm.ShowMessage(Me.ParentForm, TaskBroadcaster.MessageType.Information, MessageBoxButtons.OK, _
                      MessageBoxDefaultButton.Button1, MessageBoxDefaultButton.Button1, False, 0, _
