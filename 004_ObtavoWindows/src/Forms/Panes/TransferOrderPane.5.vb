@@ -284,17 +284,16 @@ Namespace Forms.Panes
                             Else
                                 Me._WasLooseBeforeChange = False
                             End If
-                            Dim oldRatio As Integer = CType(woEntry.Ratio, Integer)
                             ' Convert the item count into cartons of the new ratio. CType rounds
                             ' to nearest and ties go to even, so 20 items at a ratio of 12 give
                             ' 1.67, which rounds to 2.
                             expectedQuantity = CType(woEntry.ExpectedItemQuantity / ratio.Ratio, Integer)
                             actualQuantity = CType(woEntry.ActualItemQuantity / ratio.Ratio, Integer)
                             ' Step back one carton when the rounded count times the new ratio
-                            ' exceeds the item count times the old ratio. With an old ratio of 1,
+                            ' exceeds the item count. With 20 items,
                             ' 2 × 12 = 24 > 20, so both counts drop to 1. The actual count is
                             ' reduced in the same step whatever its own rounding was.
-                            If (expectedQuantity * ratio.Ratio) > (woEntry.ExpectedItemQuantity * oldRatio) Then
+                            If (expectedQuantity * ratio.Ratio) > woEntry.ExpectedItemQuantity Then
                                 expectedQuantity -= 1
                                 actualQuantity -= 1
                             End If
@@ -370,6 +369,10 @@ Namespace Forms.Panes
             Next 'wo
 
             Dim row As GridEXRow = Me.ViewInventoryDataGrid.GetRow
+            If IsEmpty(row) Then
+                MessageForm.ShowMessage(Me.ParentForm, TaskBroadcaster.MessageType.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1, MessageBoxDefaultButton.Button1, False, 0, "Unable To Add Entry", "please select your required Item Quantity first.")
+                Exit Sub
+            End If
             Dim availableSelectQuantity As InventoryQuantity = CType(row.DataRow, InventoryQuantity)
 
             If InventoryErrors() Then
