@@ -426,7 +426,7 @@ Partial Class TransferOrderViewPane
         Me.CommandPost.IsEditableControl = Janus.Windows.UI.InheritableBoolean.[True]
         Me.CommandPost.Key = Me.COMMAND_Post
         Me.CommandPost.Name = Me.COMMAND_Post
-        Me.CommandPost.Shortcut = System.Windows.Forms.Shortcut.CtrlO
+        Me.CommandPost.Shortcut = System.Windows.Forms.Shortcut.CtrlS
         Me.CommandPost.Text = "P&ost"
         '
         'CommandPostNoPrint1
@@ -460,7 +460,7 @@ Partial Class TransferOrderViewPane
         Me.CommandPrintGrid.Icon = CType(resources.GetObject("CommandPrintGrid.Icon"), System.Drawing.Icon)
         Me.CommandPrintGrid.Key = Me.COMMAND_PrintGrid
         Me.CommandPrintGrid.Name = Me.COMMAND_PrintGrid
-        Me.CommandPrintGrid.Shortcut = System.Windows.Forms.Shortcut.CtrlP
+        Me.CommandPrintGrid.Shortcut = System.Windows.Forms.Shortcut.CtrlShiftP
         Me.CommandPrintGrid.Text = "&Print"
         Me.CommandPrintGrid.ToolTipText = "PrintTable"
         '
