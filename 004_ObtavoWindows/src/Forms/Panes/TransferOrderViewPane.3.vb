@@ -102,7 +102,7 @@ Namespace Forms.Panes
         Protected Overrides Sub RetrieveDataForEditInternal(ByVal args() As Object)
             _UnPostedTransferOrders = AppUser.CurrentOwner.UnPostedTransferOrders
             If args.Length > 0 Then
-                If TypeOf args(0) Is WorkOrderEntity AndAlso _UnPostedTransferOrders.Contains(_CurrentWorkOrder) Then
+                If TypeOf args(0) Is WorkOrderEntity AndAlso _UnPostedTransferOrders.Contains(DirectCast(args(0), WorkOrderEntity)) Then
                     Me.DataGridWorkOrders.GroupMode = Janus.Windows.GridEX.GroupMode.Expanded
                     _CurrentWorkOrder = DirectCast(args(0), WorkOrderEntity)
                 End If
@@ -124,7 +124,9 @@ Namespace Forms.Panes
                 id = Me.DataGridWorkOrders.Tables(0).Columns("Id")
                 Me.DataGridWorkOrders.Find(id, Janus.Windows.GridEX.ConditionOperator.Equal, _CurrentWorkOrder.Id, -1, 1)
 
-                Me.DataGridWorkOrders.GetRow.Expanded = True
+                If Not Basic.IsEmpty(Me.DataGridWorkOrders.GetRow) Then
+                    Me.DataGridWorkOrders.GetRow.Expanded = True
+                End If
 
             End If
             _IsRowSelected = False
@@ -232,7 +234,11 @@ Namespace Forms.Panes
                 ' so the two always end up opposite. For example, NoPrint checked and WithPrint
                 ' clear becomes WithPrint checked and NoPrint clear.
                 MainCommandManager.Commands(COMMAND_Post).Commands(COMMAND_Post_WithPrint).Checked = MainCommandManager.Commands(COMMAND_Post).Commands(COMMAND_Post_NoPrint).Checked
-                MainCommandManager.Commands(COMMAND_Post).Commands(COMMAND_Post_NoPrint).Checked = Not MainCommandManager.Commands(COMMAND_Post).Commands(COMMAND_Post_NoPrint).Checked
+                If MainCommandManager.Commands(COMMAND_Post).Commands(COMMAND_Post_NoPrint).Checked = Janus.Windows.UI.InheritableBoolean.True Then
+                    MainCommandManager.Commands(COMMAND_Post).Commands(COMMAND_Post_NoPrint).Checked = Janus.Windows.UI.InheritableBoolean.False
+                Else
+                    MainCommandManager.Commands(COMMAND_Post).Commands(COMMAND_Post_NoPrint).Checked = Janus.Windows.UI.InheritableBoolean.True
+                End If
             End If
 
         End Sub
