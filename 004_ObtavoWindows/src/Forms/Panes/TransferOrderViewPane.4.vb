@@ -45,7 +45,7 @@ Partial Public Class TransferOrderViewPane
 
         End If
 
-        Dim _WOwnerID As Integer
+        Dim _WOwnerID As Object = Nothing
 
         ' _CurrentWorkOrder is read below only after SetCurrentWorkOrder returned True.
         If Not SetCurrentWorkOrder(WorkOrderType.OrderStatus.Pending) Then
@@ -80,13 +80,13 @@ Partial Public Class TransferOrderViewPane
 
             Case REPORT_BillOfLading
 
-                _WOwnerID = WorkOrderType.TransferType.Outbound
+                _WOwnerID = CInt(WorkOrderType.TransferType.Outbound)
 
                 _OrderType = "Bill of Transfer"
 
             Case REPORT_PackingList
 
-                _WOwnerID = WorkOrderType.TransferType.Outbound
+                _WOwnerID = CInt(WorkOrderType.TransferType.Outbound)
 
                 _OrderType = "Transfer Packing List"
 
