@@ -797,7 +797,7 @@ Partial Public Class TransferOrderViewPostedPane
         Me.CommandPrintGrid.Icon = CType(resources.GetObject("CommandPrintGrid.Icon"), System.Drawing.Icon)
         Me.CommandPrintGrid.Key = Me.COMMAND_PrintGrid
         Me.CommandPrintGrid.Name = Me.COMMAND_PrintGrid
-        Me.CommandPrintGrid.Shortcut = System.Windows.Forms.Shortcut.CtrlP
+        Me.CommandPrintGrid.Shortcut = System.Windows.Forms.Shortcut.CtrlShiftP
         Me.CommandPrintGrid.Text = "&Print "
         Me.CommandPrintGrid.ToolTipText = "PrintTable"
         '
