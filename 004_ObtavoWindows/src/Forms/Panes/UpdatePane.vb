@@ -83,6 +83,8 @@ Namespace Forms.Panes
             Dim element As XmlElement = xmlDoc.CreateElement("CurrentVersion")
             Dim attribute2 As XmlAttribute = xmlDoc.CreateAttribute("VersionNumber")
             attribute2.Value = CurrentVersion
+            element.Attributes.Append(attribute2)
+            xmlDoc.AppendChild(element)
             Return xmlDoc
 
         End Function
@@ -140,6 +142,8 @@ Namespace Forms.Panes
             Catch e As Exception
                 DownloadLabel.Text = "An error occurred while downloading the update." & Environment.NewLine & Environment.NewLine & "The error returned was:" & Environment.NewLine & e.Message & Environment.NewLine & Environment.NewLine & "Please try again or contact support@company.example if the problem persists."
                 CurrentUserUpdateStatus = UserUpdateStatus.NewVersuionAvailable
+            Finally
+                wb.Dispose()
             End Try
         End Sub
 
