@@ -159,6 +159,9 @@ Public Class UserManagementPane : Inherits GenericPane
         Dim role As New RoleEntity()
         role.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
         ' The new role is likewise marked Active and appended to the bound collection first.
+        If Me.DataGridRoles.DataSource Is Nothing Then
+            Me.DataGridRoles.DataSource = _RolesForEdit
+        End If
         CType(Me.DataGridRoles.DataSource, RoleEntityCollection).Add(role)
 
         Me.OpenSubPane("Obtavo.Windows.Forms.Panes.UserManagementRoleEditPane", True, role)
@@ -180,8 +183,8 @@ Public Class UserManagementPane : Inherits GenericPane
     ''' This overload edits whichever role row is current and warns when none is.
     ''' </summary>
     Private Sub EditRole()
-        Dim row As Integer = DataGridRoles.GetRow.RowIndex
-        If row = -1 OrElse Common.Basic.IsEmpty(DataGridRoles.GetRow.DataRow) Then
+        Dim gridRow As Janus.Windows.GridEX.GridEXRow = DataGridRoles.GetRow
+        If gridRow Is Nothing OrElse gridRow.RowIndex = -1 OrElse Common.Basic.IsEmpty(gridRow.DataRow) Then
             MessageForm.ShowMessage(Me.ParentForm, TaskBroadcaster.MessageType.Warning, MessageBoxButtons.OK, _
                 MessageBoxDefaultButton.Button1, MessageBoxDefaultButton.Button1, False, 0, "Edit Role", "Please select a role to edit")
         Else
@@ -292,9 +295,10 @@ Public Class UserManagementPane : Inherits GenericPane
 
     ''' <summary>
     ''' This handler serves both grids. Only a left double-click on a record row, below y 24 and
-    ''' right of x 6, sets the flag that RowDoubleClick checks.
+    ''' right of x 6, sets the flag that RowDoubleClick checks; any other click clears it.
     ''' </summary>
     Private Sub DataGridRoles_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridUsers.MouseDown, DataGridRoles.MouseDown
+        _IsRowSelected = False
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             If e.Clicks = 2 Then
                 If CType(sender, DataGrid).GetRow() IsNot Nothing Then
