@@ -744,7 +744,7 @@ Partial Class UserManagementUserEditPane
         Me.CommandSave.Image = CType(resources.GetObject("CommandSave.Image"), System.Drawing.Image)
         Me.CommandSave.Key = COMMAND_Save
         Me.CommandSave.Name = COMMAND_Save
-        Me.CommandSave.Shortcut = System.Windows.Forms.Shortcut.CtrlS
+        Me.CommandSave.Shortcut = System.Windows.Forms.Shortcut.None
         Me.CommandSave.Text = "&Save"
         Me.CommandSave.ToolTipText = "Save User"
         '
