@@ -180,8 +180,7 @@ Public Class UserManagementUserEditPane
     End Sub
 
     ''' <summary>
-    ''' The owners list box is not made read-only here. Only the roles list box and the text fields
-    ''' are.
+    ''' The owners list box, the roles list box and the text fields are made read-only here.
     ''' </summary>
     Protected Sub ReadOnlyScreen()
         Me.FullNameEditBox.ReadOnly = True
@@ -193,6 +192,7 @@ Public Class UserManagementUserEditPane
         Me.StatusComboBox.ReadOnly = True
 
         Me.UserRolesBoundListboxes.ListBoxReadOnly()
+        Me.OwnersDataBoundListboxes.ListBoxReadOnly()
         Me.MemberOfEditBox.Visible = True
         Me.GeneralEditBox.Visible = True
 
