@@ -210,7 +210,8 @@ Public Class ValuePromptPane
         For Each _property As PropertyEntity In _propertiesCollection
             ' The in-memory check ignores case. The table check below only runs if this one
             ' passes.
-            If _property.Description.ToUpper = ValueEditBox.Text.ToUpper Then
+            If _property.Description.ToUpper = ValueEditBox.Text.ToUpper AndAlso _
+               (IsEmpty(_SelectedRow) OrElse _property.Id <> _SelectedRow.Item(TABLES_PROPERTIES_Id)) Then
                 _result = False
                 Exit For
             End If
@@ -222,7 +223,7 @@ Public Class ValuePromptPane
             ' This also catches rows added to the table in this session that are not yet in the
             ' owner's collection.
             Dim _REPEATRows() As DataRow = _SelectedTable.Select(AsString(_userCondition))
-            _result = _REPEATRows.Length = 0
+            _result = _REPEATRows.Length = 0 OrElse (_REPEATRows.Length = 1 AndAlso _REPEATRows(0) Is _SelectedRow)
         End If
 
         Return _result
@@ -238,7 +239,7 @@ Public Class ValuePromptPane
                    FilterCondition.CreateStringArgument(ValueEditBox.Text)))
         Dim REPEATRows() As DataRow = _SelectedTable.Select(AsString(condition))
 
-        Return REPEATRows.Length = 0
+        Return REPEATRows.Length = 0 OrElse (REPEATRows.Length = 1 AndAlso REPEATRows(0) Is _SelectedRow)
     End Function
 
     ''' <summary>
@@ -367,6 +368,8 @@ Public Class ValuePromptPane
                 ' SaveData runs only when ValidateChangesBeforeEdit approves.
                 If ValidateChangesBeforeEdit() Then
                     saveResult = Me.SaveData()
+                ElseIf AnyChangesCreated() Then
+                    saveResult = False
                 End If
                 If saveResult Then
                     Dim parentForm As TaskForm = CType(Me.ParentForm, TaskForm)
@@ -400,8 +403,7 @@ Public Class ValuePromptPane
     End Sub
 
     ''' <summary>
-    ''' No value is returned, so the function yields False and the key is still passed on for normal
-    ''' handling.
+    ''' Enter saves and Escape cancels; both are consumed. Other keys go to the base handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.Enter Then 'Default command if user press Return key.
@@ -420,7 +422,10 @@ Public Class ValuePromptPane
             Dim parentForm As TaskForm = CType(Me.ParentForm, TaskForm)
             parentForm.SetModalResult(System.Windows.Forms.DialogResult.Cancel)
             parentForm.Close()
+        Else
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End If
+        Return True
     End Function
 #End Region
 
