@@ -88,6 +88,7 @@ Public Class ViewOwnersPane
             CommandEditOwner.Enabled = Janus.Windows.UI.InheritableBoolean.True
         Else
             CommandEditOwner.Enabled = Janus.Windows.UI.InheritableBoolean.False
+            ViewOwnersDataGrid.EmptyMessage = GRID_EMPTY_MESSAGE
         End If
 
         ViewOwnersDataGrid.Refresh()
@@ -216,6 +217,7 @@ Public Class ViewOwnersPane
     End Sub
 
     Private Sub ViewOwnersDataGrid_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ViewOwnersDataGrid.MouseDown
+        _IsRow = False
         If e.Button = System.Windows.Forms.MouseButtons.Left AndAlso e.Clicks = 2 AndAlso Not CType(sender, DataGrid).GetRow Is Nothing Then
             If CType(sender, DataGrid).GetRow.RowType <> Janus.Windows.GridEX.RowType.Record Then
                 Exit Sub
