@@ -782,7 +782,7 @@ Public Partial Class WarehouseManagerPane
     Me.MainErrorTextBoxValidator.SetDataType(Me.CountryComboBox, Obtavo.Windows.Forms.DataTypeConstants.None)
     GridEXLayout21.LayoutString = resources.GetString("GridEXLayout21.LayoutString")
     Me.CountryComboBox.DesignTimeLayout = GridEXLayout21
-    Me.CountryComboBox.DisplayMember = "Id"
+    Me.CountryComboBox.DisplayMember = "Description"
     Me.MainErrorTextBoxValidator.SetDisplayName(Me.CountryComboBox, "General==>Country")
     Me.MainErrorTextBoxValidator.SetEmptyText(Me.CountryComboBox, "")
     Me.MainErrorProvider.SetError(Me.CountryComboBox, "General==>Country is required.")
