@@ -629,21 +629,10 @@ Namespace Forms.Panes
 
             If result = DialogResult.OK Then
 
-                ' The alias is written with Update before the uniqueness check. On a duplicate it
-                ' is only removed from the in-memory Identities list, and DefaultIdentity may
-                ' already point to it.
-                aliasPane.Identity.Update()
-
-                'set this as the default alias is the check box is checked
-                If aliasPane.IsDefault = True Then
-                    warehouseManager.DefaultIdentity = aliasPane.Identity
-                End If
-
-                warehouseManager.Identities.Add(aliasPane.Identity)
-
+                ' The uniqueness check runs before the alias is written with Update, so a
+                ' duplicate is neither stored, added to Identities nor made the default.
                 ' CheckUniqueness returning True means a matching alias already exists.
                 If aliasPane.Identity.CheckUniqueness() Then
-                    Manager.Identities.Remove(aliasPane.Identity)
                     MessageForm.ShowMessage(Me.ParentForm,
                                             TaskBroadcaster.MessageType.Warning,
                                             MessageBoxButtons.OK,
@@ -654,6 +643,15 @@ Namespace Forms.Panes
                                             "Save Alias",
                                             "The alias cannot be saved", "A alias with the same paramaters already exists.",
                                             "Please enter unique paramaters for this alias or use the existing one.")
+                Else
+                    aliasPane.Identity.Update()
+
+                    'set this as the default alias is the check box is checked
+                    If aliasPane.IsDefault = True Then
+                        warehouseManager.DefaultIdentity = aliasPane.Identity
+                    End If
+
+                    warehouseManager.Identities.Add(aliasPane.Identity)
                 End If
 
 
