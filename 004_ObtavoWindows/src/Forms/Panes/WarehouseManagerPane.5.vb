@@ -214,8 +214,7 @@ Namespace Forms.Panes
             If Me.BillingSameCheckBox.Checked Then
                 Me.BillingCountryComboBox.Value = Me.CountryComboBox.Value
 
-                ' One states collection is bound to up to three combos, so a Clear on one combo's
-                ' DataSource empties the list behind the others too.
+                ' One states collection is bound to up to three combos.
                 Me.BillingStateComboBox.DataSource = states
                 Me.BillingStateComboBox.SelectedIndex = -1
 
@@ -258,9 +257,9 @@ Namespace Forms.Panes
                     If Basic.IsEmpty(Me.ShippingCountryComboBox.Value) OrElse Me.ShippingCountryComboBox.NotInList Then
 
                         If Not Basic.IsEmpty(Me.ShippingStateComboBox.DataSource) Then
-                            ' Only empties the bound list; the combo keeps the same DataSource
-                            ' object.
-                            Me.ShippingStateComboBox.DataSource.Clear()
+                            ' Binds a new empty list, so a list shared with the other state
+                            ' combos is left as it is.
+                            Me.ShippingStateComboBox.DataSource = New StateEntityCollection
                         End If
 
                     Else
@@ -284,7 +283,7 @@ Namespace Forms.Panes
                     If Basic.IsEmpty(Me.BillingCountryComboBox.Value) OrElse Me.BillingCountryComboBox.NotInList Then
 
                         If Not Basic.IsEmpty(BillingStateComboBox.DataSource) Then
-                            Me.BillingStateComboBox.DataSource.Clear()
+                            Me.BillingStateComboBox.DataSource = New StateEntityCollection
                         End If
 
 
