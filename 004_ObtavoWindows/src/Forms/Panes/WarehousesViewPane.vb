@@ -41,7 +41,6 @@ Public Class WarehousesViewPane
         _DeliveryOptions.InitDeliveryOptions(String.Empty)
         Me.IsAsyncMethod = True
         Me.WarehouseManager = ManagerEntity.CurrentManager
-        Me.WarehouseManager.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Deleted)
         If loadArgs.Length > 0 _
             AndAlso Not IsEmpty(loadArgs(0)) _
             AndAlso TypeOf loadArgs(0) Is WarehouseEntity Then
