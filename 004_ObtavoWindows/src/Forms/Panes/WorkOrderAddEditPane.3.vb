@@ -1556,7 +1556,7 @@ Namespace Forms.Panes
             Me.CollapseExpandCommandBar.Location = New System.Drawing.Point(0, 26)
             Me.CollapseExpandCommandBar.Name = "CollapseExpandCommandBar"
             Me.CollapseExpandCommandBar.RowIndex = 1
-            Me.CollapseExpandCommandBar.Size = New System.Drawing.Size(Me.HEIGHT_GENERAL_INFO, 26)
+            Me.CollapseExpandCommandBar.Size = New System.Drawing.Size(134, 26)
             Me.CollapseExpandCommandBar.TabIndex = 1
             Me.CollapseExpandCommandBar.Text = "CollapseExpandBar"
             '
@@ -1656,7 +1656,7 @@ Namespace Forms.Panes
             '
             Me.CommandDeliveryOptions1.Key = Me.COMMAND_DeliverOptions
             Me.CommandDeliveryOptions1.Name = "CommandDeliveryOptions1"
-            Me.CommandDeliveryOptions1.Shortcut = System.Windows.Forms.Shortcut.CtrlO
+            Me.CommandDeliveryOptions1.Shortcut = System.Windows.Forms.Shortcut.CtrlD
             Me.CommandDeliveryOptions1.Text = "Delivery &Options"
             Me.CommandDeliveryOptions1.ToolTipText = "Set Delivery Method And Settings"
             '
@@ -1666,7 +1666,7 @@ Namespace Forms.Panes
             Me.CommandSave.Image = CType(resources.GetObject("CommandSave.Image"), System.Drawing.Image)
             Me.CommandSave.Key = Me.COMMAND_Save
             Me.CommandSave.Name = Me.COMMAND_Save
-            Me.CommandSave.Shortcut = System.Windows.Forms.Shortcut.CtrlS
+            Me.CommandSave.Shortcut = System.Windows.Forms.Shortcut.None
             Me.CommandSave.Text = "&Save"
             Me.CommandSave.ToolTipText = "Submit Work Order To Pending"
             '
