@@ -97,6 +97,7 @@ Namespace Forms.Panes
                                 "The window will now be closed.",
                                 "Please try again.")
                         ClosePane()
+                        Return
                     End If
                 End If
 
