@@ -36,7 +36,7 @@ Namespace Forms.Panes
                     Dim EntryEntity As WorkOrderEntryEntity
 
                     'Iterate through work order
-                    If OriginalItems.Count > 0 Then
+                    If OriginalItems IsNot Nothing Then
                         ' This walks backwards because items are removed from the collection
                         ' inside the loop. A forward index would skip the element that shifts into
                         ' the removed slot.
@@ -211,15 +211,22 @@ Namespace Forms.Panes
             Me._OriginalItems = New ArrayList
 
             wo.ResetFlags()
+            wo.SetFlag("CustomPostDate", wo.CustomPostDate)
+            wo.SetFlag("CreationDate", wo.CreationDate)
+            wo.SetFlag("NumberOfPallets", wo.NumberOfPallets)
+            wo.SetFlag("CustomBroker", wo.CustomBroker)
+            wo.SetFlag("BillToContact", wo.BillToContact)
+            wo.SetFlag("ShipFromContact", wo.ShipFromContact)
+            wo.SetFlag("ShipToContact", wo.ShipToContact)
 
             For Each woItem As WorkOrderItemEntity In wo.UnPostedWorkOrderItems
                 woItem.ResetFlags()
 
                 For Each woEntry As WorkOrderEntryEntity In woItem.UnPostedEntries
-                    woEntry.ResetFlags()
                     ' An entry listed under two items is flagged only once. Its AEParentEntityId
                     ' keeps the first item it was found under.
                     If Not Me._OriginalEntries.Contains(woEntry) Then
+                        woEntry.ResetFlags()
                         woEntry.SetFlag("AEExpectedQuantity", woEntry.ExpectedQuantity)
                         woEntry.SetFlag("AEActualQuantity", woEntry.ActualQuantity)
                         woEntry.SetFlag("AELocation", woEntry.Location)
