@@ -104,13 +104,13 @@ Namespace Forms.Panes
                 Dim contact As ContactEntity
                 ' Reload the coupled contact
                 contact = Nothing
-                ' The carrier Id is read before Load, then reassigned afterwards. The reloaded
-                ' reference therefore keeps the carrier it had before the reload, as a newly built
-                ' ContactEntity, or Nothing if it had none.
-                If Not Common.Basic.IsNull(shippingReference.Carrier) Then contact = New ContactEntity(shippingReference.Carrier.Id)
                 ' A cancelled dialog may have left edits on the entity. Reloading by Id replaces
                 ' them with the stored values.
                 shippingReference.Load(shippingReference.Id)
+                ' The carrier Id is read after Load, then reassigned. The reloaded reference
+                ' therefore keeps its stored carrier, as a newly built ContactEntity, or Nothing
+                ' if it has none.
+                If Not Common.Basic.IsNull(shippingReference.Carrier) Then contact = New ContactEntity(shippingReference.Carrier.Id)
                 shippingReference.Carrier = contact
             End If
         End Sub
@@ -258,13 +258,11 @@ Namespace Forms.Panes
                     CommandPrintShipingReference.Visible = Janus.Windows.UI.InheritableBoolean.False
                     CommandShippingReference.Visible = Janus.Windows.UI.InheritableBoolean.False
                     CommandWOReference.Visible = Janus.Windows.UI.InheritableBoolean.False
-                ' On the pricing tab the shipping reference group command stays visible, but the
-                ' print commands do not.
                 Case 2
                     AddServiceButton.Focus()
                     CommandPrintWOReference.Visible = Janus.Windows.UI.InheritableBoolean.False
                     CommandPrintShipingReference.Visible = Janus.Windows.UI.InheritableBoolean.False
-                    CommandShippingReference.Visible = Janus.Windows.UI.InheritableBoolean.True
+                    CommandShippingReference.Visible = Janus.Windows.UI.InheritableBoolean.False
                     CommandWOReference.Visible = Janus.Windows.UI.InheritableBoolean.False
 
             End Select
@@ -325,8 +323,8 @@ Namespace Forms.Panes
                 ' The pane counts as modified from here on, whether or not an item ends up
                 ' removed.
                 IsModified = True
-                If DataGridWorkOrderItems.GetRow.RowIndex = -1 OrElse _
-                        IsEmpty(DataGridWorkOrderItems.GetRow) Then
+                If IsEmpty(DataGridWorkOrderItems.GetRow) OrElse _
+                        DataGridWorkOrderItems.GetRow.RowIndex = -1 Then
                     MessageForm.ShowMessage( _
                         ParentForm, _
                         TaskBroadcaster.MessageType.Error, _
