@@ -100,6 +100,8 @@ Namespace Forms.Panes
                     shippingReference = CType(shippingReference, ShippingReferenceEntity)
                     If Not Basic.IsEmpty(shippingReference) Then
                         Me.ShippingReferences.Remove(shippingReference)
+                        Me.DataGridShippingReferences.DataSource = Me.ShippingReferences
+                        Me.DataGridShippingReferences.Refetch()
                     End If
                 End If
 
@@ -111,7 +113,7 @@ Namespace Forms.Panes
             Me.IsModified = True
 
             ' A service can only be edited when the grid row has a bound data row.
-            If GridServicePrice.GetRow.DataRow Is Nothing Then
+            If GridServicePrice.GetRow Is Nothing OrElse GridServicePrice.GetRow.DataRow Is Nothing Then
                 MessageForm.ShowMessage(ParentForm, TaskBroadcaster.MessageType.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1, MessageBoxDefaultButton.Button1, False, 0, "Edit Service", "Please select a service to edit")
             Else
                 Dim service As ServiceEntity = CType(GridServicePrice.GetRow.DataRow, ServiceEntity)
@@ -394,7 +396,7 @@ Namespace Forms.Panes
 
                 'If the item is one of the items with errors
                 If (workOrderItem.HasErrors AndAlso _
-                   Basic.IsEmpty(workOrderItem.TestPostWorkOrderItem(False).Count = 0)) Then
+                   workOrderItem.TestPostWorkOrderItem(False).Count = 0) Then
 
                     workOrderItem.HasErrors = False
                 End If
