@@ -135,9 +135,14 @@ Public Class WorkOrderInPane
       If _WorkOrderItem.InventoryItem.State = DataAwareManager.ObjectState.Logical And ItemMultiColumnComboBox.SelectedIndex >= 0 Then
          _WorkOrderItem.InventoryItem.Name = ItemMultiColumnComboBox.Text
       End If
-      ' TotalQuantity is taken from the ActualQuantity text of the current grid row only.
+      ' TotalQuantity is the sum of ActualQuantity over all unposted entries.
       If Not Basic.IsEmpty(DataGridWorkOrdEntries.GetRow()) Then
-         _WorkOrderItem.TotalQuantity = CInt(DataGridWorkOrdEntries.GetRow.Cells(COLUMN_KEY_ActualQuantity).Text)
+         Dim totalQuantity As Integer = 0
+         Dim totalEntry As WorkOrderEntryEntity
+         For Each totalEntry In _WorkOrderItem.UnPostedEntries
+            totalQuantity += totalEntry.ActualQuantity
+         Next
+         _WorkOrderItem.TotalQuantity = totalQuantity
       End If
       ' A work order item with no entries cannot be saved.
       If DataGridWorkOrdEntries.RowCount = 0 Then
@@ -278,7 +283,7 @@ Public Class WorkOrderInPane
          If _WorkOrderItem.InventoryItem.State = DataAwareManager.ObjectState.Logical Then
             ItemMultiColumnComboBox.SelectedIndex = -1
          Else
-            ItemMultiColumnComboBox.SelectedItem = _WorkOrderItem.InventoryItem.Id
+            ItemMultiColumnComboBox.Value = _WorkOrderItem.InventoryItem.Id
          End If
          ItemMultiColumnComboBox.Select()
          DataGridWorkOrdEntries.DataSource = _UnpostedWorkOrderEntries
@@ -495,7 +500,7 @@ Public Class WorkOrderInPane
          Case COLUMN_KEY_ETA
       End Select
       If row.HasErrors Then
-         If Basic.IsEmpty(row.TestPostWorkOrderEntry(False).Length = 0) Then
+         If Basic.IsEmpty(row.TestPostWorkOrderEntry(False).Trim()) Then
             row.HasErrors = False
          End If
       End If
@@ -695,14 +700,14 @@ Public Class WorkOrderInPane
          ' Rebinds the drop-downs so the new ratio appears in the ratio list.
          CreateDropDowns()
 
-         If index > 0 Then CType(DataGridWorkOrdEntries.DropDowns(0), GridEX).GetRow(index)
+         If index >= 0 Then CType(DataGridWorkOrdEntries.DropDowns(0), GridEX).Row = index
          MessageForm.ShowMessage(Me.ParentForm, , , , , , , "Item Ratio", _
          "The item ratio has been added successfully")
       End If
    End Sub
 
    Private Sub ItemCodeRadioButton_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ItemCodeRadioButton.CheckedChanged
-      ' Tells the next ValueSelected not to prompt about losing entries.
+      ' Tells a ValueSelected raised by this display change not to prompt about losing entries.
       _RadioClicked = True
       ' The designer sets ItemCodeRadioButton.Checked during InitializeComponent, which can raise
       ' this before the pane is loaded and while _WorkOrderItem is still Nothing.
@@ -717,6 +722,7 @@ Public Class WorkOrderInPane
             ItemMultiColumnComboBox.Text = EMPTYCOMBO_TEXT
          End If
       End If
+      _RadioClicked = False
    End Sub
 
    Private Sub UPCNumberRadioButton_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles UPCNumberRadioButton.CheckedChanged
@@ -730,6 +736,7 @@ Public Class WorkOrderInPane
             ItemMultiColumnComboBox.Text = EMPTYCOMBO_TEXT
          End If
       End If
+      _RadioClicked = False
    End Sub
 
 
@@ -743,6 +750,7 @@ Public Class WorkOrderInPane
             ItemMultiColumnComboBox.Text = EMPTYCOMBO_TEXT
          End If
       End If
+      _RadioClicked = False
    End Sub
 
    Private Sub ItemMultiColumnComboBox_ValueSelected(ByVal sender As Object, ByVal e As GridEXRow) Handles ItemMultiColumnComboBox.ValueSelected
