@@ -67,9 +67,9 @@ Partial Public Class WorkOrderLocationPane
             Next
             TreeViewLocation.ImageList = MainImageList
 
-            ' When the caller did not preset a location, the first node becomes the default, so OK
+            ' When the caller did not preset a location, the first node, if any, becomes the default, so OK
             ' works without the user clicking a node.
-            If IsEmpty(_Location) Then
+            If IsEmpty(_Location) AndAlso TreeViewLocation.Nodes.Count > 0 Then
                 Dim nodeA As DataBoundNode = TreeViewLocation.Nodes(0)
                 _Location = nodeA.Entity
             End If
