@@ -200,9 +200,10 @@ Partial Public Class WorkOrderOutItemsAddEditPane
     End Sub
 
     ''' <summary>
-    ''' Repeats retrieval and binding in one pass, appending to the existing entry list.
+    ''' Repeats retrieval and binding in one pass, rebuilding the entry list.
     ''' </summary>
     Protected Overrides Sub RefreshDataInternal(ByVal ParamArray args() As Object)
+        _UnpostedWorkOrderEntries = New ArrayList
         For Each woi As WorkOrderItemEntity In _ParentUnPostedWorkOrderItems
             For Each woe As WorkOrderEntryEntity In woi.UnPostedEntries
                 _UnpostedWorkOrderEntries.Add(woe)
@@ -277,21 +278,19 @@ Partial Public Class WorkOrderOutItemsAddEditPane
         End If
 
         For Each ent As WorkOrderEntryEntity In _UnpostedWorkOrderEntries
-            ' Takes a snapshot of each entry's fields once, marked by IsAlreadySaved, and the
-            ' discard path restores these values. An entry already snapshotted by EditingCell
-            ' keeps that earlier snapshot.
-            If Not AsBoolean(ent.GetFlag("IsAlreadySaved")) Then
-                ent.SetFlag("IsAlreadySaved", True)
-                ent.SetFlag(COLUMN_KEY_ExpectedQuantity, ent.ExpectedQuantity)
-                ent.SetFlag(COLUMN_KEY_ActualQuantity, ent.ActualQuantity)
-                ent.SetFlag("Location", ent.Location)
-                ent.SetFlag(COLUMN_KEY_ExpectedItemQuantity, ent.ExpectedItemQuantity)
-                ent.SetFlag(COLUMN_KEY_ActualItemQuantity, ent.ActualItemQuantity)
-                ent.SetFlag("Remarks", ent.Remarks)
-                ent.SetFlag("Configuration", ent.Configuration)
-                ent.SetFlag("MasterCarton", ent.MasterCarton)
-                ent.SetFlag("ExpectedArrivalDate", ent.ExpectedArrivalDate)
-            End If
+            ' Takes a snapshot of each entry's fields on every save, marked by IsAlreadySaved, and
+            ' the discard path restores these values. A snapshot taken earlier by EditingCell is
+            ' replaced by the saved values.
+            ent.SetFlag("IsAlreadySaved", True)
+            ent.SetFlag(COLUMN_KEY_ExpectedQuantity, ent.ExpectedQuantity)
+            ent.SetFlag(COLUMN_KEY_ActualQuantity, ent.ActualQuantity)
+            ent.SetFlag("Location", ent.Location)
+            ent.SetFlag(COLUMN_KEY_ExpectedItemQuantity, ent.ExpectedItemQuantity)
+            ent.SetFlag(COLUMN_KEY_ActualItemQuantity, ent.ActualItemQuantity)
+            ent.SetFlag("Remarks", ent.Remarks)
+            ent.SetFlag("Configuration", ent.Configuration)
+            ent.SetFlag("MasterCarton", ent.MasterCarton)
+            ent.SetFlag("ExpectedArrivalDate", ent.ExpectedArrivalDate)
         Next
 
         Return True
@@ -327,7 +326,8 @@ Partial Public Class WorkOrderOutItemsAddEditPane
                             ' _DeletedParentEntries gets one copy of the parent per removal, so
                             ' the Contains check keeps an entry from being added back more than
                             ' once.
-                            If AsInteger(ent.GetFlag("ParentEntityId")) = parentItem.Id AndAlso Not parentItem.UnPostedEntries.Contains(ent.Id) Then
+                            ' Entries created in this session stay detached.
+                            If AsInteger(ent.GetFlag("ParentEntityId")) = parentItem.Id AndAlso Not ent.IsNew AndAlso Not parentItem.UnPostedEntries.Contains(ent.Id) Then
                                 ' An entry with a snapshot gets its values back before it rejoins.
                                 ' An entry without one rejoins as it was when removed.
                                 If AsBoolean(ent.GetFlag("IsAlreadySaved")) Then
@@ -525,8 +525,9 @@ Partial Public Class WorkOrderOutItemsAddEditPane
     ''' <summary>
     ''' Rule: the items asked for by this item's entries that share the entry's location, condition,
     ''' configuration and master carton must not exceed the row's stock less GetAllocatedQuantity
-    ''' for this item. Example: at ratio 12, entries of 3 and 2 packages ask for 60 items. With 100
-    ''' in stock and 50 allocated, 50 remain, so the edit fails.
+    ''' for this item, in cartons times the ratio. Example: at ratio 12, entries of 3 and 2 packages
+    ''' ask for 60 items. With 100 in stock and 4 cartons (48 items) allocated, 52 remain, so the edit
+    ''' fails.
     ''' </summary>
     Private Function IsGridQuantityValid() As Boolean
         Dim totalExpectedItemQuantity As Integer = 0
@@ -539,9 +540,9 @@ Partial Public Class WorkOrderOutItemsAddEditPane
 
         For Each obj In Me._InventoryQuantities
             tempInventoryQuantity = CType(obj, InventoryQuantity)
-            ' Matches on location, master carton and configuration only. When several rows match,
-            ' the last one wins.
-            If tempInventoryQuantity.Location.Id = entry.Location.Id And tempInventoryQuantity.Ratio.Id = entry.MasterCarton.Id And tempInventoryQuantity.Configuration.Id = entry.Configuration.Id Then
+            ' Matches on location, master carton, configuration and condition. When several rows
+            ' match, the last one wins.
+            If tempInventoryQuantity.Location.Id = entry.Location.Id And tempInventoryQuantity.Ratio.Id = entry.MasterCarton.Id And tempInventoryQuantity.Configuration.Id = entry.Configuration.Id And tempInventoryQuantity.ConditionType.Id = entry.ConditionTypeId Then
                 invq = tempInventoryQuantity
             End If
         Next
@@ -562,7 +563,7 @@ Partial Public Class WorkOrderOutItemsAddEditPane
         If IsEmpty(invq) Then
             Return False
         End If
-        If totalExpectedItemQuantity > invq.ItemsQuantity - invq.GetAllocatedQuantity(_WorkOrderItem.Id) Then
+        If totalExpectedItemQuantity > invq.ItemsQuantity - invq.GetAllocatedQuantity(_WorkOrderItem.Id) * invq.Ratio.Ratio Then
             Return False
         End If
 
@@ -763,7 +764,7 @@ Partial Public Class WorkOrderOutItemsAddEditPane
         If Not IsNull(woi) AndAlso Not woi.InventoryItem.IsNew Then
             ItemsMultiColumnCombo.SelectedObject = woi.InventoryItem
             ItemsMultiColumnCombo.Text = woi.InventoryItem.Name
-            ItemsMultiColumnCombo.SelectedItem = _WorkOrderItem.InventoryItem.Id
+            ItemsMultiColumnCombo.Value = woi.InventoryItem.Id
             _InventoryQuantities = _Owner.GetInventoryQuantitiesByItem(woi.InventoryItem)
             CalculateAllocation(woi)
             ViewInventoryDataGrid.DataSource = Nothing
@@ -1127,8 +1128,10 @@ Partial Public Class WorkOrderOutItemsAddEditPane
                 End If
 
 
-                If _WorkOrderItem.UnPostedEntries.Contains(tempEntry.Id) Then
-                    _WorkOrderItem.UnPostedEntries.Remove(tempEntry.Id)
+                Dim entryItem As WorkOrderItemEntity = _WorkOrderItem
+                If Not IsEmpty(tempEntry.Parent) AndAlso Not IsEmpty(tempEntry.Parent.Parent) Then entryItem = CType(tempEntry.Parent.Parent, WorkOrderItemEntity)
+                If entryItem.UnPostedEntries.Contains(tempEntry.Id) Then
+                    entryItem.UnPostedEntries.Remove(tempEntry.Id)
                     _UnpostedWorkOrderEntries.Remove(tempEntry)
                 End If
                 Dim i As Integer = 0
