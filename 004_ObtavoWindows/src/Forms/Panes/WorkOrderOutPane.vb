@@ -114,7 +114,7 @@ Partial Public Class WorkOrderOutPane
                 Me.ItemsMultiColumnCombo.SelectedIndex = -1
 
             Else
-                Me.ItemsMultiColumnCombo.SelectedItem = _WorkOrderItem.InventoryItem.Id
+                Me.ItemsMultiColumnCombo.Value = _WorkOrderItem.InventoryItem.Id
 
             End If
 
@@ -545,8 +545,8 @@ Partial Public Class WorkOrderOutPane
             Return False
         Else
             ' Valid while the summed items fit into what is not allocated elsewhere. Example: 30
-            ' requested against 50 items with 15 allocated (35 free) passes.
-            If maxGridQuantity > invq.ItemsQuantity - invq.GetAllocatedQuantity(Me._WorkOrderItem.Id) Then
+            ' requested against 50 items with 3 cartons of 5 allocated (35 free) passes.
+            If maxGridQuantity > invq.ItemsQuantity - invq.GetAllocatedQuantity(Me._WorkOrderItem.Id) * invq.Ratio.Ratio Then
 
                 Return False
             End If
@@ -1004,9 +1004,11 @@ Partial Public Class WorkOrderOutPane
             ' Recomputed from scratch and assigned rather than added, so repeated edits of the
             ' same entry do not pile up. Example: 2 packages allocated elsewhere plus 3 in this
             ' grid give 5 cartons, which is 60 items at a ratio of 12.
-            Dim alreadyAllocatedQuantity As Integer = invq.GetAllocatedQuantity(Me._WorkOrderItem.Id) + GetEntriesGridCartonQuantites(invq)
-            invq.AlocatedCartonQuantity = alreadyAllocatedQuantity
-            invq.AllocatedItemQuantity = alreadyAllocatedQuantity * invq.Ratio.Ratio
+            If Not Basic.IsEmpty(invq) Then
+                Dim alreadyAllocatedQuantity As Integer = invq.GetAllocatedQuantity(Me._WorkOrderItem.Id) + GetEntriesGridCartonQuantites(invq)
+                invq.AlocatedCartonQuantity = alreadyAllocatedQuantity
+                invq.AllocatedItemQuantity = alreadyAllocatedQuantity * invq.Ratio.Ratio
+            End If
 
             Me.ViewInventoryDataGrid.Refresh()
 
@@ -1309,9 +1311,10 @@ Partial Public Class WorkOrderOutPane
                 invq = Me.GetExsistingInventoryQuantity(workOrderEntry)
 
                 If Not Basic.IsEmpty(invq) Then
-                    ' The row's allocation is replaced with this entry's own quantities.
-                    invq.AlocatedCartonQuantity = workOrderEntry.ExpectedQuantity
-                    invq.AllocatedItemQuantity = workOrderEntry.ExpectedItemQuantity
+                    ' The row's allocation is recomputed from other orders and the entries in this grid.
+                    Dim alreadyAllocatedQuantity As Integer = invq.GetAllocatedQuantity(Me._WorkOrderItem.Id) + GetEntriesGridCartonQuantites(invq)
+                    invq.AlocatedCartonQuantity = alreadyAllocatedQuantity
+                    invq.AllocatedItemQuantity = alreadyAllocatedQuantity * invq.Ratio.Ratio
                     Me.ViewInventoryDataGrid.Refresh()
                 End If
 
@@ -1352,8 +1355,10 @@ Partial Public Class WorkOrderOutPane
             Dim invq As InventoryQuantity = Me.GetExsistingInventoryQuantity(CType(Me.DataGridWorkOrdEntries.GetRow.DataRow, WorkOrderEntryEntity))
 
             ' The entry's allocation is released before the entry leaves the collection.
-            invq.AllocatedItemQuantity -= workOrderEntry.ExpectedItemQuantity
-            invq.AlocatedCartonQuantity -= workOrderEntry.ExpectedQuantity
+            If Not Basic.IsEmpty(invq) Then
+                invq.AllocatedItemQuantity -= workOrderEntry.ExpectedItemQuantity
+                invq.AlocatedCartonQuantity -= workOrderEntry.ExpectedQuantity
+            End If
 
             If Me._WorkOrderItem.UnPostedEntries.Contains(workOrderEntry.Id) Then
 
