@@ -13,6 +13,8 @@ Public Class WorkOrderOutQuantityPane
     ''' </summary>
     Private _LoadItemComplete As Boolean = True
     Private _LoadPackageComplete As Boolean = True
+    Private _LoadActualItemComplete As Boolean = True
+    Private _LoadActualPackageComplete As Boolean = True
 
     Private _ToUpdate As Boolean = False
     ''' <summary>
@@ -42,6 +44,10 @@ Public Class WorkOrderOutQuantityPane
     End Sub
 
     Private Sub LoadEntryData()
+        _LoadItemComplete = True
+        _LoadPackageComplete = True
+        _LoadActualItemComplete = True
+        _LoadActualPackageComplete = True
         RatioEditBox.Text = _Entry.Ratio
         IntegerUpDownExpectedItemQuantity.Text = _Entry.ExpectedItemQuantity
         ' Stepping by the ratio makes one item step equal one package.
@@ -106,6 +112,10 @@ Public Class WorkOrderOutQuantityPane
         If Not Basic.IsEmpty(_Entry.Location) Then
             LocationEditBox.Text = _Entry.Location.LocationPath
         End If
+        _LoadItemComplete = False
+        _LoadPackageComplete = False
+        _LoadActualItemComplete = False
+        _LoadActualPackageComplete = False
     End Sub
 
     Protected Overrides Sub RefreshDataInternal(ByVal ParamArray args() As Object)
@@ -121,10 +131,10 @@ Public Class WorkOrderOutQuantityPane
     End Sub
 
     Protected Overrides Function SaveDataInternal() As Boolean
-        _Entry.ExpectedItemQuantity = CDec(IntegerUpDownExpectedItemQuantity.Text)
-        _Entry.ExpectedQuantity = CInt(IntegerUpDownExpectedPackageQuantity.Text)
-        _Entry.ActualItemQuantity = CDec(IntegerUpDownActualItemQuantity.Text)
-        _Entry.ActualQuantity = CInt(IntegerUpDownActualPackageQuantity.Text)
+        _Entry.ExpectedItemQuantity = CDec(IntegerUpDownExpectedItemQuantity.Value)
+        _Entry.ExpectedQuantity = CInt(IntegerUpDownExpectedPackageQuantity.Value)
+        _Entry.ActualItemQuantity = CDec(IntegerUpDownActualItemQuantity.Value)
+        _Entry.ActualQuantity = CInt(IntegerUpDownActualPackageQuantity.Value)
 
         ' Validation for quantity
         If _Entry.ActualQuantity > _Entry.ExpectedQuantity Then
@@ -150,9 +160,9 @@ Public Class WorkOrderOutQuantityPane
     End Function
 
     Protected Overrides Function GetTaskIdentifier(ByVal loadArgs() As Object) As String
-        Dim editingAsset As AssetEntity = CType(loadArgs(0), AssetEntity)
+        Dim editingAsset As WorkOrderEntryEntity = CType(loadArgs(0), WorkOrderEntryEntity)
         ' The task key depends only on the entry's UpdateId.
-        Return "ENTRY_" & Entry.UpdateId.ToString
+        Return "ENTRY_" & editingAsset.UpdateId.ToString
     End Function
 
     Private Sub UiCommandBarAsset_CommandClick(ByVal sender As Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles UiCommandBarAsset.CommandClick
@@ -180,9 +190,8 @@ Public Class WorkOrderOutQuantityPane
     ''' </summary>
     Private Sub IntegerUpDownExpectedPackageQuantity_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles IntegerUpDownExpectedPackageQuantity.TextChanged
         If IntegerUpDownExpectedPackageQuantity.Value > 0 Then
-            ' The first positive change seen by either package box only clears this flag and is
-            ' not converted. The expected and actual handlers share the flag, so only one of them
-            ' skips a change while values load.
+            ' The first positive change seen by this box while values load only clears this flag
+            ' and is not converted. The actual package box keeps its own flag.
             If _LoadPackageComplete Then
                 _LoadPackageComplete = False
             Else
@@ -211,8 +220,8 @@ Public Class WorkOrderOutQuantityPane
 
     Private Sub IntegerUpDownActualPackageQuantity_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles IntegerUpDownActualPackageQuantity.TextChanged
         If IntegerUpDownActualPackageQuantity.Value > 0 Then
-            If _LoadPackageComplete Then
-                _LoadPackageComplete = False
+            If _LoadActualPackageComplete Then
+                _LoadActualPackageComplete = False
             Else
                 IntegerUpDownActualItemQuantity.Value = _Ratio * IntegerUpDownActualPackageQuantity.Value
             End If
@@ -222,8 +231,8 @@ Public Class WorkOrderOutQuantityPane
 
     Private Sub IntegerUpDownActualItemQuantity_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles IntegerUpDownActualItemQuantity.TextChanged
         If IntegerUpDownActualItemQuantity.Value > 0 Then
-            If _LoadItemComplete Then
-                _LoadItemComplete = False
+            If _LoadActualItemComplete Then
+                _LoadActualItemComplete = False
             Else
                 If _Ratio > 0 Then
                     IntegerUpDownActualPackageQuantity.Value = CInt(IntegerUpDownActualItemQuantity.Value / _Ratio)
