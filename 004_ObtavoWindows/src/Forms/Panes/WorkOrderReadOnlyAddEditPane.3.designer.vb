@@ -1115,7 +1115,7 @@ Namespace Forms.Panes
             Me.CollapseExpandCommandBar.Location = New System.Drawing.Point(348, 0)
             Me.CollapseExpandCommandBar.Name = "CollapseExpandCommandBar"
             Me.CollapseExpandCommandBar.RowIndex = 0
-            Me.CollapseExpandCommandBar.Size = New System.Drawing.Size(HEIGHT_GENERAL_INFO, 26)
+            Me.CollapseExpandCommandBar.Size = New System.Drawing.Size(134, 26)
             Me.CollapseExpandCommandBar.TabIndex = 1
             Me.CollapseExpandCommandBar.Text = "CollapseExpandBar"
             '
@@ -1194,7 +1194,7 @@ Namespace Forms.Panes
             '
             Me.CommandPrintGrid1.Key = COMMAND_PrintGrid
             Me.CommandPrintGrid1.Name = "CommandPrintGrid1"
-            Me.CommandPrintGrid1.Shortcut = System.Windows.Forms.Shortcut.CtrlP
+            Me.CommandPrintGrid1.Shortcut = System.Windows.Forms.Shortcut.CtrlShiftP
             Me.CommandPrintGrid1.ToolTipText = "Print Table"
             '
             'Separator5
