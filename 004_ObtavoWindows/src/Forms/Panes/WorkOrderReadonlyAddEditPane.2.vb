@@ -506,7 +506,7 @@ Partial Public Class WorkOrderReadOnlyAddEditPane
                 Me.GridServicePrice.Focus()
                 CommandPrintWOReferences.Visible = Janus.Windows.UI.InheritableBoolean.False
                 CommandPrintSippingReferences.Visible = Janus.Windows.UI.InheritableBoolean.False
-                CommandGroupBySippingReferences.Visible = Janus.Windows.UI.InheritableBoolean.True
+                CommandGroupBySippingReferences.Visible = Janus.Windows.UI.InheritableBoolean.False
                 CommandGroupByWOReferences.Visible = Janus.Windows.UI.InheritableBoolean.False
         End Select
     End Sub
