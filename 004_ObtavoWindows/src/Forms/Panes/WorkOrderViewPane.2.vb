@@ -165,7 +165,7 @@ Namespace Forms.Panes
 
             ' Dynamic filtering is turned on only for the grid that holds the current order.
             workOrderGrid.DynamicFiltering = True
-            Me.WorkOrdersInDataGrid.Refetch()
+            workOrderGrid.Refetch()
             workOrderGrid.Focus()
 
         End Sub
@@ -350,7 +350,11 @@ Namespace Forms.Panes
                 ' switch checked state on both floating and main commands
                 ' reflecting the current checked state of _PostPrint
                 MainCommandManager.Commands(COMMAND_Post).Commands(COMMAND_Post_WithPrint).Checked = MainCommandManager.Commands(COMMAND_Post).Commands(COMMAND_Post_NoPrint).Checked
-                MainCommandManager.Commands(COMMAND_Post).Commands(COMMAND_Post_NoPrint).Checked = Not MainCommandManager.Commands(COMMAND_Post).Commands(COMMAND_Post_NoPrint).Checked
+                If MainCommandManager.Commands(COMMAND_Post).Commands(COMMAND_Post_WithPrint).Checked = Janus.Windows.UI.InheritableBoolean.True Then
+                    MainCommandManager.Commands(COMMAND_Post).Commands(COMMAND_Post_NoPrint).Checked = Janus.Windows.UI.InheritableBoolean.False
+                Else
+                    MainCommandManager.Commands(COMMAND_Post).Commands(COMMAND_Post_NoPrint).Checked = Janus.Windows.UI.InheritableBoolean.True
+                End If
 
             End If
 
@@ -379,7 +383,11 @@ Namespace Forms.Panes
                 ' switch checked state on both floating and main commands
                 ' reflecting the current checked state of _Billofladingedit
                 MainCommandManager.Commands(COMMAND_BillOfLading).Commands(COMMAND_GenerateImmediately).Checked = MainCommandManager.Commands(COMMAND_BillOfLading).Commands(COMMAND_EditBeforeGenerating).Checked
-                MainCommandManager.Commands(COMMAND_BillOfLading).Commands(COMMAND_EditBeforeGenerating).Checked = Not MainCommandManager.Commands(COMMAND_BillOfLading).Commands(COMMAND_EditBeforeGenerating).Checked
+                If MainCommandManager.Commands(COMMAND_BillOfLading).Commands(COMMAND_GenerateImmediately).Checked = Janus.Windows.UI.InheritableBoolean.True Then
+                    MainCommandManager.Commands(COMMAND_BillOfLading).Commands(COMMAND_EditBeforeGenerating).Checked = Janus.Windows.UI.InheritableBoolean.False
+                Else
+                    MainCommandManager.Commands(COMMAND_BillOfLading).Commands(COMMAND_EditBeforeGenerating).Checked = Janus.Windows.UI.InheritableBoolean.True
+                End If
 
             End If
 
