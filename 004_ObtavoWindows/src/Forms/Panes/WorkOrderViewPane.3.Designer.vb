@@ -486,7 +486,7 @@ Partial Public Class WorkOrderViewPane
         Me.CommandPrintGrid.Image = CType(resources.GetObject("CommandPrintGrid.Image"), System.Drawing.Image)
         Me.CommandPrintGrid.Key = Me.COMMAND_PrintGrid
         Me.CommandPrintGrid.Name = Me.COMMAND_PrintGrid
-        Me.CommandPrintGrid.Shortcut = System.Windows.Forms.Shortcut.CtrlP
+        Me.CommandPrintGrid.Shortcut = System.Windows.Forms.Shortcut.CtrlShiftP
         Me.CommandPrintGrid.Text = "&Print"
         Me.CommandPrintGrid.ToolTipText = "PrintTable"
         '
