@@ -265,12 +265,12 @@ Namespace Forms.Panes
             ' The guard reads only the outbound grid, whichever tab is selected. A group row
             ' (RowIndex -1) ends the call without any message.
             If Not Basic.IsEmpty(WorkOrdersOutDataGrid.RowCount = 0) _
-                And Not Basic.IsEmpty(WorkOrdersOutDataGrid.GetRow) _
-                And WorkOrdersOutDataGrid.GetRow.RowIndex <> -1 Then
+                AndAlso Not Basic.IsEmpty(WorkOrdersOutDataGrid.GetRow) _
+                AndAlso WorkOrdersOutDataGrid.GetRow.RowIndex <> -1 Then
 
                 If SetCurrentWorkOrder() Then
 
-                    If CType(_CurrentWorkOrder.WorkOrderTypeId, Integer) = WORK_ORDER_OUT Then
+                    If CType(_CurrentWorkOrder.WorkOrderTypeId, Integer) = WORK_ORDER_OUT AndAlso IsWorkOrderReadyToView() Then
                         Dim itemId As String = Nothing
 
                         _AttachmentReportName = reportName
@@ -320,7 +320,7 @@ Namespace Forms.Panes
                                 AppForm.SuspendProgressBar()
                             End If
                         End If
-                    Else
+                    ElseIf CType(_CurrentWorkOrder.WorkOrderTypeId, Integer) = WORK_ORDER_OUT Then
                         MessageForm.ShowMessage(Me.ParentForm, TaskBroadcaster.MessageType.Information, _
                                       MessageBoxButtons.OK, _
                                       MessageBoxDefaultButton.Button1, _
