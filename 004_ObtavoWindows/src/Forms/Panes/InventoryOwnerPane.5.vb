@@ -520,8 +520,7 @@ Namespace Forms.Panes
                 ' returns early while the checkbox is checked and not focused, so the state list
                 ' set next is not replaced.
                 CType(BillingCountryComboBox, MultiColumnCombo).Value = CType(CountryComboBox, MultiColumnCombo).Value
-                ' The billing state combo now shares the main states collection. A
-                ' DataSource.Clear on either one empties both.
+                ' The billing state combo now shares the main states collection.
                 CType(BillingStateComboBox, MultiColumnCombo).DataSource = states
                 CType(BillingStateComboBox, MultiColumnCombo).SelectedIndex = -1
             End If
@@ -558,7 +557,7 @@ Namespace Forms.Panes
                 IsModified = True
                 If Basic.IsEmpty((CType(ShippingCountryComboBox, MultiColumnCombo).Value)) OrElse CType(ShippingCountryComboBox, MultiColumnCombo).NotInList Then
                     If Not Basic.IsEmpty((CType(ShippingStateComboBox, MultiColumnCombo).DataSource)) Then
-                        CType(ShippingStateComboBox, MultiColumnCombo).DataSource.Clear()
+                        CType(ShippingStateComboBox, MultiColumnCombo).DataSource = New StateEntityCollection
                     End If
                 Else
                     ' sender is Object, so SelectedItem is a late-bound call.
@@ -578,7 +577,7 @@ Namespace Forms.Panes
                 IsModified = True
                 If Basic.IsEmpty((CType(BillingCountryComboBox, MultiColumnCombo).Value)) OrElse CType(BillingCountryComboBox, MultiColumnCombo).NotInList Then
                     If Not Basic.IsEmpty((CType(BillingStateComboBox, MultiColumnCombo).DataSource)) Then
-                        CType(BillingStateComboBox, MultiColumnCombo).DataSource.Clear()
+                        CType(BillingStateComboBox, MultiColumnCombo).DataSource = New StateEntityCollection
                     End If
                 Else
                     CType(BillingStateComboBox, MultiColumnCombo).DataSource = StateEntity.GetStates(CType(sender.SelectedItem, CountryEntity))
