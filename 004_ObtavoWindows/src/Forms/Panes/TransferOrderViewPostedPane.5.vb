@@ -42,7 +42,7 @@ Namespace Forms.Panes
 #Region "DataGrid"
 
         Private Sub DataGridWorkOrders_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridWorkOrders.MouseDown
-
+            _IsRowSelected = False
             If e.Button = MouseButtons.Left Then
                 If e.Clicks = 2 Then
                     ' GetRow is checked for Nothing before RowType is read, so a double-click that
@@ -56,8 +56,7 @@ Namespace Forms.Panes
                     End If
                     If e.Clicks = 2 Then
                         ' Only a double-click more than 24 px down and more than 6 px right of the
-                        ' grid's top-left corner sets the flag; other double-clicks leave it as it
-                        ' was.
+                        ' grid's top-left corner sets the flag; any other click clears it.
                         If e.Y > 24 AndAlso e.X > 6 Then
                             _IsRowSelected = True
                         End If
