@@ -324,7 +324,7 @@ Namespace Forms.Panes
         Private Sub DataGridWorkOrders_MouseDown(ByVal sender As Object, _
                                    ByVal e As System.Windows.Forms.MouseEventArgs) _
                             Handles WorkOrdersOutDataGrid.MouseDown, WorkOrdersInDataGrid.MouseDown
-
+            _IsRowSelected = False
             If e.Button = System.Windows.Forms.MouseButtons.Left AndAlso _
                         e.Clicks = 2 AndAlso Not CType(sender, DataGrid).GetRow Is Nothing Then
                 If CType(sender, DataGrid).GetRow.RowType = Janus.Windows.GridEX.RowType.Record Then
