@@ -239,23 +239,20 @@ Namespace Forms.Panes
             End If
 
 
-            ' Each entry is snapshotted only once, and later saves in the same session leave that
-            ' snapshot as it is. A cancel therefore returns to the values held when the snapshot
-            ' was first taken.
+            ' Each save snapshots every entry again, so a later cancel returns to the values saved
+            ' last, not to those of an earlier save or first edit.
             For Each entry As WorkOrderEntryEntity In _UnpostedWorkOrderEntries
-                If Not AsBoolean(entry.GetFlag("IsAlreadySaved")) Then
-                    entry.SetFlag("IsAlreadySaved", True)
-                    entry.SetFlag(COLUMN_KEY_ExpectedQuantity, entry.ExpectedQuantity)
-                    entry.SetFlag(COLUMN_KEY_ActualQuantity, entry.ActualQuantity)
-                    entry.SetFlag("Location", entry.Location)
-                    entry.SetFlag(COLUMN_KEY_ExpectedItemQuantity, entry.ExpectedItemQuantity)
-                    entry.SetFlag(COLUMN_KEY_ActualItemQuantity, entry.ActualItemQuantity)
-                    entry.SetFlag("Remarks", entry.Remarks)
-                    entry.SetFlag(COLUMN_KEY_Configuration, entry.Configuration)
-                    entry.SetFlag("MasterCarton", entry.MasterCarton)
-                    entry.SetFlag(COLUMN_KEY_ExpectedArrivalDate, entry.ExpectedArrivalDate)
-                    entry.SetFlag(COLUMN_KEY_Condition, entry.ConditionType)
-                End If
+                entry.SetFlag("IsAlreadySaved", True)
+                entry.SetFlag(COLUMN_KEY_ExpectedQuantity, entry.ExpectedQuantity)
+                entry.SetFlag(COLUMN_KEY_ActualQuantity, entry.ActualQuantity)
+                entry.SetFlag("Location", entry.Location)
+                entry.SetFlag(COLUMN_KEY_ExpectedItemQuantity, entry.ExpectedItemQuantity)
+                entry.SetFlag(COLUMN_KEY_ActualItemQuantity, entry.ActualItemQuantity)
+                entry.SetFlag("Remarks", entry.Remarks)
+                entry.SetFlag(COLUMN_KEY_Configuration, entry.Configuration)
+                entry.SetFlag("MasterCarton", entry.MasterCarton)
+                entry.SetFlag(COLUMN_KEY_ExpectedArrivalDate, entry.ExpectedArrivalDate)
+                entry.SetFlag(COLUMN_KEY_Condition, entry.ConditionType)
             Next
 
             Return True
@@ -286,8 +283,9 @@ Namespace Forms.Panes
                                 ' A deleted entry goes back only to the item whose Id it recorded
                                 ' on removal, and only once. The Contains check also copes with
                                 ' the same item appearing several times in _DeletedParentEntries,
-                                ' which gets one copy per removal.
-                                If AsInteger(deletedEntry.GetFlag("ParentEntityId")) = parentEntry.Id AndAlso Not parentEntry.UnPostedEntries.Contains(deletedEntry.Id) Then
+                                ' which gets one copy per removal. New entries stay detached, as
+                                ' a cancel removes them.
+                                If AsInteger(deletedEntry.GetFlag("ParentEntityId")) = parentEntry.Id AndAlso Not deletedEntry.IsNew AndAlso Not parentEntry.UnPostedEntries.Contains(deletedEntry.Id) Then
 
                                     ' Only entries with a snapshot are rolled back. An entry
                                     ' deleted before it was ever edited or saved goes back with
@@ -348,7 +346,7 @@ Namespace Forms.Panes
                                 Else
 
                                     ' An existing entry gets back the values stored in its flags
-                                    ' by the first save or the first cell edit. An entry never
+                                    ' by the last save or its first cell edit. An entry never
                                     ' touched has no snapshot and keeps its values.
                                     If AsBoolean(entryC.GetFlag("IsAlreadySaved")) Then
 
@@ -1021,7 +1019,7 @@ Namespace Forms.Panes
                 Return
             End If
 
-            If wie.HasErrors AndAlso IsEmpty(wie.TestPostWorkOrderEntry(False).Length = 0) Then
+            If wie.HasErrors AndAlso IsEmpty(wie.TestPostWorkOrderEntry(False).Trim) Then
                 wie.HasErrors = False
             End If
 
