@@ -229,6 +229,33 @@ Public Class WorkOrderTests
     End Sub
 
     ''' <summary>
+    ''' Edit Work Order on a pending order with no items, an item added to it (as Add/Edit Items adds one), then Close
+    ''' without saving: the order is left without the item (the restore skipped an order that had no items at first).
+    ''' </summary>
+    <Fact>
+    Public Sub AnEditedWorkOrderClosedWithoutSavingDropsTheItemAddedToIt()
+        ItemsTests.RunOnline(
+            Sub()
+                Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                Dim order As WorkOrderEntity = NewOrder(owner, 1)
+                owner.UnPostedWorkOrders.Add(order)
+                Assert.True(order.Update())
+                Using host As New Form(),
+                      pane As GenericPane = GenericPane.CreatePane("Obtavo.Windows.Forms.Panes.WorkOrderAddEditPane", Nothing)
+                    host.Controls.Add(pane)
+                    host.Show()
+                    Dim b As New TaskBroadcaster(MessageInterpreter.Interperter)
+                    pane.SetBroadcaster(b, order.Id)
+                    Assert.True(b.Request(pane, Nothing, Nothing, TaskBroadcaster.TaskState.Edit, order.Id))
+                    CrmTests.WaitFor(Function() pane.ThreadsCount = 0)
+                    AddEntry(order, NewItem(owner, "Dropped Bolts"), TransferTests.NewLocation("Bay 4"), 2)
+                    Assert.True(pane.PerformClosePane())
+                End Using
+                Assert.Equal(0, order.UnPostedWorkOrderItems.Count)
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Add Work Order Out > Work Order Items > Add/Edit Items... (WorkOrderOutItemsAddEditPane, as WorkOrderAddEditPane
     ''' opens it): with 50 on hand, 80 typed in the stock grid's amount column is refused with the pane's message and
     ''' adds no entry; 15 is taken as one entry of 15 items.
