@@ -301,6 +301,48 @@ Public Class WorkOrderTests
     End Sub
 
     ''' <summary>
+    ''' Edit Work Order on a pending order out > Add/Edit Items (WorkOrderOutItemsAddEditPane): its entry's 10 packages
+    ''' typed as 8 and kept with OK, then Add/Edit Items opened again and closed without saving: the entry keeps 8 (the
+    ''' close put back the 10 it had before the edit that OK kept).
+    ''' </summary>
+    <Fact>
+    Public Sub AWorkOrderOutEntryKeepsTheQuantityKeptWhenItsItemsAreClosedLater()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Unregistered")
+                Using main As Obtavo.Windows.MainAppForm = CrmTests.Start()
+                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                    Dim location As New LocationEntity()
+                    location.Name = "Bay 8"
+                    Assert.True(location.Update())
+                    Dim washers As ItemEntity = NewItem(owner, "Kept Washers")
+                    Dim receipt As WorkOrderEntity = NewOrder(owner, 1)
+                    AddEntry(receipt, washers, location, 50)
+                    owner.UnPostedWorkOrders.Add(receipt)
+                    Assert.True(receipt.Update())
+                    receipt.PostDash += 1
+                    receipt.PostWorkOrder()
+                    Assert.True(receipt.Update())
+                    Dim out As WorkOrderEntity = NewOrder(owner, 2)
+                    AddEntry(out, washers, location, 10)
+                    owner.UnPostedWorkOrders.Add(out)
+                    Assert.True(out.Update())
+
+                    Dim order As WorkOrderAddEditPane = CrmTests.Open(Of WorkOrderAddEditPane)(main, "WorkOrderAddEditPane", True, out.Id)
+                    Dim addItems As Janus.Windows.EditControls.UIButton = CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(order, "AddItemButton")
+                    addItems.PerformClick()
+                    Dim items As WorkOrderOutItemsAddEditPane = CrmTests.Shown(Of WorkOrderOutItemsAddEditPane)(main)
+                    TypeIn(CrmTests.Find(Of DataGrid)(items, "DataGridWorkOrdEntries"), "ExpectedQuantity", "8")
+                    CrmTests.Press(items, "CommandSaveAndClose")
+                    addItems.PerformClick()
+                    CrmTests.Press(CrmTests.Shown(Of WorkOrderOutItemsAddEditPane)(main), "CommandClose")
+                    Dim edited As WorkOrderEntity = owner.UnPostedWorkOrders.FindObject(out.Id)
+                    Assert.Equal(8, CType(edited.UnPostedWorkOrderItems(0), WorkOrderItemEntity).UnPostedEntries(0).ExpectedQuantity)
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' View Pending Work Orders (WorkOrderViewPane) opened and closed, opened again and an order in posted from it (Post,
     ''' answered Yes): a pane opened later and its Refresh no longer list the order, View Posted Work Orders lists it.
     ''' </summary>
