@@ -301,6 +301,53 @@ Public Class WorkOrderTests
     End Sub
 
     ''' <summary>
+    ''' Add Work Order Out > Add/Edit Items: 5 cartons of 12 on hand, 3 of them held by another pending order out. 2 cartons
+    ''' are taken, then the entry's packages typed as 4 (48 items, 24 free) are refused with the pane's message (the held
+    ''' cartons were taken from the items as if they were items).
+    ''' </summary>
+    <Fact>
+    Public Sub AWorkOrderOutEntryIsRefusedThePackagesAnotherPendingOrderHolds()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Unregistered")
+                Using main As Obtavo.Windows.MainAppForm = CrmTests.Start()
+                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                    Dim location As LocationEntity = TransferTests.NewLocation("Bay 12")
+                    Dim hinges As ItemEntity = NewItem(owner, "Held Hinges")
+                    Dim twelve As RatioEntity = TransferTests.NewRatio(hinges, 12)
+                    Assert.True(hinges.Update())
+                    owner.Items.Add(hinges)
+                    Dim receipt As WorkOrderEntity = NewOrder(owner, 1)
+                    AddEntry(receipt, hinges, location, 5).MasterCarton = twelve
+                    owner.UnPostedWorkOrders.Add(receipt)
+                    Assert.True(receipt.Update())
+                    receipt.PostDash += 1
+                    receipt.PostWorkOrder()
+                    Assert.True(receipt.Update())
+                    Dim held As WorkOrderEntity = NewOrder(owner, 2)
+                    Dim heldEntry As WorkOrderEntryEntity = AddEntry(held, hinges, location, 3)
+                    heldEntry.MasterCarton = twelve
+                    heldEntry.ActualQuantity = 3
+                    owner.UnPostedWorkOrders.Add(held)
+                    Assert.True(held.Update())
+
+                    Dim order As WorkOrderAddEditPane = CrmTests.Open(Of WorkOrderAddEditPane)(main, "WorkOrderAddEditPane", True, -1, 2)
+                    CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(order, "AddItemButton").PerformClick()
+                    Dim items As WorkOrderOutItemsAddEditPane = CrmTests.Shown(Of WorkOrderOutItemsAddEditPane)(main)
+                    CrmTests.Choose(CrmTests.Find(Of ComboBox)(items, "ItemsMultiColumnCombo"), "Held Hinges")
+                    Dim entries As DataGrid = CrmTests.Find(Of DataGrid)(items, "DataGridWorkOrdEntries")
+                    TypeIn(CrmTests.Find(Of DataGrid)(items, "ViewInventoryDataGrid"), "Quantity", "24")
+                    CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(items, "AddEntryButton").PerformClick()
+                    Assert.Equal(2, CType(entries.GetRows().Single().DataRow, WorkOrderEntryEntity).ExpectedQuantity)
+                    Assert.Empty(CrmTests.Messages)
+
+                    TypeIn(entries, "ExpectedQuantity", "4")
+                    Assert.Contains("The entered quantity is too large", CrmTests.Messages.Single())
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Edit Work Order on a pending order out > Add/Edit Items (WorkOrderOutItemsAddEditPane): its entry's 10 packages
     ''' typed as 8 and kept with OK, then Add/Edit Items opened again and closed without saving: the entry keeps 8 (the
     ''' close put back the 10 it had before the edit that OK kept).
