@@ -338,17 +338,17 @@ Namespace Forms.Panes
                     location.Update()
                 Next
 
+                saveSuccess = warehouse.Update()
+
                 Dim warehouseCollection As WarehouseEntityCollection = ManagerEntity.CurrentManager.Warehouses
-                ' The manager's collection receives the warehouse only once, even on repeated
+                ' The manager's collection receives the saved warehouse only once, even on repeated
                 ' saves.
-                If (warehouseCollection.Contains(warehouse) = False) Then
+                If (saveSuccess AndAlso warehouseCollection.Contains(warehouse) = False) Then
                     warehouseCollection.Add(warehouse)
                 End If
 
-                saveSuccess = warehouse.Update()
-
                 ' With warehouses present but no current owner, module permissions are recomputed.
-                If (warehouseCollection.Count > 0 AndAlso IsEmpty(AppUser.CurrentOwner)) Then
+                If (saveSuccess AndAlso warehouseCollection.Count > 0 AndAlso IsEmpty(AppUser.CurrentOwner)) Then
                     Me.AppForm.RefreshUserPermisionsToModules()
                 End If
 
