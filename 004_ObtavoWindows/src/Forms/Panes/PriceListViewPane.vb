@@ -513,8 +513,7 @@ Public Class PriceListViewPane
     End Sub
 
     ''' <summary>
-    ''' No value is returned on any path, so this yields False and keys are never marked as handled
-    ''' here.
+    ''' Every key is then passed to the base implementation for its normal processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, _
                                                ByVal keyData As System.Windows.Forms.Keys) As Boolean
@@ -534,6 +533,7 @@ Public Class PriceListViewPane
                 AddHandler Me.PriceListCategoryTreeView.AfterLabelEdit, AddressOf Me.PriceListCategoryTreeView_AfterLabelEdit
             End If
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
 
