@@ -1682,10 +1682,9 @@ Namespace Forms.Panes
         Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
 
-            ' Once the pane is modified, every key passes on untouched here. The return is always
-            ' False, so no key is consumed by this method.
+            ' Once the pane is modified, every key passes on untouched to the base.
             If (Me.IsModified) Then
-                Return False
+                Return MyBase.ProcessCmdKey(msg, keyData)
             End If
 
 
@@ -1703,11 +1702,11 @@ Namespace Forms.Panes
                keyData = Keys.Pause Or keyData = Keys.Print Or keyData = Keys.PrintScreen Or keyData = Keys.RControlKey _
                Or keyData = Keys.Return Or keyData = Keys.Right Or keyData = Keys.Shift Or _
                keyData = Keys.ShiftKey Or keyData = Keys.Tab) Then
-                Return False
+                Return MyBase.ProcessCmdKey(msg, keyData)
             End If
 
             Me.IsModified = True
-            Return False
+            Return MyBase.ProcessCmdKey(msg, keyData)
 
         End Function
 
