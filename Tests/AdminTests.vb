@@ -267,6 +267,10 @@ Public Class AdminTests
                         Sub(pane)
                             shown = CrmTests.Box(pane, "NameEditBox").Text & " " & CrmTests.Box(pane, "SymbolEditBox").Text
                             CrmTests.Box(pane, "RateEditBox").Text = "0.95"
+                            ' Base ticked and unticked again: the rate typed comes back.
+                            Dim isBase As CheckBox = CrmTests.Find(Of CheckBox)(pane, "IsBaseCheckBox")
+                            isBase.Checked = True
+                            isBase.Checked = False
                             CrmTests.Press(pane, "CommandSave")
                         End Sub
                     CrmTests.Press(view, "CommandEdit")
