@@ -404,6 +404,11 @@ Public Class CrmTests
                     Pick(tree, "All Contacts", "Vendors")
                     Press(view, "CommandRenameContactCategory")
                     Type(tree, "Suppliers")
+                    ' A label then edited straight in the tree, without Rename Category, keeps its name.
+                    Pick(tree, "All Contacts", "Suppliers")
+                    tree.SelectedNode.BeginEdit()
+                    Type(tree, "Buyers")
+                    Assert.Equal("Suppliers", tree.SelectedNode.Text)
                     ' Listed under the root when the list is opened again.
                     Press(view, "CommandClose")
                     view = Open(Of CrmViewPane)(main, "CrmViewPane", False)
