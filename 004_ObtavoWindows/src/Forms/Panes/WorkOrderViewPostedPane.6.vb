@@ -299,7 +299,7 @@ Namespace Forms.Panes
                 ' The first branch covers both preview cases: email with preview and print with
                 ' preview. The ReportLoaded handler is attached before loading starts so it is
                 ' subscribed in time. Each call adds one more handler to the viewer.
-                If (_IsViewReport AndAlso _DeliveryOptions.IsSendByMail And _DeliveryOptions.IsSendByMailPreview) Or (Not _DeliveryOptions.IsSendByMail And _DeliveryOptions.IsPrintReportPreview) Then
+                If (_IsViewReport AndAlso _DeliveryOptions.IsSendByMail And _DeliveryOptions.IsSendByMailPreview) Or (_IsViewReport AndAlso Not _DeliveryOptions.IsSendByMail And _DeliveryOptions.IsPrintReportPreview) Then
                     AddHandler viewer.ReportLoaded, AddressOf ReportViewer_ReportLoaded
                     viewer.RetrieveReportData(_DeliveryOptions)
 
