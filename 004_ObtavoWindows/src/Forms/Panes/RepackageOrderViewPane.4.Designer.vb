@@ -788,7 +788,7 @@ Partial Class RepackageOrderViewPane
         '
         Me.CommandPrintGrid.Key = Me.COMMAND_PrintGrid
         Me.CommandPrintGrid.Name = Me.COMMAND_PrintGrid
-        Me.CommandPrintGrid.Shortcut = System.Windows.Forms.Shortcut.CtrlP
+        Me.CommandPrintGrid.Shortcut = System.Windows.Forms.Shortcut.CtrlShiftP
         Me.CommandPrintGrid.Text = "&Print "
         Me.CommandPrintGrid.ToolTipText = "Print Table"
         '
