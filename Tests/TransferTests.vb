@@ -316,4 +316,23 @@ Public Class TransferTests
             End Sub)
     End Sub
 
+    ' Transfer Orders > Edit on a pending order completed three days ago, Save and Close without touching Completed On:
+    ' the order keeps its date (the box was filled with the current time and that was written back).
+    <Fact>
+    Public Sub AnEditedTransferOrderSavedKeepsItsCompletedDate()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Unregistered")
+                Using main As Obtavo.Windows.MainAppForm = CrmTests.Start()
+                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                    Dim order As WorkOrderEntity = NewOrder(owner, 3)
+                    order.CustomPostDate = Date.Today.AddDays(-3)
+                    owner.UnPostedTransferOrders.Add(order)
+                    Assert.True(order.Update())
+                    CrmTests.Press(CrmTests.Open(Of TransferOrderAddEditPane)(main, "TransferOrderAddEditPane", True, order.Id), "CommandSaveAndClose")
+                    Assert.Equal(Date.Today.AddDays(-3), order.CustomPostDate)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
