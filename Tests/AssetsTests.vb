@@ -59,6 +59,48 @@ Public Class AssetsTests
     End Sub
 
     <Fact>
+    Public Sub AnAssetsExpirationDateEmptiedOnEditIsSavedEmpty()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Unregistered")
+                Using main As MainAppForm = CrmTests.Start()
+                    ' An asset of a new type that expires, as AssetPane saves one.
+                    Dim manager As ManagerEntity = ManagerEntity.CurrentManager
+                    Dim types As AssetTypeEntityCollection = AssetTypeEntity.GetAssetTypes(manager)
+                    Dim tool As New AssetTypeEntity(manager)
+                    tool.Name = "Tool"
+                    tool.Description = "Tool"
+                    types.Add(tool)
+                    types.Update()
+                    Dim drill As New AssetEntity(manager)
+                    drill.Name = "Drill"
+                    drill.AssetTypeEntity = tool
+                    drill.ExpirationDate = New Date(2030, 1, 15)
+                    Assert.True(drill.Update())
+                    manager.Assets.Add(drill)
+                    manager.Assets.Update()
+
+                    ' Edit: the user empties the expiration date, leaves the box and presses OK.
+                    Dim view As AssetViewPane = CrmTests.Open(Of AssetViewPane)(main, "AssetViewPane", False)
+                    CrmTests.Dialogs("AssetPane") =
+                        Sub(pane)
+                            Loaded(pane)
+                            Dim expires As Janus.Windows.CalendarCombo.CalendarCombo = CrmTests.Find(Of Janus.Windows.CalendarCombo.CalendarCombo)(pane, "ExpirationDateCalendarCombo")
+                            expires.TextBox.Text = ""
+                            GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(expires, {EventArgs.Empty})
+                            CrmTests.Press(pane, "CommandSave")
+                        End Sub
+                    CrmTests.Press(view, "CommandEdit")
+                    Assert.Empty(CrmTests.Messages)
+
+                    Dim read As New AssetEntity()
+                    read.Load(drill.Id, True)
+                    Assert.Equal(Date.MinValue, read.ExpirationDate)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AnEditedServiceShowsAndKeepsItsType()
         StandIn.RunAsProgram(
             Sub()
