@@ -108,6 +108,9 @@ Public Class WindowsFormsTests
         Assert.True(b.Request(again, Nothing, Nothing, TaskBroadcaster.TaskState.Open))
         Assert.True(again.IsDisposed)
         Assert.Equal(Recorder.Entry(TaskBroadcaster.TaskState.Maximize, "A"), r.Log(0))
+        ' Opened for edit, such a duplicate is not left on the edit stack, where it would refuse every later edit.
+        Assert.True(b.Request(New Listener("A"), Nothing, Nothing, TaskBroadcaster.TaskState.Edit))
+        Assert.Equal(0, b.EditStack.Count)
     End Sub
 
     <Fact>
