@@ -127,8 +127,10 @@ Public Class MultiColumnComboBox
             End If
 
             Return True
-        Else
+        ElseIf Me.DroppedDown AndAlso (keyData = Keys.Enter OrElse keyData = Keys.Escape) Then
             Return False
+        Else
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End If
     End Function
 #End Region
