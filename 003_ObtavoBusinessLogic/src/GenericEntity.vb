@@ -509,6 +509,7 @@ Public MustInherit Class GenericEntity
 
         If Not isReentering Then
             Me.SetIsUpdating(True)
+            Try
             Dim manager As CacheAccessManager = _
                 CacheAccessManager.CacheManager
             Dim session As SessionManager = _
@@ -684,7 +685,9 @@ Public MustInherit Class GenericEntity
                 result = True
             End If
 
+            Finally
             Me.SetIsUpdating(False)
+            End Try
 
         Else
             result = True
