@@ -194,6 +194,24 @@ Public Class ReportTests
             End Sub)
     End Sub
 
+    ''' <summary>The Volume Report's pricing as its pane keeps it (LoadPriceData, SavePricesData): a discount of 2.5 reads back 2.5.</summary>
+    <Fact>
+    Public Sub AVolumeReportsDiscountKeepsItsFraction()
+        StandIn.RunAsProgram(
+            Sub()
+                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                Dim ownerId As Integer = UserEntity.CurrentUser.Owners(0).Id
+                Dim prices As New MontlyPricesType()
+                prices.Load(ownerId)
+                prices.Price = 4D
+                prices.Discount = 2.5D
+                prices.Update()
+                Dim stored As New MontlyPricesType()
+                stored.Load(ownerId, True)
+                Assert.Equal(2.5D, stored.Discount)
+            End Sub)
+    End Sub
+
     ' Item Activity as the program opens it (Common Reports): the items its Item drop-down lists.
     Private Shared Function ItemActivity(ByVal main As MainAppForm) As InventoryItemActivityPane
         Return CrmTests.Open(Of InventoryItemActivityPane)(main, "InventoryItemActivityPane", False)
