@@ -242,17 +242,7 @@ Namespace Forms.Panes
             ' Each save snapshots every entry again, so a later cancel returns to the values saved
             ' last, not to those of an earlier save or first edit.
             For Each entry As WorkOrderEntryEntity In _UnpostedWorkOrderEntries
-                entry.SetFlag("IsAlreadySaved", True)
-                entry.SetFlag(COLUMN_KEY_ExpectedQuantity, entry.ExpectedQuantity)
-                entry.SetFlag(COLUMN_KEY_ActualQuantity, entry.ActualQuantity)
-                entry.SetFlag("Location", entry.Location)
-                entry.SetFlag(COLUMN_KEY_ExpectedItemQuantity, entry.ExpectedItemQuantity)
-                entry.SetFlag(COLUMN_KEY_ActualItemQuantity, entry.ActualItemQuantity)
-                entry.SetFlag("Remarks", entry.Remarks)
-                entry.SetFlag(COLUMN_KEY_Configuration, entry.Configuration)
-                entry.SetFlag("MasterCarton", entry.MasterCarton)
-                entry.SetFlag(COLUMN_KEY_ExpectedArrivalDate, entry.ExpectedArrivalDate)
-                entry.SetFlag(COLUMN_KEY_Condition, entry.ConditionType)
+                SnapshotEntry(entry)
             Next
 
             Return True
@@ -1041,17 +1031,7 @@ Namespace Forms.Panes
                 If Not wie.IsNew Then
                     'This case is for the entries on the grid that already been posted before in the database
                     'and that have been retrieved from the server
-                    wie.SetFlag("IsAlreadySaved", True)
-                    wie.SetFlag(COLUMN_KEY_ExpectedQuantity, wie.ExpectedQuantity)
-                    wie.SetFlag(COLUMN_KEY_ActualQuantity, wie.ActualQuantity)
-                    wie.SetFlag("Location", wie.Location)
-                    wie.SetFlag(COLUMN_KEY_ExpectedItemQuantity, wie.ExpectedItemQuantity)
-                    wie.SetFlag(COLUMN_KEY_ActualItemQuantity, wie.ActualItemQuantity)
-                    wie.SetFlag("Remarks", wie.Remarks)
-                    wie.SetFlag(COLUMN_KEY_Configuration, wie.Configuration)
-                    wie.SetFlag("MasterCarton", wie.MasterCarton)
-                    wie.SetFlag(COLUMN_KEY_ExpectedArrivalDate, wie.ExpectedArrivalDate)
-                    wie.SetFlag(COLUMN_KEY_Condition, wie.ConditionType)
+                    SnapshotEntry(wie)
                 End If
             End If
             DataGridWorkOrdEntries.Focus()
@@ -1671,6 +1651,23 @@ Namespace Forms.Panes
             ComboFocusTimer.Stop()
         End Sub
 
-    End Class
+        ''' <summary>
+    ''' Records the entry's values as its saved state, which a cancel restores.
+    ''' </summary>
+    Private Sub SnapshotEntry(ByVal entry As WorkOrderEntryEntity)
+        entry.SetFlag("IsAlreadySaved", True)
+        entry.SetFlag(COLUMN_KEY_ExpectedQuantity, entry.ExpectedQuantity)
+        entry.SetFlag(COLUMN_KEY_ActualQuantity, entry.ActualQuantity)
+        entry.SetFlag("Location", entry.Location)
+        entry.SetFlag(COLUMN_KEY_ExpectedItemQuantity, entry.ExpectedItemQuantity)
+        entry.SetFlag(COLUMN_KEY_ActualItemQuantity, entry.ActualItemQuantity)
+        entry.SetFlag("Remarks", entry.Remarks)
+        entry.SetFlag(COLUMN_KEY_Configuration, entry.Configuration)
+        entry.SetFlag("MasterCarton", entry.MasterCarton)
+        entry.SetFlag(COLUMN_KEY_ExpectedArrivalDate, entry.ExpectedArrivalDate)
+        entry.SetFlag(COLUMN_KEY_Condition, entry.ConditionType)
+    End Sub
+
+End Class
 
 End Namespace

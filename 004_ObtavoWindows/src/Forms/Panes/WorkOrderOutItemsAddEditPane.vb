@@ -281,16 +281,7 @@ Partial Public Class WorkOrderOutItemsAddEditPane
             ' Takes a snapshot of each entry's fields on every save, marked by IsAlreadySaved, and
             ' the discard path restores these values. A snapshot taken earlier by EditingCell is
             ' replaced by the saved values.
-            ent.SetFlag("IsAlreadySaved", True)
-            ent.SetFlag(COLUMN_KEY_ExpectedQuantity, ent.ExpectedQuantity)
-            ent.SetFlag(COLUMN_KEY_ActualQuantity, ent.ActualQuantity)
-            ent.SetFlag("Location", ent.Location)
-            ent.SetFlag(COLUMN_KEY_ExpectedItemQuantity, ent.ExpectedItemQuantity)
-            ent.SetFlag(COLUMN_KEY_ActualItemQuantity, ent.ActualItemQuantity)
-            ent.SetFlag("Remarks", ent.Remarks)
-            ent.SetFlag("Configuration", ent.Configuration)
-            ent.SetFlag("MasterCarton", ent.MasterCarton)
-            ent.SetFlag("ExpectedArrivalDate", ent.ExpectedArrivalDate)
+            SnapshotEntry(ent)
         Next
 
         Return True
@@ -870,16 +861,7 @@ Partial Public Class WorkOrderOutItemsAddEditPane
         ' The snapshot is taken only before the first edit of an entry, so later edits roll back
         ' to the values it had when first touched.
         If Not IsNull(currentEntry) AndAlso Not AsBoolean(currentEntry.GetFlag("IsAlreadySaved")) Then
-            currentEntry.SetFlag("IsAlreadySaved", True)
-            currentEntry.SetFlag(COLUMN_KEY_ExpectedQuantity, currentEntry.ExpectedQuantity)
-            currentEntry.SetFlag(COLUMN_KEY_ActualQuantity, currentEntry.ActualQuantity)
-            currentEntry.SetFlag("Location", currentEntry.Location)
-            currentEntry.SetFlag(COLUMN_KEY_ExpectedItemQuantity, currentEntry.ExpectedItemQuantity)
-            currentEntry.SetFlag(COLUMN_KEY_ActualItemQuantity, currentEntry.ActualItemQuantity)
-            currentEntry.SetFlag("Remarks", currentEntry.Remarks)
-            currentEntry.SetFlag("Configuration", currentEntry.Configuration)
-            currentEntry.SetFlag("MasterCarton", currentEntry.MasterCarton)
-            currentEntry.SetFlag("ExpectedArrivalDate", currentEntry.ExpectedArrivalDate)
+            SnapshotEntry(currentEntry)
         End If
     End Sub
 
@@ -1342,6 +1324,22 @@ Partial Public Class WorkOrderOutItemsAddEditPane
         _SavedItemIndex = ItemsMultiColumnCombo.SelectedIndex
         Return False
     End Function
+    ''' <summary>
+    ''' Records the entry's values as its saved state, which a cancel restores.
+    ''' </summary>
+    Private Sub SnapshotEntry(ByVal entry As WorkOrderEntryEntity)
+        entry.SetFlag("IsAlreadySaved", True)
+        entry.SetFlag(COLUMN_KEY_ExpectedQuantity, entry.ExpectedQuantity)
+        entry.SetFlag(COLUMN_KEY_ActualQuantity, entry.ActualQuantity)
+        entry.SetFlag("Location", entry.Location)
+        entry.SetFlag(COLUMN_KEY_ExpectedItemQuantity, entry.ExpectedItemQuantity)
+        entry.SetFlag(COLUMN_KEY_ActualItemQuantity, entry.ActualItemQuantity)
+        entry.SetFlag("Remarks", entry.Remarks)
+        entry.SetFlag("Configuration", entry.Configuration)
+        entry.SetFlag("MasterCarton", entry.MasterCarton)
+        entry.SetFlag("ExpectedArrivalDate", entry.ExpectedArrivalDate)
+    End Sub
+
 End Class
 
 End Namespace
