@@ -1652,22 +1652,22 @@ Namespace Forms.Panes
         End Sub
 
         ''' <summary>
-    ''' Records the entry's values as its saved state, which a cancel restores.
-    ''' </summary>
-    Private Sub SnapshotEntry(ByVal entry As WorkOrderEntryEntity)
-        entry.SetFlag("IsAlreadySaved", True)
-        entry.SetFlag(COLUMN_KEY_ExpectedQuantity, entry.ExpectedQuantity)
-        entry.SetFlag(COLUMN_KEY_ActualQuantity, entry.ActualQuantity)
-        entry.SetFlag("Location", entry.Location)
-        entry.SetFlag(COLUMN_KEY_ExpectedItemQuantity, entry.ExpectedItemQuantity)
-        entry.SetFlag(COLUMN_KEY_ActualItemQuantity, entry.ActualItemQuantity)
-        entry.SetFlag("Remarks", entry.Remarks)
-        entry.SetFlag(COLUMN_KEY_Configuration, entry.Configuration)
-        entry.SetFlag("MasterCarton", entry.MasterCarton)
-        entry.SetFlag(COLUMN_KEY_ExpectedArrivalDate, entry.ExpectedArrivalDate)
-        entry.SetFlag(COLUMN_KEY_Condition, entry.ConditionType)
-    End Sub
+        ''' Records the entry's values as its saved state, which a cancel restores.
+        ''' </summary>
+        Private Sub SnapshotEntry(ByVal entry As WorkOrderEntryEntity)
+            entry.SetFlag("IsAlreadySaved", True)
+            entry.SetFlag(COLUMN_KEY_ExpectedQuantity, entry.ExpectedQuantity)
+            entry.SetFlag(COLUMN_KEY_ActualQuantity, entry.ActualQuantity)
+            entry.SetFlag("Location", entry.Location)
+            entry.SetFlag(COLUMN_KEY_ExpectedItemQuantity, entry.ExpectedItemQuantity)
+            entry.SetFlag(COLUMN_KEY_ActualItemQuantity, entry.ActualItemQuantity)
+            entry.SetFlag("Remarks", entry.Remarks)
+            entry.SetFlag(COLUMN_KEY_Configuration, entry.Configuration)
+            entry.SetFlag("MasterCarton", entry.MasterCarton)
+            entry.SetFlag(COLUMN_KEY_ExpectedArrivalDate, entry.ExpectedArrivalDate)
+            entry.SetFlag(COLUMN_KEY_Condition, entry.ConditionType)
+        End Sub
 
-End Class
+    End Class
 
 End Namespace
