@@ -441,12 +441,12 @@ Namespace Forms.Panes
             If CType(sender, Timer).Tag = "_BillOfLadingTimer" Then
                 ' Each timer is stopped and disposed on its first tick, so it fires once, and the
                 ' next click creates a new one.
-                _BillOfLadingTimer.Stop()
-                _BillOfLadingTimer.Dispose()
+                CType(sender, Timer).Stop()
+                CType(sender, Timer).Dispose()
                 Me.CommandBillOfLading.Enabled = Janus.Windows.UI.InheritableBoolean.True
             ElseIf CType(sender, Timer).Tag = "_PackingListTimer" Then
-                _PackingListTimer.Stop()
-                _PackingListTimer.Dispose()
+                CType(sender, Timer).Stop()
+                CType(sender, Timer).Dispose()
                 Me.CommandPackingList.Enabled = Janus.Windows.UI.InheritableBoolean.True
             ElseIf CType(sender, Timer).Tag = "_PostedWorkOrderTimer" Then
                 _PostedWorkOrderTimer.Stop()
