@@ -51,8 +51,10 @@ Public Class LoginForm
     Private Sub ShowLoginStep(ByVal loginStep As LoginSteps)
         Dim pane As GenericPane = Nothing
 
-        ' Removes the previous pane, so only one pane is hosted at a time.
+        ' Removes and disposes the previous pane, so only one pane is hosted at a time.
+        Dim previousPane As GenericPane = Me._CurrentPane
         Me.PanePanel.Controls.Clear()
+        If previousPane IsNot Nothing Then previousPane.Dispose()
 
         Select Case loginStep
             Case LoginSteps.Authentication
