@@ -121,11 +121,13 @@ Partial Public Class MainAppForm
     End Sub
 
     ''' <summary>
-    ''' _CurrentPane must not be Nothing here; it is dereferenced without a check. The first
+    ''' Nothing is returned when _CurrentPane is Nothing. The first
     ''' matching type wins, so the order of the checks matters if a control matches more than
     ''' one. Nothing is returned when no text box is found.
     ''' </summary>
     Private Function GetTextBoxControl() As TextBox
+
+        If _CurrentPane Is Nothing Then Return Nothing
 
         If TypeOf _CurrentPane.ActiveControl Is TextBox Then
 
@@ -223,7 +225,7 @@ Partial Public Class MainAppForm
 
         Select Case _Type
 
-            ' Each case only reads an owner property or its first element and discards the
+            ' Each case only reads an owner property and discards the
             ' value. Reading it is the whole effect.
             Case PRELOAD_Items
 
@@ -235,23 +237,23 @@ Partial Public Class MainAppForm
 
             Case PRELOAD_PostedWorkOrders
 
-                Dim _PostedWorkOrders = _Owner.PostedWorkOrders.Item(0)
+                Dim _PostedWorkOrders = _Owner.PostedWorkOrders
 
             Case PRELOAD_UnPostedWorkOrders
 
-                Dim _UnPostedWorkOrders = _Owner.UnPostedWorkOrders.Item(0)
+                Dim _UnPostedWorkOrders = _Owner.UnPostedWorkOrders
 
             Case PRELOAD_PostedTransferOrders
 
-                Dim _PostedTransferOrders = _Owner.PostedTransferOrders.Item(0)
+                Dim _PostedTransferOrders = _Owner.PostedTransferOrders
 
             Case PRELOAD_UnPostedTransferOrders
 
-                Dim _UnPostedTransferOrders = _Owner.UnPostedTransferOrders.Item(0)
+                Dim _UnPostedTransferOrders = _Owner.UnPostedTransferOrders
 
             Case PRELOAD_RepackageOrders
 
-                Dim _RepackageOrders = _Owner.PostedRepackageOrders.Item(0)
+                Dim _RepackageOrders = _Owner.PostedRepackageOrders
 
             Case PRELOAD_ActiveInventory
 
@@ -267,13 +269,14 @@ Partial Public Class MainAppForm
 
     Public Shared Sub OpenWindowsCalculator()
 
-        Dim calcProc As New Process()
+        Using calcProc As New Process()
 
-        ' "Calc" is resolved through the shell search path. Start throws Win32Exception if it
-        ' cannot be found.
-        calcProc.StartInfo.FileName = "Calc"
-        calcProc.StartInfo.WindowStyle = ProcessWindowStyle.Normal
-        calcProc.Start()
+            ' "Calc" is resolved through the shell search path. Start throws Win32Exception if it
+            ' cannot be found.
+            calcProc.StartInfo.FileName = "Calc"
+            calcProc.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+            calcProc.Start()
+        End Using
 
     End Sub
 
