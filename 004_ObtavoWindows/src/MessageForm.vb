@@ -30,9 +30,10 @@ Public Class MessageForm
     Private _Title As String
     ''' <summary>
     ''' Shared, so it holds the details of the latest ShowMessage call for every instance.
-    ''' ReportButton_Click reads it.
+    ''' ReportButton_Click reads _MessageDetails, the details of its own instance.
     ''' </summary>
     Private Shared _Details As String()
+    Private _MessageDetails As String()
 
     Private Property Title() As String
         Get
@@ -84,6 +85,7 @@ Public Class MessageForm
 
         ' CloseTimer_Tick reads CloseTimeout to build the countdown caption.
         CloseTimeout = timeout
+        _MessageDetails = details
 
         With MessageBox
 
@@ -196,8 +198,8 @@ Public Class MessageForm
     ''' message does.
     ''' </summary>
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        'Ignore the Task Control Menu
-        If m.Msg <> &H11 Then MyBase.WndProc(m)
+        'Let the session end without passing the query to the base procedure
+        If m.Msg <> &H11 Then MyBase.WndProc(m) Else m.Result = New IntPtr(1)
     End Sub
 
     ''' <summary>
@@ -214,8 +216,7 @@ Public Class MessageForm
                                        ByVal title As String, _
                                        ByVal subtitle As String, _
                                        ByVal ParamArray details As String()) As DialogResult
-        ' This is stored before the dialog is shown because the report click handler reads it
-        ' while the dialog is open.
+        ' This is stored before the dialog is shown.
         _Details = details
         Dim msgForm As New MessageForm
         msgForm.SetBroadcaster(New Forms.TaskBroadcaster(MessageInterpreter.Interperter))
@@ -312,7 +313,7 @@ Public Class MessageForm
         Try
             file = New System.IO.FileStream(TempDirPath + "a.txt", FileMode.Create, FileAccess.Write)
             Dim writer As New StreamWriter(file)
-            writer.WriteLine(Environment.StackTrace)
+            writer.WriteLine(Message)
             writer.Flush()
             Return TempDirPath + "a.txt"
         Catch ex As Exception
@@ -363,7 +364,7 @@ Public Class MessageForm
     Private Sub ReportButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReportButton.Click
         Dim BugReportMessage As String = String.Empty
 
-        For Each message As String In _Details
+        For Each message As String In _MessageDetails
             BugReportMessage += message
         Next
 
