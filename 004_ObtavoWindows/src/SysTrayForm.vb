@@ -49,9 +49,8 @@ Partial Public Class SysTrayForm
       ByVal info As String, _
       ByVal tooltip As String)
 
-        ' Only the form caption takes the tooltip; the tray icon text stays as the designer set
-        ' it.
-        Me.Text = AsString(tooltip, "Obtavo WMSmart")
+        ' The tray icon takes the tooltip as its hover text.
+        SysTrayIcon.Text = AsString(tooltip, "Obtavo WMSmart")
         Balloon.NotifyBalloon(SysTrayIcon, title, info, Balloon.BalloonMessageType.Info, 3)
 
     End Sub
