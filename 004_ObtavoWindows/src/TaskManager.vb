@@ -158,6 +158,8 @@ Public Class TaskManager
             If cmdButton.Tag Is pane Then
                 counter2 = counter
                 _Buttons.Controls.Remove(cmdButton)
+                cmdButton.DataBindings.Clear()
+                cmdButton.Dispose()
                 _Location -= 120
             Else
                 ' Only buttons to the right of the removed one move left; if the pane has no
