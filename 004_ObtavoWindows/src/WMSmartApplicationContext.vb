@@ -628,7 +628,7 @@ Partial Public Class WMSmartApplicationContext : Inherits ApplicationContext
 
             ' close the main app form
             If Not (form Is Nothing) Then
-                form.Close()
+                Me.CloseForm(form)
             End If
 
             ' cleanup the sys tray
@@ -809,7 +809,7 @@ Partial Public Class WMSmartApplicationContext : Inherits ApplicationContext
     ' Processes messages sent from the WMSmart.msg file
     Private Sub _MessageWatcher_WatcherEvoked(ByVal sender As Object, ByVal e As WatcherEventArgs) Handles _MessageWatcher.WatcherEvoked
 
-        Dim finfo As New FileInfo(WMSmartApplicationContext.MESSAGING_FileName)
+        Dim finfo As New FileInfo(Path.Combine(Application.StartupPath, WMSmartApplicationContext.MESSAGING_FileName))
         If finfo.Exists Then
 
             Dim reader As StreamReader = Nothing
@@ -862,7 +862,7 @@ Partial Public Class WMSmartApplicationContext : Inherits ApplicationContext
     ' generates a message for WMSmart to act upon
     Public Shared Sub GenerateMessage(ByVal message As String)
 
-        Dim finfo As New FileInfo(WMSmartApplicationContext.MESSAGING_FileName)
+        Dim finfo As New FileInfo(Path.Combine(Application.StartupPath, WMSmartApplicationContext.MESSAGING_FileName))
         Dim writer As StreamWriter = Nothing
 
         Try
