@@ -28,6 +28,12 @@ Public Class AppSettingsManager : Inherits GenericSettingsManager
 
     Public Sub New(ByVal config As GenericSettingsManager)
         MyBase.New(config)
+
+        If TypeOf config Is AppSettingsManager Then
+            _Settings = DirectCast(config, AppSettingsManager)._Settings
+        Else
+            _Settings = ConfigurationManager.AppSettings
+        End If
     End Sub
 
 
