@@ -441,7 +441,7 @@ Public NotInheritable Class Basic
     End Function
 
     Public Shared Function DateFileSaveFormat(ByVal d As DateTime) As String
-        Return d.ToString("yyyy") & "." & d.ToString("MM") & "." & d.ToString("dd") & "." & d.ToString("ss")
+        Return d.ToString("yyyy") & "." & d.ToString("MM") & "." & d.ToString("dd") & "." & d.ToString("HH") & "." & d.ToString("mm") & "." & d.ToString("ss")
     End Function
 
 #End Region
