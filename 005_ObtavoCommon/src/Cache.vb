@@ -63,6 +63,12 @@ Public Class Cache
             If Not complete Then Thread.Sleep(0)
         Loop
 
+        Try
+            item.ItemValue = value
+        Finally
+            Monitor.Exit(item)
+        End Try
+
     End Sub
 
     Public Sub Remove(ByVal key As String)
@@ -92,7 +98,12 @@ Public Class Cache
             If Not complete Then Thread.Sleep(0)
         Loop
 
-        Return If(item Is Nothing, Nothing, item.ItemValue)
+        If item Is Nothing Then Return Nothing
+        Try
+            Return item.ItemValue
+        Finally
+            Monitor.Exit(item)
+        End Try
 
     End Function
 
