@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Collections.Generic
 Imports System.Xml.Serialization
 Imports System.Runtime.Serialization
 Imports System.Runtime.Serialization.Formatters.Binary
@@ -48,7 +49,7 @@ Public Class GenericSerializer : Inherits GenericManager
         Dim fs As Stream = Nothing
         Try
             fs = GetStreamForSerialization(path)
-            Dim xs As XmlSerializer = New XmlSerializer(obj.GetType, extraTypes)
+            Dim xs As XmlSerializer = GetXmlSerializer(obj.GetType, extraTypes)
             xs.Serialize(fs, obj)
         Finally
             CloseStream(fs)
@@ -64,6 +65,25 @@ Public Class GenericSerializer : Inherits GenericManager
         Finally
             CloseStream(fs)
         End Try
+    End Function
+
+    Private Shared ReadOnly xmlSerializerCache As New Dictionary(Of String, XmlSerializer)()
+
+    Private Shared Function GetXmlSerializer(ByVal type As Type, ByVal extraTypes() As Type) As XmlSerializer
+        Dim key As String = type.AssemblyQualifiedName
+        If extraTypes IsNot Nothing Then
+            For Each t As Type In extraTypes
+                key &= "|" & If(t Is Nothing, "", t.AssemblyQualifiedName)
+            Next
+        End If
+        SyncLock xmlSerializerCache
+            Dim xs As XmlSerializer = Nothing
+            If Not xmlSerializerCache.TryGetValue(key, xs) Then
+                xs = New XmlSerializer(type, extraTypes)
+                xmlSerializerCache.Add(key, xs)
+            End If
+            Return xs
+        End SyncLock
     End Function
 
     Private Sub FormatterSerialize(ByVal stream As Stream, ByVal o As Object, ByVal formatter As IFormatter)
