@@ -185,7 +185,7 @@ Public Class MailManager : Inherits GenericManager
             Return _MailClient
         End Get
         Set(ByVal value As SmtpClient)
-            _MailClient = Nothing
+            _MailClient = value
         End Set
     End Property
 
@@ -228,14 +228,17 @@ Public Class MailManager : Inherits GenericManager
             If Not Basic.IsNull(Sender) Then .Sender = Sender
             If Not Basic.IsNull(ReplyTo) Then .ReplyTo = ReplyTo
 
+            .To.Clear()
             For Each Recipient As MailAddress In Me.[To]
                 .To.Add(Recipient)
             Next
 
+            .CC.Clear()
             For Each Recipient As MailAddress In Me.CC
                 .CC.Add(Recipient)
             Next
 
+            .Bcc.Clear()
             For Each Recipient As MailAddress In Me.Bcc
                 .Bcc.Add(Recipient)
             Next
@@ -282,13 +285,20 @@ Public Class MailManager : Inherits GenericManager
             Try
                 Client.SendAsync(Message, Me)
             Catch ex As SmtpException
+                _SendState = MessageSendState.SmtpError
+                RemoveHandler Client.SendCompleted, AddressOf SendCompletedCallback
+                Client.Dispose()
                 e = New MailEventArgs(MessageSendState.SmtpError, ex.Message)
                 RaiseEvent MailDeliveryStatusChecked(Me, e)
             End Try
         Else
             '= Send the email message synchronously.
             Client.Timeout = Me.Timeout
-            Client.Send(Message)
+            Try
+                Client.Send(Message)
+            Finally
+                Client.Dispose()
+            End Try
             _SendState = MessageSendState.Sent
         End If
     End Sub
@@ -313,6 +323,11 @@ Public Class MailManager : Inherits GenericManager
         ' Determine the manager object
         ' associated with the async method call
         Dim manager As MailManager = CType(e.UserState, MailManager)
+
+        '= Detach and release the client that completed the send.
+        Dim completedClient As SmtpClient = CType(sender, SmtpClient)
+        RemoveHandler completedClient.SendCompleted, AddressOf SendCompletedCallback
+        completedClient.Dispose()
 
         ' Determine the send state.
         Dim state As MessageSendState = manager.SendState
