@@ -92,7 +92,7 @@ Public Class ObjectCollection
         Dim newArray(NewLength) As Object
         Dim i As Integer = 0
         While i < index
-            newArray(i) = array(index)
+            newArray(i) = array(i)
             i += 1
         End While
         Dim j As Integer = 0
@@ -106,6 +106,7 @@ Public Class ObjectCollection
             i += 1
             index += 1
         End While
+        System.Array.Copy(newArray, array, array.Length)
     End Sub
 
 #End Region
@@ -125,16 +126,11 @@ Public Class ObjectCollection
     End Sub
 
     ''' <summary>
-    ''' Alternates between two calls. The first creates a placeholder and returns it without adding
-    ''' it. The second adds that placeholder to the list and returns Nothing.
+    ''' Creates a new object, adds it to the list and returns it.
     ''' </summary>
     Public Function AddNew() As Object Implements System.ComponentModel.IBindingList.AddNew
-        If _NewObject Is Nothing Then
-            _NewObject = New Object
-        Else
-            Add(_NewObject)
-            _NewObject = Nothing
-        End If
+        _NewObject = New Object
+        Add(_NewObject)
         Return _NewObject
     End Function
 
