@@ -93,9 +93,9 @@ Public Class RegistrySettingsManager : Inherits GenericSettingsManager : Impleme
         Dim Temp As ArrayList
 
         Dim RetVal As Boolean = False
-        Me._CurrentKey = GetKey(path, False, False)
-        If Me._CurrentKey IsNot Nothing Then
-            Temp = New ArrayList(_CurrentKey.GetValueNames)
+        Dim ValuesKey As RegistryKey = GetKey(path, False, False)
+        If ValuesKey IsNot Nothing Then
+            Temp = New ArrayList(ValuesKey.GetValueNames)
             RetVal = Temp.Contains(name)
         End If
 
@@ -200,6 +200,8 @@ Public Class RegistrySettingsManager : Inherits GenericSettingsManager : Impleme
         Return RootKey
     End Function
 
+    ' One lookup at a time: Mono closes a key for every object open on its path, so a parent closed here must not be one another lookup still opens from.
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)> _
     Private Shared Function GetKey(ByVal path As String, ByVal writable As Boolean, ByVal allowCreate As Boolean) As RegistryKey
         Dim SubPath As String = path ' = HKCU / ....
 
@@ -224,13 +226,15 @@ Public Class RegistrySettingsManager : Inherits GenericSettingsManager : Impleme
                         Next
                         CreateSubPath = CreateSubPath.Remove(CreateSubPath.Length - 1, 1)
 
-                        RootKey.CreateSubKey(CreateSubPath)
+                        Dim CreatedKey As RegistryKey = RootKey.CreateSubKey(CreateSubPath)
+                        If CreatedKey IsNot Nothing Then CreatedKey.Close()
                         newKey = CurrentKey.OpenSubKey(newSubKey, writableKey)
                     End If
                 End If
 
                 KeyOpened = newKey IsNot Nothing
 
+                If CurrentKey IsNot RootKey Then CurrentKey.Close()
                 CurrentKey = newKey
                 i += 1
             End While
@@ -240,6 +244,7 @@ Public Class RegistrySettingsManager : Inherits GenericSettingsManager : Impleme
     End Function
 
     Private Shared Function GetSettingValue(ByVal key As RegistryKey, ByVal name As String) As Object
+        If key Is Nothing Then Return Nothing
         Return key.GetValue(name)
     End Function
 
