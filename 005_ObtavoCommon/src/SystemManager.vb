@@ -39,17 +39,23 @@ Public Class SystemManager
     ''' two addresses run together. With no such adapter the result stays empty.
     ''' </summary>
     Private Sub GetMacAddress()
-        Dim mc As New ManagementClass("Win32_NetworkAdapterConfiguration")
-        Dim moc As ManagementObjectCollection = mc.GetInstances()
-        Dim mo As ManagementObject
+        Using mc As New ManagementClass("Win32_NetworkAdapterConfiguration")
+            Using moc As ManagementObjectCollection = mc.GetInstances()
+                Dim mo As ManagementObject
 
-        For Each mo In moc
+                For Each mo In moc
 
-            If mo("IPEnabled") = True Then
-                _MacAddress &= mo("MacAddress").ToString()
-            End If
+                    Try
+                        If mo("IPEnabled") = True Then
+                            _MacAddress &= mo("MacAddress").ToString()
+                        End If
+                    Finally
+                        mo.Dispose()
+                    End Try
 
-        Next
+                Next
+            End Using
+        End Using
     End Sub
 
 #End Region

@@ -8,25 +8,29 @@ using System.Net.NetworkInformation;
 
 namespace System.Management
 {
-    public class ManagementObject
+    public class ManagementObject : IDisposable
     {
         private readonly Dictionary<string, object> _properties;
 
         internal ManagementObject(Dictionary<string, object> properties) { _properties = properties; }
 
         public object this[string propertyName] => _properties[propertyName];
+
+        public void Dispose() { }
     }
 
-    public class ManagementObjectCollection : IEnumerable
+    public class ManagementObjectCollection : IEnumerable, IDisposable
     {
         private readonly List<ManagementObject> _objects;
 
         internal ManagementObjectCollection(List<ManagementObject> objects) { _objects = objects; }
 
         public IEnumerator GetEnumerator() => _objects.GetEnumerator();
+
+        public void Dispose() { }
     }
 
-    public class ManagementClass
+    public class ManagementClass : IDisposable
     {
         private readonly string _className;
 
@@ -42,5 +46,7 @@ namespace System.Management
                     { "MacAddress", string.Join(":", n.GetPhysicalAddress().GetAddressBytes().Select(b => b.ToString("X2"))) } }));
             return new ManagementObjectCollection(adapters.ToList());
         }
+
+        public void Dispose() { }
     }
 }
