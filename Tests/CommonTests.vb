@@ -75,4 +75,20 @@ Public Class CommonTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AValueCachedAgainOnAnotherThreadIsReadBack()
+        ' As the permissions cache is filled: the roles of an entity type are stored by whichever thread loads it.
+        Dim cache As New Cache()
+        cache.Add("7", New String() {"Admin"})
+        Dim read As Object = Nothing
+        Dim other As New Threading.Thread(Sub()
+                                              cache.Add("7", New String() {"Admin", "Clerk"})
+                                              read = cache.GetItem("7")
+                                          End Sub)
+        other.IsBackground = True
+        other.Start()
+        Assert.True(other.Join(5000), "the other thread still waits for the cached item")
+        Assert.Equal(New String() {"Admin", "Clerk"}, CType(read, String()))
+    End Sub
+
 End Class
