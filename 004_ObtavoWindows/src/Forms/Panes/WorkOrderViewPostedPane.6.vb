@@ -333,7 +333,7 @@ Namespace Forms.Panes
                 curDataGrid = WorkOrdersOutDataGrid
             End If
 
-            If Not IsEmpty(curDataGrid.RowCount = 0) And Not IsEmpty(WorkOrdersInDataGrid.GetRow) And Not WorkOrdersInDataGrid.GetRow.RowIndex = -1 Then
+            If curDataGrid.RowCount > 0 AndAlso Not IsEmpty(curDataGrid.GetRow) AndAlso Not curDataGrid.GetRow.RowIndex = -1 Then
                 If SetCurrentWorkOrder() Then
                     If _CurrentWorkOrder.WorkOrderTypeId = WORK_ORDER_OUT Then
                         _AttachmentReportName = reportName
@@ -351,7 +351,7 @@ Namespace Forms.Panes
 
                             _IsViewReport = viewer(_reportTypeEntity)
 
-                            If (_IsViewReport AndAlso _DeliveryOptions.IsSendByMail And _DeliveryOptions.IsSendByMailPreview) Or Not _DeliveryOptions.IsSendByMail And _DeliveryOptions.IsPrintReportPreview Then
+                            If (_IsViewReport AndAlso _DeliveryOptions.IsSendByMail And _DeliveryOptions.IsSendByMailPreview) Or (_IsViewReport AndAlso Not _DeliveryOptions.IsSendByMail And _DeliveryOptions.IsPrintReportPreview) Then
                                 AddHandler viewer.ReportLoaded, AddressOf ReportViewer_ReportLoaded
                                 viewer.RetrieveReportData(_DeliveryOptions)
 
