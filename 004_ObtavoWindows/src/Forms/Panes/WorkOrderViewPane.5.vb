@@ -36,12 +36,12 @@ Namespace Forms.Panes
         ''' </summary>
         Private Sub EnabledTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
             If DirectCast(sender, System.Windows.Forms.Timer).Tag = "_BillOfLadingTimer" Then
-                _BillOfLadingTimer.Stop()
-                _BillOfLadingTimer.Dispose()
+                DirectCast(sender, System.Windows.Forms.Timer).Stop()
+                DirectCast(sender, System.Windows.Forms.Timer).Dispose()
                 Me.CommandBillOfLading.Enabled = Janus.Windows.UI.InheritableBoolean.True
             ElseIf DirectCast(sender, System.Windows.Forms.Timer).Tag = "_PackingListTimer" Then
-                _PackingListTimer.Stop()
-                _PackingListTimer.Dispose()
+                DirectCast(sender, System.Windows.Forms.Timer).Stop()
+                DirectCast(sender, System.Windows.Forms.Timer).Dispose()
                 Me.CommandPackingList.Enabled = Janus.Windows.UI.InheritableBoolean.True
             ElseIf DirectCast(sender, System.Windows.Forms.Timer).Tag = "_PrintWorkOrderTimer" Then
                 _PrintWorkOrderTimer.Stop()
