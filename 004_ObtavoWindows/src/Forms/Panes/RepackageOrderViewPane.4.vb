@@ -182,13 +182,12 @@ Namespace Forms.Panes
                 _reportTypeEntity.SetParameterValue("AlternativeTitie", Nothing)
                 _reportTypeEntity.SetParameterValue("ItemId", itemId)
 
-                ' Result False leads to the Else branch, which stops the progress bar. The
-                ' exception is the no-email print preview, whose test does not check result.
+                ' Result False leads to the Else branch, which stops the progress bar.
                 result = viewer(_reportTypeEntity)
                 ' And/Or evaluate every operand. Preview is used for email with preview, or for
                 ' print with preview. The ReportLoaded handler is added before retrieval so it is
                 ' in place when loading starts.
-                If (result And Me._DeliveryOptions.IsSendByMail And Me._DeliveryOptions.IsSendByMailPreview) Or (Not Me._DeliveryOptions.IsSendByMail And Me._DeliveryOptions.IsPrintReportPreview) Then
+                If (result And Me._DeliveryOptions.IsSendByMail And Me._DeliveryOptions.IsSendByMailPreview) Or (result And Not Me._DeliveryOptions.IsSendByMail And Me._DeliveryOptions.IsPrintReportPreview) Then
                     AddHandler viewer.ReportLoaded, AddressOf Me.ReportViewer_ReportLoaded
                     viewer.RetrieveReportData(Me._DeliveryOptions)
                 ElseIf result AndAlso Me._DeliveryOptions.IsSendByMail AndAlso Not Me._DeliveryOptions.IsSendByMailPreview Then
@@ -228,7 +227,7 @@ Namespace Forms.Panes
 
                         result = viewer(_reportTypeEntity)
 
-                        If (result And Me._DeliveryOptions.IsSendByMail And Me._DeliveryOptions.IsSendByMailPreview) Or (Not Me._DeliveryOptions.IsSendByMail And Me._DeliveryOptions.IsPrintReportPreview) Then
+                        If (result And Me._DeliveryOptions.IsSendByMail And Me._DeliveryOptions.IsSendByMailPreview) Or (result And Not Me._DeliveryOptions.IsSendByMail And Me._DeliveryOptions.IsPrintReportPreview) Then
                             AddHandler viewer.ReportLoaded, AddressOf Me.ReportViewer_ReportLoaded
                             viewer.RetrieveReportData(Me._DeliveryOptions)
                             'Send by e-mail
