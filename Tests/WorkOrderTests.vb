@@ -429,6 +429,45 @@ Public Class WorkOrderTests
     End Sub
 
     ''' <summary>
+    ''' View Posted Work Orders while no order in is posted yet, print preview chosen in Delivery Options: the posted order
+    ''' out's Packing List opens in the viewer from the Out tab (the empty In grid's current row was read and threw).
+    ''' </summary>
+    <Fact>
+    Public Sub APostedOrderOutsPackingListOpensFromTheOutTab()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Unregistered")
+                Using main As Obtavo.Windows.MainAppForm = CrmTests.Start()
+                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                    AddWarehouse(owner, "South Depot")
+                    Dim out As WorkOrderEntity = NewOrder(owner, 2)
+                    AddEntry(out, NewItem(owner, "Packed Crates"), TransferTests.NewLocation("Dock 2"), 4)
+                    owner.UnPostedWorkOrders.Add(out)
+                    Assert.True(out.Update())
+                    ' Posted from View Pending Work Orders (Post, answered Yes) on its Out tab.
+                    Dim pending As WorkOrderViewPane = CrmTests.Open(Of WorkOrderViewPane)(main, "WorkOrderViewPane", False)
+                    CrmTests.ShowTab(pending, "WorkOrderOutTabPage")
+                    Dim orders As DataGrid = CrmTests.Find(Of DataGrid)(pending, "WorkOrdersOutDataGrid")
+                    orders.Row = orders.GetRows().Single(Function(r) r.DataRow Is out).Position
+                    CrmTests.Press(pending, "CommandPost")
+                    CrmTests.Press(CrmTests.Shown(Of WorkOrderViewPane)(main), "CommandClose")
+
+                    Dim pane As WorkOrderViewPostedPane = CrmTests.Open(Of WorkOrderViewPostedPane)(main, "WorkOrderViewPostedPane", False)
+                    CrmTests.Dialogs("DeliveryOptionPane") = Sub(options)
+                                                                 CrmTests.Find(Of Janus.Windows.EditControls.UICheckBox)(options, "PreviewPrintCheckBox").Checked = True
+                                                                 CrmTests.Press(options, "CommandSave")
+                                                             End Sub
+                    CrmTests.Press(pane, "CommandDeliveryOptions")
+                    CrmTests.ShowTab(pane, "WorkOrderOutTabPage")
+                    Dim grid As DataGrid = CrmTests.Find(Of DataGrid)(pane, "WorkOrdersOutDataGrid")
+                    grid.Row = grid.GetRows().Single(Function(r) CType(r.DataRow, WorkOrderEntity).Id = out.Id).Position
+                    CrmTests.Press(pane, "CommandPackingList")
+                    CrmTests.WaitFor(Function() Application.OpenForms.OfType(Of Obtavo.Windows.ReportViewer)().Any(Function(v) v.Visible AndAlso v.Text = "WMSmart Viewer - Packing List"), Function() "no packing list shown")
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Add Work Order In > Add/Edit Items (WorkOrderInItemsAddEditPane, as WorkOrderAddEditPane opens it) of an item with a
     ''' ratio of 12 whose category's property set gives Material: Steel: the entry's Ratio cell clicked lists the item's
     ''' ratios and 12 is picked, its Configuration cell opens ConfigurationPane where Steel is chosen, its Condition cell lists
