@@ -29,10 +29,8 @@ Public Class MessageForm
 
     Private _Title As String
     ''' <summary>
-    ''' Shared, so it holds the details of the latest ShowMessage call for every instance.
-    ''' ReportButton_Click reads _MessageDetails, the details of its own instance.
+    ''' The details of this form's own message; ReportButton_Click reads them.
     ''' </summary>
-    Private Shared _Details As String()
     Private _MessageDetails As String()
 
     Private Property Title() As String
@@ -216,8 +214,6 @@ Public Class MessageForm
                                        ByVal title As String, _
                                        ByVal subtitle As String, _
                                        ByVal ParamArray details As String()) As DialogResult
-        ' This is stored before the dialog is shown.
-        _Details = details
         Dim msgForm As New MessageForm
         msgForm.SetBroadcaster(New Forms.TaskBroadcaster(MessageInterpreter.Interperter))
 
