@@ -69,6 +69,18 @@ Public Class WorkOrderTests
         Return entry
     End Function
 
+    ' Stock on hand as a posted work order in leaves it: cartons of the item at the location (of the given ratio, else the default).
+    Friend Shared Sub PostReceipt(ByVal owner As OwnerEntity, ByVal item As ItemEntity, ByVal location As LocationEntity, ByVal cartons As Integer, Optional ByVal carton As RatioEntity = Nothing)
+        Dim receipt As WorkOrderEntity = NewOrder(owner, 1)
+        Dim entry As WorkOrderEntryEntity = AddEntry(receipt, item, location, cartons)
+        If carton IsNot Nothing Then entry.MasterCarton = carton
+        owner.UnPostedWorkOrders.Add(receipt)
+        Assert.True(receipt.Update())
+        receipt.PostDash += 1
+        receipt.PostWorkOrder()
+        Assert.True(receipt.Update())
+    End Sub
+
     ' A warehouse of the account, as the account pane's Storage Locations give it one.
     Friend Shared Sub AddWarehouse(ByVal owner As OwnerEntity, ByVal name As String)
         Dim warehouse As New WarehouseEntity()
@@ -267,17 +279,9 @@ Public Class WorkOrderTests
                 CrmTests.UseLicence("Unregistered")
                 Using main As Obtavo.Windows.MainAppForm = CrmTests.Start()
                     Dim owner As OwnerEntity = UserEntity.CurrentUser.Owners(0)
-                    Dim location As New LocationEntity()
-                    location.Name = "Bay 7"
-                    Assert.True(location.Update())
+                    Dim location As LocationEntity = TransferTests.NewLocation("Bay 7")
                     Dim washers As ItemEntity = NewItem(owner, "Out Washers")
-                    Dim receipt As WorkOrderEntity = NewOrder(owner, 1)
-                    AddEntry(receipt, washers, location, 50)
-                    owner.UnPostedWorkOrders.Add(receipt)
-                    Assert.True(receipt.Update())
-                    receipt.PostDash += 1
-                    receipt.PostWorkOrder()
-                    Assert.True(receipt.Update())
+                    PostReceipt(owner, washers, location, 50)
 
                     Dim order As WorkOrderAddEditPane = CrmTests.Open(Of WorkOrderAddEditPane)(main, "WorkOrderAddEditPane", True, -1, 2)
                     CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(order, "AddItemButton").PerformClick()
@@ -317,13 +321,7 @@ Public Class WorkOrderTests
                     Dim twelve As RatioEntity = TransferTests.NewRatio(hinges, 12)
                     Assert.True(hinges.Update())
                     owner.Items.Add(hinges)
-                    Dim receipt As WorkOrderEntity = NewOrder(owner, 1)
-                    AddEntry(receipt, hinges, location, 5).MasterCarton = twelve
-                    owner.UnPostedWorkOrders.Add(receipt)
-                    Assert.True(receipt.Update())
-                    receipt.PostDash += 1
-                    receipt.PostWorkOrder()
-                    Assert.True(receipt.Update())
+                    PostReceipt(owner, hinges, location, 5, twelve)
                     Dim held As WorkOrderEntity = NewOrder(owner, 2)
                     Dim heldEntry As WorkOrderEntryEntity = AddEntry(held, hinges, location, 3)
                     heldEntry.MasterCarton = twelve
@@ -359,17 +357,9 @@ Public Class WorkOrderTests
                 CrmTests.UseLicence("Unregistered")
                 Using main As Obtavo.Windows.MainAppForm = CrmTests.Start()
                     Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
-                    Dim location As New LocationEntity()
-                    location.Name = "Bay 8"
-                    Assert.True(location.Update())
+                    Dim location As LocationEntity = TransferTests.NewLocation("Bay 8")
                     Dim washers As ItemEntity = NewItem(owner, "Kept Washers")
-                    Dim receipt As WorkOrderEntity = NewOrder(owner, 1)
-                    AddEntry(receipt, washers, location, 50)
-                    owner.UnPostedWorkOrders.Add(receipt)
-                    Assert.True(receipt.Update())
-                    receipt.PostDash += 1
-                    receipt.PostWorkOrder()
-                    Assert.True(receipt.Update())
+                    PostReceipt(owner, washers, location, 50)
                     Dim out As WorkOrderEntity = NewOrder(owner, 2)
                     AddEntry(out, washers, location, 10)
                     owner.UnPostedWorkOrders.Add(out)
