@@ -407,9 +407,9 @@ Partial Public Class ConsolidatedWorkOrderPane
         ' Expanding adds the same amount back, so collapse and expand must stay exact inverses or
         ' the scroll height drifts.
         SubContentPanel.AutoScrollMinSize = New Size(SubContentPanel.AutoScrollMinSize.Width, _
-                                                  SubContentPanel.AutoScrollMinSize.Height - HEIGHT_GENERAL_INFO + 16)
+                                                  SubContentPanel.AutoScrollMinSize.Height - HEIGHT_GENERAL_INFO + HEIGHT_COLLAPSE)
 
-        GeneralInfoGroupBox.Height = 16
+        GeneralInfoGroupBox.Height = HEIGHT_COLLAPSE
         ' Only one of the two buttons is enabled at a time, so a section cannot be collapsed twice
         ' and have its height subtracted twice from the scroll area.
         CollapseButton1.Enabled = False
@@ -421,7 +421,7 @@ Partial Public Class ConsolidatedWorkOrderPane
     Private Sub ExpandButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExpandButton1.Click
         ' Adding back the 234 pixels removed on collapse restores the original scroll height.
         SubContentPanel.AutoScrollMinSize = New Size(SubContentPanel.AutoScrollMinSize.Width, _
-                                              SubContentPanel.AutoScrollMinSize.Height + HEIGHT_GENERAL_INFO - 16)
+                                              SubContentPanel.AutoScrollMinSize.Height + HEIGHT_GENERAL_INFO - HEIGHT_COLLAPSE)
 
         GeneralInfoGroupBox.Height = HEIGHT_GENERAL_INFO
 
@@ -435,9 +435,9 @@ Partial Public Class ConsolidatedWorkOrderPane
         ' 142 - 16 = 126 pixels are removed from the scroll height while the reference and class
         ' section is collapsed.
         SubContentPanel.AutoScrollMinSize = New Size(SubContentPanel.AutoScrollMinSize.Width, _
-                                                 SubContentPanel.AutoScrollMinSize.Height - HEIGHT_WO_REF_AND_CLASS + 16)
+                                                 SubContentPanel.AutoScrollMinSize.Height - HEIGHT_WO_REF_AND_CLASS + HEIGHT_COLLAPSE)
 
-        WOandClassPanel.Height = 16
+        WOandClassPanel.Height = HEIGHT_COLLAPSE
 
         CollapseButton2.Enabled = False
         ExpandButton2.Enabled = True
@@ -447,7 +447,7 @@ Partial Public Class ConsolidatedWorkOrderPane
     End Sub
     Private Sub ExpandButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExpandButton2.Click
         SubContentPanel.AutoScrollMinSize = New Size(SubContentPanel.AutoScrollMinSize.Width, _
-                                                  SubContentPanel.AutoScrollMinSize.Height + HEIGHT_WO_REF_AND_CLASS - 16)
+                                                  SubContentPanel.AutoScrollMinSize.Height + HEIGHT_WO_REF_AND_CLASS - HEIGHT_COLLAPSE)
 
         WOandClassPanel.Height = HEIGHT_WO_REF_AND_CLASS
         ExpandButton2.Enabled = False
@@ -463,9 +463,9 @@ Partial Public Class ConsolidatedWorkOrderPane
         ' reference constants. Changing that panel's designed height means changing this constant
         ' too.
         SubContentPanel.AutoScrollMinSize = New Size(SubContentPanel.AutoScrollMinSize.Width, _
-                                           SubContentPanel.AutoScrollMinSize.Height - HEIGHT_WO_CARRIER + 16)
+                                           SubContentPanel.AutoScrollMinSize.Height - HEIGHT_WO_CARRIER + HEIGHT_COLLAPSE)
 
-        ClassPanel.Height = 16
+        ClassPanel.Height = HEIGHT_COLLAPSE
         CollapseButton3.Enabled = False
         ExpandButton3.Enabled = True
         ExpandButton3.BringToFront()
@@ -479,7 +479,7 @@ Partial Public Class ConsolidatedWorkOrderPane
     End Sub
     Private Sub ExpandButton3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExpandButton3.Click
         SubContentPanel.AutoScrollMinSize = New Size(SubContentPanel.AutoScrollMinSize.Width, _
-                                           SubContentPanel.AutoScrollMinSize.Height + HEIGHT_WO_CARRIER - 16)
+                                           SubContentPanel.AutoScrollMinSize.Height + HEIGHT_WO_CARRIER - HEIGHT_COLLAPSE)
 
         ClassPanel.Height = HEIGHT_WO_CARRIER
         ExpandButton3.Enabled = False
@@ -497,9 +497,9 @@ Partial Public Class ConsolidatedWorkOrderPane
         ' 170 - 16 = 154 pixels are removed from the scroll height while the shipping info section
         ' is collapsed.
         SubContentPanel.AutoScrollMinSize = New Size(SubContentPanel.AutoScrollMinSize.Width, _
-                                           SubContentPanel.AutoScrollMinSize.Height - HEIGHT_SHIPPING_INFO + 16)
+                                           SubContentPanel.AutoScrollMinSize.Height - HEIGHT_SHIPPING_INFO + HEIGHT_COLLAPSE)
 
-        ShippingInfoGroupBox.Height = 16
+        ShippingInfoGroupBox.Height = HEIGHT_COLLAPSE
 
         CollapseButton4.Enabled = False
         ExpandButton4.Enabled = True
@@ -509,7 +509,7 @@ Partial Public Class ConsolidatedWorkOrderPane
     End Sub
     Private Sub ExpandButton4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExpandButton4.Click
         SubContentPanel.AutoScrollMinSize = New Size(SubContentPanel.AutoScrollMinSize.Width, _
-                                          SubContentPanel.AutoScrollMinSize.Height + HEIGHT_SHIPPING_INFO - 16)
+                                          SubContentPanel.AutoScrollMinSize.Height + HEIGHT_SHIPPING_INFO - HEIGHT_COLLAPSE)
 
         ShippingInfoGroupBox.Height = HEIGHT_SHIPPING_INFO
 
