@@ -123,8 +123,8 @@ Namespace Forms.Panes
             ' Collapsing leaves a 16-pixel header, so the scroll area shrinks by the section
             ' height less 16. For the general section that is 139 - 16 = 123 pixels, which
             ' ExpandButton1 adds back.
-            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_GENERAL_INFO + 16)
-            Me.GeneralInfoGroupBox.Height = 16
+            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_GENERAL_INFO + HEIGHT_COLLAPSE)
+            Me.GeneralInfoGroupBox.Height = HEIGHT_COLLAPSE
             ' Raising the expand button over the collapse button means the next click can only
             ' expand. This pairing keeps AutoScrollMinSize from being reduced twice for one
             ' section.
@@ -135,7 +135,7 @@ Namespace Forms.Panes
 
             ' Adds back exactly what CollapseButton1 removed, so the scroll height returns to its
             ' value before the collapse.
-            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_GENERAL_INFO - 16)
+            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_GENERAL_INFO - HEIGHT_COLLAPSE)
             GeneralInfoGroupBox.Height = HEIGHT_GENERAL_INFO
             CollapseButton1.BringToFront()
 
@@ -148,14 +148,14 @@ Namespace Forms.Panes
         Private Sub CollapseButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CollapseButton2.Click
 
             ' Shrinks the scroll height by 160 - 16 = 144 pixels.
-            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_PO_INFO + 16)
-            Me.PurchaseOrderInfoGroupBox.Height = 16
+            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_PO_INFO + HEIGHT_COLLAPSE)
+            Me.PurchaseOrderInfoGroupBox.Height = HEIGHT_COLLAPSE
             Me.ExpandButton2.BringToFront()
 
         End Sub
 
         Private Sub ExpandButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExpandButton2.Click
-            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_PO_INFO - 16)
+            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_PO_INFO - HEIGHT_COLLAPSE)
             PurchaseOrderInfoGroupBox.Height = HEIGHT_PO_INFO
             CollapseButton2.BringToFront()
 
@@ -169,14 +169,14 @@ Namespace Forms.Panes
 
             ' WOandShippRefPanel is a Panel rather than a group box, but it collapses the same
             ' way: 152 - 16 = 136 pixels.
-            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_WO_REF + 16)
-            Me.WOandShippRefPanel.Height = 16
+            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_WO_REF + HEIGHT_COLLAPSE)
+            Me.WOandShippRefPanel.Height = HEIGHT_COLLAPSE
             Me.ExpandButton3.BringToFront()
 
         End Sub
 
         Private Sub ExpandButton3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExpandButton3.Click
-            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_WO_REF - 16)
+            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_WO_REF - HEIGHT_COLLAPSE)
             WOandShippRefPanel.Height = HEIGHT_WO_REF
             CollapseButton3.BringToFront()
 
@@ -189,13 +189,13 @@ Namespace Forms.Panes
         Private Sub CollapseButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CollapseButton4.Click
 
             ' Removes 170 - 16 = 154 pixels here, which ExpandButton4 restores.
-            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_SHIPPING_INFO + 16)
-            Me.ShippingInfoGroupBox.Height = 16
+            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_SHIPPING_INFO + HEIGHT_COLLAPSE)
+            Me.ShippingInfoGroupBox.Height = HEIGHT_COLLAPSE
             Me.ExpandButton4.BringToFront()
 
         End Sub
         Private Sub ExpandButton4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExpandButton4.Click
-            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_SHIPPING_INFO - 16)
+            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_SHIPPING_INFO - HEIGHT_COLLAPSE)
             ShippingInfoGroupBox.Height = HEIGHT_SHIPPING_INFO
             CollapseButton4.BringToFront()
 
