@@ -156,8 +156,8 @@ Namespace Forms.Panes
             ' that stays visible. For general info that is 139 - 16 = 123 pixels. The matching
             ' expand handler adds the same amount back, so the scroll height returns to its start
             ' only when each collapse is followed by its own expand.
-            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_GENERAL_INFO + 16)
-            GeneralInfoGroupBox.Height = 16
+            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_GENERAL_INFO + HEIGHT_COLLAPSE)
+            GeneralInfoGroupBox.Height = HEIGHT_COLLAPSE
             ' Brings the expand button to the front so the next click on this section is the
             ' matching expand.
             ExpandButton1.BringToFront()
@@ -168,7 +168,7 @@ Namespace Forms.Panes
         ''' </summary>
         Private Sub ExpandButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExpandButton1.Click
             ' Adds back what collapsing removed: 139 - 16 = 123 pixels for general info.
-            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_GENERAL_INFO - 16)
+            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_GENERAL_INFO - HEIGHT_COLLAPSE)
             GeneralInfoGroupBox.Height = HEIGHT_GENERAL_INFO
             CollapseButton1.BringToFront()
         End Sub
@@ -179,15 +179,15 @@ Namespace Forms.Panes
         Private Sub CollapseButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CollapseButton2.Click
             ' For PO info this removes 160 - 16 = 144 pixels; the expand handler adds the same 144
             ' back.
-            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_PO_INFO + 16)
-            PurchaseOrderInfoGroupBox.Height = 16
+            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_PO_INFO + HEIGHT_COLLAPSE)
+            PurchaseOrderInfoGroupBox.Height = HEIGHT_COLLAPSE
             ExpandButton2.BringToFront()
         End Sub
         ''' <summary>
         ''' Sets height of groupbox containing po info to original
         ''' </summary>
         Private Sub ExpandButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExpandButton2.Click
-            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_PO_INFO - 16)
+            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_PO_INFO - HEIGHT_COLLAPSE)
             PurchaseOrderInfoGroupBox.Height = HEIGHT_PO_INFO
             CollapseButton2.BringToFront()
         End Sub
@@ -196,15 +196,15 @@ Namespace Forms.Panes
         ''' </summary>
         Private Sub CollapseButton13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CollapseButton13.Click
             ' For the work order and shipping reference panel this removes 152 - 16 = 136 pixels.
-            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_WO_REF + 16)
-            WOandShippRefPanel.Height = 16
+            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_WO_REF + HEIGHT_COLLAPSE)
+            WOandShippRefPanel.Height = HEIGHT_COLLAPSE
             ExpandButton3.BringToFront()
         End Sub
         ''' <summary>
         ''' Sets height of panel containing work order and shipping references to original
         ''' </summary>
         Private Sub ExpandButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExpandButton3.Click
-            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_WO_REF - 16)
+            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_WO_REF - HEIGHT_COLLAPSE)
             WOandShippRefPanel.Height = HEIGHT_WO_REF
             CollapseButton13.BringToFront()
         End Sub
@@ -213,15 +213,15 @@ Namespace Forms.Panes
         ''' </summary>
         Private Sub CollapseButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CollapseButton4.Click
             ' For shipping info this removes 170 - 16 = 154 pixels.
-            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_SHIPPING_INFO + 16)
-            ShippingInfoGroupBox.Height = 16
+            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_SHIPPING_INFO + HEIGHT_COLLAPSE)
+            ShippingInfoGroupBox.Height = HEIGHT_COLLAPSE
             ExpandButton4.BringToFront()
         End Sub
         ''' <summary>
         ''' Sets height of groupbox containing shipping info to original
         ''' </summary>
         Private Sub ExpandButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExpandButton4.Click
-            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_SHIPPING_INFO - 16)
+            GeneralInfoTabPage.AutoScrollMinSize = New Size(GeneralInfoTabPage.AutoScrollMinSize.Width, GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_SHIPPING_INFO - HEIGHT_COLLAPSE)
             ShippingInfoGroupBox.Height = HEIGHT_SHIPPING_INFO
             CollapseButton4.BringToFront()
         End Sub
