@@ -267,10 +267,10 @@ Namespace Forms.Panes
 
         Private Sub CollapseButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CollapseButton1.Click
             'move everything below up
-            Me.GeneralInfoTabPage.AutoScrollMinSize = New Drawing.Size(Me.GeneralInfoTabPage.AutoScrollMinSize.Width, Me.GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_GENERAL_INFO + 16)
+            Me.GeneralInfoTabPage.AutoScrollMinSize = New Drawing.Size(Me.GeneralInfoTabPage.AutoScrollMinSize.Width, Me.GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_GENERAL_INFO + HEIGHT_COLLAPSE)
 
             'change size of panel
-            Me.GeneralInfoGroupBox.Height = 16
+            Me.GeneralInfoGroupBox.Height = HEIGHT_COLLAPSE
             ' Collapse disables itself and enables Expand. The scroll height is adjusted by a
             ' relative amount, so collapsing twice in a row would shrink it twice. For example,
             ' with a section height of 200 and a scroll height of 900, collapsing gives 900 - 200
@@ -286,7 +286,7 @@ Namespace Forms.Panes
 
         Private Sub ExpandButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExpandButton1.Click
             'move everything below down
-            Me.GeneralInfoTabPage.AutoScrollMinSize = New Drawing.Size(Me.GeneralInfoTabPage.AutoScrollMinSize.Width, Me.GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_GENERAL_INFO - 16)
+            Me.GeneralInfoTabPage.AutoScrollMinSize = New Drawing.Size(Me.GeneralInfoTabPage.AutoScrollMinSize.Width, Me.GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_GENERAL_INFO - HEIGHT_COLLAPSE)
 
             'change size of panel
             Me.GeneralInfoGroupBox.Height = HEIGHT_GENERAL_INFO
@@ -300,10 +300,10 @@ Namespace Forms.Panes
 
         Private Sub CollapseButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CollapseButton2.Click
             'move everything below up
-            Me.GeneralInfoTabPage.AutoScrollMinSize = New Drawing.Size(Me.GeneralInfoTabPage.AutoScrollMinSize.Width, Me.GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_WO_REF_AND_CLASS + 16)
+            Me.GeneralInfoTabPage.AutoScrollMinSize = New Drawing.Size(Me.GeneralInfoTabPage.AutoScrollMinSize.Width, Me.GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_WO_REF_AND_CLASS + HEIGHT_COLLAPSE)
 
             'change size of panel
-            Me.WOandClassPanel.Height = 16
+            Me.WOandClassPanel.Height = HEIGHT_COLLAPSE
             Me.CollapseButton2.Enabled = False
             Me.ExpandButton2.Enabled = True
             Me.ExpandButton2.BringToFront()
@@ -312,7 +312,7 @@ Namespace Forms.Panes
 
         Private Sub ExpandButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExpandButton2.Click
             'move everything below down
-            Me.GeneralInfoTabPage.AutoScrollMinSize = New Drawing.Size(Me.GeneralInfoTabPage.AutoScrollMinSize.Width, Me.GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_WO_REF_AND_CLASS - 16)
+            Me.GeneralInfoTabPage.AutoScrollMinSize = New Drawing.Size(Me.GeneralInfoTabPage.AutoScrollMinSize.Width, Me.GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_WO_REF_AND_CLASS - HEIGHT_COLLAPSE)
 
             'change size of panel
             Me.WOandClassPanel.Height = HEIGHT_WO_REF_AND_CLASS
@@ -324,10 +324,10 @@ Namespace Forms.Panes
 
         Private Sub CollapseButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CollapseButton3.Click
             'move everything below up
-            Me.GeneralInfoTabPage.AutoScrollMinSize = New Drawing.Size(Me.GeneralInfoTabPage.AutoScrollMinSize.Width, Me.GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_WO_CARRIER + 16)
+            Me.GeneralInfoTabPage.AutoScrollMinSize = New Drawing.Size(Me.GeneralInfoTabPage.AutoScrollMinSize.Width, Me.GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_WO_CARRIER + HEIGHT_COLLAPSE)
 
             'change size of panel
-            Me.ClassPanel.Height = 16
+            Me.ClassPanel.Height = HEIGHT_COLLAPSE
             ' This section uses HEIGHT_WO_CARRIER for ClassPanel. Its Expand handler must use the
             ' same constant so the two adjustments cancel out.
             Me.CollapseButton3.Enabled = False
@@ -345,7 +345,7 @@ Namespace Forms.Panes
 
         Private Sub ExpandButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExpandButton3.Click
             'move everything below down
-            Me.GeneralInfoTabPage.AutoScrollMinSize = New Drawing.Size(Me.GeneralInfoTabPage.AutoScrollMinSize.Width, Me.GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_WO_CARRIER - 16)
+            Me.GeneralInfoTabPage.AutoScrollMinSize = New Drawing.Size(Me.GeneralInfoTabPage.AutoScrollMinSize.Width, Me.GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_WO_CARRIER - HEIGHT_COLLAPSE)
 
             'change size of panel
             Me.ClassPanel.Height = HEIGHT_WO_CARRIER
@@ -364,10 +364,10 @@ Namespace Forms.Panes
 
         Private Sub CollapseButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CollapseButton4.Click
             'move everything below up
-            Me.GeneralInfoTabPage.AutoScrollMinSize = New Drawing.Size(Me.GeneralInfoTabPage.AutoScrollMinSize.Width, Me.GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_SHIPPING_INFO + 16)
+            Me.GeneralInfoTabPage.AutoScrollMinSize = New Drawing.Size(Me.GeneralInfoTabPage.AutoScrollMinSize.Width, Me.GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_SHIPPING_INFO + HEIGHT_COLLAPSE)
 
             'change size of panel
-            Me.ShippingInfoGroupBox.Height = 16
+            Me.ShippingInfoGroupBox.Height = HEIGHT_COLLAPSE
             Me.CollapseButton4.Enabled = False
             Me.ExpandButton4.Enabled = True
             Me.ExpandButton4.BringToFront()
@@ -376,7 +376,7 @@ Namespace Forms.Panes
 
         Private Sub ExpandButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExpandButton4.Click
             'move everything below down
-            Me.GeneralInfoTabPage.AutoScrollMinSize = New Drawing.Size(Me.GeneralInfoTabPage.AutoScrollMinSize.Width, Me.GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_SHIPPING_INFO - 16)
+            Me.GeneralInfoTabPage.AutoScrollMinSize = New Drawing.Size(Me.GeneralInfoTabPage.AutoScrollMinSize.Width, Me.GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_SHIPPING_INFO - HEIGHT_COLLAPSE)
 
             'change size of panel
             Me.ShippingInfoGroupBox.Height = HEIGHT_SHIPPING_INFO
