@@ -518,9 +518,9 @@ Partial Public Class WorkOrderReadOnlyAddEditPane
         ' back. The button toggling below prevents a second collapse from subtracting it twice.
         GeneralInfoTabPage.AutoScrollMinSize = New System.Drawing.Size( _
                GeneralInfoTabPage.AutoScrollMinSize.Width, _
-               GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_GENERAL_INFO + 16)
+               GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_GENERAL_INFO + HEIGHT_COLLAPSE)
 
-        GeneralInfoGroupBox.Height = 16
+        GeneralInfoGroupBox.Height = HEIGHT_COLLAPSE
 
         CollapseButton1.Enabled = False
         ExpandButton1.Enabled = True
@@ -534,7 +534,7 @@ Partial Public Class WorkOrderReadOnlyAddEditPane
         ' scroll height unchanged.
         GeneralInfoTabPage.AutoScrollMinSize = New System.Drawing.Size( _
                         GeneralInfoTabPage.AutoScrollMinSize.Width, _
-                        GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_GENERAL_INFO - 16)
+                        GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_GENERAL_INFO - HEIGHT_COLLAPSE)
 
         GeneralInfoGroupBox.Height = HEIGHT_GENERAL_INFO
 
@@ -551,9 +551,9 @@ Partial Public Class WorkOrderReadOnlyAddEditPane
         ' match the collapsed panel height set below.
         GeneralInfoTabPage.AutoScrollMinSize = New System.Drawing.Size( _
                   GeneralInfoTabPage.AutoScrollMinSize.Width, _
-                  GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_WO_REF_AND_CLASS + 16)
+                  GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_WO_REF_AND_CLASS + HEIGHT_COLLAPSE)
 
-        WOandClassPanel.Height = 16
+        WOandClassPanel.Height = HEIGHT_COLLAPSE
 
         CollapseButton2.Enabled = False
         ExpandButton2.Enabled = True
@@ -565,7 +565,7 @@ Partial Public Class WorkOrderReadOnlyAddEditPane
 
         GeneralInfoTabPage.AutoScrollMinSize = New System.Drawing.Size( _
                    GeneralInfoTabPage.AutoScrollMinSize.Width, _
-                   GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_WO_REF_AND_CLASS - 16)
+                   GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_WO_REF_AND_CLASS - HEIGHT_COLLAPSE)
 
         WOandClassPanel.Height = HEIGHT_WO_REF_AND_CLASS
 
@@ -582,9 +582,9 @@ Partial Public Class WorkOrderReadOnlyAddEditPane
         ' height.
         GeneralInfoTabPage.AutoScrollMinSize = New System.Drawing.Size( _
                    GeneralInfoTabPage.AutoScrollMinSize.Width, _
-                   GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_WO_CARRIER + 16)
+                   GeneralInfoTabPage.AutoScrollMinSize.Height - HEIGHT_WO_CARRIER + HEIGHT_COLLAPSE)
 
-        ClassPanel.Height = 16
+        ClassPanel.Height = HEIGHT_COLLAPSE
 
         CollapseButton3.Enabled = False
         ExpandButton3.Enabled = True
@@ -596,7 +596,7 @@ Partial Public Class WorkOrderReadOnlyAddEditPane
 
         GeneralInfoTabPage.AutoScrollMinSize = New System.Drawing.Size( _
                    GeneralInfoTabPage.AutoScrollMinSize.Width, _
-                   GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_WO_CARRIER - 16)
+                   GeneralInfoTabPage.AutoScrollMinSize.Height + HEIGHT_WO_CARRIER - HEIGHT_COLLAPSE)
 
         ClassPanel.Height = HEIGHT_WO_CARRIER
 

@@ -16,9 +16,9 @@ Partial Public Class WorkOrderReadOnlyAddEditPane
                     New System.Drawing.Size( _
                             GeneralInfoTabPage.AutoScrollMinSize.Width, _
                             GeneralInfoTabPage.AutoScrollMinSize.Height - _
-                                  HEIGHT_SHIPPING_INFO + 16)
+                                  HEIGHT_SHIPPING_INFO + HEIGHT_COLLAPSE)
 
-        ShippingInfoGroupBox.Height = 16
+        ShippingInfoGroupBox.Height = HEIGHT_COLLAPSE
         ' Disabling collapse until expand is clicked keeps the 114-pixel change from being applied
         ' twice in a row and drifting the scroll height.
         CollapseButton4.Enabled = False
@@ -38,7 +38,7 @@ Partial Public Class WorkOrderReadOnlyAddEditPane
             New System.Drawing.Size( _
                     GeneralInfoTabPage.AutoScrollMinSize.Width, _
                     GeneralInfoTabPage.AutoScrollMinSize.Height + _
-                        HEIGHT_SHIPPING_INFO - 16)
+                        HEIGHT_SHIPPING_INFO - HEIGHT_COLLAPSE)
 
         ShippingInfoGroupBox.Height = HEIGHT_SHIPPING_INFO
         ExpandButton4.Enabled = False
