@@ -133,7 +133,7 @@ Namespace Forms.Panes
 
                     ' Type 1 uses only shipping and billing attention, matching what LoadIn flags.
                     ' Other types also flagged mailing attention in LoadOut.
-                    If WorkOrder.WOType.Id = 1 Then
+                    If WorkOrder.WOType.Id = WORK_ORDER_IN Then
                         WorkOrder.ShippingAttention.Description = AsString(WorkOrder.ShippingAttention.GetFlag("Description"))
                         WorkOrder.BillingAttention.Description = AsString(WorkOrder.BillingAttention.GetFlag("Description"))
                     Else
@@ -182,7 +182,7 @@ Namespace Forms.Panes
             Me.UiComboBoxShipFrom.Visible = True
             ' Type 1 loads the inbound layout and every other type loads the outbound one. DoPost
             ' and ClosePaneInternal branch on the same Id.
-            If _WorkOrder.WOType.Id = 1 Then
+            If _WorkOrder.WOType.Id = WORK_ORDER_IN Then
                 Me.LoadIn()
             Else
                 Me.LoadOut()
@@ -353,7 +353,7 @@ Namespace Forms.Panes
                 DataGridWorkOrderItems.Find(errorCol, ConditionOperator.Equal, True, -1, 1)
                 Dim woi As WorkOrderItemEntity = _WorkOrder.UnPostedWorkOrderItems.FindObject(CType(DataGridWorkOrderItems.GetRow.DataRow, WorkOrderItemEntity))
 
-                If wo.WOType.Id = 1 Then
+                If wo.WOType.Id = WORK_ORDER_IN Then
                     Me.OpenSubPane("Obtavo.Windows.Forms.Panes.WorkOrderInItemsAddEditPane", True, woi, wo.UnPostedWorkOrderItems)
                 Else
                     Me.OpenSubPane("Obtavo.Windows.Forms.Panes.WorkOrderOutItemsAddEditPane", True, woi, wo.UnPostedWorkOrderItems)

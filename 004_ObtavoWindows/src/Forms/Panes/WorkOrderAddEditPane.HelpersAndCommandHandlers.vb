@@ -445,7 +445,7 @@ Namespace Forms.Panes
                     StatusType.SystemStatus.Active)
                 ' WOType id 1 opens the inbound pane, which also receives the work order. Every
                 ' other type opens the outbound pane without it.
-                If _WorkOrder.WOType.Id = 1 Then
+                If _WorkOrder.WOType.Id = WORK_ORDER_IN Then
                     OpenSubPane( _
                         "Obtavo.Windows.Forms.Panes.WorkOrderInItemsAddEditPane", _
                         True, item, newItem, _WorkOrder.UnPostedWorkOrderItems, _WorkOrder _
@@ -497,7 +497,7 @@ Namespace Forms.Panes
             ' The item is flagged modified before the sub pane opens, even if nothing is changed
             ' there.
             item.MarkModified(True)
-            If _WorkOrder.WOType.Id = 1 Then
+            If _WorkOrder.WOType.Id = WORK_ORDER_IN Then
                 OpenSubPane( _
                     "Obtavo.Windows.Forms.Panes.WorkOrderInItemsAddEditPane", _
                     True, item, selectedEntry, _WorkOrder.UnPostedWorkOrderItems, _WorkOrder _

@@ -103,7 +103,7 @@ Namespace Forms.Panes
 
                 If Not (_WorkOrder.WOType Is Nothing) Then
                     ' Only type id 2 relabels the ship-from contact as "Shipped From:".
-                    If _WorkOrder.WOType.Id = 2 Then
+                    If _WorkOrder.WOType.Id = WORK_ORDER_OUT Then
                         ShipFromLabel.Text = "Shipped From:"
                     End If
                     If _WorkOrder.IsNew Then
@@ -305,7 +305,7 @@ Namespace Forms.Panes
                         Dim s As String = String.Empty
                         ' For type id 1 the mailing attention is not written, and only the
                         ' shipping and billing attentions are taken from the screen.
-                        If wo.WOType.Id = 1 Then
+                        If wo.WOType.Id = WORK_ORDER_IN Then
                             wo.ShippingAttention.Description = AttentionShippedFromEditBox.Text
                             wo.BillingAttention.Description = AttentionBillingInfoEditBox.Text
                         Else
