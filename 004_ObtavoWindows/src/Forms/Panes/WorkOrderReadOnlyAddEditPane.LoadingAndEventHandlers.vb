@@ -296,10 +296,10 @@ Partial Public Class WorkOrderReadOnlyAddEditPane
 
         ' Type 1 prints the inbound report with Direction 1, and type 2 the outbound report with
         ' Direction 2. Any other type id leaves the report type unloaded and Direction at 0.
-        If _WorkOrder.WorkOrderTypeId = 1 Then
+        If _WorkOrder.WorkOrderTypeId = WORK_ORDER_IN Then
             reportType.Load(REPORT_InboundWorkOrder)
             value = CInt(CStr(1))
-        ElseIf _WorkOrder.WorkOrderTypeId = 2 Then
+        ElseIf _WorkOrder.WorkOrderTypeId = WORK_ORDER_OUT Then
             reportType.Load(REPORT_OutboundWorkOrder)
             value = CInt(CStr(2))
         ElseIf _WorkOrder.WorkOrderTypeId = 3 Then
