@@ -609,8 +609,8 @@ Namespace Forms.Panes
             entry.EntryCreationDate = DateTime.Now
             entry.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
             entry.IsPosted = False
-            If entry.PostTypeId = 0 Then entry.PostType = New WorkOrderEntryPostType(1)
-            If entry.ConditionTypeId = 0 Then entry.ConditionType = New WorkOrderEntryConditionType(1)
+            If entry.PostTypeId = 0 Then entry.PostType = New WorkOrderEntryPostType(POST_TYPE_Complete)
+            If entry.ConditionTypeId = 0 Then entry.ConditionType = New WorkOrderEntryConditionType(CONDITION_TYPE_COMPLETE)
 
             If Not IsEmpty(entry.Parent) AndAlso Not IsEmpty(entry.Parent.Parent) Then
 
@@ -1144,7 +1144,7 @@ Namespace Forms.Panes
                             Dim pt As WorkOrderEntryPostType = CType(row.DataRow, WorkOrderEntryPostType)
                             ' Id 3 is POST_TYPE_Posted. Picking it changes only the cell text, and
                             ' the entry keeps its current post type.
-                            If pt.Id <> 3 Then
+                            If pt.Id <> POST_TYPE_Posted Then
                                 wie.PostType = pt
 
                             End If
@@ -1159,7 +1159,7 @@ Namespace Forms.Panes
                             ' id 1 and restores the saved carton counts. The new ratio then
                             ' replaces the restored one.
                             If wie.ConditionTypeName = "Loose" Then
-                                Dim cond As WorkOrderEntryConditionType = New WorkOrderEntryConditionType(1)
+                                Dim cond As WorkOrderEntryConditionType = New WorkOrderEntryConditionType(CONDITION_TYPE_COMPLETE)
                                 wie.ConditionType = cond
                                 _WasLooseBeforeChange = False
                                 SetLooseRatio(CONDITION_TYPE_LOOSE)
