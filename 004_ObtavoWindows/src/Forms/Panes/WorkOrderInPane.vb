@@ -552,7 +552,7 @@ Public Class WorkOrderInPane
                Dim ps As WorkOrderEntryPostType = CType(row.DataRow, WorkOrderEntryPostType)
                ' Id 3 is POST_TYPE_Posted. Choosing it updates the grid cell but never
                ' ent.PostType.
-               If ps.Id <> 3 Then ent.PostType = ps
+               If ps.Id <> POST_TYPE_Posted Then ent.PostType = ps
             End If
 
             If e.Column.Key = COLUMN_KEY_Ratio Then
