@@ -952,7 +952,7 @@ Partial Public Class WorkOrderOutItemsAddEditPane
                     Dim tempPostType As WorkOrderEntryPostType = CType(row.DataRow, WorkOrderEntryPostType)
                     ' Id 3 matches POST_TYPE_Posted. Choosing it changes the cell but not the
                     ' entry's PostType.
-                    If tempPostType.Id <> 3 Then tempWorkOrderEntry.PostType = tempPostType
+                    If tempPostType.Id <> POST_TYPE_Posted Then tempWorkOrderEntry.PostType = tempPostType
                 End If
                 If e.Column.Key = COLUMN_KEY_Condition Then
                     Me.DataGridWorkOrdEntries.SetValue(COLUMN_KEY_Condition, row.Cells(0).Value)
