@@ -107,7 +107,7 @@ Partial Public Class ConsolidatedWorkOrderPane
         For Each currentWorkOrder As WorkOrderEntity In WorkOrderBoundListboxes.TargetCollection
             ret = ret And IsWorkOrderItemReadyToView(currentWorkOrder)
             If Not ret Then
-                WorkOrdersNumber &= CType(currentWorkOrder, GenericEntity).CounterText & "  "
+                WorkOrdersNumber &= currentWorkOrder.CounterText & "  "
                 ' Resetting the flag lets each order be judged on its own. Without it, every order
                 ' after the first failing one would be listed too.
                 ret = True
@@ -127,12 +127,12 @@ Partial Public Class ConsolidatedWorkOrderPane
 
             For Each order As WorkOrderEntity In WorkOrderBoundListboxes.TargetCollection
                 If PostedWO.Checked AndAlso _
-                     Not WorkOrderEntity.GetPostedOutWorkOrders(_Owner).Contains(CType(order, WorkOrderEntity)) Then
+                     Not WorkOrderEntity.GetPostedOutWorkOrders(_Owner).Contains(order) Then
                     Return True
                 End If
 
                 If PendingWO.Checked AndAlso _
-                     Not WorkOrderEntity.GetPendingOutWorkOrders(_Owner).Contains(CType(order, WorkOrderEntity)) Then
+                     Not WorkOrderEntity.GetPendingOutWorkOrders(_Owner).Contains(order) Then
                     Return True
                 End If
             Next
@@ -142,12 +142,12 @@ Partial Public Class ConsolidatedWorkOrderPane
 
             For Each order As WorkOrderEntity In WorkOrderBoundListboxes.SourceCollection
                 If PostedWO.Checked AndAlso _
-                     Not WorkOrderEntity.GetPostedOutWorkOrders(_Owner).Contains(CType(order, WorkOrderEntity)) Then
+                     Not WorkOrderEntity.GetPostedOutWorkOrders(_Owner).Contains(order) Then
                     Return True
                 End If
 
                 If PendingWO.Checked AndAlso _
-                     Not WorkOrderEntity.GetPendingOutWorkOrders(_Owner).Contains(CType(order, WorkOrderEntity)) Then
+                     Not WorkOrderEntity.GetPendingOutWorkOrders(_Owner).Contains(order) Then
                     Return True
                 End If
             Next
@@ -387,7 +387,7 @@ Partial Public Class ConsolidatedWorkOrderPane
     Private Sub FillRemarksDataTable(ByVal reportTypeEntity As ReportTypeEntity)
         ' Row 0 of Table1 and of Table3 must already exist, so this runs only after
         ' FillWorkOrderItemsTable has retrieved the data.
-        CType(reportTypeEntity.ConsolidatedWorkOrderDS, DataSet).Tables("Table1").Rows(0).Item("Remarks") = _
+        reportTypeEntity.ConsolidatedWorkOrderDS.Tables("Table1").Rows(0).Item("Remarks") = _
             Me.EditBoxRemarks.Text
 
         Dim numberPallets As Integer = 0
@@ -399,7 +399,7 @@ Partial Public Class ConsolidatedWorkOrderPane
                 numberPallets = CInt(parsedPallets)
             End If
         End If
-        CType(reportTypeEntity.ConsolidatedWorkOrderDS, DataSet).Tables("Table3").Rows(0).Item("NumberOfPallets") = _
+        reportTypeEntity.ConsolidatedWorkOrderDS.Tables("Table3").Rows(0).Item("NumberOfPallets") = _
             numberPallets
 
     End Sub
@@ -452,11 +452,11 @@ Partial Public Class ConsolidatedWorkOrderPane
 
         ' The rows are cleared first so the table holds exactly the current references. Without
         ' this, a second run would add duplicates.
-        CType(reportTypeEntity.ConsolidatedWorkOrderDS, DataSet).Tables("Table").Rows.Clear()
+        reportTypeEntity.ConsolidatedWorkOrderDS.Tables("Table").Rows.Clear()
         Dim newReferenceRow As DataRow
         For Each referenceEntity As ReferenceEntity In _WOReference
 
-            newReferenceRow = CType(reportTypeEntity.ConsolidatedWorkOrderDS, DataSet).Tables("Table").NewRow
+            newReferenceRow = reportTypeEntity.ConsolidatedWorkOrderDS.Tables("Table").NewRow
             ' References with no type leave ReferenceTypeName null in the row.
             If Basic.IsEmpty(referenceEntity.ReferenceType) = False Then
                 newReferenceRow("ReferenceTypeName") = referenceEntity.ReferenceType.Name
@@ -465,7 +465,7 @@ Partial Public Class ConsolidatedWorkOrderPane
             newReferenceRow("ReferenceNumber") = referenceEntity.ReferenceNumber
 
 
-            CType(reportTypeEntity.ConsolidatedWorkOrderDS, DataSet).Tables("Table").Rows.Add(newReferenceRow)
+            reportTypeEntity.ConsolidatedWorkOrderDS.Tables("Table").Rows.Add(newReferenceRow)
 
         Next
 
@@ -474,7 +474,7 @@ Partial Public Class ConsolidatedWorkOrderPane
     Private Sub FillWorkOrderShippingReferencesTable(ByVal reportTypeEntity As ReportTypeEntity)
         Dim newReferenceTypeRow As DataRow
         ' The table is held as Object, so Rows, NewRow and Add below are late-bound calls.
-        Dim _table As Object = CType(reportTypeEntity.ConsolidatedWorkOrderDS, DataSet).Tables("Table7")
+        Dim _table As Object = reportTypeEntity.ConsolidatedWorkOrderDS.Tables("Table7")
 
         _table.Rows.Clear()
 

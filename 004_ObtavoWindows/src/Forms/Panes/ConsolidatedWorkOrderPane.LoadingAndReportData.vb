@@ -480,7 +480,7 @@ Namespace Forms.Panes
 
         Private Sub FillWorkOrderData(ByVal woTypeList As WorkOrderEntityCollection)
 
-            Me.WorkOrderBoundListboxes.SourceCollection = CType(woTypeList, GenericCollection)
+            Me.WorkOrderBoundListboxes.SourceCollection = woTypeList
             Me.WorkOrderBoundListboxes.TargetCollection = New WorkOrderEntityCollection(_Owner)
             ' Select the first item in the list
             If Me.WorkOrderBoundListboxes.SourceCollection.Count Then
