@@ -72,9 +72,9 @@ Namespace Forms.Panes
                     If IsInTabSelected Then
                         ' Grouping is set to expanded after SearchFunction runs, and only on the
                         ' selected tab's grid.
-                        CType(WorkOrdersInDataGrid, Janus.Windows.GridEX.GridEX).GroupMode = Janus.Windows.GridEX.GroupMode.Expanded
+                        WorkOrdersInDataGrid.GroupMode = Janus.Windows.GridEX.GroupMode.Expanded
                     Else
-                        CType(WorkOrdersOutDataGrid, Janus.Windows.GridEX.GridEX).GroupMode = Janus.Windows.GridEX.GroupMode.Expanded
+                        WorkOrdersOutDataGrid.GroupMode = Janus.Windows.GridEX.GroupMode.Expanded
                     End If
 
             End Select
@@ -278,7 +278,7 @@ Namespace Forms.Panes
         ''' share one collection, so this type search is what keeps Out orders off the In grid.
         ''' </summary>
         Private Sub WorkOrdersInDataGrid_FilterApplied(ByVal sender As Object, ByVal e As System.EventArgs) Handles WorkOrdersInDataGrid.FilterApplied
-            If Not CType(Me.WorkOrdersInDataGrid, Janus.Windows.GridEX.GridEX).FilterRow.Selected Then
+            If Not Me.WorkOrdersInDataGrid.FilterRow.Selected Then
                 Me.WorkOrdersInDataGrid.DataSource = Me._OwnerUnPostedWorkOrders
                 Me.WorkOrdersInDataGrid.PerformSearch("WorkOrderIn", "WorkOrderTypeId", Janus.Windows.GridEX.ConditionOperator.Equal, WORK_ORDER_IN)
             End If
@@ -289,7 +289,7 @@ Namespace Forms.Panes
         ''' Out orders.
         ''' </summary>
         Private Sub WorkOrdersOutDataGrid_FilterApplied(ByVal sender As Object, ByVal e As System.EventArgs) Handles WorkOrdersOutDataGrid.FilterApplied
-            If Not CType(Me.WorkOrdersOutDataGrid, Janus.Windows.GridEX.GridEX).FilterRow.Selected Then
+            If Not Me.WorkOrdersOutDataGrid.FilterRow.Selected Then
                 Me.WorkOrdersOutDataGrid.DataSource = Me._OwnerUnPostedWorkOrders
                 Me.WorkOrdersOutDataGrid.PerformSearch("WorkOrderOut", "WorkOrderTypeId", Janus.Windows.GridEX.ConditionOperator.Equal, WORK_ORDER_OUT)
 

@@ -270,7 +270,7 @@ Namespace Forms.Panes
 
                 If SetCurrentWorkOrder() Then
 
-                    If CType(_CurrentWorkOrder.WorkOrderTypeId, Integer) = WORK_ORDER_OUT AndAlso IsWorkOrderReadyToView() Then
+                    If _CurrentWorkOrder.WorkOrderTypeId = WORK_ORDER_OUT AndAlso IsWorkOrderReadyToView() Then
                         Dim itemId As String = Nothing
 
                         _AttachmentReportName = reportName
@@ -320,7 +320,7 @@ Namespace Forms.Panes
                                 AppForm.SuspendProgressBar()
                             End If
                         End If
-                    ElseIf CType(_CurrentWorkOrder.WorkOrderTypeId, Integer) = WORK_ORDER_OUT Then
+                    ElseIf _CurrentWorkOrder.WorkOrderTypeId = WORK_ORDER_OUT Then
                         MessageForm.ShowMessage(Me.ParentForm, TaskBroadcaster.MessageType.Information, _
                                       MessageBoxButtons.OK, _
                                       MessageBoxDefaultButton.Button1, _

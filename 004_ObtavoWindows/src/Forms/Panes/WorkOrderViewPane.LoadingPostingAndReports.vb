@@ -627,7 +627,7 @@ Namespace Forms.Panes
                         _CurrentWorkOrder.Update()
 
                         ' move any now complete items to _Owner.PostedWorkOrderItems
-                        Dim workOrder As WorkOrderEntity = CType(_CurrentWorkOrder.ProcessPendingWorkOrder1, WorkOrderEntity)
+                        Dim workOrder As WorkOrderEntity = _CurrentWorkOrder.ProcessPendingWorkOrder1
                         If Not posted.Contains(workOrder) Then
                             posted.Add(workOrder)
                         End If
