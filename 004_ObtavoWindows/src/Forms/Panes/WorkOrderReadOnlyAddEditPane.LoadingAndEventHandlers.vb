@@ -153,7 +153,7 @@ Partial Public Class WorkOrderReadOnlyAddEditPane
     End Function
 
     Private Sub LoadTransfer()
-        Dim transferOrderLayout As GridEXLayout = DirectCast(DataGridWorkOrderItems.Layouts("TransferOrderItems"), GridEXLayout)
+        Dim transferOrderLayout As GridEXLayout = DataGridWorkOrderItems.Layouts("TransferOrderItems")
 
         transferOrderLayout.IsCurrentLayout = True
         DataGridWorkOrderItems.DataSource = _WorkOrder.PostedTransferOrderItems
@@ -170,7 +170,7 @@ Partial Public Class WorkOrderReadOnlyAddEditPane
 
         Dim WOLayout As GridEXLayout
 
-        WOLayout = DirectCast(DataGridWorkOrderItems.Layouts("WorkOrderItems"), GridEXLayout)
+        WOLayout = DataGridWorkOrderItems.Layouts("WorkOrderItems")
         WOLayout.IsCurrentLayout = True
 
         DataGridWorkOrderItems.DataSource = _WorkOrder.PostedWorkOrderItems
@@ -398,7 +398,7 @@ Partial Public Class WorkOrderReadOnlyAddEditPane
         If e.Row.RowType = RowType.Record Then
             ' The combo's row index is used as the index into CarriersContacts. The combo rows
             ' must therefore be in the same order as that collection.
-            e.Row.Cells("Initials").Value = AppUser.CurrentOwner.CarriersContacts(CInt(e.Row.RowIndex)).RealIdentity.InitialsName
+            e.Row.Cells("Initials").Value = AppUser.CurrentOwner.CarriersContacts(e.Row.RowIndex).RealIdentity.InitialsName
         End If
     End Sub
 
