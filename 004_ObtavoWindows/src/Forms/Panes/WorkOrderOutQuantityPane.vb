@@ -132,9 +132,9 @@ Public Class WorkOrderOutQuantityPane
 
     Protected Overrides Function SaveDataInternal() As Boolean
         _Entry.ExpectedItemQuantity = CDec(IntegerUpDownExpectedItemQuantity.Value)
-        _Entry.ExpectedQuantity = CInt(IntegerUpDownExpectedPackageQuantity.Value)
+        _Entry.ExpectedQuantity = IntegerUpDownExpectedPackageQuantity.Value
         _Entry.ActualItemQuantity = CDec(IntegerUpDownActualItemQuantity.Value)
-        _Entry.ActualQuantity = CInt(IntegerUpDownActualPackageQuantity.Value)
+        _Entry.ActualQuantity = IntegerUpDownActualPackageQuantity.Value
 
         ' Validation for quantity
         If _Entry.ActualQuantity > _Entry.ExpectedQuantity Then
