@@ -743,7 +743,7 @@ Partial Public Class WorkOrderOutItemsAddEditPane
             itemsArray.Add(item)
             otherItemsArray.Add(item)
         Next
-        Dim tempColl As WorkOrderItemEntityCollection = CType(CType(ParentPane, WorkOrderAddEditPane).WorkOrder.UnPostedWorkOrderItems, WorkOrderItemEntityCollection)
+        Dim tempColl As WorkOrderItemEntityCollection = CType(ParentPane, WorkOrderAddEditPane).WorkOrder.UnPostedWorkOrderItems
         ItemsMultiColumnCombo.DataSource = otherItemsArray
     End Sub
 
