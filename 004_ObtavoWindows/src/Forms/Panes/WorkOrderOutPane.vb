@@ -787,7 +787,7 @@ Partial Public Class WorkOrderOutPane
         ' ParentPane must be a WorkOrderAddEditPane, or this cast fails. Items already used by
         ' another unposted work order item are left out, while items with an Id of 0 or less
         ' exclude nothing.
-        unPostedWorkOrderItems = CType(CType(Me.ParentPane, WorkOrderAddEditPane).WorkOrder.UnPostedWorkOrderItems, Obtavo.BusinessLogic.WorkOrderItemEntityCollection)
+        unPostedWorkOrderItems = CType(Me.ParentPane, WorkOrderAddEditPane).WorkOrder.UnPostedWorkOrderItems
 
         For Each workOrderItem In unPostedWorkOrderItems
             If workOrderItem.InventoryItem.Id > 0 Then
