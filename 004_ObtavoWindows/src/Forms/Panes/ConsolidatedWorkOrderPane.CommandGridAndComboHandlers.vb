@@ -68,8 +68,7 @@ Partial Public Class ConsolidatedWorkOrderPane
 #End Region
 
     Private Sub DataGridShippingReferences_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridShippingReferences.DoubleClick
-        'DoubleClick event is raised when double clicking on the border or the header of the row. See
-        'entry in the Bug tracker for more information.
+        'DoubleClick event is raised when double clicking on the border or the header of the row.
         Me.EditShippingReference()
     End Sub
 
@@ -126,8 +125,7 @@ Partial Public Class ConsolidatedWorkOrderPane
     End Sub
 
     Private Sub ClassesDataGrid_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClassesDataGrid.DoubleClick
-        'DoubleClick event is raised when double clicking on the border or header of the row. See
-        'entry in the Bug tracker for more information.
+        'DoubleClick event is raised when double clicking on the border or header of the row.
         Me.EditClassInfo()
     End Sub
 
