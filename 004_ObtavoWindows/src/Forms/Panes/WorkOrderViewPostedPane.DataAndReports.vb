@@ -249,11 +249,9 @@ Namespace Forms.Panes
                         _CurrentWorkOrder = data
                         IsWorkOrderSelected = True
                     ElseIf TypeOf (data) Is WorkOrderItemEntity Then
-                        ' Fix defect 1642
                         _CurrentWorkOrder = CType(curDataGrid.GetRow().Parent.DataRow, WorkOrderEntity)
                         IsWorkOrderSelected = True
                     Else
-                        ' Fix defect 1642
                         _CurrentWorkOrder = CType(curDataGrid.GetRow().Parent.Parent.DataRow, WorkOrderEntity)
                         IsWorkOrderSelected = True
                     End If
