@@ -472,9 +472,7 @@ Namespace Forms.Panes
 
         Private Function SetAddressString(ByVal address As AddressEntity) As String
             ' GetCompleteAddress is called directly, so the address must not be Nothing.
-            Dim newAddress As String = address.GetCompleteAddress
-
-            Return newAddress
+            Return address.GetCompleteAddress
         End Function
 
 
