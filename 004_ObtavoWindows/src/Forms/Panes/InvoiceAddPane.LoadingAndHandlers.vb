@@ -101,8 +101,7 @@ Namespace Forms.Panes
         ''' check.
         ''' </summary>
         Private Function SetAddressString(ByVal address As AddressEntity) As String
-            Dim AddressString As String = address.GetCompleteAddress
-            Return AddressString
+            Return address.GetCompleteAddress
         End Function
 
         Private Sub SetItemMultiComboBoxDataSource()
