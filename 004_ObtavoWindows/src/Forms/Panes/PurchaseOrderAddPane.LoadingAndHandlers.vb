@@ -131,9 +131,7 @@ Namespace Forms.Panes
         ''' The address must not be Nothing, because GetCompleteAddress is called on it directly.
         ''' </summary>
         Private Function SetAddressString(ByVal address As AddressEntity) As String
-            Dim addressString As String
-            addressString = address.GetCompleteAddress()
-            Return addressString
+            Return address.GetCompleteAddress()
         End Function
 
         Private Sub SetPriceListComboBoxDataSource()
