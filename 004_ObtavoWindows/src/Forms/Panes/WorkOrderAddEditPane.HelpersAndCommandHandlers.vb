@@ -116,9 +116,7 @@ Namespace Forms.Panes
         End Sub
 
         Private Function SetAddressString(ByVal address As AddressEntity) As String
-            Dim fullAddress As String
-            fullAddress = address.GetCompleteAddress
-            Return fullAddress
+            Return address.GetCompleteAddress
         End Function
 
         Private Sub SetTabs(ByVal enable As Boolean)
