@@ -335,9 +335,7 @@ Partial Public Class WorkOrderReadOnlyAddEditPane
     Private Function SetAddressString(ByVal address As AddressEntity) As String
 
         ' The address must not be Nothing; it is used without a check.
-        Dim returnString As String = address.GetCompleteAddress()
-
-        Return returnString
+        Return address.GetCompleteAddress()
     End Function
 
     Private Sub DataGridPricesList_DropDownHide(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.DropDownHideEventArgs) Handles GridServicePrice.DropDownHide
