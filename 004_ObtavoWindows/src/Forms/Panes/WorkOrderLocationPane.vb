@@ -128,7 +128,7 @@ Partial Public Class WorkOrderLocationPane
         End If
     End Sub
 
-    Private Sub DataGridColors_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TreeViewLocation.KeyUp
+    Private Sub TreeViewLocation_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TreeViewLocation.KeyUp
         If e.KeyCode = Keys.Enter Then
 
             ' Enter closes with OK only when a node is selected and it carries an entity;
