@@ -243,7 +243,7 @@ Namespace Forms.Panes
             ShipToEditBox.Text = SetAddressString(shipToContact.ShippingAddress)
         End Sub
 
-        Private Sub VendorComboBox_ValueSelected_ValueSelected(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.GridEXRow) Handles CustomerComboBox.ValueSelected
+        Private Sub CustomerComboBox_ValueSelected(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.GridEXRow) Handles CustomerComboBox.ValueSelected
             Dim CustomerContact As IdentityEntity = CustomerComboBox.Value
             ' The customer's shipping address goes into VendorEditBox.
             VendorEditBox.Text = SetAddressString(CustomerContact.ShippingAddress)
