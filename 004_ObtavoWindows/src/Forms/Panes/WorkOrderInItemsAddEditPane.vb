@@ -1553,7 +1553,7 @@ Namespace Forms.Panes
                ErrorMessage)
         End Sub
 
-        Private Sub WorkOrderOutCommandBar_CommandClick(ByVal sender As Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles WorkOrderCommandBar.CommandClick
+        Private Sub WorkOrderCommandBar_CommandClick(ByVal sender As Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles WorkOrderCommandBar.CommandClick
 
             Select Case e.Command.Key
 
