@@ -603,7 +603,7 @@ Namespace Forms.Panes
 
             Me.RetrieveDataForItemActivity(RetriveDataGridStatus.UpdateDataGrid)
 
-            If Basic.CompareDates("d", Date.Now, CDate(_ActivityEndDate)) = 0 Then
+            If Basic.CompareDates("d", Date.Now, _ActivityEndDate) = 0 Then
                 Dim tempDate As Date = _ActivityEndDate
                 _ActivityEndDate = Date.Now.AddDays(1)
                 _ActivityEndDate = tempDate
