@@ -24,7 +24,7 @@ Namespace Forms.Panes
             Dim currency As CurrencyEntity
             ' No selection, or an unsaved currency entity, falls back to the owner's default
             ' currency.
-            currency = CType(DirectCast(Me.GenericCurrencyComboBox, MultiColumnCombo).SelectedItem, CurrencyEntity)
+            currency = CType(Me.GenericCurrencyComboBox.SelectedItem, CurrencyEntity)
             If IsEmpty(currency) OrElse (currency.IsNew) Then
                 currency = Me._Owner.DefaultCurrency
             End If
@@ -319,7 +319,7 @@ Namespace Forms.Panes
 #Region " Control events "
 
         Private Sub ManufacturerComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-            If Not IsEmpty(CType(ManufacturerComboBox, MultiColumnCombo).DisplayMember) Then
+            If Not IsEmpty(ManufacturerComboBox.DisplayMember) Then
             End If
         End Sub
 
@@ -332,14 +332,14 @@ Namespace Forms.Panes
         Private Sub StatusUiComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
             ' The combo's value is cast straight to StatusType.SystemStatus, so the bound values
             ' must be SystemStatus members.
-            Item.Status = StatusType.CreateSystemStatus(CType(CType(UiComboBoxStatus, MultiColumnCombo).Value, StatusType.SystemStatus))
+            Item.Status = StatusType.CreateSystemStatus(CType(UiComboBoxStatus.Value, StatusType.SystemStatus))
         End Sub
 
         Private Sub LanguagesComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         End Sub
 
         Private Sub ManufacturerComboBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-            If Not IsEmpty(CType(ManufacturerComboBox, MultiColumnCombo).DisplayMember) Then
+            If Not IsEmpty(ManufacturerComboBox.DisplayMember) Then
             End If
         End Sub
 
@@ -347,29 +347,29 @@ Namespace Forms.Panes
             ' The item's package type is pushed to the one-ratio carton only while its size is
             ' tied to the default ratio.
             If Me.SizeSameAsDefaultRatioCheckBox.Checked = True Then
-                If CType(UiComboBoxPackageType, MultiColumnCombo).Value IsNot Nothing Then
-                    Me._OneRatioCarton.PackageType = New PackageTypeEntity(CType(CType(UiComboBoxPackageType, MultiColumnCombo).Value, Integer), Me._Owner)
+                If UiComboBoxPackageType.Value IsNot Nothing Then
+                    Me._OneRatioCarton.PackageType = New PackageTypeEntity(CType(UiComboBoxPackageType.Value, Integer), Me._Owner)
                 End If
             End If
         End Sub
 
         Private Sub MeasurmentUnitsUiComboBox_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-            If CType(UiComboBoxMeasurmentUnits, MultiColumnCombo).Value IsNot Nothing Then
+            If UiComboBoxMeasurmentUnits.Value IsNot Nothing Then
                 ' A Nothing value leaves the carton's current length unit unchanged.
-                Me._OneRatioCarton.LengthUnit = New LengthUnitEntity(CType(CType(UiComboBoxMeasurmentUnits, MultiColumnCombo).Value, Integer), Me._Owner)
+                Me._OneRatioCarton.LengthUnit = New LengthUnitEntity(CType(UiComboBoxMeasurmentUnits.Value, Integer), Me._Owner)
             End If
         End Sub
 
         Private Sub WeightUnitsComboBox_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
-            If CType(WeightUnitsComboBox, MultiColumnCombo).Value IsNot Nothing Then
-                Me._OneRatioCarton.WeightUnit = New WeightUnitEntity(CType(CType(WeightUnitsComboBox, MultiColumnCombo).Value, Integer), Me._Owner)
+            If WeightUnitsComboBox.Value IsNot Nothing Then
+                Me._OneRatioCarton.WeightUnit = New WeightUnitEntity(CType(WeightUnitsComboBox.Value, Integer), Me._Owner)
             End If
         End Sub
 
         Private Sub ManufacturerComboBox_ValueSelected(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.GridEXRow) Handles ManufacturerComboBox.ValueSelected
             ' The pane is marked modified only when the combo has a display member.
-            If Not IsEmpty(CType(Me.ManufacturerComboBox, MultiColumnCombo).DisplayMember) Then
+            If Not IsEmpty(Me.ManufacturerComboBox.DisplayMember) Then
                 Me.IsModified = True
             End If
         End Sub
@@ -383,7 +383,7 @@ Namespace Forms.Panes
         End Sub
         Private Sub StatusUiComboBox_ValueSelected(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.GridEXRow) Handles UiComboBoxStatus.ValueSelected
             Me.IsModified = True
-            Me.Item.Status = StatusType.CreateSystemStatus(CType(CType(UiComboBoxStatus, MultiColumnCombo).Value, StatusType.SystemStatus))
+            Me.Item.Status = StatusType.CreateSystemStatus(CType(UiComboBoxStatus.Value, StatusType.SystemStatus))
         End Sub
         Private Sub UiComboBoxPackageType_ImageClicked(ByVal sender As System.Object, ByVal e As Janus.Windows.GridEX.GridEXRow) Handles UiComboBoxPackageType.ImageClicked
             EditComboBoxItems(UiComboBoxPackageType, GetType(PackageTypeEntity), "Package Type", "Package Types")
@@ -392,8 +392,8 @@ Namespace Forms.Panes
         Private Sub PackageTypeUiComboBox_ValueSelected(ByVal sender As System.Object, ByVal e As Janus.Windows.GridEX.GridEXRow) Handles UiComboBoxPackageType.ValueSelected
             If Me.SizeSameAsDefaultRatioCheckBox.Checked = True Then
                 Me.IsModified = True
-                If CType(UiComboBoxPackageType, MultiColumnCombo).Value IsNot Nothing Then
-                    Me._OneRatioCarton.PackageType = New PackageTypeEntity(CType(CType(UiComboBoxPackageType, MultiColumnCombo).Value, Integer), Me._Owner)
+                If UiComboBoxPackageType.Value IsNot Nothing Then
+                    Me._OneRatioCarton.PackageType = New PackageTypeEntity(CType(UiComboBoxPackageType.Value, Integer), Me._Owner)
                     ' The description is built as "<package type> of <ratio>", for example "Box of
                     ' 12". The grid is refreshed so the new text appears.
                     Me._OneRatioCarton.Description = Me._OneRatioCarton.PackageTypeName & " of " & Me._OneRatioCarton.Ratio.ToString
@@ -404,20 +404,20 @@ Namespace Forms.Panes
             ' Once _ActiveRatioChanged is True it stays True. Until then it turns True only when
             ' the size-same-as-default box is checked, the chosen package type differs from the
             ' item's current one, and RatioActivityFlag is set.
-            Me._ActiveRatioChanged = If((Not CType(Me._ActiveRatioChanged, Boolean)), CType(Me.SizeSameAsDefaultRatioCheckBox.Checked, Boolean) AndAlso CType((Me._Item.PackageType.Id <> CType(UiComboBoxPackageType, MultiColumnCombo).Value), Boolean) AndAlso CType(Me.RatioActivityFlag, Boolean), True)
+            Me._ActiveRatioChanged = If((Not Me._ActiveRatioChanged), Me.SizeSameAsDefaultRatioCheckBox.Checked AndAlso CType((Me._Item.PackageType.Id <> UiComboBoxPackageType.Value), Boolean) AndAlso Me.RatioActivityFlag, True)
         End Sub
 
         Private Sub MeasurmentUnitsUiComboBox_ValueSelected(ByVal sender As System.Object, ByVal e As Janus.Windows.GridEX.GridEXRow) Handles UiComboBoxMeasurmentUnits.ValueSelected
-            If CType(UiComboBoxMeasurmentUnits, MultiColumnCombo).Value IsNot Nothing Then
+            If UiComboBoxMeasurmentUnits.Value IsNot Nothing Then
                 Me.IsModified = True
-                Me._OneRatioCarton.LengthUnit = New LengthUnitEntity(CType(CType(UiComboBoxMeasurmentUnits, MultiColumnCombo).Value, Integer), Me._Owner)
+                Me._OneRatioCarton.LengthUnit = New LengthUnitEntity(CType(UiComboBoxMeasurmentUnits.Value, Integer), Me._Owner)
             End If
         End Sub
 
         Private Sub WeightUnitsComboBox_ValueSelected(ByVal sender As System.Object, ByVal e As Janus.Windows.GridEX.GridEXRow) Handles WeightUnitsComboBox.ValueSelected
-            If CType(WeightUnitsComboBox, MultiColumnCombo).Value IsNot Nothing Then
+            If WeightUnitsComboBox.Value IsNot Nothing Then
                 Me.IsModified = True
-                Me.OneRatioCarton.WeightUnit = New WeightUnitEntity(CType(CType(WeightUnitsComboBox, MultiColumnCombo).Value, Integer), Me._Owner)
+                Me.OneRatioCarton.WeightUnit = New WeightUnitEntity(CType(WeightUnitsComboBox.Value, Integer), Me._Owner)
             End If
         End Sub
 
@@ -433,7 +433,7 @@ Namespace Forms.Panes
         Private Sub ActivityLocationsComboBox_ValueSelected(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.GridEXRow) Handles ActivityLocationsComboBox.ValueSelected
             ' Only the index is stored here. UpdateActivityGridData runs when ActivityButton is
             ' clicked.
-            Me._SelectedLocationIndex = CType(Me.ActivityLocationsComboBox, MultiColumnCombo).SelectedIndex
+            Me._SelectedLocationIndex = Me.ActivityLocationsComboBox.SelectedIndex
         End Sub
 
         Private Sub ActivityButton_Click(sender As Object, e As EventArgs) Handles ActivityButton.Click
@@ -549,8 +549,8 @@ Namespace Forms.Panes
                 ratio = pane.MasterCarton
 
                 ' reset the package type combo box
-                CType(UiComboBoxPackageType, MultiColumnCombo).DataSource = Nothing
-                CType(UiComboBoxPackageType, MultiColumnCombo).DataSource = PackageTypeEntity.GetPackageTypes(_Owner)
+                UiComboBoxPackageType.DataSource = Nothing
+                UiComboBoxPackageType.DataSource = PackageTypeEntity.GetPackageTypes(_Owner)
 
 
                 ' Dimensions, units, prices and currency are copied back only when the dialog
@@ -567,9 +567,9 @@ Namespace Forms.Panes
 
                     ' Setting these combo values can raise their change events, which write the
                     ' units back to _OneRatioCarton.
-                    CType(UiComboBoxPackageType, MultiColumnCombo).Value = pane.MasterCarton.PackageType.Id
-                    CType(WeightUnitsComboBox, MultiColumnCombo).Value = pane.MasterCarton.WeightUnit.Id
-                    CType(UiComboBoxMeasurmentUnits, MultiColumnCombo).Value = pane.MasterCarton.LengthUnit.Id
+                    UiComboBoxPackageType.Value = pane.MasterCarton.PackageType.Id
+                    WeightUnitsComboBox.Value = pane.MasterCarton.WeightUnit.Id
+                    UiComboBoxMeasurmentUnits.Value = pane.MasterCarton.LengthUnit.Id
 
                     If Me._FinancialEnabled Then
                         If IsNull(pane.MasterCarton.GenericBuyPrice) Then
@@ -583,7 +583,7 @@ Namespace Forms.Panes
                             Me.GenericSellPriceNumericEditBox.Value = pane.MasterCarton.GenericSellPrice.RatioPrice
                         End If
                         If Not IsNull(pane.MasterCarton.GenericCurrency) Then
-                            CType(Me.GenericCurrencyComboBox, MultiColumnCombo).Value = pane.MasterCarton.GenericCurrency.Id
+                            Me.GenericCurrencyComboBox.Value = pane.MasterCarton.GenericCurrency.Id
                         End If
                     End If
 

@@ -473,25 +473,25 @@ Namespace Forms.Panes
 #Region "Billing/Shipping"
 
         Private Sub UiComboBoxCountry_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
-            If Not Basic.IsEmpty(CType(CountryComboBox, MultiColumnCombo).DisplayMember) Then
+            If Not Basic.IsEmpty(CountryComboBox.DisplayMember) Then
                 If BillingSameCheckBox.Checked Then
-                    CType(BillingCountryComboBox, MultiColumnCombo).Value = CType(CountryComboBox, MultiColumnCombo).Value
+                    BillingCountryComboBox.Value = CountryComboBox.Value
                 End If
 
                 If ShippingSameCheckBox.Checked Then
-                    CType(ShippingCountryComboBox, MultiColumnCombo).Value = CType(CountryComboBox, MultiColumnCombo).Value
+                    ShippingCountryComboBox.Value = CountryComboBox.Value
                 End If
             End If
         End Sub
 
         Private Sub UiComboBoxState_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
-            If Not Basic.IsEmpty(CType(StateComboBox, MultiColumnCombo).DisplayMember) Then
+            If Not Basic.IsEmpty(StateComboBox.DisplayMember) Then
                 If BillingSameCheckBox.Checked Then
-                    CType(BillingStateComboBox, MultiColumnCombo).Value = CType(StateComboBox, MultiColumnCombo).Value
+                    BillingStateComboBox.Value = StateComboBox.Value
                 End If
 
                 If ShippingSameCheckBox.Checked Then
-                    CType(ShippingStateComboBox, MultiColumnCombo).Value = CType(StateComboBox, MultiColumnCombo).Value
+                    ShippingStateComboBox.Value = StateComboBox.Value
                 End If
             End If
         End Sub
@@ -504,33 +504,33 @@ Namespace Forms.Panes
             Dim states As StateEntityCollection
             ' An empty country, or text that is not in the list, gives an empty state list instead
             ' of a lookup.
-            If Basic.IsEmpty((CType(CountryComboBox, MultiColumnCombo).Value)) OrElse CType(CountryComboBox, MultiColumnCombo).NotInList Then
+            If Basic.IsEmpty((CountryComboBox.Value)) OrElse CountryComboBox.NotInList Then
                 states = New StateEntityCollection()
             Else
-                states = StateEntity.GetStates(CType(CType(CountryComboBox, MultiColumnCombo).SelectedItem, CountryEntity))
+                states = StateEntity.GetStates(CType(CountryComboBox.SelectedItem, CountryEntity))
             End If
 
-            CType(StateComboBox, MultiColumnCombo).DataSource = states
+            StateComboBox.DataSource = states
             ' Clears the state so a state from the previous country is not kept.
-            CType(StateComboBox, MultiColumnCombo).SelectedIndex = -1
+            StateComboBox.SelectedIndex = -1
 
             'Billing
             If BillingSameCheckBox.Checked Then
                 ' Setting this value raises the billing country's ValueChanged. That handler
                 ' returns early while the checkbox is checked and not focused, so the state list
                 ' set next is not replaced.
-                CType(BillingCountryComboBox, MultiColumnCombo).Value = CType(CountryComboBox, MultiColumnCombo).Value
+                BillingCountryComboBox.Value = CountryComboBox.Value
                 ' The billing state combo now shares the main states collection.
-                CType(BillingStateComboBox, MultiColumnCombo).DataSource = states
-                CType(BillingStateComboBox, MultiColumnCombo).SelectedIndex = -1
+                BillingStateComboBox.DataSource = states
+                BillingStateComboBox.SelectedIndex = -1
             End If
 
             'Shipping
             If ShippingSameCheckBox.Checked Then
-                CType(ShippingCountryComboBox, MultiColumnCombo).Value = CType(CountryComboBox, MultiColumnCombo).Value
+                ShippingCountryComboBox.Value = CountryComboBox.Value
                 ' The shipping state combo also shares this collection when mirrored.
-                CType(ShippingStateComboBox, MultiColumnCombo).DataSource = states
-                CType(ShippingStateComboBox, MultiColumnCombo).SelectedIndex = -1
+                ShippingStateComboBox.DataSource = states
+                ShippingStateComboBox.SelectedIndex = -1
             End If
         End Sub
 
@@ -539,12 +539,12 @@ Namespace Forms.Panes
 
             'Billing
             If BillingSameCheckBox.Checked Then
-                CType(BillingStateComboBox, MultiColumnCombo).Value = CType(StateComboBox, MultiColumnCombo).Value
+                BillingStateComboBox.Value = StateComboBox.Value
             End If
 
             'Shipping
             If ShippingSameCheckBox.Checked Then
-                CType(ShippingStateComboBox, MultiColumnCombo).Value = CType(StateComboBox, MultiColumnCombo).Value
+                ShippingStateComboBox.Value = StateComboBox.Value
             End If
         End Sub
 
@@ -555,18 +555,18 @@ Namespace Forms.Panes
                     Return
                 End If
                 IsModified = True
-                If Basic.IsEmpty((CType(ShippingCountryComboBox, MultiColumnCombo).Value)) OrElse CType(ShippingCountryComboBox, MultiColumnCombo).NotInList Then
-                    If Not Basic.IsEmpty((CType(ShippingStateComboBox, MultiColumnCombo).DataSource)) Then
-                        CType(ShippingStateComboBox, MultiColumnCombo).DataSource = New StateEntityCollection
+                If Basic.IsEmpty((ShippingCountryComboBox.Value)) OrElse ShippingCountryComboBox.NotInList Then
+                    If Not Basic.IsEmpty((ShippingStateComboBox.DataSource)) Then
+                        ShippingStateComboBox.DataSource = New StateEntityCollection
                     End If
                 Else
                     ' sender is Object, so SelectedItem is a late-bound call.
-                    CType(ShippingStateComboBox, MultiColumnCombo).DataSource = StateEntity.GetStates(CType(sender.SelectedItem, CountryEntity))
+                    ShippingStateComboBox.DataSource = StateEntity.GetStates(CType(sender.SelectedItem, CountryEntity))
                 End If
 
                 ' Resets the shipping state after every accepted country change, including a
                 ' cleared one.
-                CType(ShippingStateComboBox, MultiColumnCombo).SelectedIndex = -1
+                ShippingStateComboBox.SelectedIndex = -1
             End If
 
             If sender Is BillingCountryComboBox Then
@@ -575,15 +575,15 @@ Namespace Forms.Panes
                     Return
                 End If
                 IsModified = True
-                If Basic.IsEmpty((CType(BillingCountryComboBox, MultiColumnCombo).Value)) OrElse CType(BillingCountryComboBox, MultiColumnCombo).NotInList Then
-                    If Not Basic.IsEmpty((CType(BillingStateComboBox, MultiColumnCombo).DataSource)) Then
-                        CType(BillingStateComboBox, MultiColumnCombo).DataSource = New StateEntityCollection
+                If Basic.IsEmpty((BillingCountryComboBox.Value)) OrElse BillingCountryComboBox.NotInList Then
+                    If Not Basic.IsEmpty((BillingStateComboBox.DataSource)) Then
+                        BillingStateComboBox.DataSource = New StateEntityCollection
                     End If
                 Else
-                    CType(BillingStateComboBox, MultiColumnCombo).DataSource = StateEntity.GetStates(CType(sender.SelectedItem, CountryEntity))
+                    BillingStateComboBox.DataSource = StateEntity.GetStates(CType(sender.SelectedItem, CountryEntity))
                 End If
 
-                CType(BillingStateComboBox, MultiColumnCombo).SelectedIndex = -1
+                BillingStateComboBox.SelectedIndex = -1
             End If
         End Sub
 
