@@ -106,8 +106,7 @@ Public Class HelpAbout
     ''' </summary>
     Protected Overrides Function GetTaskIdentifier(ByVal loadArgs() As Object) As String
         Dim objIdentity As IdentityEntity = CType(loadArgs(0), IdentityEntity)
-        Dim strTaskId As String = "IDENTITY_" + objIdentity.UpdateId.ToString()
-        Return strTaskId
+        Return "IDENTITY_" + objIdentity.UpdateId.ToString()
     End Function
 
   
