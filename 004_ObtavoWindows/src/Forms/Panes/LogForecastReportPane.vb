@@ -172,14 +172,14 @@ Partial Public Class LogForecastReportPane
             'Select Work Order  Collection
             If WorkOrderInRadioButton.Checked Then
                 WorkOrderState.WorkOrderTypeId = WorkOrderType.OrderType.WorkOrderIn
-                WorkOrderState.DirectionId = CStr(1)
+                WorkOrderState.DirectionId = CStr(WorkOrderEntryEntity.Direction.DirectionIn)
                 WorkOrderState.ReportTitle = "Work Order In"
                 _WorkOrders = .UnPostedWorkOrders.Select(New FilterCondition("WorkOrderTypeId", _
                             FilterCondition.EqualityCondition.Equals, WorkOrderType.OrderType.WorkOrderIn))
 
             ElseIf WorkOrderOutRadioButton.Checked Then
                 WorkOrderState.WorkOrderTypeId = WorkOrderType.OrderType.WorkOrderOut
-                WorkOrderState.DirectionId = CStr(2)
+                WorkOrderState.DirectionId = CStr(WorkOrderEntryEntity.Direction.DirectionOut)
                 WorkOrderState.ReportTitle = "Work Order Out"
                 _WorkOrders = .UnPostedWorkOrders.Select(New FilterCondition("WorkOrderTypeId", _
                           FilterCondition.EqualityCondition.Equals, WorkOrderType.OrderType.WorkOrderOut))
@@ -187,13 +187,13 @@ Partial Public Class LogForecastReportPane
                 WorkOrderState.WorkOrderTypeId = WorkOrderType.OrderType.Transfer
                 ' Transfers cover both directions, so "1,2" is passed as the Direction parameter.
                 ' In is "1" and Out is "2".
-                WorkOrderState.DirectionId = CStr(1) & "," & CStr(2)
+                WorkOrderState.DirectionId = CStr(WorkOrderEntryEntity.Direction.DirectionIn) & "," & CStr(WorkOrderEntryEntity.Direction.DirectionOut)
                 WorkOrderState.ReportTitle = "Transfer Order"
                 _WorkOrders = .UnPostedTransferOrders()
             Else
                 ' Repackage orders cover both directions, like transfers.
                 WorkOrderState.WorkOrderTypeId = WorkOrderType.OrderType.Repackage
-                WorkOrderState.DirectionId = CStr(1) & "," & CStr(2)
+                WorkOrderState.DirectionId = CStr(WorkOrderEntryEntity.Direction.DirectionIn) & "," & CStr(WorkOrderEntryEntity.Direction.DirectionOut)
                 WorkOrderState.ReportTitle = "Repackage Order"
                 _WorkOrders = .GetPostedOrders(WorkOrderType.OrderType.Repackage)
             End If
