@@ -48,38 +48,38 @@ Public Class CurrencyPane
 #Region "Save/Delete Method"
 
     Protected Overrides Function SaveDataInternal() As Boolean
-        Dim MyName As CurrencyEntity = Me.Currency
-        Dim AllMyName As CurrencyEntityCollection
+        Dim editedCurrency As CurrencyEntity = Me.Currency
+        Dim allCurrencies As CurrencyEntityCollection
         Dim lOldBase As Decimal
         ' Keep the rate held before this edit, because the next lines overwrite BaseRate and
         ' SetBaseCurrency needs the old value.
-        lOldBase = MyName.BaseRate
-        MyName.Description = Me.NameEditBox.Text
-        MyName.Name = Me.AbbreviationEditBox.Text
-        MyName.Symbol = Me.SymbolEditBox.Text
+        lOldBase = editedCurrency.BaseRate
+        editedCurrency.Description = Me.NameEditBox.Text
+        editedCurrency.Name = Me.AbbreviationEditBox.Text
+        editedCurrency.Symbol = Me.SymbolEditBox.Text
         ' CDec throws if the rate text is not a number.
-        MyName.BaseRate = CDec(Me.RateEditBox.Text)
-        MyName.Update()
+        editedCurrency.BaseRate = CDec(Me.RateEditBox.Text)
+        editedCurrency.Update()
 
-        AllMyName = CurrencyEntity.GetCurrencies()
+        allCurrencies = CurrencyEntity.GetCurrencies()
         ' Unchecking only clears the flag on this currency; the other currencies are left as they
         ' are.
         If Me.IsDefaultCheckBox.Checked Then
-            CurrencyEntity.SetDefaultCurrency(AllMyName, MyName)
+            CurrencyEntity.SetDefaultCurrency(allCurrencies, editedCurrency)
 
         Else
-            MyName.IsDefaultCurrency = False
+            editedCurrency.IsDefaultCurrency = False
         End If
 
         ' Unchecking only clears the flag on this currency; the other currencies are left as they
         ' are.
         If Me.IsBaseCheckBox.Checked = True Then
-            CurrencyEntity.SetBaseCurrency(AllMyName, MyName, lOldBase)
+            CurrencyEntity.SetBaseCurrency(allCurrencies, editedCurrency, lOldBase)
         Else
-            MyName.IsBaseCurrency = False
+            editedCurrency.IsBaseCurrency = False
         End If
-        AllMyName.Update()
-        MyName.Update()
+        allCurrencies.Update()
+        editedCurrency.Update()
         Return True
     End Function
 
