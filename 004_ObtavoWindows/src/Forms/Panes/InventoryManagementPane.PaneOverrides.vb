@@ -579,7 +579,7 @@ Namespace Forms.Panes
         ''' Drops only adjacent entries with equal Description, so the input must be sorted by
         ''' Description to remove all repeats. An empty list fails on arr(0).
         ''' </summary>
-        Private Sub subTest(ByVal arr As ArrayList, ByVal noRepitArr As ArrayList)
+        Private Sub CopySkippingRepeatedDescriptions(ByVal arr As ArrayList, ByVal noRepitArr As ArrayList)
             Dim i As Integer = 0
             noRepitArr.Add(arr(0))
             For i = 1 To arr.Count - 1
