@@ -139,8 +139,8 @@ Namespace Forms.Panes
         Private Sub CollapseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CollapseButton.Click
             ' Collapsing leaves a 16-pixel header, so ColorGroupBox moves up by HEIGHT_GROUPBOX -
             ' 16. Expand moves it down by the same amount, and the two offsets must stay equal.
-            ColorGroupBox.Location = New System.Drawing.Point(ColorGroupBox.Location.X, ColorGroupBox.Location.Y - HEIGHT_GROUPBOX + 16)
-            PictureGroupBox.Height = 16
+            ColorGroupBox.Location = New System.Drawing.Point(ColorGroupBox.Location.X, ColorGroupBox.Location.Y - HEIGHT_GROUPBOX + HEIGHT_COLLAPSE)
+            PictureGroupBox.Height = HEIGHT_COLLAPSE
 
             AddPictureButton.Visible = False
             RemovePictureButton.Visible = False
@@ -162,7 +162,7 @@ Namespace Forms.Panes
 
         Private Sub ExpandButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExpandButton.Click
             ' Reverses the collapse shift exactly: + HEIGHT_GROUPBOX - 16.
-            ColorGroupBox.Location = New System.Drawing.Point(ColorGroupBox.Location.X, ColorGroupBox.Location.Y + HEIGHT_GROUPBOX - 16)
+            ColorGroupBox.Location = New System.Drawing.Point(ColorGroupBox.Location.X, ColorGroupBox.Location.Y + HEIGHT_GROUPBOX - HEIGHT_COLLAPSE)
             AddPictureButton.Visible = True
             RemovePictureButton.Visible = True
 
@@ -188,7 +188,7 @@ Namespace Forms.Panes
             DefaultColorUiButton.Visible = False
             ' Only the height changes here. Nothing below is moved, unlike the picture and
             ' description sections.
-            ColorGroupBox.Height = 16
+            ColorGroupBox.Height = HEIGHT_COLLAPSE
             CollapseButton1.Enabled = False
             ExpandButton1.Enabled = True
 
@@ -224,11 +224,11 @@ Namespace Forms.Panes
 
             ' MovingPanel follows the description box, shifting up by HEIGHT_DESCRIPTION - 16.
             ' Expand shifts it back by the same amount.
-            MovingPanel.Location = New System.Drawing.Point(MovingPanel.Location.X, MovingPanel.Location.Y - HEIGHT_DESCRIPTION + 16)
+            MovingPanel.Location = New System.Drawing.Point(MovingPanel.Location.X, MovingPanel.Location.Y - HEIGHT_DESCRIPTION + HEIGHT_COLLAPSE)
             AddLanguageUiButton.Visible = False
             EditLanguageUiButton.Visible = False
             RemoveLanguageUiButton.Visible = False
-            OtherLanguageDescriptionGroupBox.Height = 16
+            OtherLanguageDescriptionGroupBox.Height = HEIGHT_COLLAPSE
             CollapseButton2.Enabled = False
             ExpandButton2.Enabled = True
             ExpandButton2.BringToFront()
@@ -240,7 +240,7 @@ Namespace Forms.Panes
         End Sub
 
         Private Sub ExpandButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExpandButton2.Click
-            MovingPanel.Location = New System.Drawing.Point(MovingPanel.Location.X, MovingPanel.Location.Y + HEIGHT_DESCRIPTION - 16)
+            MovingPanel.Location = New System.Drawing.Point(MovingPanel.Location.X, MovingPanel.Location.Y + HEIGHT_DESCRIPTION - HEIGHT_COLLAPSE)
             AddLanguageUiButton.Visible = True
             EditLanguageUiButton.Visible = True
             RemoveLanguageUiButton.Visible = True
@@ -294,8 +294,8 @@ Namespace Forms.Panes
         Private Sub DimensionsCollapseButton1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DimensionsCollapseButton1.Click
             ' The tab page's scroll range shrinks by the height the group box loses, and expand
             ' adds it back. For example, with a constant of 200 the range drops by 184.
-            UiTabPageDimensions.AutoScrollMinSize = New Size(UiTabPageDimensions.AutoScrollMinSize.Width, UiTabPageDimensions.AutoScrollMinSize.Height - HEIGHT_GROUPBOX_Dimensions + 16)
-            UiGroupBoxMeasurmentDifinition.Height = 16
+            UiTabPageDimensions.AutoScrollMinSize = New Size(UiTabPageDimensions.AutoScrollMinSize.Width, UiTabPageDimensions.AutoScrollMinSize.Height - HEIGHT_GROUPBOX_Dimensions + HEIGHT_COLLAPSE)
+            UiGroupBoxMeasurmentDifinition.Height = HEIGHT_COLLAPSE
             DimensionsCollapseButton1.Enabled = False
             DimensionsExpandButton1.Enabled = True
 
@@ -305,7 +305,7 @@ Namespace Forms.Panes
 
 
         Private Sub DimensionsExpandButton1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DimensionsExpandButton1.Click
-            UiTabPageDimensions.AutoScrollMinSize = New Size(UiTabPageDimensions.AutoScrollMinSize.Width, UiTabPageDimensions.AutoScrollMinSize.Height + HEIGHT_GROUPBOX_Dimensions - 16)
+            UiTabPageDimensions.AutoScrollMinSize = New Size(UiTabPageDimensions.AutoScrollMinSize.Width, UiTabPageDimensions.AutoScrollMinSize.Height + HEIGHT_GROUPBOX_Dimensions - HEIGHT_COLLAPSE)
             UiGroupBoxMeasurmentDifinition.Height = HEIGHT_GROUPBOX_Dimensions
             DimensionsExpandButton1.Enabled = False
             DimensionsCollapseButton1.Enabled = True
@@ -318,8 +318,8 @@ Namespace Forms.Panes
 
         Private Sub DimensionsCollapseButton2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DimensionsCollapseButton2.Click
             ' Same scroll-range adjustment, using HEIGHT_GROUPBOX_Pricing.
-            UiTabPageDimensions.AutoScrollMinSize = New Size(UiTabPageDimensions.AutoScrollMinSize.Width, UiTabPageDimensions.AutoScrollMinSize.Height - HEIGHT_GROUPBOX_Pricing + 16)
-            GenericPricesGroupBox.Height = 16
+            UiTabPageDimensions.AutoScrollMinSize = New Size(UiTabPageDimensions.AutoScrollMinSize.Width, UiTabPageDimensions.AutoScrollMinSize.Height - HEIGHT_GROUPBOX_Pricing + HEIGHT_COLLAPSE)
+            GenericPricesGroupBox.Height = HEIGHT_COLLAPSE
             DimensionsCollapseButton2.Enabled = False
             DimensionsExpandButton2.Enabled = True
 
@@ -328,7 +328,7 @@ Namespace Forms.Panes
         End Sub
 
         Private Sub DimensionsExpandButton2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DimensionsExpandButton2.Click
-            UiTabPageDimensions.AutoScrollMinSize = New Size(UiTabPageDimensions.AutoScrollMinSize.Width, UiTabPageDimensions.AutoScrollMinSize.Height + HEIGHT_GROUPBOX_Pricing - 16)
+            UiTabPageDimensions.AutoScrollMinSize = New Size(UiTabPageDimensions.AutoScrollMinSize.Width, UiTabPageDimensions.AutoScrollMinSize.Height + HEIGHT_GROUPBOX_Pricing - HEIGHT_COLLAPSE)
             GenericPricesGroupBox.Height = HEIGHT_GROUPBOX_Pricing
             DimensionsExpandButton2.Enabled = False
             DimensionsCollapseButton2.Enabled = True
@@ -344,8 +344,8 @@ Namespace Forms.Panes
 
         Private Sub DimensionsCollapseButton3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DimensionsCollapseButton3.Click
             ' Same scroll-range adjustment, using HEIGHT_GROUPBOX_Ratios.
-            UiTabPageDimensions.AutoScrollMinSize = New Size(UiTabPageDimensions.AutoScrollMinSize.Width, UiTabPageDimensions.AutoScrollMinSize.Height - HEIGHT_GROUPBOX_Ratios + 16)
-            UiGroupBoxMasterCartonDefinition.Height = 16
+            UiTabPageDimensions.AutoScrollMinSize = New Size(UiTabPageDimensions.AutoScrollMinSize.Width, UiTabPageDimensions.AutoScrollMinSize.Height - HEIGHT_GROUPBOX_Ratios + HEIGHT_COLLAPSE)
+            UiGroupBoxMasterCartonDefinition.Height = HEIGHT_COLLAPSE
             DimensionsCollapseButton3.Enabled = False
             DimensionsExpandButton3.Enabled = True
 
@@ -361,7 +361,7 @@ Namespace Forms.Panes
 
         End Sub
         Private Sub DimensionsExpandButton3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DimensionsExpandButton3.Click
-            UiTabPageDimensions.AutoScrollMinSize = New Size(UiTabPageDimensions.AutoScrollMinSize.Width, UiTabPageDimensions.AutoScrollMinSize.Height + HEIGHT_GROUPBOX_Ratios - 16)
+            UiTabPageDimensions.AutoScrollMinSize = New Size(UiTabPageDimensions.AutoScrollMinSize.Width, UiTabPageDimensions.AutoScrollMinSize.Height + HEIGHT_GROUPBOX_Ratios - HEIGHT_COLLAPSE)
             UiGroupBoxMasterCartonDefinition.Height = HEIGHT_GROUPBOX_Ratios
             DimensionsExpandButton3.Enabled = False
             DimensionsCollapseButton3.Enabled = True
