@@ -182,12 +182,12 @@ Namespace Forms.Panes
             Me.LocationComboBox.DataSource = _locations
             Me.LocationComboBox.DisplayMember = "Name"
             Me.LocationComboBox.ValueMember = "Id"
-            Me.LocationComboBox.SelectedIndex = 0
+            Me.LocationComboBox.SelectedIndex = SELECTED_INDEX
 
 
             ' The item filter counts as active only when something other than the placeholder at
             ' index 0 is selected.
-            If Me.ItemsMultiColumnCombo.SelectedIndex = 0 Then
+            If Me.ItemsMultiColumnCombo.SelectedIndex = SELECTED_INDEX Then
                 _FilterTable(FILTER_ITEM) = False
             Else
                 _FilterTable(FILTER_ITEM) = True
@@ -195,8 +195,8 @@ Namespace Forms.Panes
         End Sub
 
         Private Sub LoadManufacturerPerItem()
-            If Me.ItemsMultiColumnCombo.SelectedIndex = 0 Then
-                Me.ManufacturerComboBox.SelectedIndex = 0
+            If Me.ItemsMultiColumnCombo.SelectedIndex = SELECTED_INDEX Then
+                Me.ManufacturerComboBox.SelectedIndex = SELECTED_INDEX
                 Me.ManufacturerComboBox.Enabled = True
 
             Else
@@ -224,7 +224,7 @@ Namespace Forms.Panes
 
         Private Sub LoadItemsPerManufacturer()
 
-            If Me.ManufacturerComboBox.SelectedIndex > 0 Then
+            If Me.ManufacturerComboBox.SelectedIndex > SELECTED_INDEX Then
 
                 ' The list is rebuilt from the owner on every change, so items removed for an
                 ' earlier manufacturer come back.
@@ -245,7 +245,7 @@ Namespace Forms.Panes
             ElseIf Not IsEmpty(_Items) Then
                 ' A SelectedIndex of 0 means "All Manufacturers", which restores the full item
                 ' list.
-                If Me.ManufacturerComboBox.SelectedIndex = 0 Then
+                If Me.ManufacturerComboBox.SelectedIndex = SELECTED_INDEX Then
                     _Items = _Owner.Items.Select(Nothing)
                 End If
 
@@ -257,7 +257,7 @@ Namespace Forms.Panes
                                   "All Items", 0, 0, CStr(1))
 
             Me.ItemsMultiColumnCombo.DataSource = _Items
-            Me.ItemsMultiColumnCombo.SelectedIndex = 0
+            Me.ItemsMultiColumnCombo.SelectedIndex = SELECTED_INDEX
 
         End Sub
 
@@ -275,7 +275,7 @@ Namespace Forms.Panes
             If Not IsEmpty(filter) Then
                 ' Index 0 is the "* All ... *" placeholder. In that case the caller's value is
                 ' passed on unchanged.
-                If filter.SelectedIndex > 0 Then
+                If filter.SelectedIndex > SELECTED_INDEX Then
                     If TypeOf filter Is Janus.Windows.GridEX.EditControls.MultiColumnCombo Then
                         ' The ratio parameter takes the selected name, while the other grid combos
                         ' pass the Id.
@@ -299,7 +299,7 @@ Namespace Forms.Panes
         Private Sub SetLocationFilter(ByVal filterName As String, ByVal filter As Object, ByVal _reportTypeEntity As ReportTypeEntity)
             If Not IsEmpty(filter) Then
                 Dim value As Object = Nothing
-                If filter.SelectedIndex > 0 Then
+                If filter.SelectedIndex > SELECTED_INDEX Then
                     ' The report filters on the root location of the selection, not on the
                     ' selected location itself.
                     value = filter.SelectedItem.RootLocation.Id

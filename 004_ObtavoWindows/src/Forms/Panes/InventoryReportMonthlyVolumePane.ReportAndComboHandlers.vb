@@ -293,7 +293,7 @@ Partial Public Class InventoryReportMonthlyVolumePane
             End If
         End If
         ' Index 0 turns this filter off; any other index turns it on.
-        If ItemsMultiColumnCombo.SelectedIndex = 0 Then
+        If ItemsMultiColumnCombo.SelectedIndex = SELECTED_INDEX Then
             _FilterTable(FILTER_ITEM) = False
         Else
             _FilterTable(FILTER_ITEM) = True
@@ -301,7 +301,7 @@ Partial Public Class InventoryReportMonthlyVolumePane
     End Sub
 
     Private Sub LocationComboBox_ValueSelected(ByVal sender As System.Object, ByVal e As Janus.Windows.GridEX.GridEXRow) Handles LocationComboBox.ValueSelected
-        If LocationComboBox.SelectedIndex = 0 Then
+        If LocationComboBox.SelectedIndex = SELECTED_INDEX Then
             _FilterTable(FILTER_LOCATION) = False
         Else
             _FilterTable(FILTER_LOCATION) = True
@@ -320,7 +320,7 @@ Partial Public Class InventoryReportMonthlyVolumePane
             End If
 
         End If
-        If ManufacturerComboBox.SelectedIndex = 0 Then
+        If ManufacturerComboBox.SelectedIndex = SELECTED_INDEX Then
             _FilterTable(FILTER_MANUFACTURER) = False
         Else
             _FilterTable(FILTER_MANUFACTURER) = True
@@ -328,7 +328,7 @@ Partial Public Class InventoryReportMonthlyVolumePane
     End Sub
 
     Private Sub PackageTypeComboBox_ValueSelected(ByVal sender As System.Object, ByVal e As Janus.Windows.GridEX.GridEXRow) Handles PackageTypeComboBox.ValueSelected
-        If PackageTypeComboBox.SelectedIndex = 0 Then
+        If PackageTypeComboBox.SelectedIndex = SELECTED_INDEX Then
             _FilterTable(FILTER_PACKAGETYPE) = False
         Else
             _FilterTable(FILTER_PACKAGETYPE) = True
@@ -336,7 +336,7 @@ Partial Public Class InventoryReportMonthlyVolumePane
     End Sub
 
     Private Sub ConditionTypeComboBox_ValueSelected(ByVal sender As System.Object, ByVal e As Janus.Windows.GridEX.GridEXRow) Handles ConditionTypeComboBox.ValueSelected
-        If ConditionTypeComboBox.SelectedIndex = 0 Then
+        If ConditionTypeComboBox.SelectedIndex = SELECTED_INDEX Then
             _FilterTable(FILTER_CONDITION) = False
         Else
             _FilterTable(FILTER_CONDITION) = True
@@ -344,7 +344,7 @@ Partial Public Class InventoryReportMonthlyVolumePane
     End Sub
 
     Private Sub RatioComboBox_ValueSelected(ByVal sender As System.Object, ByVal e As Janus.Windows.GridEX.GridEXRow) Handles RatioComboBox.ValueSelected
-        If RatioComboBox.SelectedIndex = 0 Then
+        If RatioComboBox.SelectedIndex = SELECTED_INDEX Then
             _FilterTable(FILTER_RATIO) = False
         Else
             _FilterTable(FILTER_RATIO) = True
@@ -352,7 +352,7 @@ Partial Public Class InventoryReportMonthlyVolumePane
     End Sub
 
     Private Sub ColorComboBox_ValueSelected(ByVal sender As System.Object, ByVal e As Janus.Windows.GridEX.GridEXRow) Handles ColorComboBox.ValueSelected
-        If ColorComboBox.SelectedIndex = 0 Then
+        If ColorComboBox.SelectedIndex = SELECTED_INDEX Then
             _FilterTable(FILTER_COLOR) = False
         Else
             _FilterTable(FILTER_COLOR) = True

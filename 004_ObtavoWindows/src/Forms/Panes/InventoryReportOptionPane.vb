@@ -225,10 +225,10 @@ Namespace Forms.Panes
             LocationComboBox.DataSource = _RootLocations
             LocationComboBox.DisplayMember = "Name"
             LocationComboBox.ValueMember = "Id"
-            LocationComboBox.SelectedIndex = 0
+            LocationComboBox.SelectedIndex = SELECTED_INDEX
 
             ' Index 0 is the placeholder, so the item filter is off.
-            If ItemsMultiColumnCombo.SelectedIndex = 0 Then
+            If ItemsMultiColumnCombo.SelectedIndex = SELECTED_INDEX Then
                 _FilterTable(FILTER_ITEM) = False
             Else
                 _FilterTable(FILTER_ITEM) = True
@@ -236,7 +236,7 @@ Namespace Forms.Panes
         End Sub
 
         Private Sub LoadManufacturerPerItem()
-            If Me.ItemsMultiColumnCombo.SelectedIndex <> 0 Then
+            If Me.ItemsMultiColumnCombo.SelectedIndex <> SELECTED_INDEX Then
                 Dim _Item As ItemEntity = ItemsMultiColumnCombo.SelectedItem
                 Dim _Iteration As Integer = 0
 
@@ -255,13 +255,13 @@ Namespace Forms.Panes
                 ' changed.
                 Me.ManufacturerComboBox.Enabled = False
             Else
-                Me.ManufacturerComboBox.SelectedIndex = 0
+                Me.ManufacturerComboBox.SelectedIndex = SELECTED_INDEX
                 Me.ManufacturerComboBox.Enabled = True
             End If
         End Sub
 
         Private Sub LoadItemsPerManufacturer()
-            If ManufacturerComboBox.SelectedIndex > 0 Then
+            If ManufacturerComboBox.SelectedIndex > SELECTED_INDEX Then
 
                 ' Starts from the owner's full list, because _Items may already have been narrowed
                 ' by an earlier manufacturer.
@@ -291,7 +291,7 @@ Namespace Forms.Panes
             SetDefaultValueInCombo(New ItemEntity(_Owner), ItemsMultiColumnCombo, _
                 _Items, "All Items", 0, 0, 1)
             ItemsMultiColumnCombo.DataSource = _Items
-            ItemsMultiColumnCombo.SelectedIndex = 0
+            ItemsMultiColumnCombo.SelectedIndex = SELECTED_INDEX
 
         End Sub
 
@@ -304,7 +304,7 @@ Namespace Forms.Panes
             If Not Basic.IsEmpty(filter) Then
                 ' Index 0 is the placeholder, so only a real row sets a value. Otherwise the
                 ' passed value is sent; every caller here passes Nothing.
-                If filter.SelectedIndex > 0 Then
+                If filter.SelectedIndex > SELECTED_INDEX Then
 
                     ' filter is Object, so SelectedIndex and SelectedItem are resolved late, at
                     ' run time.
@@ -331,7 +331,7 @@ Namespace Forms.Panes
 
             If Not Basic.IsEmpty(filter) Then
                 Dim locationValue As Object = Nothing
-                If filter.SelectedIndex > 0 Then
+                If filter.SelectedIndex > SELECTED_INDEX Then
                     ' The parameter gets the Id of the selected entry's root location, not the
                     ' entry's own Id.
                     locationValue = filter.SelectedItem.RootLocation.Id

@@ -576,7 +576,7 @@ Partial Public Class LogForecastReportPane
     End Sub
 
     Private Sub LocationComboBox_ValueSelected(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.GridEXRow) Handles LocationComboBox.ValueSelected
-        If LocationComboBox.SelectedIndex = 0 Then
+        If LocationComboBox.SelectedIndex = SELECTED_INDEX Then
             _FilterTable(FILTER_LOCATION) = False
         Else
             _FilterTable(FILTER_LOCATION) = True
