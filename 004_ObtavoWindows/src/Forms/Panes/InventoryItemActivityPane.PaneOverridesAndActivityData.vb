@@ -560,7 +560,7 @@ Namespace Forms.Panes
             _ActivityStartDate = Me.ActivityStartDateCalendarCombo.Value
             _ActivityEndDate = Me.ActivityEndDateCalendarCombo.Value
             ' For scope 11 the range is not editable, so both calendars are locked.
-            If ActivityPreDefinedDatesComboBox.DropDownList.GetRow().Cells("Scope").Value = 11 Then
+            If ActivityPreDefinedDatesComboBox.DropDownList.GetRow().Cells("Scope").Value = DateRangeEntity.RangeScope.All Then
                 Me.ActivityStartDateCalendarCombo.Enabled = False
                 Me.ActivityEndDateCalendarCombo.Enabled = False
 

@@ -451,7 +451,7 @@ Namespace Forms.Panes
 
                 ' When the selected row's Scope cell equals 11, both calendars are disabled; any
                 ' other scope enables them again.
-                If CType(ActivityPreDefinedDatesComboBox.DropDownList, GridEX).GetRow.Cells.Item("Scope").Value = 11 Then
+                If CType(ActivityPreDefinedDatesComboBox.DropDownList, GridEX).GetRow.Cells.Item("Scope").Value = DateRangeEntity.RangeScope.All Then
                     ActivityStartDateCalendarCombo.Enabled = False
                     ActivityEndDateCalendarCombo.Enabled = False
                 Else
