@@ -44,7 +44,7 @@ Public Class OwnerSelectionPane
                     ' With several accounts, a choice counts only if the combo has an item and the
                     ' validator passes, so the combo's required and list-only rules apply.
                     If OwnerComboBox.SelectedItem IsNot Nothing Then
-                        tmpOwner = CType(CType(OwnerComboBox.SelectedItem, Object), OwnerEntity)
+                        tmpOwner = CType(OwnerComboBox.SelectedItem, OwnerEntity)
                         IsOwnerSelected = Me.ValidatePane(MainErrorTextBoxValidator)
                     End If
             End Select
