@@ -58,7 +58,6 @@ Partial Public Class MainAppForm
 #End Region
 
 #Region " Load "
-    'Base78.1.1#Load 
     Private Sub Reload()
 
         LoadUserData()
@@ -160,7 +159,7 @@ Partial Public Class MainAppForm
             ' Sets the appropriate settings for the pane.
             pane.ActiveNode = node
             ' The same loadArgs go both to SetBroadcaster and to the Request below.
-            pane.SetBroadcaster(Me.Broadcaster, loadArgs) 'Improve Sotrage No.(5)
+            pane.SetBroadcaster(Me.Broadcaster, loadArgs)
 
             status = TaskBroadcaster.TaskState.Run
             ' forEdit only chooses between the Run and Edit states; everything else is
@@ -222,7 +221,7 @@ Partial Public Class MainAppForm
                 ' Passes the current owner to the pane
                 OpenPane([Module].StartPane, Nothing, Nothing, False, objOwner)
             ElseIf ([Module].Name = "User Management") Then
-                OpenPane([Module].StartPane, Nothing, Nothing, False, objOwner) 'Partial implementation for 12469
+                OpenPane([Module].StartPane, Nothing, Nothing, False, objOwner)
             Else
                 OpenPane([Module].StartPane, Nothing, Nothing, False)
             End If
