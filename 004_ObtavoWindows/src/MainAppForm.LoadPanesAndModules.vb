@@ -748,8 +748,8 @@ Partial Public Class MainAppForm
 
         ' This callback can run off the UI thread, so the status bar is changed through
         ' Invoke, which blocks until the UI thread has run RealStopProgressBar.
-        Dim hKitchen As New Invokehandler(AddressOf Me.RealStopProgressBar)
-        Me.Invoke(hKitchen)
+        Dim stopHandler As New Invokehandler(AddressOf Me.RealStopProgressBar)
+        Me.Invoke(stopHandler)
     End Sub
 
     Public Sub RealStopProgressBar()
