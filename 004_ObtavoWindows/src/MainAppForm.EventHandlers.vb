@@ -679,15 +679,15 @@ Partial Public Class MainAppForm
 
                 ' The three counter commands open the same pane and differ only in the last
                 ' argument.
-                OpenPane("Obtavo.Windows.Forms.Panes.CounterManagePane", Nothing, Nothing, False, 3)
+                OpenPane("Obtavo.Windows.Forms.Panes.CounterManagePane", Nothing, Nothing, False, Admin_SCOPE)
 
             Case COMMAND_GeneralCounters
 
-                OpenPane("Obtavo.Windows.Forms.Panes.CounterManagePane", Nothing, Nothing, False, 1)
+                OpenPane("Obtavo.Windows.Forms.Panes.CounterManagePane", Nothing, Nothing, False, Global_SCOPE)
 
             Case COMMAND_AccountCounters
 
-                OpenPane("Obtavo.Windows.Forms.Panes.CounterManagePane", Nothing, Nothing, False, 2)
+                OpenPane("Obtavo.Windows.Forms.Panes.CounterManagePane", Nothing, Nothing, False, Owner_SCOPE)
 
             Case COMMAND_CurrencyManagement
 
