@@ -150,7 +150,6 @@ Partial Public Class MainAppForm
 
         ElseIf TypeOf _CurrentPane.ActiveControl Is EditBase Then
 
-            Dim _TextBox As TextBox
             Dim _EditBase As EditBase
 
             _EditBase = CType(_CurrentPane.ActiveControl, EditBase)
@@ -160,8 +159,7 @@ Partial Public Class MainAppForm
 
                 If TypeOf iControl Is TextBox Then
 
-                    _TextBox = CType(iControl, TextBox)
-                    Return _TextBox
+                    Return CType(iControl, TextBox)
 
                 End If
             Next
