@@ -108,7 +108,7 @@ Partial Public Class WMSmartApplicationContext : Inherits ApplicationContext
         ' The hidden tray form is the context's MainForm, so closing or switching the login,
         ' main or pane forms never ends the message loop. Every Invoke call in this class goes
         ' through it, so it must have a handle before any other thread marshals work.
-        MainForm = CType(sysTray, Form)
+        MainForm = sysTray
 
     End Sub
 
