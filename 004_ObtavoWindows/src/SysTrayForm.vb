@@ -58,28 +58,28 @@ Partial Public Class SysTrayForm
     Public Sub LoginFinished( _
       ByVal sender As Object)
 
-        Dim la As WMSmartApplicationContext
-        Dim lb As String
+        Dim appContext As WMSmartApplicationContext
+        Dim info As String
         ' The sender must be a LoginManager; any other object makes CType throw
         ' InvalidCastException.
         Dim lLoginMngr As LoginManager = CType(sender, LoginManager)
 
-        lb = "You are logged in to the " & lLoginMngr.LastOwnerName & _
+        info = "You are logged in to the " & lLoginMngr.LastOwnerName & _
                 " account as " & lLoginMngr.LastUserUsername & "."
-        la = WMSmartApplicationContext.CurrentAppContext
-        la.SwitchToMainAppForm()
+        appContext = WMSmartApplicationContext.CurrentAppContext
+        appContext.SwitchToMainAppForm()
 
         ' The startup hint is added only once, because IsStartup is cleared after the first
         ' completed login. IsAutoLogin is cleared the same way.
-        If la.IsStartup Then
-            lb &= Environment.NewLine & "Click on the icon to start using WMSmart."
-            la.IsStartup = False
+        If appContext.IsStartup Then
+            info &= Environment.NewLine & "Click on the icon to start using WMSmart."
+            appContext.IsStartup = False
         End If
-        If la.IsAutoLogin Then
-            la.IsAutoLogin = False
+        If appContext.IsAutoLogin Then
+            appContext.IsAutoLogin = False
         End If
 
-        Notify("WMSmart has finished loading and is ready for use", lb, Nothing)
+        Notify("WMSmart has finished loading and is ready for use", info, Nothing)
         ' The first expiry check runs one timer interval (4000 ms) after the login balloon.
         LicenseTimer.Start()
 
