@@ -134,7 +134,7 @@ Partial Public Class TaskForm
             ' through this setter, so the step grows as time runs out. With 50 ms and 200 ms,
             ' opacity goes 0.33, 0.83, then 1. Because / divides as Double, a value of 0 gives an
             ' infinite step rather than an exception.
-            _TransparencyStep = CDbl(TransparencyTimer.Interval / _TransparencyTimeout)
+            _TransparencyStep = TransparencyTimer.Interval / _TransparencyTimeout
         End Set
     End Property
 
