@@ -193,7 +193,7 @@ Public Class TaskManager
     End Function
 #End Region
 
-    Private Sub TasksManagerUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub TaskManager_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         _Buttons.BackColor = System.Drawing.Color.White
         _Buttons.BorderStyle = System.Windows.Forms.BorderStyle.None
         ' Width starts at _Location, which stays 0 unless panes were added before Load.
