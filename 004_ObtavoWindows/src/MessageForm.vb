@@ -219,9 +219,7 @@ Public Class MessageForm
 
         msgForm.SetMessageProperties(msgType, buttons, defaultButton, cancelButton, allowSubmit, timeout, title, subtitle, details)
 
-        Dim result As DialogResult = msgForm.ShowDialog(owner)
-
-        Return result
+        Return msgForm.ShowDialog(owner)
     End Function
 
     ''' <summary>
