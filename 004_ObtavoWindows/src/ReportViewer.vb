@@ -135,15 +135,12 @@ Public Class ReportViewer
     End Sub
 
     Public Shared Function CreateReport(ByVal reportName As String) As CrystalDecisions.CrystalReports.Engine.ReportClass
-        Dim report As CrystalDecisions.CrystalReports.Engine.ReportClass
         ' An empty name throws. A name that Type.GetType cannot resolve, or that does not create a
         ' ReportClass, returns Nothing instead.
         If Not Obtavo.Common.Basic.IsEmpty(reportName) Then
             Try
                 Dim t As Type = Type.GetType(reportName)
-                report = CType(Activator.CreateInstance(t), CrystalDecisions.CrystalReports.Engine.ReportClass)
-
-                Return report
+                Return CType(Activator.CreateInstance(t), CrystalDecisions.CrystalReports.Engine.ReportClass)
             Catch ex As Exception
                 Return Nothing
             End Try
