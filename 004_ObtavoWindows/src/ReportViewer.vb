@@ -268,21 +268,21 @@ ReportViewer.KEY_PRINT_Button, _
     Private Sub ReportViewer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'add buttons to toolbar
         _ToolBar = CType(ReportViewerCtrl.Controls(TOOLBAR_Control), ToolStrip)
-        Dim btn As New ToolStripButton()
-        Dim btn1 As New ToolStripButton()
+        Dim printButton As New ToolStripButton()
+        Dim closeButton As New ToolStripButton()
 
-        btn.ToolTipText = KEY_PRINT_Button
-        btn1.ToolTipText = KEY_CLOSE_Button
+        printButton.ToolTipText = KEY_PRINT_Button
+        closeButton.ToolTipText = KEY_CLOSE_Button
 
-        btn.ImageIndex = PRINT_BUTTON_Image
-        btn1.ImageIndex = CLOSE_BUTTON_Image
-        btn.ImageScaling = ToolStripItemImageScaling.None   'Or their will be a thick border around the image
-        btn1.ImageScaling = ToolStripItemImageScaling.None
+        printButton.ImageIndex = PRINT_BUTTON_Image
+        closeButton.ImageIndex = CLOSE_BUTTON_Image
+        printButton.ImageScaling = ToolStripItemImageScaling.None   'Or their will be a thick border around the image
+        closeButton.ImageScaling = ToolStripItemImageScaling.None
 
         ' The print button is inserted before the close button, so the close index is counted with
         ' the print button already in place.
-        _ToolBar.Items.Insert(INDEX_PRINT_Button, btn)
-        _ToolBar.Items.Insert(INDEX_CLOSE_Button, btn1)
+        _ToolBar.Items.Insert(INDEX_PRINT_Button, printButton)
+        _ToolBar.Items.Insert(INDEX_CLOSE_Button, closeButton)
         ' Read back from the same index so it refers to the inserted print button.
         _PrintButton = CType(_ToolBar.Items(INDEX_PRINT_Button), ToolStripButton)
         'add event handler
