@@ -1,8 +1,0 @@
-Namespace Forms.Panes
-
-    Partial Public Class TransferOrderViewPostedPane
-        Inherits GenericPane
-
-    End Class
-
-End Namespace
