@@ -1,8 +1,0 @@
-Imports Obtavo.Common
-Imports Obtavo.BusinessLogic
-Namespace Forms.Panes
-    Partial Public Class TransferOrderViewPane
-        Inherits GenericPane
-
-    End Class
-End Namespace
