@@ -51,7 +51,7 @@ Namespace Forms.Panes
 
             ' The selected grid row must be bound to a ShippingReferenceEntity.
             ' EditShippingReference_Click checks for an empty row before calling this.
-            Dim ShippingReference As ShippingReferenceEntity = CType((CType(CarrierInfoDataGrid, GridEX).GetRow().DataRow), ShippingReferenceEntity)
+            Dim ShippingReference As ShippingReferenceEntity = CType(CarrierInfoDataGrid.GetRow().DataRow, ShippingReferenceEntity)
             Dim carrier As ContactEntity
             Dim PaneName As String = "Obtavo.Windows.Forms.Panes.ShippingReferencePane"
 
