@@ -79,8 +79,7 @@ Namespace Forms.Panes
 
         End Sub
         Private Function SetAddressString(ByVal address As Obtavo.BusinessLogic.AddressEntity) As String
-            Dim add As String = address.GetCompleteAddress()
-            Return add
+            Return address.GetCompleteAddress()
         End Function
 
         Private Sub SetTabs(ByVal enable As Boolean)
