@@ -212,7 +212,7 @@ Partial Public Class TransferOrderPane
             If outUnpostedEntries.Count > 0 Then
                 ' An existing out entry is reused. A new one is created from the passed inventory
                 ' quantity only when none exists.
-                Me._OutEntry = CType(outUnpostedEntries(0), WorkOrderEntryEntity)
+                Me._OutEntry = outUnpostedEntries(0)
             Else
                 Me._OutEntry = Me.CreateEntryFromInventoryQuantity(Me._InventoryQuantity, 2)
             End If
@@ -313,7 +313,7 @@ Partial Public Class TransferOrderPane
         ' unposted entry with an ID are reloaded from their IDs along with their locations.
         ' Entries with ID 0 are skipped.
         If args.Length > 0 Then
-            If CType(TypeOf args(0) Is Boolean AndAlso CBool(args(0)), Object) Then
+            If TypeOf args(0) Is Boolean AndAlso CBool(args(0)) Then
                 If Me._WorkOrderItem.ID > 0 Then Me._WorkOrderItem.Load(Me._WorkOrderItem.ID, True)
                 For Each entry In Me._WorkOrderItem.UnPostedEntries
                     If entry.ID > 0 Then
