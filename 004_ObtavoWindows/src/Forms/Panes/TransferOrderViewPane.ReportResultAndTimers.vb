@@ -28,7 +28,7 @@ Namespace Forms.Panes
         Public Sub ReportResultView(ByVal sender As Object, ByVal e As System.EventArgs)
             ' The async state must hold, at index 3, an object array with the report viewer first
             ' and the selected report type second; any other layout fails these casts.
-            Dim stateInfo As Object = CType(_IAsyncResult.AsyncState, Object)
+            Dim stateInfo As Object = _IAsyncResult.AsyncState
             Dim viewReportState As Object() = CType(stateInfo(3), Object())
             Dim reportViewer As ReportViewer = CType(viewReportState(0), ReportViewer)
             Dim selectedReportType As ReportTypeEntity = CType(viewReportState(1), ReportTypeEntity)
