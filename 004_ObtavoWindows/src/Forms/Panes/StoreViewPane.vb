@@ -210,7 +210,7 @@ Namespace Forms.Panes
         End Sub
 
         Private Sub DeleteStore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-            Dim rowIndex As Integer = CType(ViewStoresDataGrid.GetRow.RowIndex, Integer)
+            Dim rowIndex As Integer = ViewStoresDataGrid.GetRow.RowIndex
             If rowIndex <> -1 Then
 
                 Dim selectedStore As WarehouseEntity = CType(ViewStoresDataGrid.GetRow.DataRow, WarehouseEntity)
