@@ -154,7 +154,7 @@ Public Class WarehousesViewPane
         If e.Button = MouseButtons.Left AndAlso e.Clicks = 2 AndAlso Not DirectCast(sender, DataGrid).GetRow() Is Nothing Then
             ' Double-clicks on group or other non-record rows return before the flag is set, so
             ' they never open the edit pane.
-            If CType((CType(sender, DataGrid).GetRow()), Janus.Windows.GridEX.GridEXRow).RowType <> Janus.Windows.GridEX.RowType.Record Then
+            If CType(sender, DataGrid).GetRow().RowType <> Janus.Windows.GridEX.RowType.Record Then
                 Return
             End If
 
