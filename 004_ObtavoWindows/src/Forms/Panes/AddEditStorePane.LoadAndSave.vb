@@ -510,9 +510,7 @@ Namespace Forms.Panes
                 ByVal ParamArray args() As Object) As Boolean
 
             ' Nothing here blocks closing; the result is always True.
-            Dim result As Boolean = True
-
-            Return result
+            Return True
         End Function
         ''' <summary>Edits the location selected in the pane's tree.</summary>
         Private Sub EditLocation()
