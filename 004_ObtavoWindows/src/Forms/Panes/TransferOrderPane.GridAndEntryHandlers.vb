@@ -94,7 +94,7 @@ Namespace Forms.Panes
                                 hasError = True
                             End If
                             'Test for the remains are bigger than allocation and for Repacks do not proceed
-                        ElseIf availableSelectQuantity > (itemsQuantity - invQuantity.AllocatedItemQuantity) And Me._WorkOrderItem.WOType.Id = 4 Then
+                        ElseIf availableSelectQuantity > (itemsQuantity - invQuantity.AllocatedItemQuantity) And Me._WorkOrderItem.WOType.Id = WorkOrderType.OrderType.Repackage Then
                             MessageForm.ShowMessage(Me.ParentForm, TaskBroadcaster.MessageType.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1, MessageBoxDefaultButton.Button1, False, 0, "Add Item Entries", "There are no available items", "All the items in the inventory have already been allocated.")
                             invQuantity.RemainingItemQuantity = Me._OriginalItemQuantity
                             ViewInventoryDataGrid.Refresh()
@@ -351,7 +351,7 @@ Namespace Forms.Panes
 
             ' Type 4 adds to the posted repackage entries and rebuilds the drop-downs first. Every
             ' other type adds to the transfer entries.
-            If _WorkOrderItem.WOType.Id = 4 Then
+            If _WorkOrderItem.WOType.Id = WorkOrderType.OrderType.Repackage Then
                 woEntryCollection = _WorkOrderItem.InPostedRepackageOrderEntries
                 Me.CreateDropDowns(Me._WorkOrderItem)
             Else
@@ -404,7 +404,7 @@ Namespace Forms.Panes
 
                 ' Nothing is added when the selection or the remainder is zero or negative.
                 If Not row.DataRow Is Nothing AndAlso row.RowType = Janus.Windows.GridEX.RowType.Record And remainingSelectQuantity > 0 AndAlso remainingItemQuantity > 0 Then
-                    Dim woEntry As WorkOrderEntryEntity = CreateEntryFromInventoryQuantity(availableSelectQuantity, 1)
+                    Dim woEntry As WorkOrderEntryEntity = CreateEntryFromInventoryQuantity(availableSelectQuantity, WorkOrderEntryEntity.Direction.DirectionIn)
                     ' If the remainder is not a whole number of the default ratio, the entry
                     ' switches to the item's RatioOneId ratio. For example, 64 mod 12 = 4 forces
                     ' the switch.
@@ -419,7 +419,7 @@ Namespace Forms.Panes
                     woEntry.ExpectedQuantity = CType(remainingItemQuantity / woEntry.Ratio, Integer)
                     ' Entries not of type 4 start with an empty location. The user picks it later
                     ' through the location column.
-                    If Me._WorkOrderItem.WOType.Id <> 4 Then
+                    If Me._WorkOrderItem.WOType.Id <> WorkOrderType.OrderType.Repackage Then
                         Dim newLocation As New LocationEntity
                         woEntry.Location = newLocation
                     End If

@@ -331,13 +331,13 @@ Namespace Forms.Panes
             Dim TransferEntries As WorkOrderEntryEntityCollection
             ' Work order type 4 takes its out entries from the posted repackage collection. All
             ' other types use the transfer collection.
-            If _WorkOrderItem.WOType.Id = 4 Then
+            If _WorkOrderItem.WOType.Id = WorkOrderType.OrderType.Repackage Then
                 TransferEntries = _WorkOrderItem.OutPostedRepackageOrderEntries
             Else
                 TransferEntries = _WorkOrderItem.OutTransferOrderEntries
             End If
             If Basic.IsEmpty(_OutEntry) Then
-                _OutEntry = CreateEntryFromInventoryQuantity(inv, 2)
+                _OutEntry = CreateEntryFromInventoryQuantity(inv, WorkOrderEntryEntity.Direction.DirectionOut)
             Else
                 ' Switching to a different inventory row that still has stock resets the previous
                 ' selection and order data. This happens only if something there is allocated or
@@ -392,15 +392,15 @@ Namespace Forms.Panes
             ' Every date is set to the creation time. Types 4 and 3 get actual and expected dates
             ' respectively: arrival for direction 1, departure for direction 2. Any other type
             ' gets no date.
-            Dim AdjInType As WorkOrderType = WorkOrderType.GetWorkOrderType(4)
-            Dim AdjOutType As WorkOrderType = WorkOrderType.GetWorkOrderType(3)
-            If workOrderEntry.WOType.Equals(AdjInType) AndAlso workOrderEntry.EntryDirection = 1 Then
+            Dim AdjInType As WorkOrderType = WorkOrderType.GetWorkOrderType(WorkOrderType.OrderType.Repackage)
+            Dim AdjOutType As WorkOrderType = WorkOrderType.GetWorkOrderType(WorkOrderType.OrderType.Transfer)
+            If workOrderEntry.WOType.Equals(AdjInType) AndAlso workOrderEntry.EntryDirection = WorkOrderEntryEntity.Direction.DirectionIn Then
                 workOrderEntry.ActualArrivalDate = workOrderEntry.EntryCreationDate
-            ElseIf workOrderEntry.WOType.Equals(AdjInType) AndAlso workOrderEntry.EntryDirection = 2 Then
+            ElseIf workOrderEntry.WOType.Equals(AdjInType) AndAlso workOrderEntry.EntryDirection = WorkOrderEntryEntity.Direction.DirectionOut Then
                 workOrderEntry.ActualDepartureDate = workOrderEntry.EntryCreationDate
-            ElseIf workOrderEntry.WOType.Equals(AdjOutType) AndAlso workOrderEntry.EntryDirection = 1 Then
+            ElseIf workOrderEntry.WOType.Equals(AdjOutType) AndAlso workOrderEntry.EntryDirection = WorkOrderEntryEntity.Direction.DirectionIn Then
                 workOrderEntry.ExpectedArrivalDate = workOrderEntry.EntryCreationDate
-            ElseIf workOrderEntry.WOType.Equals(AdjOutType) AndAlso workOrderEntry.EntryDirection = 2 Then
+            ElseIf workOrderEntry.WOType.Equals(AdjOutType) AndAlso workOrderEntry.EntryDirection = WorkOrderEntryEntity.Direction.DirectionOut Then
                 workOrderEntry.ExpectedDepartureDate = workOrderEntry.EntryCreationDate
             End If
 

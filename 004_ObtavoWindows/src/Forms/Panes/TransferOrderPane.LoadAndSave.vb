@@ -63,7 +63,7 @@ Partial Public Class TransferOrderPane
         Else
             ' With any other first argument, a new repackage order (type 4) is built here with
             ' Completed status and the current owner, user and time.
-            woType = Obtavo.BusinessLogic.WorkOrderType.GetWorkOrderType(4)
+            woType = Obtavo.BusinessLogic.WorkOrderType.GetWorkOrderType(Obtavo.BusinessLogic.WorkOrderType.OrderType.Repackage)
 
             _WorkOrderItem = New WorkOrderItemEntity(_Owner, woType)
             _RepackageOrder = New WorkOrderEntity(_Owner, woType)
@@ -81,9 +81,9 @@ Partial Public Class TransferOrderPane
 
         ' Type ids are compared as strings here. Types other than 3 and 4 load neither layout, so
         ' the title, group captions and _PaneState keep their defaults.
-        If _WorkOrderItem.WOType.Id = "3" Then
+        If _WorkOrderItem.WOType.Id = WorkOrderType.OrderType.Transfer Then
             LoadTransfer()
-        ElseIf _WorkOrderItem.WOType.Id = "4" Then
+        ElseIf _WorkOrderItem.WOType.Id = WorkOrderType.OrderType.Repackage Then
             LoadRepackage()
         End If
 
@@ -108,7 +108,7 @@ Partial Public Class TransferOrderPane
     Protected Overrides Function SaveDataInternal() As Boolean
         Dim Messages() As String
         Dim Save As Boolean = True
-        If Me._WorkOrderItem.WOType.Id = "3" Then
+        If Me._WorkOrderItem.WOType.Id = WorkOrderType.OrderType.Transfer Then
 
             If Not Common.Basic.IsEmpty(Me.ItemsMultiColumnCombo.SelectedItem) Then
                 ' The item is reloaded only when the combo selection has a different ID, so an
@@ -129,7 +129,7 @@ Partial Public Class TransferOrderPane
             ' current transfer entries.
             Me._InTransferOrderEntries = Me._WorkOrderItem.InTransferOrderEntries
 
-        ElseIf Me._WorkOrderItem.WOType.Id = "4" Then
+        ElseIf Me._WorkOrderItem.WOType.Id = WorkOrderType.OrderType.Repackage Then
             If Me._WorkOrderItem.InPostedRepackageOrderEntries Is Nothing OrElse _
                 Me._WorkOrderItem.InPostedRepackageOrderEntries.Count = 0 Then
                 Messages = New String() {"The repackage order cannot be posted because there are no entries to post.", "Please add at least one entry."}
@@ -154,7 +154,7 @@ Partial Public Class TransferOrderPane
         toItem = Me._WorkOrderItem
 
         'Setting entries collections
-        If toItem.WOType.Id = 4 Then
+        If toItem.WOType.Id = WorkOrderType.OrderType.Repackage Then
             inPostedEntries = toItem.InPostedRepackageOrderEntries
             outUnpostedEntries = toItem.OutPostedRepackageOrderEntries
         Else
@@ -214,7 +214,7 @@ Partial Public Class TransferOrderPane
                 ' quantity only when none exists.
                 Me._OutEntry = outUnpostedEntries(0)
             Else
-                Me._OutEntry = Me.CreateEntryFromInventoryQuantity(Me._InventoryQuantity, 2)
+                Me._OutEntry = Me.CreateEntryFromInventoryQuantity(Me._InventoryQuantity, WorkOrderEntryEntity.Direction.DirectionOut)
             End If
 
 
@@ -361,7 +361,7 @@ Partial Public Class TransferOrderPane
         Dim inEntries As WorkOrderEntryEntityCollection
 
         'Get the collections
-        If Me._WorkOrderItem.WOType.Id = 4 Then
+        If Me._WorkOrderItem.WOType.Id = WorkOrderType.OrderType.Repackage Then
             toEntries = Me._WorkOrderItem.OutPostedRepackageOrderEntries
             inEntries = Me._WorkOrderItem.InPostedRepackageOrderEntries
         Else
