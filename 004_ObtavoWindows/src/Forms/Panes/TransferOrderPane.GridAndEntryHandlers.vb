@@ -262,7 +262,7 @@ Namespace Forms.Panes
                             Dim postType As WorkOrderEntryPostType = row.DataRow
                             ' A post type with Id 3 is shown in the cell but never assigned to the
                             ' entry.
-                            If postType.Id <> 3 Then
+                            If postType.Id <> POST_TYPE_Posted Then
                                 woEntry.PostType = postType
                             End If
 
@@ -275,10 +275,10 @@ Namespace Forms.Panes
                             ' MasterCarton, not the row just chosen. The flag is False while
                             ' SetLooseRatio runs and True afterwards.
                             If woEntry.ConditionTypeName = "Loose" Then
-                                Dim conditionType As New WorkOrderEntryConditionType(1)
+                                Dim conditionType As New WorkOrderEntryConditionType(CONDITION_TYPE_COMPLETE)
                                 woEntry.ConditionType = conditionType
                                 Me._WasLooseBeforeChange = False
-                                Me.SetLooseRatio(3)
+                                Me.SetLooseRatio(CONDITION_TYPE_LOOSE)
                                 ratio = woEntry.MasterCarton
                                 Me._WasLooseBeforeChange = True
                             Else
@@ -304,11 +304,11 @@ Namespace Forms.Panes
                             woEntry.ConditionType = conditionType
                             If woEntry.ConditionTypeName = "Loose" Then
                                 Me._WasLooseBeforeChange = True
-                                Me.SetLooseRatio(3)
+                                Me.SetLooseRatio(CONDITION_TYPE_LOOSE)
                                 ratio = woEntry.MasterCarton
                             Else
                                 Me._WasLooseBeforeChange = False
-                                Me.SetLooseRatio(1)
+                                Me.SetLooseRatio(CONDITION_TYPE_COMPLETE)
                             End If
                             expectedQuantity = woEntry.ExpectedQuantity
                             actualQuantity = woEntry.ActualQuantity

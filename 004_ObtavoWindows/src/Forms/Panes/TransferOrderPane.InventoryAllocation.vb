@@ -60,7 +60,7 @@ Namespace Forms.Panes
         Private Sub SetLooseRatio(ByVal conditionType As Integer)
             Dim entry As WorkOrderEntryEntity = Me.DataGridWorkOrdEntries.GetRow.DataRow
             If Me._WasLooseBeforeChange = True Then
-                If conditionType = 3 Then
+                If conditionType = CONDITION_TYPE_LOOSE Then
                     entry.ActualBeforeLooseChanged = entry.ActualQuantity
                     entry.ExpectesBeforeLooseChanged = entry.ExpectedQuantity
                     ' Save the old carton, actual and expected values before anything is
@@ -380,7 +380,7 @@ Namespace Forms.Panes
             workOrderEntry.IsPosted = False
             workOrderEntry.WOType = Me._WorkOrderItem.WOType
             workOrderEntry.EntryDirection = Direction
-            workOrderEntry.PostType = New WorkOrderEntryPostType(1)
+            workOrderEntry.PostType = New WorkOrderEntryPostType(POST_TYPE_Complete)
 
             If Not Basic.IsEmpty(inv) Then
                 workOrderEntry.Location = inv.Location
