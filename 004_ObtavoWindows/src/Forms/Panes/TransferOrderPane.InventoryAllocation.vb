@@ -392,15 +392,15 @@ Namespace Forms.Panes
             ' Every date is set to the creation time. Types 4 and 3 get actual and expected dates
             ' respectively: arrival for direction 1, departure for direction 2. Any other type
             ' gets no date.
-            Dim AdjInType As WorkOrderType = WorkOrderType.GetWorkOrderType(WorkOrderType.OrderType.Repackage)
-            Dim AdjOutType As WorkOrderType = WorkOrderType.GetWorkOrderType(WorkOrderType.OrderType.Transfer)
-            If workOrderEntry.WOType.Equals(AdjInType) AndAlso workOrderEntry.EntryDirection = WorkOrderEntryEntity.Direction.DirectionIn Then
+            Dim RepackageOrderType As WorkOrderType = WorkOrderType.GetWorkOrderType(WorkOrderType.OrderType.Repackage)
+            Dim TransferOrderType As WorkOrderType = WorkOrderType.GetWorkOrderType(WorkOrderType.OrderType.Transfer)
+            If workOrderEntry.WOType.Equals(RepackageOrderType) AndAlso workOrderEntry.EntryDirection = WorkOrderEntryEntity.Direction.DirectionIn Then
                 workOrderEntry.ActualArrivalDate = workOrderEntry.EntryCreationDate
-            ElseIf workOrderEntry.WOType.Equals(AdjInType) AndAlso workOrderEntry.EntryDirection = WorkOrderEntryEntity.Direction.DirectionOut Then
+            ElseIf workOrderEntry.WOType.Equals(RepackageOrderType) AndAlso workOrderEntry.EntryDirection = WorkOrderEntryEntity.Direction.DirectionOut Then
                 workOrderEntry.ActualDepartureDate = workOrderEntry.EntryCreationDate
-            ElseIf workOrderEntry.WOType.Equals(AdjOutType) AndAlso workOrderEntry.EntryDirection = WorkOrderEntryEntity.Direction.DirectionIn Then
+            ElseIf workOrderEntry.WOType.Equals(TransferOrderType) AndAlso workOrderEntry.EntryDirection = WorkOrderEntryEntity.Direction.DirectionIn Then
                 workOrderEntry.ExpectedArrivalDate = workOrderEntry.EntryCreationDate
-            ElseIf workOrderEntry.WOType.Equals(AdjOutType) AndAlso workOrderEntry.EntryDirection = WorkOrderEntryEntity.Direction.DirectionOut Then
+            ElseIf workOrderEntry.WOType.Equals(TransferOrderType) AndAlso workOrderEntry.EntryDirection = WorkOrderEntryEntity.Direction.DirectionOut Then
                 workOrderEntry.ExpectedDepartureDate = workOrderEntry.EntryCreationDate
             End If
 
