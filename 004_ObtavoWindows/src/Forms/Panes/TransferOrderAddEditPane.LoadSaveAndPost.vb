@@ -69,7 +69,7 @@ Namespace Forms.Panes
 
                 ' Type 3 is the type PrintPostWorkOrder checks before loading the transfer order
                 ' report.
-                workOrder = New WorkOrderEntity(owner, WorkOrderType.GetWorkOrderType(3))
+                workOrder = New WorkOrderEntity(owner, WorkOrderType.GetWorkOrderType(WorkOrderType.OrderType.Transfer))
                 workOrder.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
                 workOrder.Name = "Name"
                 workOrder.EnteredBy = Me.AppUser.Id
@@ -708,7 +708,7 @@ Namespace Forms.Panes
 
                 ' New orders are created with work order type 3 in LoadPaneInternal. Only that
                 ' type loads the transfer order report before the parameters are set.
-                If _TransferOrder.WorkOrderTypeId = "3" Then
+                If _TransferOrder.WorkOrderTypeId = WorkOrderType.OrderType.Transfer Then
                     reportType.Load(REPORT_TransferOrderReport)
                 End If
 
