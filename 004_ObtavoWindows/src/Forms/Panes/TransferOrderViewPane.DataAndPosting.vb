@@ -588,7 +588,7 @@ Namespace Forms.Panes
 
                 viewer = New ReportViewer
                 itemId = Nothing
-                If _CurrentWorkOrder.WorkOrderTypeId = "3" Then
+                If _CurrentWorkOrder.WorkOrderTypeId = WorkOrderType.OrderType.Transfer Then
                     transferReport.Load(REPORT_TransferOrderReport)
                 End If
                 _AttachmentReportName = "Transfer Order"
