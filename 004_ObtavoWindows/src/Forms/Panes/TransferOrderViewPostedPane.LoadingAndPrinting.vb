@@ -171,7 +171,7 @@ Partial Public Class TransferOrderViewPostedPane
             Dim _ItemId As String = Nothing
             ' For a type id equal to enum value 3, the transfer order report definition replaces
             ' the one supplied by the caller.
-            If _CurrentWorkOrder.WorkOrderTypeId = CType("3", WorkOrderType.WorkOrderTypeEnum) Then
+            If _CurrentWorkOrder.WorkOrderTypeId = WorkOrderType.OrderType.Transfer Then
                 _reportTypeEntity.Load(REPORT_TransferOrderReport)
             End If
 
