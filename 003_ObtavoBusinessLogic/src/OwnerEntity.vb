@@ -2010,7 +2010,7 @@ Public Class OwnerEntity
     ' Loads all Strings from the database applying the passed criteria
 
     Public Function GetDescriptionsString(ByVal culture As Globalization.CultureInfo, ByVal entity As GenericEntity, ByVal ParamArray excludeArgs() As String) As ArrayList
-        Dim date_ As String
+        Dim cultureId As String
         Dim stringId As Integer
         Dim value As String
         Dim s As StringValueType
@@ -2048,9 +2048,9 @@ Public Class OwnerEntity
                 '' Only add this value to the arraylist if not repeated already
                 If (Not sh.ContainsKey(value)) Then
                     sh.Add(value, value)
-                    date_ = CType(dr("CultureId"), String)
+                    cultureId = CType(dr("CultureId"), String)
                     stringId = CType(dr("StringId"), Integer)
-                    s = New StringValueType(value, date_, stringId)
+                    s = New StringValueType(value, cultureId, stringId)
                     coll.Add(s)
                 End If
             Next
