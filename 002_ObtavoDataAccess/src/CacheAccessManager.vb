@@ -711,12 +711,12 @@ Public Class CacheAccessManager
                     If IsExpired(sessionAccessTime, objectRetrievedTime) Then
 
                         'Get the filtered dataset of the command using the database manager
-                        Dim ds1 As CommonDataSet
+                        Dim filteredSet As CommonDataSet
                         ' Reached only when the command rows were retrieved after the session
                         ' last accessed them.
-                        ds1 = dbManager.CreateFilteredDataSet(commandId, session, True)
-                        If Not ds1 Is Nothing Then
-                            dataset.Merge(ds1)
+                        filteredSet = dbManager.CreateFilteredDataSet(commandId, session, True)
+                        If Not filteredSet Is Nothing Then
+                            dataset.Merge(filteredSet)
                         End If
                     End If
                 End If

@@ -909,10 +909,10 @@ Public MustInherit Class GenericDBManager
     ''' cache.
     ''' </summary>
     Private Function ExecuteDataSetFilter(ByVal filter As FilterCondition) As CommonDataSet
-        Dim set1 As CommonDataSet = Entities
+        Dim cacheSet As CommonDataSet = Entities
 
 
-        Dim infoTable As System.Data.DataTable = set1.Tables(ENTITIES_Common)
+        Dim infoTable As System.Data.DataTable = cacheSet.Tables(ENTITIES_Common)
         Dim filtercommon As New FilterCondition()
         Dim rows As System.Data.DataRow()
         Dim infoId As Integer
@@ -926,14 +926,14 @@ Public MustInherit Class GenericDBManager
             filtercommon.Append(FilterCondition.LogicalCondition.Or, filterInfoId)
         Next
 
-        Return set1
+        Return cacheSet
     End Function
 
     ' Main EntityCommand Call
     Public Function CreateFilteredDataSet(ByVal commandId As String, ByVal session As SessionManager, ByVal withDiff As Boolean) As CommonDataSet
         ' 1. Copy the cache and command table
         Dim tempSet As CommonDataSet = Entities
-        Dim dataset1 As CommonDataSet = Entities.Clone
+        Dim filteredSet As CommonDataSet = Entities.Clone
 
         ' 2. Filter Info Command table
         Dim commandRow As System.Data.DataRow
@@ -969,16 +969,16 @@ Public MustInherit Class GenericDBManager
 
         ' Rows are copied parent-after-child and some parents may be absent from the slice.
         ' Constraints stay off on the returned set.
-        dataset1.EnforceConstraints = False
+        filteredSet.EnforceConstraints = False
 
         commandRows = tempSet.Tables(ENTITIES_COMMANDS_Commands).Select(Basic.AsString(filterCommandId))
         For Each commandRow In commandRows
-            dataset1.Tables(ENTITIES_COMMANDS_Commands).Rows.Add(CacheAccessManager.CopyRow(commandRow, dataset1.Tables(ENTITIES_COMMANDS_Commands)))
+            filteredSet.Tables(ENTITIES_COMMANDS_Commands).Rows.Add(CacheAccessManager.CopyRow(commandRow, filteredSet.Tables(ENTITIES_COMMANDS_Commands)))
 
             If Not withDiff Then 'When there is no diff we are creating 
                 parameterRows = commandRow.GetChildRows("CommandsCommandParameters")
                 For Each parameterRow In parameterRows
-                    dataset1.Tables(ENTITIES_COMMANDS_CommandParameters).Rows.Add(CacheAccessManager.CopyRow(parameterRow, dataset1.Tables(ENTITIES_COMMANDS_CommandParameters)))
+                    filteredSet.Tables(ENTITIES_COMMANDS_CommandParameters).Rows.Add(CacheAccessManager.CopyRow(parameterRow, filteredSet.Tables(ENTITIES_COMMANDS_CommandParameters)))
                 Next
 
                 sessionCommandRows = commandRow.GetChildRows(ENTITIES_SESSION_SessionsCommand)
@@ -993,20 +993,20 @@ Public MustInherit Class GenericDBManager
             commandGroupRows = tempSet.Tables(ENTITIES_TABLES_GroupsCommands).Select(Basic.AsString(filterCommandId))
 
             For Each commandGroupRow In commandGroupRows
-                dataset1.Tables(ENTITIES_TABLES_GroupsCommands).Rows.Add(CacheAccessManager.CopyRow(commandGroupRow, dataset1.Tables(ENTITIES_TABLES_GroupsCommands)))
+                filteredSet.Tables(ENTITIES_TABLES_GroupsCommands).Rows.Add(CacheAccessManager.CopyRow(commandGroupRow, filteredSet.Tables(ENTITIES_TABLES_GroupsCommands)))
                 groupId = CStr(commandGroupRow.Item(ENTITIES_COLLECTIONS_GroupsId))
                 groupRow = tempSet.Tables(ENTITIES_COLLECTIONS_Groups).Rows.Find(groupId)
-                dataset1.Tables(ENTITIES_COLLECTIONS_Groups).Rows.Add(CacheAccessManager.CopyRow(groupRow, dataset1.Tables(ENTITIES_COLLECTIONS_Groups)))
+                filteredSet.Tables(ENTITIES_COLLECTIONS_Groups).Rows.Add(CacheAccessManager.CopyRow(groupRow, filteredSet.Tables(ENTITIES_COLLECTIONS_Groups)))
                 filterGroupId = New FilterCondition(ENTITIES_COLLECTIONS_GroupsId, FilterCondition.EqualityCondition.EqualTo, FilterCondition.CreateStringArgument(groupId))
                 groupInfoRows = tempSet.Tables(GenericDBManager.ENTITIES_COLLECTIONS_InfoGroups).Select(Basic.AsString(filterGroupId))
 
                 For Each groupInfoRow In groupInfoRows
-                    dataset1.Tables(ENTITIES_COLLECTIONS_InfoGroups).Rows.Add(CacheAccessManager.CopyRow(groupInfoRow, dataset1.Tables(ENTITIES_COLLECTIONS_InfoGroups)))
+                    filteredSet.Tables(ENTITIES_COLLECTIONS_InfoGroups).Rows.Add(CacheAccessManager.CopyRow(groupInfoRow, filteredSet.Tables(ENTITIES_COLLECTIONS_InfoGroups)))
                     'Retrieve information
 
                     infoId = CInt(groupInfoRow(ENTITIES_COMMON_EntityId))
                     infoRow = tempSet.Tables(ENTITIES_Common).Rows.Find(infoId)
-                    dataset1.Tables(ENTITIES_Common).Rows.Add(CacheAccessManager.CopyRow(infoRow, dataset1.Tables(ENTITIES_Common)))
+                    filteredSet.Tables(ENTITIES_Common).Rows.Add(CacheAccessManager.CopyRow(infoRow, filteredSet.Tables(ENTITIES_Common)))
                     infoEntityType = Basic.AsInteger(infoRow(ENTITIES_COMMON_EntityTypeId), GenericDBManager.EntityType.None)
                     If infoEntityType <> CType(GenericDBManager.EntityType.None, Integer) Then
                         ' Grab the variable information
@@ -1018,13 +1018,13 @@ Public MustInherit Class GenericDBManager
                         ' Type tables are keyed by the same EntityId as Info, so the Info row
                         ' variable is reused for the typed row.
                         infoRow = tempSet.Tables(relation).Rows.Find(infoId)
-                        dataset1.Tables(relation).Rows.Add(CacheAccessManager.CopyRow(infoRow, dataset1.Tables(relation)))
+                        filteredSet.Tables(relation).Rows.Add(CacheAccessManager.CopyRow(infoRow, filteredSet.Tables(relation)))
                     End If
                 Next
             Next
         Next
 
-        Return dataset1
+        Return filteredSet
     End Function
 
     ''' <summary>
