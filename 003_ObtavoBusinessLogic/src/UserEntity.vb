@@ -372,11 +372,11 @@ Public Class UserEntity
 
             ' Nothing here means no matching user. The entity is then left unchanged and Login
             ' returns False.
-            Dim set_Id As Object = .ExecuteScalar()
+            Dim result As Object = .ExecuteScalar()
             Dim success As Boolean = False
 
-            If Not set_Id Is Nothing Then
-                Dim userId As Integer = CInt(set_Id)
+            If Not result Is Nothing Then
+                Dim userId As Integer = CInt(result)
 
                 'Set the Id 
                 SetId(userId)

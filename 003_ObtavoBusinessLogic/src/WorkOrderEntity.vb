@@ -588,10 +588,10 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
                     .AddParameter("Id", Me.Id)
                     .AddParameter("OwnerId", Me.Owner.Id)
 
-                    Dim set_ As CommonDataSet = .ExecuteDataSet(GenericDBManager.ExecuteState.All)
+                    Dim data As CommonDataSet = .ExecuteDataSet(GenericDBManager.ExecuteState.All)
                     groupGuids = .RetrieveGroupGuids(0)
 
-                    coll = New ShipmentClassEntityCollection(Me, set_, Nothing, Me.Owner, "stp_WorkOrder_SetShippingClasses", "EntityId", "AddIds", "DeleteIds", groupGuids)
+                    coll = New ShipmentClassEntityCollection(Me, data, Nothing, Me.Owner, "stp_WorkOrder_SetShippingClasses", "EntityId", "AddIds", "DeleteIds", groupGuids)
                 End With
                 MyBase.SetCollection(key, coll)
             End If
@@ -941,10 +941,10 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
             .AddParameter("Id", Me.Id)
             .AddParameter("WorkOrderTypeIds", workOrderTypeIds)
 
-            Dim set_ As CommonDataSet = .ExecuteDataSet()
+            Dim data As CommonDataSet = .ExecuteDataSet()
             groupGuids = .RetrieveGroupGuids(0)
 
-            col = New WorkOrderItemEntityCollection(Me, set_, Nothing, Me.Owner, "stp_WorkOrder_SetWorkOrderItems", "EntityId", "AddIds", "DeleteIds", groupGuids)
+            col = New WorkOrderItemEntityCollection(Me, data, Nothing, Me.Owner, "stp_WorkOrder_SetWorkOrderItems", "EntityId", "AddIds", "DeleteIds", groupGuids)
         End With
 
         Return col
@@ -960,10 +960,10 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
             .AddParameter("Id", Me.Id)
             .AddParameter("WorkOrderTypeIds", workOrderTypeIds)
 
-            Dim set_ As CommonDataSet = .ExecuteDataSet()
+            Dim data As CommonDataSet = .ExecuteDataSet()
             groupGuids = .RetrieveGroupGuids(0)
 
-            col = New WorkOrderItemEntityCollection(Me, set_, Nothing, Me.Owner, "stp_WorkOrder_SetWorkOrderItems", "EntityId", "AddIds", "DeleteIds", groupGuids)
+            col = New WorkOrderItemEntityCollection(Me, data, Nothing, Me.Owner, "stp_WorkOrder_SetWorkOrderItems", "EntityId", "AddIds", "DeleteIds", groupGuids)
         End With
         Return col
     End Function
@@ -977,10 +977,10 @@ Public Class WorkOrderEntity : Inherits GenericOwnedEntity
             .AddParameter("Id", Me.Id)
             .AddParameter("WorkOrderTypeIds", workOrderTypeIds)
 
-            Dim set_ As CommonDataSet = .ExecuteDataSet()
+            Dim data As CommonDataSet = .ExecuteDataSet()
             groupGuids = .RetrieveGroupGuids(0)
 
-            col = New WorkOrderItemEntityCollection(Me, set_, Nothing, Me.Owner, "stp_WorkOrder_SetWorkOrderItems", "EntityId", "AddIds", "DeleteIds", groupGuids)
+            col = New WorkOrderItemEntityCollection(Me, data, Nothing, Me.Owner, "stp_WorkOrder_SetWorkOrderItems", "EntityId", "AddIds", "DeleteIds", groupGuids)
         End With
 
         Return col
