@@ -62,8 +62,8 @@ Public Class SqlServerDBManager
     'Connecion String
     Dim conString As String = "server=" & DBServerName & ";" & _
                               "Database=" & regConfig.Settings("DBName") & ";" & _
-                              "User Id=" & em.Decrypt(CType(dbUsername, String)) & ";" & _
-                              "Password=" & em.Decrypt(CType(dbPassword, String)) & ";"
+                              "User Id=" & em.Decrypt(dbUsername) & ";" & _
+                              "Password=" & em.Decrypt(dbPassword) & ";"
 
 
     ' Returned unopened; ExecuteDataSetInternal opens and closes it around each fill.

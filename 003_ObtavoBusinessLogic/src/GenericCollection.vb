@@ -654,7 +654,7 @@ Partial Public MustInherit Class GenericCollection
 
 	Public ReadOnly Property SortDirection() As System.ComponentModel.ListSortDirection Implements System.ComponentModel.IBindingList.SortDirection
 		Get
-			Return CType(_ListSortDirection, ListSortDirection)
+			Return _ListSortDirection
 		End Get
 	End Property
 

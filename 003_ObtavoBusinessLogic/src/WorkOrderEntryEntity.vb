@@ -718,7 +718,7 @@ Public Class WorkOrderEntryEntity
 
     Public ReadOnly Property RatioPackageTypeName() As String
         Get
-            Return CStr(Me.MasterCarton.PackageType.Name)
+            Return Me.MasterCarton.PackageType.Name
         End Get
     End Property
 
