@@ -5,8 +5,7 @@ Imports System.Drawing.Printing
 Public Class PrintEngine
 
     Public Function CreateBitmap(ByVal maxWidth As Integer, ByVal maxHeight As Integer) As Bitmap
-        Dim bm As New Bitmap(maxWidth, maxHeight)
-        Return bm
+        Return New Bitmap(maxWidth, maxHeight)
     End Function
 
     Public Sub WriteBitmap(ByRef b As Bitmap, ByVal Data As String)

@@ -70,8 +70,7 @@ Public Class AppSettingsManager : Inherits GenericSettingsManager
     ''' An AppSettings object.
     ''' </returns>
     Public Shared Function CreateAppSettingsManager(ByVal config As NameValueCollection) As AppSettingsManager
-        Dim tempSection As New AppSettingsManager(config)
-        Return tempSection
+        Return New AppSettingsManager(config)
     End Function
 
     Public Shared Function GetSetting(ByVal source As NameValueCollection, ByVal name As String) As String

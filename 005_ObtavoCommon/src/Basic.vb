@@ -302,9 +302,7 @@ Public NotInheritable Class Basic
         End If
 
         ' Non-empty text must be in a Guid format, or the constructor throws FormatException.
-        Dim r As Guid = New Guid(AsString(value))
-
-        Return r
+        Return New Guid(AsString(value))
 
     End Function
 

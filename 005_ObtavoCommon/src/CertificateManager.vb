@@ -7,8 +7,7 @@ Public Class CertificateManager
         Get
             ' Reads a fixed file path on every get and throws if the file is missing or
             ' unreadable.
-            Dim certtest As X509Certificate = X509Certificate.CreateFromCertFile("c:\certnew.cer")
-            Return certtest
+            Return X509Certificate.CreateFromCertFile("c:\certnew.cer")
         End Get
     End Property
 

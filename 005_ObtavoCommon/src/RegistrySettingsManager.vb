@@ -104,8 +104,7 @@ Public Class RegistrySettingsManager : Inherits GenericSettingsManager : Impleme
 
     Public Overrides Function GetValue(ByVal path As String, ByVal name As String) As Object
         Me._CurrentKey = GetKey(path, False, False)
-        Dim mySetting As Object = GetSettingValue(_CurrentKey, name)
-        Return mySetting
+        Return GetSettingValue(_CurrentKey, name)
     End Function
 
     Public Overrides Sub SetValue(ByVal path As String, ByVal name As String, ByVal value As Object)
@@ -120,8 +119,7 @@ Public Class RegistrySettingsManager : Inherits GenericSettingsManager : Impleme
 
     Public Shared Function CreateRegistrySettingsManager( _
         ByVal path As String, ByVal writable As Boolean, ByVal allowCreate As Boolean) As RegistrySettingsManager
-        Dim rss As RegistrySettingsManager = New RegistrySettingsManager(path, writable, allowCreate)
-        Return rss
+        Return New RegistrySettingsManager(path, writable, allowCreate)
     End Function
 
     Enum RegistrySection
