@@ -225,8 +225,6 @@ Public Class DataFileManager
         Dim _ser As SoapHttpClientProtocol = manager.CreateService
         ' The cast holds because the CreateService override above always builds a
         ' DataFileServiceWse.
-        Dim svc As DataFileReference.DataFileServiceWse = DirectCast(_ser, DataFileReference.DataFileServiceWse)
-
-        Return svc
+        Return DirectCast(_ser, DataFileReference.DataFileServiceWse)
     End Function
 End Class

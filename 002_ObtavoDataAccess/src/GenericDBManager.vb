@@ -721,9 +721,7 @@ Public MustInherit Class GenericDBManager
         SyncLock Entities
             Dim commandId As String = FindCommand(Command)
 
-            Dim groupId As String = ProcessPropertiesFindGroup(commandId, index + 1)
-
-            Return groupId
+            Return ProcessPropertiesFindGroup(commandId, index + 1)
         End SyncLock
     End Function
 

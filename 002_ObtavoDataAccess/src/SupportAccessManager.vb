@@ -27,9 +27,7 @@ Public Class SupportAccessManager : Inherits GenericWebServicesManager
     Dim state As String = Me.FeedbackService.SubmitBugReport(RequestInfo, bigBugReportXml)
 
 
-    Dim retVal As String = Common.Basic.AsString(Me.DecryptData(state))
-
-    Return retVal
+    Return Common.Basic.AsString(Me.DecryptData(state))
 
   End Function
 
@@ -45,9 +43,7 @@ Public Class SupportAccessManager : Inherits GenericWebServicesManager
     Dim state As String = Me.FeedbackService.SubmitFeedback(RequestInfo, bigFeedbackXml)
 
 
-    Dim retVal As String = Common.Basic.AsString(Me.DecryptData(state))
-
-    Return retVal
+    Return Common.Basic.AsString(Me.DecryptData(state))
 
   End Function
 

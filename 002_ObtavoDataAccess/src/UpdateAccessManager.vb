@@ -20,9 +20,7 @@ Public Class UpdateAccessManager : Inherits GenericWebServicesManager
     Dim bigVersionInfoXml As String = EncryptData(versionInfoXml)
     Dim state As String = VersionService.CheckForUpdate(requestInfo, bigVersionInfoXml)
 
-    Dim retVal As String = Basic.AsString(DecryptData(state))
-
-    Return retVal
+    Return Basic.AsString(DecryptData(state))
 
   End Function
 

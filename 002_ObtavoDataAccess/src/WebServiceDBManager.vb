@@ -37,13 +37,11 @@ Public Class WebServiceDBManager
     End Function
 
     Public Overrides Function GetFormattedParameterName(ByVal name As String) As String
-        Dim formattedName As String = "@" & GetUnformattedParameterName(name)
-        Return formattedName
+        Return "@" & GetUnformattedParameterName(name)
     End Function
 
     Public Overrides Function GetUnformattedParameterName(ByVal name As String) As String
-        Dim unformattedName As String = Basic.Replace(name, "@", String.Empty, True)
-        Return unformattedName
+        Return Basic.Replace(name, "@", String.Empty, True)
     End Function
 
     Protected Overrides Function MakeConnection() As System.Data.IDbConnection
