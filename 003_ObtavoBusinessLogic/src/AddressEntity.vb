@@ -72,8 +72,7 @@ Public Class AddressEntity
     Public Property Country() As CountryEntity
         Get
             Dim regionId As Integer = AsInteger(GetPropertyValue(PROPERTIES_ENTITY_CountryId), 0)
-            Dim output As New CountryEntity(regionId)
-            Return output
+            Return New CountryEntity(regionId)
         End Get
         Set(ByVal Value As CountryEntity)
             Dim valueId As Object = DataAwareManager.ExtractIdForProperty(Value)

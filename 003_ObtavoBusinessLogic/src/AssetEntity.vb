@@ -38,8 +38,7 @@ Public Class AssetEntity
     Public Property AssetTypeEntity() As AssetTypeEntity
         Get
             Dim typeId As Integer = AsInteger(GetPropertyValue(PROPERTIES_ENTITY_AssetTypeId), 0)
-            Dim output As New AssetTypeEntity(typeId, Me.Manager)
-            Return output
+            Return New AssetTypeEntity(typeId, Me.Manager)
         End Get
         Set(ByVal Value As AssetTypeEntity)
             ' Assigning Nothing clears the stored type id.

@@ -128,10 +128,7 @@ Public Class AssetTypeEntity
     ''' </summary>
     Protected Overloads Overrides Function CanDeleteInternal(ByVal ParamArray args() As Object) As Boolean
         ' Nothing here changes this value, so the override always returns True.
-        Dim output As Boolean = True
-
-
-        Return output
+        Return True
     End Function
 
 #End Region
@@ -152,8 +149,7 @@ Public Class AssetTypeEntity
         ' Obtain all the group Ids
         Dim sGUIDs As String = db.RetrieveGroupGuids(0)
 
-        Dim output As New AssetTypeEntityCollection(Nothing, cds, Nothing, manager, Nothing, Nothing, Nothing, Nothing, sGUIDs)
-        Return output
+        Return New AssetTypeEntityCollection(Nothing, cds, Nothing, manager, Nothing, Nothing, Nothing, Nothing, sGUIDs)
     End Function
 
 #End Region

@@ -518,9 +518,7 @@ Public Class CategoryEntity
     End Sub
 
     Protected Overrides Function DefineInitialValuesInternal() As Boolean
-        Dim succeeded As Boolean = True
-
-        Return succeeded
+        Return True
 
     End Function
 

@@ -116,8 +116,7 @@ Public Class ColorEntity
         Dim ds As CommonDataSet = genericDB.ExecuteDataSet()
         Dim groupId As String = genericDB.RetrieveGroupGuids(0)
         ' The collection gets no owner and no save procedure.
-        Dim collection As New ColorEntityCollection(Nothing, ds, Nothing, Nothing, Nothing, Nothing, Nothing, groupId)
-        Return collection
+        Return New ColorEntityCollection(Nothing, ds, Nothing, Nothing, Nothing, Nothing, Nothing, groupId)
     End Function
 
     Private Shared _ColorsTable As Hashtable

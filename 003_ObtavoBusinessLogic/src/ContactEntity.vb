@@ -47,8 +47,7 @@ Public Class ContactEntity
     ''' </summary>
     Public Property CrrItemEntity() As ItemEntity
         Get
-            Dim retEntity As ItemEntity = _CrrItemEntity
-            Return retEntity
+            Return _CrrItemEntity
         End Get
         Set(ByVal value As ItemEntity)
             _CrrItemEntity = value

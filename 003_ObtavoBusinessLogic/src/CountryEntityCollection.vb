@@ -112,8 +112,7 @@ Public Class CountryEntityCollection
 
     Protected Overrides Function CreateTypedManager(ByVal id As Integer) As DataAwareManager
         ' The entity is built from the id alone, with no parent attached.
-        Dim country As New CountryEntity(id)
-        Return country
+        Return New CountryEntity(id)
     End Function
 
 #End Region

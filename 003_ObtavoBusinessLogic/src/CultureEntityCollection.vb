@@ -111,8 +111,7 @@ Public Class CultureEntityCollection
 
     Protected Overrides Function CreateTypedManager(ByVal id As Integer) As DataAwareManager
         ' The entity is created from the id only, with no parent or owner.
-        Dim culture As New CultureEntity(id)
-        Return culture
+        Return New CultureEntity(id)
     End Function
 
 #End Region

@@ -117,8 +117,7 @@ Public Class CultureManager
     Dim db As GenericDBManager = GenericDBManager.CreateDBManager(user.Name, user.Password)
     db.CreateCommand("stp_Strings_Values_Load")
     db.AddParameter("StringName", stringName)
-    Dim dt As DataTable = db.ExecuteDataTable()
-    Return dt
+    Return db.ExecuteDataTable()
   End Function
 
   Public Shared Function AddStringName(ByVal name As String) As Integer

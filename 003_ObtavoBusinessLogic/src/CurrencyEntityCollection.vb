@@ -107,8 +107,7 @@ Public Class CurrencyEntityCollection
 
     Protected Overrides Function CreateTypedManager(ByVal id As Integer) As DataAwareManager
         ' Only the id is used; no parent is attached.
-        Dim currency As New CurrencyEntity(id)
-        Return currency
+        Return New CurrencyEntity(id)
     End Function
 
 #End Region

@@ -111,8 +111,7 @@ Public Class CycleCountingEntityCollection
 
     Protected Overrides Function CreateTypedManager(ByVal id As Integer) As DataAwareManager
         ' The entity is built from the id alone; no parent or owner is passed.
-        Dim cycleCounting As New CycleCountingEntity(id)
-        Return cycleCounting
+        Return New CycleCountingEntity(id)
     End Function
 
 #End Region

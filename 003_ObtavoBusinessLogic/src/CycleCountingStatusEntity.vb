@@ -114,9 +114,7 @@ Public Class CycleCountingStatusEntity
 
     Protected Overrides Function CanDeleteInternal(ByVal ParamArray args() As Object) As Boolean
         ' This override always returns True, so no check in this class blocks deletion.
-        Dim res As Boolean = True
-
-        Return res
+        Return True
     End Function
 
     '-- Shared and/or Static Entity Methods

@@ -110,8 +110,7 @@ Public Class CycleCountingStatusEntityCollection
 
     Protected Overrides Function CreateTypedManager(ByVal id As Integer) As DataAwareManager
         ' The status entity is created from its id alone; the manager is not passed to it.
-        Dim cycleCountingStatus As New CycleCountingStatusEntity(id)
-        Return cycleCountingStatus
+        Return New CycleCountingStatusEntity(id)
     End Function
 
 #End Region

@@ -113,8 +113,7 @@ Public Class DateRangeEntityCollection
     Protected Overrides Function CreateTypedManager(ByVal id As Integer) As DataAwareManager
         ' Unlike the other collections, the new entity is given this collection's Owner as well as
         ' its id.
-        Dim dateRange As New DateRangeEntity(id, Owner)
-        Return dateRange
+        Return New DateRangeEntity(id, Owner)
     End Function
 
 #End Region

@@ -113,8 +113,7 @@ Public Class DescriptionEntityCollection
             Dim itemDesc As New DescriptionEntity(id, CType(Parent, GenericEntity))
             Return itemDesc
         Else
-            Dim desc As New DescriptionEntity(id)
-            Return desc
+            Return New DescriptionEntity(id)
         End If
     End Function
 

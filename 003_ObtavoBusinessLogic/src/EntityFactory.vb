@@ -43,9 +43,7 @@ Public Class EntityFactory
         Dim name As String = t.Name
 
         Dim entityType As GenericDBManager.EntityType = System.Enum.Parse(GetType(GenericDBManager.EntityType), name)
-        Dim newEntity As GenericEntity = CreateEntity(entityType)
-
-        Return newEntity
+        Return CreateEntity(entityType)
     End Function
 
     ''' <summary>
@@ -248,9 +246,7 @@ Public Class EntityFactory
     End Function
 
     Public Function CreateEntityCollection(ByVal entityType As GenericDBManager.EntityType, ByVal manager As ManagerEntity, ByVal owner As OwnerEntity, ByVal holder As GenericEntity) As GenericEntityCollection
-        Dim newEntityCollection As GenericEntityCollection = CreateEntityCollection(entityType, 0, manager, owner, holder)
-
-        Return newEntityCollection
+        Return CreateEntityCollection(entityType, 0, manager, owner, holder)
     End Function
 
 

@@ -376,8 +376,7 @@ Public MustInherit Class GenericEntity
 
     Protected Property IsCacheModifiedElsewhere() As String
         Get
-            Dim value As String = String.Empty
-            Return value
+            Return String.Empty
         End Get
         Set(ByVal value As String)
             SetPropertyValue("IsCacheModifiedElsewhere", value)
@@ -386,8 +385,7 @@ Public MustInherit Class GenericEntity
 
     Protected Property IsLockedForUpdate() As String
         Get
-            Dim value As String = String.Empty
-            Return value
+            Return String.Empty
         End Get
         Set(ByVal value As String)
             SetPropertyValue("IsLockedForUpdate", value)
@@ -396,8 +394,7 @@ Public MustInherit Class GenericEntity
 
     Private ReadOnly Property IsDirty() As Boolean
         Get
-            Dim dirty As Boolean = False
-            Return dirty
+            Return False
         End Get
     End Property
 
@@ -1522,8 +1519,7 @@ Public MustInherit Class GenericEntity
 #Region " Data Retrieval "
 
     Public Shared Function UpdateCacheModified(ByVal newProperties As CommonDataSet) As DataSet
-        Dim modifiedSet As DataSet = Nothing
-        Return modifiedSet
+        Return Nothing
     End Function
 
     Public Shared Function CheckDirty(ByVal chkTime As DateTime) As Boolean
@@ -1552,8 +1548,7 @@ Public MustInherit Class GenericEntity
     Public Shared Function SaveFileOnServer(ByVal sourceFilePath As String, ByVal fullPathOnServer As String) As Boolean
         DataFileManager.SaveFile(sourceFilePath, fullPathOnServer)
 
-        Dim saved As Boolean
-        Return saved
+        Return False
     End Function
 
     ''' <summary>
@@ -1902,9 +1897,7 @@ Public MustInherit Class GenericEntity
     ''' Returns Nothing for a value with no EntityType member.
     ''' </summary>
     Protected Shared Function GetPropertyTableName(ByVal entityType As GenericDBManager.EntityType) As String
-        Dim tableName As String = [Enum].GetName(GetType(GenericDBManager.EntityType), entityType)
-
-        Return tableName
+        Return [Enum].GetName(GetType(GenericDBManager.EntityType), entityType)
     End Function
 
     Protected Shared Function ExistsPropertyTable(ByVal tableName As String) As Boolean

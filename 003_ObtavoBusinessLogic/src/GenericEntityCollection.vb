@@ -44,8 +44,7 @@ Partial Public MustInherit Class GenericEntityCollection
     Protected Property RetrievedTimeStamp() As DateTime
         Get
             If Not IsEmpty(Me.GetPropertyRow("Groups", Me.Id)) Then
-                Dim retval As DateTime = AsDate(Me.GetPropertyValue("RetrievedTimeStamp"))
-                Return retval
+                Return AsDate(Me.GetPropertyValue("RetrievedTimeStamp"))
             End If
             Return DateTime.Now
         End Get
@@ -60,8 +59,7 @@ Partial Public MustInherit Class GenericEntityCollection
 
     Protected Property IsCacheModifiedElsewhere() As String
         Get
-            Dim retval As String = String.Empty
-            Return retval
+            Return String.Empty
         End Get
         Set(ByVal value As String)
             ' The same rule applies as for RetrievedTimeStamp: without a Groups row for this
@@ -74,8 +72,7 @@ Partial Public MustInherit Class GenericEntityCollection
 
     Protected Property IsLockedForUpdate() As String
         Get
-            Dim retval As String = String.Empty
-            Return retval
+            Return String.Empty
         End Get
         Set(ByVal value As String)
             ' This is only written when the Groups row exists. Update later selects lock rows
@@ -88,8 +85,7 @@ Partial Public MustInherit Class GenericEntityCollection
 
     Private ReadOnly Property IsDirty() As Boolean
         Get
-            Dim retval As Boolean = False
-            Return retval
+            Return False
         End Get
     End Property
 

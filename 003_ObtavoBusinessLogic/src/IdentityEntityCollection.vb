@@ -96,9 +96,7 @@ Partial Public Class IdentityEntityCollection
     ''' </summary>
     Public Function [Select](ByVal filter As FilterCondition) As IdentityEntityCollection
         Dim condition As FilterCondition = Me.CreateCompositeFilter(filter)
-        Dim retval As New IdentityEntityCollection(Me.Parent, Me.Properties, condition, Me.IdentityHolder, Me.CommandName, Me.ParentParameterName, Me.AddedParameterName, Me.RemovedParameterName, Me.Id)
-
-        Return retval
+        Return New IdentityEntityCollection(Me.Parent, Me.Properties, condition, Me.IdentityHolder, Me.CommandName, Me.ParentParameterName, Me.AddedParameterName, Me.RemovedParameterName, Me.Id)
     End Function
 
 

@@ -220,8 +220,7 @@ Public Class ItemEntity
         Get
             ' With no stored package type, the owner's default package type Id is used.
             Dim id As Integer = AsInteger(GetPropertyValue(PROPERTIES_ENTITY_PackageTypeId), Owner.DefaultPackageType.Id)
-            Dim result As New PackageTypeEntity(id, OwnerEntity.CurrentOwner)
-            Return result
+            Return New PackageTypeEntity(id, OwnerEntity.CurrentOwner)
         End Get
         Set(ByVal value As PackageTypeEntity)
             If value Is Nothing Then
@@ -245,8 +244,7 @@ Public Class ItemEntity
         Get
             ' With no stored length unit, the owner's default length unit Id is used.
             Dim id As Integer = AsInteger(GetPropertyValue(PROPERTIES_ENTITY_LengthUnitId), Owner.DefaultLengthUnit.Id)
-            Dim result As New LengthUnitEntity(id, OwnerEntity.CurrentOwner)
-            Return result
+            Return New LengthUnitEntity(id, OwnerEntity.CurrentOwner)
         End Get
         Set(ByVal value As LengthUnitEntity)
             If value Is Nothing Then
@@ -261,8 +259,7 @@ Public Class ItemEntity
         Get
             ' With no stored weight unit, the owner's default weight unit Id is used.
             Dim id As Integer = AsInteger(GetPropertyValue(PROPERTIES_ENTITY_WeightUnitId), Owner.DefaultWeightUnit.Id)
-            Dim result As New WeightUnitEntity(id, OwnerEntity.CurrentOwner)
-            Return result
+            Return New WeightUnitEntity(id, OwnerEntity.CurrentOwner)
         End Get
         Set(ByVal value As WeightUnitEntity)
             If value Is Nothing Then
@@ -740,8 +737,7 @@ Public Class ItemEntity
             .AddParameter("LocationId", LocationId)
             ' Returns the raw dataset only. Unlike GetItemActivity, no entry collection is
             ' built and nothing is cached on the entity.
-            Dim theResult As CommonDataSet = .ExecuteDataSet(ExecuteState.Initial)
-            Return theResult
+            Return .ExecuteDataSet(ExecuteState.Initial)
         End With
     End Function
 

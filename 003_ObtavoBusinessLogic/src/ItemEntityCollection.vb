@@ -69,9 +69,7 @@ Public Class ItemEntityCollection
         Dim condition As FilterCondition = Me.CreateCompositeFilter(filter)
         ' The owner and Id are passed to the filtered copy, so it builds items for the same
         ' owner and refers to the same Groups row.
-        Dim retval As New ItemEntityCollection(Me.Parent, Me.Properties, condition, Me.Owner, Me.CommandName, Me.ParentParameterName, Me.AddedParameterName, Me.RemovedParameterName, Me.Id)
-
-        Return retval
+        Return New ItemEntityCollection(Me.Parent, Me.Properties, condition, Me.Owner, Me.CommandName, Me.ParentParameterName, Me.AddedParameterName, Me.RemovedParameterName, Me.Id)
     End Function
 
     Protected Overrides Function CreateTypedManager(ByVal id As Integer) As DataAwareManager

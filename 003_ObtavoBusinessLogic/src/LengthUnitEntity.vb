@@ -93,8 +93,7 @@ Public Class LengthUnitEntity
     Protected Overrides Function GetParametersExcludeList() As ArrayList
         Dim PropertyNames As String() = {"EntityId", "RetrievedTimeStamp", "IsCacheModifiedElsewhere", _
             "IsLockedForUpdate", "CreationTimeStamp", "OwnerId", "EntityTypeId", "Counter"}
-        Dim list As New ArrayList(PropertyNames)
-        Return list
+        Return New ArrayList(PropertyNames)
     End Function
 
 #End Region
@@ -120,8 +119,7 @@ Public Class LengthUnitEntity
         dbManager.AddParameter("OwnerId", owner.Id)
         Dim data As CommonDataSet = dbManager.ExecuteDataSet()
         Dim guid As String = dbManager.RetrieveGroupGuids(0)
-        Dim results As New LengthUnitEntityCollection(Nothing, data, Nothing, owner, Nothing, Nothing, Nothing, Nothing, guid)
-        Return results
+        Return New LengthUnitEntityCollection(Nothing, data, Nothing, owner, Nothing, Nothing, Nothing, Nothing, guid)
     End Function
 
 #End Region

@@ -173,9 +173,7 @@ Public Class LengthUnitEntityCollection
         ' combined with AND. An empty collection with no stored filter uses the caller's
         ' filter alone.
         Dim condition As FilterCondition = Me.CreateCompositeFilter(filter)
-        Dim retval As New ItemEntityCollection(Me.Parent, Me.Properties, condition, Me.Owner, Me.CommandName, Me.ParentParameterName, Me.AddedParameterName, Me.RemovedParameterName, Me.Id)
-
-        Return retval
+        Return New ItemEntityCollection(Me.Parent, Me.Properties, condition, Me.Owner, Me.CommandName, Me.ParentParameterName, Me.AddedParameterName, Me.RemovedParameterName, Me.Id)
 
     End Function
 

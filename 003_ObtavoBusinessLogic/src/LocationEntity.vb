@@ -105,8 +105,7 @@ Public Class LocationEntity
     Public Property LocationType() As LocationTypeEntity
         Get
             Dim id As Integer = AsInteger(GetPropertyValue(PROPERTIES_ENTITY_LocationTypeId), 0)
-            Dim loc As New LocationTypeEntity(id)
-            Return loc
+            Return New LocationTypeEntity(id)
         End Get
         Set(ByVal value As LocationTypeEntity)
             If value Is Nothing Then

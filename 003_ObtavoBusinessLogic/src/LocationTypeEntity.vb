@@ -185,8 +185,7 @@ Public Class LocationTypeEntity
         Dim data As CommonDataSet = dbManager.ExecuteDataSet()
         ' The first group guid becomes the collection's lock group.
         Dim guid As String = dbManager.RetrieveGroupGuids(0)
-        Dim results As New LocationTypeEntityCollection(Nothing, data, Nothing, Nothing, Nothing, Nothing, Nothing, guid)
-        Return results
+        Return New LocationTypeEntityCollection(Nothing, data, Nothing, Nothing, Nothing, Nothing, Nothing, guid)
     End Function
 
 #End Region

@@ -70,9 +70,7 @@ Public Class LocationTypeEntityCollection
         ' The filtered copy reads the same shared Properties and keeps this collection's Id.
         ' Its rows are limited by the stored filter or the current member Ids, combined with
         ' the caller's filter.
-        Dim retval As New LocationTypeEntityCollection(Me.Parent, Me.Properties, condition, Me.CommandName, Me.ParentParameterName, Me.AddedParameterName, Me.RemovedParameterName, Me.Id)
-
-        Return retval
+        Return New LocationTypeEntityCollection(Me.Parent, Me.Properties, condition, Me.CommandName, Me.ParentParameterName, Me.AddedParameterName, Me.RemovedParameterName, Me.Id)
     End Function
 
     Protected Overrides Function CreateTypedManager(ByVal id As Integer) As DataAwareManager

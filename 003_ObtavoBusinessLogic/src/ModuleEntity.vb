@@ -256,8 +256,7 @@ Public Class ModuleEntity
             filterCondition = filterCondition.Append(New FilterCondition( _
                 ModuleEntity.PROPERTIES_ENTITY_ParentModuleId, FilterCondition.EqualityCondition.IsNullCondition, "NULL"))
             Dim groupGuids As String = .RetrieveGroupGuids(0)
-            Dim col As New ModuleEntityCollection(user, ds, filterCondition, "stp_Entities_SetModules", "EntityId", "AddIds", "DeleteIds", groupGuids)
-            Return col
+            Return New ModuleEntityCollection(user, ds, filterCondition, "stp_Entities_SetModules", "EntityId", "AddIds", "DeleteIds", groupGuids)
         End With
     End Function
 
@@ -278,8 +277,7 @@ Public Class ModuleEntity
             filterCondition = filterCondition.Append(New FilterCondition( _
                 ModuleEntity.PROPERTIES_ENTITY_ParentModuleId, FilterCondition.EqualityCondition.IsNullCondition, "NULL"))
             Dim groupGuids As String = .RetrieveGroupGuids(0)
-            Dim col As New ModuleEntityCollection(role, ds, filterCondition, "stp_Roles_SetModules", "RoleId", "AddIds", "DeleteIds", groupGuids)
-            Return col
+            Return New ModuleEntityCollection(role, ds, filterCondition, "stp_Roles_SetModules", "RoleId", "AddIds", "DeleteIds", groupGuids)
         End With
     End Function
 

@@ -702,8 +702,7 @@ Public Class OwnerEntity
         ds = db.ExecuteDataSet
         Dim ids As String
         ids = db.RetrieveGroupGuids(0)
-        Dim PriceLists As New PriceListEntityCollection(Me, ds, Nothing, Me, "stp_Owners_SearchPriceLists", Nothing, Nothing, Nothing, ids)
-        Return PriceLists
+        Return New PriceListEntityCollection(Me, ds, Nothing, Me, "stp_Owners_SearchPriceLists", Nothing, Nothing, Nothing, ids)
     End Function
 
     Public ReadOnly Property Manufacturers() As ManufacturerEntityCollection
@@ -1968,8 +1967,7 @@ Public Class OwnerEntity
         ds = db.ExecuteDataSet(GenericDBManager.ExecuteState.ForPreLoad)
         Dim ids As String
         ids = db.RetrieveGroupGuids(0)
-        Dim PriceLists As New PriceListEntityCollection(Me, ds, Nothing, Me, Nothing, Nothing, Nothing, Nothing, ids)
-        Return PriceLists
+        Return New PriceListEntityCollection(Me, ds, Nothing, Me, Nothing, Nothing, Nothing, Nothing, ids)
     End Function
 
     ''' <summary>

@@ -219,8 +219,7 @@ Public Class PropertySetEntity
   End Function
 
   Protected Overrides Function CanDeleteInternal(ByVal ParamArray args() As Object) As Boolean
-    Dim result As Boolean = True
-    Return result
+    Return True
   End Function
 
   Protected Overrides Function GetParametersExcludeList() As System.Collections.ArrayList

@@ -154,8 +154,7 @@ Public Class RatioEntity
             If intPackageTypeId = 0 Then
                 intPackageTypeId = Owner.DefaultPackageType.Id
             End If
-            Dim objPackageType As New PackageTypeEntity(intPackageTypeId, OwnerEntity.CurrentOwner)
-            Return objPackageType
+            Return New PackageTypeEntity(intPackageTypeId, OwnerEntity.CurrentOwner)
         End Get
         Set(ByVal value As PackageTypeEntity)
             ' Nothing also becomes the default package type, so the stored id is never left

@@ -65,8 +65,7 @@ Public Class ReferenceEntity
             Dim intReferenceTypeId As Integer = AsInteger(GetPropertyValue(PROPERTIES_ENTITY_ReferenceTypeId), 0)
             ' A missing or zero type id yields Nothing. Setting an empty value stores an empty
             ' id.
-            Dim objReferenceType As ReferenceTypeEntity = If(intReferenceTypeId = 0, Nothing, New ReferenceTypeEntity(intReferenceTypeId, Owner))
-            Return objReferenceType
+            Return If(intReferenceTypeId = 0, Nothing, New ReferenceTypeEntity(intReferenceTypeId, Owner))
         End Get
         Set(ByVal value As ReferenceTypeEntity)
             If IsEmpty(value) Then

@@ -421,9 +421,7 @@ Public Class UserEntity
             Throw New SecurityException("role cannot be empty")
         End If
 
-        Dim ret As Boolean = Roles.Contains(role)
-
-        Return ret
+        Return Roles.Contains(role)
     End Function
 
 #End Region

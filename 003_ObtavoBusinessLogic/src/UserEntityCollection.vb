@@ -72,8 +72,6 @@ Public Class UserEntityCollection
     End Function
     Protected Overrides Function CreateTypedManager(ByVal id As Integer) As DataAwareManager
         ' A user record is built from its id alone, with no owner.
-        Dim new_user As New UserEntity(id)
-
-        Return new_user
+        Return New UserEntity(id)
     End Function
 End Class

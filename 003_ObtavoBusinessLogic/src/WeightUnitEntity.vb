@@ -86,9 +86,7 @@ Public Class WeightUnitEntity
     ''' </summary>
     Protected Overrides Function GetParametersExcludeList() As ArrayList
         Dim excludeList() As String = {"EntityId", "RetrievedTimeStamp", "IsCacheModifiedElsewhere", "IsLockedForUpdate", "CreationTimeStamp", "OwnerId", "EntityTypeId", "Counter"}
-        Dim result As New ArrayList(excludeList)
-
-        Return result
+        Return New ArrayList(excludeList)
     End Function
 
 #End Region ' Protected Methods
@@ -107,8 +105,7 @@ Public Class WeightUnitEntity
         Dim ds As CommonDataSet = db.ExecuteDataSet()
         ' Group guids are taken from result table 0 and handed to the collection.
         Dim groupGuids As String = db.RetrieveGroupGuids(0)
-        Dim col As WeightUnitEntityCollection = New WeightUnitEntityCollection(Nothing, ds, Nothing, owner, Nothing, Nothing, Nothing, Nothing, groupGuids)
-        Return col
+        Return New WeightUnitEntityCollection(Nothing, ds, Nothing, owner, Nothing, Nothing, Nothing, Nothing, groupGuids)
     End Function
 
 #End Region ' Public Methods

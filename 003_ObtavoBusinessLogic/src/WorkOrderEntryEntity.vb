@@ -236,9 +236,7 @@ Public Class WorkOrderEntryEntity
 
     Public Property Dash() As Integer
         Get
-            Dim value As Integer = Basic.AsInteger(Me.GetPropertyValue(Me.PROPERTIES_ENTITY_Dash))
-
-            Return value
+            Return Basic.AsInteger(Me.GetPropertyValue(Me.PROPERTIES_ENTITY_Dash))
         End Get
         Set(ByVal Value As Integer)
             Me.SetPropertyValue(Me.PROPERTIES_ENTITY_Dash, Value)
@@ -577,8 +575,7 @@ Public Class WorkOrderEntryEntity
 
     Public ReadOnly Property CRReferences() As String
         Get
-            Dim l As String = "CRReferences"
-            Return l
+            Return "CRReferences"
         End Get
     End Property
 

@@ -396,9 +396,7 @@ Partial Public Class WorkOrderItemEntity
     ''' </summary>
     Public ReadOnly Property TransferCartonsQuantity() As Integer
         Get
-            Dim cartons As Integer = 0
-
-            Return cartons
+            Return 0
         End Get
     End Property
 
@@ -407,9 +405,7 @@ Partial Public Class WorkOrderItemEntity
     ''' </summary>
     Public ReadOnly Property RepackageCartonsQuantity() As Integer
         Get
-            Dim cartons As Integer = 0
-
-            Return cartons
+            Return 0
         End Get
     End Property
 
@@ -418,9 +414,7 @@ Partial Public Class WorkOrderItemEntity
     ''' </summary>
     Public ReadOnly Property UnpostedCartonsQuantity() As Integer
         Get
-            Dim cartons As Integer = 0
-
-            Return cartons
+            Return 0
         End Get
     End Property
 
@@ -429,9 +423,7 @@ Partial Public Class WorkOrderItemEntity
     ''' </summary>
     Public ReadOnly Property TransferItemsQuantity() As Integer
         Get
-            Dim items As Integer = 0
-
-            Return items
+            Return 0
         End Get
     End Property
 
@@ -440,9 +432,7 @@ Partial Public Class WorkOrderItemEntity
     ''' </summary>
     Public ReadOnly Property RepackageItemsQuantity() As Integer
         Get
-            Dim items As Integer = 0
-
-            Return items
+            Return 0
         End Get
     End Property
 
@@ -451,9 +441,7 @@ Partial Public Class WorkOrderItemEntity
     ''' </summary>
     Public ReadOnly Property UnpostedItemsQuantity() As Integer
         Get
-            Dim items As Integer = 0
-
-            Return items
+            Return 0
         End Get
     End Property
 
@@ -462,9 +450,7 @@ Partial Public Class WorkOrderItemEntity
     ''' </summary>
     Public ReadOnly Property PostedCartonsQuantity() As Integer
         Get
-            Dim cartons As Integer = 0
-
-            Return cartons
+            Return 0
         End Get
     End Property
 
@@ -473,9 +459,7 @@ Partial Public Class WorkOrderItemEntity
     ''' </summary>
     Public ReadOnly Property PostedItemsQuantity() As Integer
         Get
-            Dim items As Integer = 0
-
-            Return items
+            Return 0
         End Get
     End Property
 
