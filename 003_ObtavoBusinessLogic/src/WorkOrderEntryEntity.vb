@@ -39,18 +39,10 @@ Public Class WorkOrderEntryEntity
     Protected Const POST_TYPE_NAME_Extra As String = "Extra"
     Protected Const POST_TYPE_NAME_Incomplete As String = "Incomplete"
 
-    ''' <summary>
-    ''' The code below also uses the literals 1, 2 and 3 for these ids, so the literals and the
-    ''' constants must stay in step.
-    ''' </summary>
     Protected Const POST_TYPE_Complete As Integer = 1
     Protected Const POST_TYPE_InComplete As Integer = 2
     Protected Const POST_TYPE_Posted As Integer = 3
 
-    ''' <summary>
-    ''' The literals 2, 3 and 4 used below for work order types match these constants and must
-    ''' stay in step with them.
-    ''' </summary>
     Private Const WORK_ORDER_TYPE_OUT As Integer = 2
     Private Const WORK_ORDER_TYPE_IN As Integer = 1
 
@@ -691,11 +683,11 @@ Public Class WorkOrderEntryEntity
                     End If
                 ElseIf Me.WOType.Id = WORK_ORDER_TYPE_IN Then
                     workOrderTypeName = "Work Order " & Me.WOType.Name
-                ElseIf Me.WOType.Id = 2 Then
+                ElseIf Me.WOType.Id = WORK_ORDER_TYPE_OUT Then
                     workOrderTypeName = "Work Order " & Me.WOType.Name
-                ElseIf Me.WOType.Id = 4 And Me.EntryDirection = Direction.DirectionIn Then
+                ElseIf Me.WOType.Id = REPACKAGE_ORDER And Me.EntryDirection = Direction.DirectionIn Then
                     workOrderTypeName = "Repackage In"
-                ElseIf Me.WOType.Id = 4 And Me.EntryDirection = Direction.DirectionOut Then
+                ElseIf Me.WOType.Id = REPACKAGE_ORDER And Me.EntryDirection = Direction.DirectionOut Then
                     workOrderTypeName = "Repackage Out"
                 End If
             End If
@@ -911,7 +903,7 @@ Public Class WorkOrderEntryEntity
         Me.CustomPostDate = Me.ActualPostDate
         ' Requires WOType to be set, because the getter returns Nothing for type id 0.
         ' Repackage entries get neither an arrival nor a departure date.
-        If Me.WOType.Id = 2 Then ' WORK_ORDER_TYPE_OUT ActualDeparture
+        If Me.WOType.Id = WORK_ORDER_TYPE_OUT Then ' WORK_ORDER_TYPE_OUT ActualDeparture
             Me.ActualDepartureDate = Me.ActualPostDate
         ElseIf Me.WOType.Id = WORK_ORDER_TYPE_IN Then   'WORK_ORDER_TYPE_IN ActualArrival
             Me.ActualArrivalDate = Me.ActualPostDate
@@ -964,9 +956,8 @@ Public Class WorkOrderEntryEntity
                 Errors = Errors & Basic.AsString(counter) & ". " & "No locations have been specified. Please add a location." & Environment.NewLine
             End If
 
-            ' 2 is POST_TYPE_InComplete. Incomplete entries are checked for a zero expected
-            ' amount in their own block below.
-            If Me.ExpectedQuantity = 0 And (Me.PostTypeId <> 2) Then
+            ' Incomplete entries are checked for a zero expected amount in their own block below.
+            If Me.ExpectedQuantity = 0 And (Me.PostTypeId <> POST_TYPE_InComplete) Then
                 Me.HasErrors = True
                 counter = counter + 1
                 Errors = Errors & Basic.AsString(counter) & ". " & "The expected quantity should be greater than zero. Please enter the expected quantity." & Environment.NewLine
@@ -980,9 +971,7 @@ Public Class WorkOrderEntryEntity
                 Errors = Errors & Basic.AsString(counter) & ". " & "The post type is ""Complete "" and the actual and the expected quantities are not the same. Please correct the quantities." & Environment.NewLine
             End If
 
-            ' 2 is POST_TYPE_InComplete, matching the literal used in the expected-quantity
-            ' check above.
-            If Me.PostType.Id = 2 Then ' POST_TYPE_InComplete
+            If Me.PostType.Id = POST_TYPE_InComplete Then
                 If Me.ExpectedQuantity < Me.ActualQuantity Then
                     Me.HasErrors = True
                     counter = counter + 1
@@ -1153,7 +1142,7 @@ Public Class WorkOrderEntryEntity
         Dim result As String
 
         'A Transfer Order uses the work order number without a dash.
-        If Me.WOType.Id = 3 Then
+        If Me.WOType.Id = TRANSFER_ORDER Then
             ' "{WO No.}" is the fallback passed to Basic.AsString for the work order number.
             result = Basic.AsString(woNumber, "{WO No.}")
             Return result
@@ -1286,9 +1275,8 @@ Public Class WorkOrderEntryEntity
         ElseIf Me.WOType.Id = TRANSFER_ORDER AndAlso additionalEntry.EntryDirection = Direction.DirectionOut Then
             additionalEntry.ActualDepartureDate = additionalEntry.ActualPostDate
         End If
-        ' 1 is POST_TYPE_Complete, so the remainder entry is handled as Complete when it is
-        ' posted later.
-        additionalEntry.PostTypeId = 1
+        ' The remainder entry is handled as Complete when it is posted later.
+        additionalEntry.PostTypeId = POST_TYPE_Complete
         additionalEntry.Configuration = Me.Configuration
         additionalEntry.MarkModified(True)
         additionalEntry.IsAlreadyPosted = False
@@ -1301,9 +1289,8 @@ Public Class WorkOrderEntryEntity
             Me.Remarks = msg
         End If
 
-        ' 3 is POST_TYPE_Posted. After this, the post type name no longer matches any case in
-        ' PostWorkOrderEntry.
-        Me.PostType = New WorkOrderEntryPostType(3)
+        ' After this, the post type name no longer matches any case in PostWorkOrderEntry.
+        Me.PostType = New WorkOrderEntryPostType(POST_TYPE_Posted)
         ' Must run after the remainder entry and the remark are built, because both use the
         ' expected quantity before it is cut down to the actual count.
         Me.ExpectedQuantity = Me.ActualQuantity
