@@ -192,7 +192,6 @@ Public Class DataFileManager
     End Function
 
     Private Shared Function DataFileSerelization(ByVal fileToSave As String) As DataFile
-        Dim dfile As DataFile
         Dim fileStream As System.IO.FileStream = Nothing
 
         Try
@@ -205,8 +204,7 @@ Public Class DataFileManager
             len = CInt(fi.Length)
 
             Dim buff(len) As Byte
-            dfile = New DataFile(buff, 0, fileStream.Read(buff, 0, len))
-            Return dfile
+            Return New DataFile(buff, 0, fileStream.Read(buff, 0, len))
         Finally
             If Not fileStream Is Nothing Then
                 fileStream.Close()

@@ -250,14 +250,10 @@ Public Class SessionManager
   ''' </summary>
   Public Shared ReadOnly Property CurrentAccessMode() As SessionAccessMode
     Get
-      Dim dbSelection As SessionAccessMode
-
       Dim sm As Common.GenericSettingsManager = Common.Basic.RegConfig
       ' Reads the registry value as an integer, defaulting to 0 (None). Enum values are None 0,
       ' Server 1, Client 2, Standalone 3. A number outside these passes through unchanged.
-      dbSelection = Common.Basic.AsInteger(sm.Settings("AccessMode"), 0)
-
-      Return dbSelection
+      Return Common.Basic.AsInteger(sm.Settings("AccessMode"), 0)
     End Get
   End Property
 

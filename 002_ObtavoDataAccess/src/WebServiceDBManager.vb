@@ -122,12 +122,10 @@ Public Class WebServiceDBManager
 #Region " WebService Plumbing "
 
     Protected Friend Shared Function CreateDataAccessService() As DataAccessServiceWse
-        Dim casted As DataAccessServiceWse
         Dim service As System.Web.Services.Protocols.SoapHttpClientProtocol
         Dim wsdl As New WebServiceDBManager()
         service = wsdl.CreateService()
-        casted = CType(service, DataAccessServiceWse)
-        Return casted
+        Return CType(service, DataAccessServiceWse)
     End Function
 
     Protected Friend Overrides Function CreateService() As System.Web.Services.Protocols.SoapHttpClientProtocol

@@ -138,10 +138,8 @@ Imports Obtavo.DataAccess.Obtavo.DataServices.DataAccessReference
         Dim buffer As Byte() = WebSerializer.Serialize(session)
         Dim svc As DataAccessServiceWse = WebServiceDBManager.CreateDataAccessService()
         Dim serverInfo As String
-        Dim result As Object
         serverInfo = String.Empty
-        result = svc.ExecuteScalar(serverInfo, buffer, WebSerializer.Serialize(Me))
-        Return result
+        Return svc.ExecuteScalar(serverInfo, buffer, WebSerializer.Serialize(Me))
     End Function
 #End Region
 

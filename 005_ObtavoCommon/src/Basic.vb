@@ -410,13 +410,9 @@ Public NotInheritable Class Basic
         If value Is Nothing Then Throw New ArgumentNullException("value")
         If separator Is Nothing Then Throw New ArgumentNullException("separator")
 
-        Dim listOfStrings As String()
-
         ' The String argument converts to a Char, so only the first character of separator
         ' splits: "::" splits on ':'. An empty value gives one empty element.
-        listOfStrings = value.Split(separator)
-
-        Return listOfStrings
+        Return value.Split(separator)
 
     End Function
 
