@@ -127,7 +127,6 @@ Public Class CurrencyEntity
         Dim manager As GenericDBManager
         Dim cds As CommonDataSet
         Dim currencyCollection As CurrencyEntityCollection
-        Dim defaultCurrency As CurrencyEntity
 
         Dim user As UserEntity = UserEntity.CurrentUser
         manager = GenericDBManager.CreateDBManager(user.Name, user.Password)
@@ -138,9 +137,7 @@ Public Class CurrencyEntity
         Dim strGroupGuids As String = manager.RetrieveGroupGuids(0)
         currencyCollection = New CurrencyEntityCollection( _
             Nothing, cds, Nothing, Nothing, Nothing, Nothing, Nothing, strGroupGuids)
-        defaultCurrency = currencyCollection(0)
-
-        Return defaultCurrency
+        Return currencyCollection(0)
     End Function
 
     ''' <summary>

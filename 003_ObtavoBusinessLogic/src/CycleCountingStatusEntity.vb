@@ -120,8 +120,6 @@ Public Class CycleCountingStatusEntity
     '-- Shared and/or Static Entity Methods
 
     Public Shared Function GetCycleCountingStatusTypes(ByVal manager As ManagerEntity) As CycleCountingStatusEntityCollection
-        Dim result As CycleCountingStatusEntityCollection
-
         Dim user As UserEntity = UserEntity.CurrentUser
         Dim db As GenericDBManager = GenericDBManager.CreateDBManager(user.Name, user.Password)
 
@@ -131,9 +129,7 @@ Public Class CycleCountingStatusEntity
         Dim data As CommonDataSet = db.ExecuteDataSet
         Dim guids As String = db.RetrieveGroupGuids(0)
 
-        result = New CycleCountingStatusEntityCollection(Nothing, data, Nothing, manager, Nothing, Nothing, Nothing, Nothing, guids)
-
-        Return result
+        Return New CycleCountingStatusEntityCollection(Nothing, data, Nothing, manager, Nothing, Nothing, Nothing, Nothing, guids)
     End Function
 
 End Class

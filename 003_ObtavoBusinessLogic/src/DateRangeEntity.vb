@@ -146,8 +146,6 @@ Public Class DateRangeEntity
     '-- Shared and/or Static Entity Methods
 
     Public Shared Function GetDateRanges(ByVal owner As OwnerEntity) As DateRangeEntityCollection
-        Dim result As DateRangeEntityCollection
-
         Dim user As UserEntity = UserEntity.CurrentUser
         Dim db As GenericDBManager = GenericDBManager.CreateDBManager(user.Name, user.Password)
 
@@ -157,9 +155,7 @@ Public Class DateRangeEntity
         Dim data As CommonDataSet = db.ExecuteDataSet
         Dim guids As String = db.RetrieveGroupGuids(0)
 
-        result = New DateRangeEntityCollection(Nothing, data, Nothing, owner, Nothing, Nothing, Nothing, Nothing, guids)
-
-        Return result
+        Return New DateRangeEntityCollection(Nothing, data, Nothing, owner, Nothing, Nothing, Nothing, Nothing, guids)
     End Function
 
     ''' <summary>

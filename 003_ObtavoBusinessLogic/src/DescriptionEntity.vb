@@ -111,16 +111,12 @@ Public Class DescriptionEntity
     End Function
 
     Protected Overrides Function CanDeleteInternal(ByVal ParamArray args() As Object) As Boolean
-        Dim canDelete As Boolean
-
         ' A description can be deleted only while no item row points at it. For example, if
         ' two items have DescriptionId 7, Select returns two rows and description 7 cannot be
         ' deleted.
         Dim FC As New FilterCondition("DescriptionId", FilterCondition.EqualityCondition.Equal, Id)
         Dim descriptions As DataTable = GenericEntity.GetPropertyTable(EntityType.ItemEntity)
-        canDelete = (descriptions.Select(AsString(FC)).Length = 0)
-
-        Return canDelete
+        Return (descriptions.Select(AsString(FC)).Length = 0)
     End Function
 
     '-- Constructors

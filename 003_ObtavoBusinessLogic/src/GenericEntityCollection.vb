@@ -486,11 +486,9 @@ Partial Public MustInherit Class GenericEntityCollection
     End Sub
 
     Protected Function CreateFromRow(ByVal manager As DataAwareManager, ByVal row As DataRow) As DataAwareManager
-        Dim retval As DataAwareManager
         ' CInt throws if EntityId is DBNull, so every row loaded here must carry an EntityId.
         Dim currentId As Integer = CInt(row("EntityId"))
-        retval = CreateTypedManager(currentId)
-        Return retval
+        Return CreateTypedManager(currentId)
     End Function
 
     Protected Overridable Function CreateTypedManager(ByVal id As Integer) As DataAwareManager
@@ -544,14 +542,11 @@ Partial Public MustInherit Class GenericEntityCollection
 
     Protected Function GetPropertyRow(ByVal tableName As String, ByVal id As String) As DataRow
 
-        Dim retval As DataRow = Nothing
         Dim newProperties As CommonDataSet = Me.Properties
         Dim groupsTable As DataTable = newProperties.Tables(tableName)
         ' Rows.Find searches by primary key, so the named table must have one, or
         ' MissingPrimaryKeyException is thrown. When no row matches, Nothing is returned.
-        retval = groupsTable.Rows.Find(id)
-
-        Return retval
+        Return groupsTable.Rows.Find(id)
 
     End Function
 

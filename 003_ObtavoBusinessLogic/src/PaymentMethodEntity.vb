@@ -115,14 +115,11 @@ Public Class PaymentMethodEntity
     Protected Overrides Function CanDeleteInternal(ByVal ParamArray args() As Object) As Boolean
         Dim cond As FilterCondition
         Dim dtbl As DataTable
-        Dim canDelete As Boolean
 
         'payment methods
         cond = New FilterCondition("PaymentMethodId", FilterCondition.EqualityCondition.Equal, Me.Id)
         dtbl = PaymentMethodEntity.GetPropertyTable("SalesInvoices")
-        canDelete = dtbl.Select(cond.AsString).Length = 0
-
-        Return canDelete
+        Return dtbl.Select(cond.AsString).Length = 0
     End Function
 
     ''' <summary>

@@ -66,9 +66,7 @@ Public Class ReferenceEntityCollection
         ' parent, properties, owner, command and parameter names and id, so only the condition
         ' differs.
         Dim condition As Common.FilterCondition = CreateCompositeFilter(filter)
-        Dim col As ReferenceEntityCollection
-        col = New ReferenceEntityCollection(Parent, Properties, condition, Owner, CommandName, ParentParameterName, AddedParameterName, RemovedParameterName, Id)
-        Return col
+        Return New ReferenceEntityCollection(Parent, Properties, condition, Owner, CommandName, ParentParameterName, AddedParameterName, RemovedParameterName, Id)
     End Function
     Protected Overrides Function CreateTypedManager(ByVal id As Integer) As DataAwareManager
         ' Each record is built from its id together with this list's Owner.

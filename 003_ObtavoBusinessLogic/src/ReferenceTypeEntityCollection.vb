@@ -65,9 +65,7 @@ Public Class ReferenceTypeEntityCollection
         ' The filter goes through CreateCompositeFilter. Parent, properties, owner, command
         ' and parameter names and id are passed on unchanged, so only the condition differs.
         Dim condition As Common.FilterCondition = CreateCompositeFilter(filter)
-        Dim col As ReferenceTypeEntityCollection
-        col = New ReferenceTypeEntityCollection(Parent, Properties, condition, Owner, CommandName, ParentParameterName, AddedParameterName, RemovedParameterName, Id)
-        Return col
+        Return New ReferenceTypeEntityCollection(Parent, Properties, condition, Owner, CommandName, ParentParameterName, AddedParameterName, RemovedParameterName, Id)
     End Function
     Protected Overrides Function CreateTypedManager(ByVal id As Integer) As DataAwareManager
         ' A record is built from its id and this list's Owner.

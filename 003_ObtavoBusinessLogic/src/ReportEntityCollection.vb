@@ -63,9 +63,7 @@ Public Class ReportEntityCollection
         ' The filter goes through CreateCompositeFilter. Parent, properties, command and
         ' parameter names and id carry over, so only the condition changes.
         Dim condition As Common.FilterCondition = CreateCompositeFilter(filter)
-        Dim col As ReportEntityCollection
-        col = New ReportEntityCollection(Parent, Properties, condition, CommandName, ParentParameterName, AddedParameterName, RemovedParameterName, Id)
-        Return col
+        Return New ReportEntityCollection(Parent, Properties, condition, CommandName, ParentParameterName, AddedParameterName, RemovedParameterName, Id)
     End Function
     Protected Overrides Function CreateTypedManager(ByVal id As Integer) As DataAwareManager
         ' A record is built from the id alone, with no owner.

@@ -164,7 +164,6 @@ Public Class ShipmentClassEntity
         Dim user As UserEntity
         Dim filters As String
         Dim data As CommonDataSet
-        Dim shipmentClasses As ShipmentClassEntityCollection
 
         user = UserEntity.CurrentUser
         db = GenericDBManager.CreateDBManager(user.Name, user.Password)
@@ -173,8 +172,7 @@ Public Class ShipmentClassEntity
         db.AddParameter("OwnerId", owner.Id)
         data = db.ExecuteDataSet
         filters = db.RetrieveGroupGuids(0)
-        shipmentClasses = New ShipmentClassEntityCollection(Nothing, data, Nothing, owner, Nothing, Nothing, Nothing, Nothing, filters)
-        Return shipmentClasses
+        Return New ShipmentClassEntityCollection(Nothing, data, Nothing, owner, Nothing, Nothing, Nothing, Nothing, filters)
     End Function
 
 #End Region

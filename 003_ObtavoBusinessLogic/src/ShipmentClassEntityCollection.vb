@@ -64,9 +64,7 @@ Public Class ShipmentClassEntityCollection
         ' The filter goes through CreateCompositeFilter. Parent, properties, owner, command
         ' and parameter names and id carry over unchanged, and only the condition differs.
         Dim condition As Common.FilterCondition = CreateCompositeFilter(filter)
-        Dim col As ShipmentClassEntityCollection
-        col = New ShipmentClassEntityCollection(Parent, Properties, condition, Owner, CommandName, ParentParameterName, AddedParameterName, RemovedParameterName, Id)
-        Return col
+        Return New ShipmentClassEntityCollection(Parent, Properties, condition, Owner, CommandName, ParentParameterName, AddedParameterName, RemovedParameterName, Id)
     End Function
     Protected Overrides Function CreateTypedManager(ByVal id As Integer) As DataAwareManager
         ' The record is built from the id alone. Owner is not passed here, although this list

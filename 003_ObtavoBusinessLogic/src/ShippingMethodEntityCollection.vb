@@ -66,9 +66,7 @@ Public Class ShippingMethodEntityCollection
         ' The filter goes through CreateCompositeFilter. Parent, properties, owner, command
         ' and parameter names and id carry over, so only the condition differs.
         Dim condition As Common.FilterCondition = CreateCompositeFilter(filter)
-        Dim col As ShippingMethodEntityCollection
-        col = New ShippingMethodEntityCollection(Parent, Properties, condition, Owner, CommandName, ParentParameterName, AddedParameterName, RemovedParameterName, Id)
-        Return col
+        Return New ShippingMethodEntityCollection(Parent, Properties, condition, Owner, CommandName, ParentParameterName, AddedParameterName, RemovedParameterName, Id)
     End Function
     Protected Overrides Function CreateTypedManager(ByVal id As Integer) As DataAwareManager
         ' This constructor takes the owner first and the id second, the reverse of the other

@@ -91,7 +91,6 @@ Public Class SupportManager
     ''' convert raises an exception instead of returning False.
     ''' </summary>
     Public Function SubmitBugReport(ByVal bugReport As String) As Boolean
-        Dim successful As Boolean = False
         Dim customerId As String = GenericLicenseManager.CustomerId
         Dim sessionMode As String = SessionManager.CurrentSessionAccessModeName
         Dim xmlDoc As New Xml.XmlDocument
@@ -101,12 +100,10 @@ Public Class SupportManager
         xmlDoc.LoadXml(responseText)
         Dim feedbackStatusPath As String = "FeedbackStatus"
         Dim feebackNode As Xml.XmlNode = xmlDoc.DocumentElement.SelectSingleNode(feedbackStatusPath)
-        successful = CBool(feebackNode.Attributes("SubmitSuccess").Value)
-        Return successful
+        Return CBool(feebackNode.Attributes("SubmitSuccess").Value)
     End Function
 
     Public Function SubmitFeedback(ByVal requestXml As String) As Boolean
-        Dim successful As Boolean = False
         Dim customerId As String = GenericLicenseManager.CustomerId
         Dim sessionMode As String = SessionManager.CurrentSessionAccessModeName
         Dim xmlDoc As New Xml.XmlDocument
@@ -115,8 +112,7 @@ Public Class SupportManager
         xmlDoc.LoadXml(responseText)
         Dim feedbackStatusPath As String = "FeedbackStatus"
         Dim feebackNode As Xml.XmlNode = xmlDoc.DocumentElement.SelectSingleNode(feedbackStatusPath)
-        successful = CBool(feebackNode.Attributes("SubmitSuccess").Value)
-        Return successful
+        Return CBool(feebackNode.Attributes("SubmitSuccess").Value)
     End Function
 #End Region
 

@@ -66,9 +66,7 @@ Public Class UserEntityCollection
         ' The filter goes through CreateCompositeFilter. Parent, properties, command and
         ' parameter names and id carry over, and only the condition differs.
         Dim condition As Common.FilterCondition = CreateCompositeFilter(filter)
-        Dim col As UserEntityCollection
-        col = New UserEntityCollection(Parent, Properties, condition, CommandName, ParentParameterName, AddedParameterName, RemovedParameterName, Id)
-        Return col
+        Return New UserEntityCollection(Parent, Properties, condition, CommandName, ParentParameterName, AddedParameterName, RemovedParameterName, Id)
     End Function
     Protected Overrides Function CreateTypedManager(ByVal id As Integer) As DataAwareManager
         ' A user record is built from its id alone, with no owner.

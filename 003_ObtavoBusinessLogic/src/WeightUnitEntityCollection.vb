@@ -66,9 +66,7 @@ Public Class WeightUnitEntityCollection
         ' The filter goes through CreateCompositeFilter. Parent, properties, owner, command
         ' and parameter names and id carry over, and only the condition differs.
         Dim condition As Common.FilterCondition = CreateCompositeFilter(filter)
-        Dim col As WeightUnitEntityCollection
-        col = New WeightUnitEntityCollection(Parent, Properties, condition, Owner, CommandName, ParentParameterName, AddedParameterName, RemovedParameterName, Id)
-        Return col
+        Return New WeightUnitEntityCollection(Parent, Properties, condition, Owner, CommandName, ParentParameterName, AddedParameterName, RemovedParameterName, Id)
     End Function
     Protected Overrides Function CreateTypedManager(ByVal id As Integer) As DataAwareManager
         ' A record is built from its id and this list's Owner.

@@ -65,9 +65,7 @@ Public Class WizardChoiceEntityCollection
         ' The filter goes through CreateCompositeFilter. Parent, properties, command and
         ' parameter names and id carry over, so only the condition differs.
         Dim condition As Common.FilterCondition = CreateCompositeFilter(filter)
-        Dim col As WizardChoiceEntityCollection
-        col = New WizardChoiceEntityCollection(Parent, Properties, condition, CommandName, ParentParameterName, AddedParameterName, RemovedParameterName, Id)
-        Return col
+        Return New WizardChoiceEntityCollection(Parent, Properties, condition, CommandName, ParentParameterName, AddedParameterName, RemovedParameterName, Id)
     End Function
     Protected Overrides Function CreateTypedManager(ByVal id As Integer) As DataAwareManager
         ' A record is built from its id alone.
