@@ -930,7 +930,7 @@ Public MustInherit Class GenericDBManager
     ' Main EntityCommand Call
     Public Function CreateFilteredDataSet(ByVal commandId As String, ByVal session As SessionManager, ByVal withDiff As Boolean) As CommonDataSet
         ' 1. Copy the cache and command table
-        Dim tempSet As CommonDataSet = Entities
+        Dim cacheSet As CommonDataSet = Entities
         Dim filteredSet As CommonDataSet = Entities.Clone
 
         ' 2. Filter Info Command table
@@ -960,16 +960,16 @@ Public MustInherit Class GenericDBManager
         Dim sessionCommandRow As System.Data.DataRow
 
         filterCommandId = New FilterCondition(ENTITIES_COMMANDS_CommandId, FilterCondition.EqualityCondition.EqualTo, FilterCondition.CreateStringArgument(commandId))
-        commandTable = tempSet.Tables(ENTITIES_COMMANDS_Commands).Clone
+        commandTable = cacheSet.Tables(ENTITIES_COMMANDS_Commands).Clone
         'Add Group and Info tables
-        Dim groupTable As System.Data.DataTable = tempSet.Tables(ENTITIES_COLLECTIONS_Groups).Clone
-        Dim infoTable As System.Data.DataTable = tempSet.Tables(ENTITIES_Common).Clone
+        Dim groupTable As System.Data.DataTable = cacheSet.Tables(ENTITIES_COLLECTIONS_Groups).Clone
+        Dim infoTable As System.Data.DataTable = cacheSet.Tables(ENTITIES_Common).Clone
 
         ' Rows are copied parent-after-child and some parents may be absent from the slice.
         ' Constraints stay off on the returned set.
         filteredSet.EnforceConstraints = False
 
-        commandRows = tempSet.Tables(ENTITIES_COMMANDS_Commands).Select(Basic.AsString(filterCommandId))
+        commandRows = cacheSet.Tables(ENTITIES_COMMANDS_Commands).Select(Basic.AsString(filterCommandId))
         For Each commandRow In commandRows
             filteredSet.Tables(ENTITIES_COMMANDS_Commands).Rows.Add(CacheAccessManager.CopyRow(commandRow, filteredSet.Tables(ENTITIES_COMMANDS_Commands)))
 
@@ -988,34 +988,34 @@ Public MustInherit Class GenericDBManager
 
 
             filterCommandId = New FilterCondition(ENTITIES_COMMANDS_CommandId, FilterCondition.EqualityCondition.EqualTo, FilterCondition.CreateStringArgument(commandId))
-            commandGroupRows = tempSet.Tables(ENTITIES_TABLES_GroupsCommands).Select(Basic.AsString(filterCommandId))
+            commandGroupRows = cacheSet.Tables(ENTITIES_TABLES_GroupsCommands).Select(Basic.AsString(filterCommandId))
 
             For Each commandGroupRow In commandGroupRows
                 filteredSet.Tables(ENTITIES_TABLES_GroupsCommands).Rows.Add(CacheAccessManager.CopyRow(commandGroupRow, filteredSet.Tables(ENTITIES_TABLES_GroupsCommands)))
                 groupId = CStr(commandGroupRow.Item(ENTITIES_COLLECTIONS_GroupsId))
-                groupRow = tempSet.Tables(ENTITIES_COLLECTIONS_Groups).Rows.Find(groupId)
+                groupRow = cacheSet.Tables(ENTITIES_COLLECTIONS_Groups).Rows.Find(groupId)
                 filteredSet.Tables(ENTITIES_COLLECTIONS_Groups).Rows.Add(CacheAccessManager.CopyRow(groupRow, filteredSet.Tables(ENTITIES_COLLECTIONS_Groups)))
                 filterGroupId = New FilterCondition(ENTITIES_COLLECTIONS_GroupsId, FilterCondition.EqualityCondition.EqualTo, FilterCondition.CreateStringArgument(groupId))
-                groupInfoRows = tempSet.Tables(GenericDBManager.ENTITIES_COLLECTIONS_InfoGroups).Select(Basic.AsString(filterGroupId))
+                groupInfoRows = cacheSet.Tables(GenericDBManager.ENTITIES_COLLECTIONS_InfoGroups).Select(Basic.AsString(filterGroupId))
 
                 For Each groupInfoRow In groupInfoRows
                     filteredSet.Tables(ENTITIES_COLLECTIONS_InfoGroups).Rows.Add(CacheAccessManager.CopyRow(groupInfoRow, filteredSet.Tables(ENTITIES_COLLECTIONS_InfoGroups)))
                     'Retrieve information
 
                     infoId = CInt(groupInfoRow(ENTITIES_COMMON_EntityId))
-                    infoRow = tempSet.Tables(ENTITIES_Common).Rows.Find(infoId)
+                    infoRow = cacheSet.Tables(ENTITIES_Common).Rows.Find(infoId)
                     filteredSet.Tables(ENTITIES_Common).Rows.Add(CacheAccessManager.CopyRow(infoRow, filteredSet.Tables(ENTITIES_Common)))
                     infoEntityType = Basic.AsInteger(infoRow(ENTITIES_COMMON_EntityTypeId), GenericDBManager.EntityType.None)
                     If infoEntityType <> CType(GenericDBManager.EntityType.None, Integer) Then
                         ' Grab the variable information
                         relation = System.Enum.GetName(GetType(GenericDBManager.EntityType), infoEntityType)
-                        childTable = tempSet.Tables(relation).Clone
+                        childTable = cacheSet.Tables(relation).Clone
                         childRows = infoRow.GetChildRows(ENTITIES_Common & relation)
 
 
                         ' Type tables are keyed by the same EntityId as Info, so the Info row
                         ' variable is reused for the typed row.
-                        infoRow = tempSet.Tables(relation).Rows.Find(infoId)
+                        infoRow = cacheSet.Tables(relation).Rows.Find(infoId)
                         filteredSet.Tables(relation).Rows.Add(CacheAccessManager.CopyRow(infoRow, filteredSet.Tables(relation)))
                     End If
                 Next
@@ -1045,21 +1045,21 @@ Public MustInherit Class GenericDBManager
         Dim commandFilter As FilterCondition
         Dim paramComparison As String
         Dim commandId As String
-        Dim tempSet As CommonDataSet
+        Dim cacheSet As CommonDataSet
         Dim commandRow As System.Data.DataRow
         Dim paramRow As System.Data.DataRow
         Dim relation As System.Data.DataRelation
         Dim CommandsCommandsParameters As System.Data.DataRow()
 
         FindCommand = Nothing
-        tempSet = Entities
+        cacheSet = Entities
 
 
         'Obtain the command parameters
-        parameterRows = tempSet.Tables(ENTITIES_TABLES_CommandParameters)
+        parameterRows = cacheSet.Tables(ENTITIES_TABLES_CommandParameters)
         commandFilter = New FilterCondition(ENTITIES_COMMANDS_CommandName, FilterCondition.EqualityCondition.EqualTo, FilterCondition.CreateStringArgument(command.CommandText))
 
-        commandRows = tempSet.Tables(ENTITIES_COMMANDS_Commands).Select(Basic.AsString(commandFilter))
+        commandRows = cacheSet.Tables(ENTITIES_COMMANDS_Commands).Select(Basic.AsString(commandFilter))
 
         params = New System.Collections.ArrayList
         foundPositionInHierarchy = False
