@@ -220,9 +220,9 @@ Public Class DataFileManager
 
     Private Shared Function CreateDataFileService() As DataFileReference.DataFileServiceWse
         Dim manager As New DataFileManager
-        Dim _ser As SoapHttpClientProtocol = manager.CreateService
+        Dim service As SoapHttpClientProtocol = manager.CreateService
         ' The cast holds because the CreateService override above always builds a
         ' DataFileServiceWse.
-        Return DirectCast(_ser, DataFileReference.DataFileServiceWse)
+        Return DirectCast(service, DataFileReference.DataFileServiceWse)
     End Function
 End Class
