@@ -233,7 +233,7 @@ Partial Public Class ConsolidatedWorkOrderPane
         Dim _WO As WorkOrderEntity
         ' The shipping reference pane gets a new work order of type 2 built here, not
         ' _CurrentWorkOrder. The other two dialogs pass the current order instead.
-        _WOType = WorkOrderType.GetWorkOrderType(2)
+        _WOType = WorkOrderType.GetWorkOrderType(WorkOrderType.OrderType.WorkOrderOut)
         _WO = New WorkOrderEntity(AppUser.CurrentOwner)
         _WO.WOType = _WOType
         'initialize pane

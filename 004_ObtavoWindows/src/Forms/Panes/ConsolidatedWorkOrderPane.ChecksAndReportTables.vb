@@ -267,7 +267,7 @@ Partial Public Class ConsolidatedWorkOrderPane
         Dim paneType As String = "Obtavo.Windows.Forms.Panes.ReferencePane"
         Dim editReferencePane As ReferencePane = CType(CreatePane(paneType, Me.ParentPane), ReferencePane)
 
-        Dim _woType As WorkOrderType = WorkOrderType.GetWorkOrderType(2)
+        Dim _woType As WorkOrderType = WorkOrderType.GetWorkOrderType(WorkOrderType.OrderType.WorkOrderOut)
         Dim _woEntity As New WorkOrderEntity(AppUser.CurrentOwner)
         _woEntity.WOType = _woType
 
@@ -299,7 +299,7 @@ Partial Public Class ConsolidatedWorkOrderPane
         Dim paneType As String = "Obtavo.Windows.Forms.Panes.ShippingReferencePane"
         Dim editShipmentReferencePane As ShippingReferencePane = CType(CreatePane(paneType, Me.ParentPane), ShippingReferencePane)
 
-        Dim _woType As WorkOrderType = WorkOrderType.GetWorkOrderType(2)
+        Dim _woType As WorkOrderType = WorkOrderType.GetWorkOrderType(WorkOrderType.OrderType.WorkOrderOut)
         Dim _woEntity As New WorkOrderEntity(AppUser.CurrentOwner)
         _woEntity.WOType = _woType
 
@@ -329,7 +329,7 @@ Partial Public Class ConsolidatedWorkOrderPane
         Dim paneType As String = "Obtavo.Windows.Forms.Panes.ShippingClassPane"
         Dim editShippingClassPane As ShippingClassPane = CType(CreatePane(paneType, Me.ParentPane), ShippingClassPane)
 
-        Dim _woType As WorkOrderType = WorkOrderType.GetWorkOrderType(2)
+        Dim _woType As WorkOrderType = WorkOrderType.GetWorkOrderType(WorkOrderType.OrderType.WorkOrderOut)
         Dim _woEntity As New WorkOrderEntity(AppUser.CurrentOwner)
         _woEntity.WOType = _woType
 

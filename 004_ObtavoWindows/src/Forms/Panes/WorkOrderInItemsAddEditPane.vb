@@ -144,7 +144,7 @@ Namespace Forms.Panes
 
             IsAsyncMethod = True
 
-            _OrderType = WorkOrderType.GetWorkOrderType(1)
+            _OrderType = WorkOrderType.GetWorkOrderType(WorkOrderType.OrderType.WorkOrderIn)
 
             ' loadArgs(2) is the caller's collection of unposted items and is edited in place.
             ' loadArgs(0) and loadArgs(1) are the item and entry to open on; they are looked up in

@@ -272,7 +272,7 @@ Partial Public Class WorkOrderOutPane
             Dim invq As InventoryQuantity = CType(ViewInventoryDataGrid.GetRow.DataRow, InventoryQuantity)
 
 
-            Dim repackageOrderType As WorkOrderType = WorkOrderType.GetWorkOrderType(4)
+            Dim repackageOrderType As WorkOrderType = WorkOrderType.GetWorkOrderType(WorkOrderType.OrderType.Repackage)
 
 
             ' A draft repackage order and item are built in memory for the selected row's item.
