@@ -1,5 +1,5 @@
 #!/usr/bin/env bash
-# Starts WMSmart under Mono: puts the machine settings of 004_ObtavoWindows/Settings/registry.xml
+# Starts WMSmart under Mono: puts the machine settings of Obtavo.Windows/Settings/registry.xml
 # under HKLM\SOFTWARE\Obtavo\WMSmart (Mono keeps HKLM in /etc/mono/registry), starts the data and
 # licence service stand-in unless one already answers on port 31415, the SMTP stand-in unless one
 # answers on port 2525 (mail kept in $WMSMART_DATA/mail), and the PDF printer (README), then runs the program.
@@ -12,9 +12,9 @@ data=${WMSMART_DATA:-$HOME/.wmsmart}
 export MONO_IOMAP=all PATH="$root/stubs/Desktop:$PATH" TEMP=${TEMP:-/tmp}
 key=/etc/mono/registry/LocalMachine/software/obtavo/wmsmart
 mkdir -p "$key" "$data/files"
-settings="$root/004_ObtavoWindows/Settings/registry.xml"
+settings="$root/Obtavo.Windows/Settings/registry.xml"
 # Values the program saved there itself (the mail settings) are kept.
-{ sed -e "s|@SCHEMAS@|$root/004_ObtavoWindows/Schemas/|" -e "s|@FILES@|$data/files/|" -e '/<\/values>/d' "$settings"
+{ sed -e "s|@SCHEMAS@|$root/Obtavo.Windows/Schemas/|" -e "s|@FILES@|$data/files/|" -e '/<\/values>/d' "$settings"
   cat "$key/values.xml" 2>/dev/null | tr '\n' ' ' | grep -o '<value [^<]*</value>' | grep -v -F -f <(grep -o 'name="[^"]*"' "$settings") || true
   echo '</values>'; } > "$key/values.new" && mv "$key/values.new" "$key/values.xml"
 up() { (exec 3<>/dev/tcp/127.0.0.1/${1:-31415}) 2>/dev/null; }
@@ -38,5 +38,5 @@ if command -v cupsd >/dev/null; then
   fi
   lpstat -p PDF >/dev/null 2>&1 || { lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd && lpadmin -d PDF; } 2>/dev/null
 fi
-cd "$root/004_ObtavoWindows/src/bin/Release"
+cd "$root/Obtavo.Windows/src/bin/Release"
 mono Obtavo.Windows.exe "$@"

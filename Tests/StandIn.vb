@@ -23,7 +23,7 @@ Public Class StandIn
         Dim root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", ".."))
         Using settings As RegistryKey = Registry.LocalMachine.CreateSubKey(Key)
             For Each value As String() In {({"DBProvider", "WebService"}), ({"DBMachineName", "localhost"}), ({"DBPort", CStr(Port)}), ({"FilePath", Data & "/"}),
-                    ({"SchemasPath", Path.Combine(root, "004_ObtavoWindows", "Schemas") & "/"}), ({"EntitySchemasPath", Path.Combine(root, "004_ObtavoWindows", "Schemas") & "/"})}
+                    ({"SchemasPath", Path.Combine(root, "Obtavo.Windows", "Schemas") & "/"}), ({"EntitySchemasPath", Path.Combine(root, "Obtavo.Windows", "Schemas") & "/"})}
                 settings.SetValue(value(0), value(1))
             Next
             settings.SetValue("AccessMode", 1)
