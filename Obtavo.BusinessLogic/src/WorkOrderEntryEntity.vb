@@ -903,7 +903,7 @@ Public Class WorkOrderEntryEntity
         Me.CustomPostDate = Me.ActualPostDate
         ' Requires WOType to be set, because the getter returns Nothing for type id 0.
         ' Repackage entries get neither an arrival nor a departure date.
-        If Me.WOType.Id = WORK_ORDER_TYPE_OUT Then ' WORK_ORDER_TYPE_OUT ActualDeparture
+        If Me.WOType.Id = WORK_ORDER_TYPE_OUT Then ' ActualDeparture
             Me.ActualDepartureDate = Me.ActualPostDate
         ElseIf Me.WOType.Id = WORK_ORDER_TYPE_IN Then   'WORK_ORDER_TYPE_IN ActualArrival
             Me.ActualArrivalDate = Me.ActualPostDate
