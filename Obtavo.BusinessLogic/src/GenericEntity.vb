@@ -454,12 +454,15 @@ Public MustInherit Class GenericEntity
         Dim dic As Collections.Specialized.HybridDictionary = Me.EntityRows
         Dim entry As Collections.DictionaryEntry
 
-        For Each entry In dic
-            row = CType(entry.Value, DataRow)
-            If Not (IsEmpty(row)) Then
-                row.AcceptChanges()
-            End If
-        Next
+        ' In turn with a pane's worker merging into the same cache (GenericDBManager.ExecuteDataSet).
+        SyncLock Properties
+            For Each entry In dic
+                row = CType(entry.Value, DataRow)
+                If Not (IsEmpty(row)) Then
+                    row.AcceptChanges()
+                End If
+            Next
+        End SyncLock
     End Sub
 
     ''' <summary>
@@ -863,23 +866,27 @@ Public MustInherit Class GenericEntity
         Dim infoTable As DataTable = _
             GetPropertyTable("Info")
 
-        Dim infoRow As DataRow = _
-             infoTable.Rows.Find(entityId)
-        Dim propTable As DataTable
-        If infoRow Is Nothing Then
-            Dim entityType As GenericDBManager.EntityType = Me.EntityTypeId
+        ' The rows are added in turn with a pane's worker merging into the same cache: a merge
+        ' rebuilding the tables' indexes fails when rows come in meanwhile.
+        SyncLock Properties
+            Dim infoRow As DataRow = _
+                 infoTable.Rows.Find(entityId)
+            Dim propTable As DataTable
+            If infoRow Is Nothing Then
+                Dim entityType As GenericDBManager.EntityType = Me.EntityTypeId
 
-            infoRow = infoTable.NewRow()
-            infoRow.Item("EntityId") = entityId
-            infoRow.Item("EntityTypeId") = entityType
-            infoTable.Rows.Add(infoRow)
+                infoRow = infoTable.NewRow()
+                infoRow.Item("EntityId") = entityId
+                infoRow.Item("EntityTypeId") = entityType
+                infoTable.Rows.Add(infoRow)
 
-            propTable = GetPropertyTable(Me.EntityTableName)
-            infoRow = propTable.NewRow()
-            infoRow.Item("EntityId") = entityId
-            infoRow.Item("EntityTypeId") = entityType
-            propTable.Rows.Add(infoRow)
-        End If
+                propTable = GetPropertyTable(Me.EntityTableName)
+                infoRow = propTable.NewRow()
+                infoRow.Item("EntityId") = entityId
+                infoRow.Item("EntityTypeId") = entityType
+                propTable.Rows.Add(infoRow)
+            End If
+        End SyncLock
 
         Return Me.GetPropertyRow("Info", entityId)
     End Function
