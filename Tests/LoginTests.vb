@@ -23,6 +23,10 @@ Public Class LoginTests
                 unit.Name = "Yard"
                 Assert.True(unit.Update())
                 Assert.True(unit.Id > 0)
+                ' A filter on the account's length units gives its length units.
+                Dim yard = LengthUnitEntity.GetLengthUnits(user.Owners(0)).Select(New Obtavo.Common.FilterCondition("EntityId", Obtavo.Common.FilterCondition.EqualityCondition.Equal, unit.Id))
+                Assert.Equal(unit.Id, yard(0).Id)
+                Assert.Equal("Yard", yard(0).Name)
             End Sub)
     End Sub
 

@@ -166,14 +166,14 @@ Public Class LengthUnitEntityCollection
     ''' <br/>
     ''' </remarks>
     '''-------------------------------------------------------------------------------------
-    Public Function [Select](ByVal filter As FilterCondition) As ItemEntityCollection
+    Public Function [Select](ByVal filter As FilterCondition) As LengthUnitEntityCollection
 
         ' A stored filter takes precedence. Without one, the result is limited to the current
         ' member Ids, for example EntityId IsIn "2,4", and the caller's filter is then
         ' combined with AND. An empty collection with no stored filter uses the caller's
         ' filter alone.
         Dim condition As FilterCondition = Me.CreateCompositeFilter(filter)
-        Return New ItemEntityCollection(Me.Parent, Me.Properties, condition, Me.Owner, Me.CommandName, Me.ParentParameterName, Me.AddedParameterName, Me.RemovedParameterName, Me.Id)
+        Return New LengthUnitEntityCollection(Me.Parent, Me.Properties, condition, Me.Owner, Me.CommandName, Me.ParentParameterName, Me.AddedParameterName, Me.RemovedParameterName, Me.Id)
 
     End Function
 
