@@ -91,4 +91,34 @@ Public Class CommonTests
         Assert.Equal(New String() {"Admin", "Clerk"}, CType(read, String()))
     End Sub
 
+    Private Class CrossThreadProgress
+        Implements IProgrssBarIndicator
+        Public Sub StartProgressBar() Implements IProgrssBarIndicator.StartProgressBar
+            Throw New InvalidOperationException("Cross-thread operation not valid")
+        End Sub
+        Public Sub StopProgressBarCallBack() Implements IProgrssBarIndicator.StopProgressBarCallBack
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub AWorkerThatCannotStartReportsItAndLeavesTheCountAsItWas()
+        ' As a pane starts its load with a progress bar that refuses a call from another thread.
+        Dim before As Integer = ThreadManager.WorkerCount
+        Dim caught As Exception = Nothing
+        Dim caller As New Threading.Thread(Sub()
+                                               Try
+                                                   ThreadManager.ThreadStart(Nothing, New CrossThreadProgress, Sub(a() As Object)
+                                                                                                              End Sub, Nothing)
+                                               Catch ex As Exception
+                                                   caught = ex
+                                                   If TypeOf ex Is Threading.ThreadAbortException Then Threading.Thread.ResetAbort()
+                                               End Try
+                                           End Sub)
+        caller.IsBackground = True
+        caller.Start()
+        Assert.True(caller.Join(5000))
+        Assert.IsType(Of InvalidOperationException)(caught)
+        Assert.Equal(before, ThreadManager.WorkerCount)
+    End Sub
+
 End Class

@@ -52,7 +52,6 @@ Public Class ThreadManager
                 validator.ThreadsCount += 1
             End If
         Catch iox As InvalidOperationException
-            Thread.CurrentThread.Abort()
             DecrementWorkerCount()
             Throw iox
 
