@@ -290,6 +290,31 @@ Public Class WindowsFormsTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Text typed into a multi-column combo opens its list on the row it begins; Enter takes that row and leaves the
+    ''' list closed.
+    ''' </summary>
+    <Fact>
+    Public Sub ARowTakenAfterTypingLeavesTheListClosed()
+        Dim printers As New DataTable
+        printers.Columns.Add("Name")
+        printers.Rows.Add("Laser")
+        printers.Rows.Add("PDF")
+        Using form As New Form, combo As New Obtavo.Windows.Forms.MultiColumnComboBox
+            combo.DisplayMember = "Name"
+            form.Controls.Add(combo)
+            form.Show()
+            combo.DataSource = printers
+            For Each key As Keys In {Keys.P, Keys.Enter}
+                ' The key as the form hands it on, then to the box.
+                GetType(Control).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(combo, {Message.Create(combo.Handle, &H100, New IntPtr(key), IntPtr.Zero), key})
+                If key = Keys.P Then combo.TextBox.Text = "P" Else GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(combo.TextBox, {New KeyEventArgs(key)})
+            Next
+            Assert.Equal("PDF", combo.Text)
+            Assert.False(combo.DroppedDown)
+        End Using
+    End Sub
+
 #End Region
 
 End Class

@@ -102,8 +102,8 @@ Public Class MultiColumnComboBox
         ' no current row clears it to -1.
         If Not IsEmpty(Me.DropDownList.GetRow) Then
             If Me.DropDownList.GetRow.RowType = Janus.Windows.GridEX.RowType.Record Then
-                Me.SelectedIndex = Me.DropDownList.GetRow.Position
                 _IsSelected = True
+                Me.SelectedIndex = Me.DropDownList.GetRow.Position
             End If
         Else
             _IsSelected = False

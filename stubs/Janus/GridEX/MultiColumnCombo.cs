@@ -269,14 +269,17 @@ namespace Janus.Windows.GridEX.EditControls
             Box.Focus();
         }
 
-        /// <summary>Closes the list; with commit the highlighted row becomes the chosen one.</summary>
+        /// <summary>
+        /// Closes the list; with commit the highlighted row becomes the chosen one once DropDownHide has been raised, so
+        /// that the event's handlers see the text still as typed.
+        /// </summary>
         private void CloseDropDown(bool commit)
         {
             if (!DroppedDown) return;
             popup.Hide();
             bool chosen = commit && dropDown.GetRow() != null;
-            if (chosen) SelectedIndex = dropDown.Row;
             OnDropDownHide(new ComboDropDownHideEventArgs(chosen));
+            if (chosen) SelectedIndex = dropDown.Row;
             if (CanFocus) Box.Focus();
         }
 
