@@ -290,12 +290,13 @@ Partial Public Class WorkOrderReadOnlyAddEditPane
     End Sub
 
     Private Sub PrintWorkOrder()
-        Dim value As Integer
+        Dim value As String
         Dim viewer As ReportViewer
         Dim reportType As New ReportTypeEntity
 
-        ' Type 1 prints the inbound report with Direction 1, and type 2 the outbound report with
-        ' Direction 2. Any other type id leaves the report type unloaded and Direction at 0.
+        ' Type 1 prints the inbound report with Direction 1, type 2 the outbound report with
+        ' Direction 2, and type 3 the transfer order report with both, "1,2". Any other type id
+        ' leaves the report type unloaded and Direction empty.
         If _WorkOrder.WorkOrderTypeId = WORK_ORDER_IN Then
             reportType.Load(REPORT_InboundWorkOrder)
             value = CInt(CStr(1))
@@ -304,7 +305,7 @@ Partial Public Class WorkOrderReadOnlyAddEditPane
             value = CInt(CStr(2))
         ElseIf _WorkOrder.WorkOrderTypeId = 3 Then
             reportType.Load(REPORT_TransferOrderReport)
-            value = CInt(CStr(1) & "," & CStr(2))
+            value = CStr(1) & "," & CStr(2)
         End If
 
         reportType.SetParameterValue("WorkOrderId", _WorkOrder.Id)
