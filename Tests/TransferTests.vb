@@ -151,6 +151,18 @@ Public Class TransferTests
                 Assert.True(order.Update())
                 Assert.Contains(order.Id, Listed(owner, True, 3))
                 Assert.DoesNotContain(order.Id, Listed(owner, False, 3))
+                ' Its Transfer Order report, as Posted Transfer Orders prints it (TransferOrderViewPostedPane.PrintWorkOrder): both
+                ' directions, each item out of the dock and into the shelf.
+                Dim report As New ReportTypeEntity()
+                Assert.True(report.Load("TransferOrderReport"))
+                report.SetParameterValue("WorkOrderId", order.Id)
+                report.SetParameterValue("PostType", WorkOrderType.OrderStatus.Posted.ToString("D"))
+                report.SetParameterValue("WorkOrderTypeId", order.WorkOrderTypeId)
+                report.SetParameterValue("WorkOrderFilter", Nothing)
+                report.SetParameterValue("Direction", WorkOrderType.WorkOrderTypeEnum.InBound & "," & WorkOrderType.WorkOrderTypeEnum.OutBound)
+                report.SetParameterValue("ItemId", Nothing)
+                Assert.Equal({"Transfer Bolts Dock 2", "Transfer Bolts Shelf 2", "Transfer Nuts Dock 3", "Transfer Nuts Shelf 3"},
+                             report.RetrieveData().Tables("Table2").Rows.Cast(Of DataRow)().Select(Function(r) r("Item Name") & " " & r("Location") & " " & r("Actual")).OrderBy(Function(t) t))
                 Assert.Equal({3, 2, 0, 3}, {OnHand(owner, bolts, dock), OnHand(owner, bolts, shelf), OnHand(owner, nuts, dock), OnHand(owner, nuts, shelf)})
                 ' Repair Inventory (On-Hand Inventory > Actions) counts the stock again from the stored orders alone.
                 ItemEntity.RepairInventory(owner)

@@ -38,7 +38,7 @@ namespace Obtavo.DataService
         // Report types: name | description | command | report class | data set schema (Schemas/Reports) | counted table | parameters
         const string StockParameters = "OwnerId Int32,OrderBy String,Filters String,Balance Int32,ItemId Int32,ManufacturerId Int32,PackageTypeId Int32,ConditionType Int32,RatioType String,LocationId Int32,StartDate DateTime,EndDate DateTime";
         const string LogParameters = "OwnerId Int32,WorkOrderId String,WorkOrderTypeId Int32,PostType Int32,Direction String,AlternativeTitle String,Filters String,LocationId Int32,StartDate DateTime,EndDate DateTime";
-        const string OrderParameters = "WorkOrderId String,PostType Int32,WorkOrderTypeId Int32,ItemId String,WorkOrderFilter String,Direction String";
+        const string OrderParameters = "WorkOrderId String,PostType Int32,WorkOrderTypeId Int32,ItemId String,WorkOrderFilter String,Direction String,AlternativeTitie String";
         static readonly string[] ReportTypes =
         {
             "InventoryReport|Inventory Report|stp_Reports_Inventory|InventoryReport|InventoryReport|2|" + StockParameters,
@@ -54,6 +54,8 @@ namespace Obtavo.DataService
             "PackingList|Packing List|stp_Reports_PackingList|PackingList|PackingList|2|" + OrderParameters,
             "BillOfLading|Bill of Lading|stp_Reports_BillOfLading|BillOfLading|BillOfLading|3|" + OrderParameters,
             "ConsolidatedWorkOrders|Bill of Lading|stp_Reports_BillOfLading|BillOfLading|BillOfLading|3|" + OrderParameters,
+            "TransferOrderReport|Transfer Order|stp_Reports_WorkOrder|WorkOrderReport|WorkOrderReport|2|" + OrderParameters,
+            "RepackageOrderReport|Repackage Order|stp_Reports_WorkOrder|WorkOrderReport|WorkOrderReport|2|" + OrderParameters,
         };
 
         // What makes an entity a duplicate of another (Entities_GetUniqueParams): class | procedure head | the parameters that
