@@ -133,7 +133,7 @@ Namespace Forms.Panes
         End Sub
 
         Protected Overrides Function SaveDataInternal() As Boolean
-            _Owner.Update()
+            Return _Owner.Update()
         End Function
 
         Protected Overrides Function GetTaskIdentifier( _
