@@ -415,4 +415,21 @@ Public Class BusinessTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' ViewOwnersPane opened with a manager's id, as InventoryOwnerPane's Save and Close opens it, for a second business
+    ''' manager that has no accounts yet: the list holds that manager's accounts (none), not the current manager's.
+    ''' </summary>
+    <Fact>
+    Public Sub TheAccountsListHoldsTheAccountsOfTheManagerItIsOpenedFor()
+        StandIn.RunAsProgram(
+            Sub()
+                Dim manager As ManagerEntity = ManagerWithAliases("Hansa Trading")
+                Using main As MainAppForm = CrmTests.Start()
+                    Assert.NotEmpty(ManagerEntity.CurrentManager.Owners)
+                    Dim pane As ViewOwnersPane = CrmTests.Open(Of ViewOwnersPane)(main, "ViewOwnersPane", False, manager.Id)
+                    Assert.Equal(0, CrmTests.Find(Of Obtavo.Windows.Forms.DataGrid)(pane, "ViewOwnersDataGrid").RowCount)
+                End Using
+            End Sub)
+    End Sub
+
 End Class

@@ -68,7 +68,7 @@ Public Class ViewOwnersPane
     End Sub
 
     Protected Overrides Sub RetrieveDataInternal(ByVal args() As Object)
-        _Owners = ManagerEntity.CurrentManager.Owners
+        _Owners = New ManagerEntity(_CurrentManagerId).Owners
 
     End Sub
 
@@ -95,7 +95,7 @@ Public Class ViewOwnersPane
 
     End Sub
     Protected Overrides Sub RetrieveDataForEditInternal(ByVal args() As Object)
-        _Owners = ManagerEntity.CurrentManager.Owners
+        _Owners = New ManagerEntity(_CurrentManagerId).Owners
 
     End Sub
 
