@@ -7,6 +7,8 @@ Namespace Forms.Panes
 
     Public Class BugReportPane
 
+        Private _Bug As String = String.Empty
+
         Public Sub New()
             MyBase.New()
 
@@ -17,7 +19,10 @@ Namespace Forms.Panes
 
         Protected Overrides Sub LoadPaneInternal(ByVal ParamArray loadArgs As Object())
             Me.IsAsyncMethod = False
-
+            ' The first load argument is the error being reported: an exception, or its text.
+            If Not loadArgs Is Nothing AndAlso loadArgs.Length > 0 AndAlso Not loadArgs(0) Is Nothing Then
+                _Bug = loadArgs(0).ToString()
+            End If
         End Sub
 
         Private Sub OkButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OkButton.Click
@@ -30,8 +35,8 @@ Namespace Forms.Panes
 
             Dim messageDocument As New XmlDocument
             Dim bugInfo As XmlElement = messageDocument.CreateElement("BugInfo")
-            ' Holds the stack of this click handler at the moment of sending.
-            bugInfo.SetAttribute("Bug", System.Environment.StackTrace)
+            ' Holds the error the pane was loaded with; an exception gives its type, message and stack.
+            bugInfo.SetAttribute("Bug", _Bug)
             messageDocument.AppendChild(bugInfo)
 
             Dim supportManager As New Obtavo.BusinessLogic.SupportManager
