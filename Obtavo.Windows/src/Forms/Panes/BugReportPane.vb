@@ -42,7 +42,8 @@ Namespace Forms.Panes
             Dim supportManager As New Obtavo.BusinessLogic.SupportManager
 
             Try
-                supportManager.SubmitBugReport(messageDocument.OuterXml)
+                ' A report the service answers as not submitted fails as a thrown one does.
+                If Not supportManager.SubmitBugReport(messageDocument.OuterXml) Then Throw New ApplicationException("the server did not accept it")
             Catch ex As Exception
                 Me.PictureBox1.Visible = False
                 Me.PictureBox1.SendToBack()
