@@ -77,4 +77,22 @@ Public Class UpdateTests
         Assert.DoesNotContain("The second error's details", text)
     End Sub
 
+    ''' <summary>BugReportPane loaded with the error to report, as a modal pane is (OpenModalPane), and Yes clicked: that error is sent.</summary>
+    <Fact>
+    Public Sub ABugReportPaneSendsTheErrorItIsLoadedWith()
+        Dim reports As String = Path.Combine(service.Data, "Reports")
+        Dim before As String() = If(Directory.Exists(reports), Directory.GetFiles(reports), New String() {})
+        StandIn.RunAsProgram(
+            Sub()
+                Using pane As Obtavo.Windows.Forms.Panes.BugReportPane = CType(Obtavo.Windows.Forms.Panes.GenericPane.CreatePane("Obtavo.Windows.Forms.Panes.BugReportPane", Nothing), Obtavo.Windows.Forms.Panes.BugReportPane)
+                    pane.LoadPane(New InvalidOperationException("The grid lost its current row."))
+                    pane.OkButton.PerformClick()
+                End Using
+            End Sub)
+        Dim sent As String = Directory.GetFiles(reports).Except(before).Single()
+        Dim text As String = File.ReadAllText(sent)
+        File.Delete(sent)
+        Assert.Contains("System.InvalidOperationException: The grid lost its current row.", text)
+    End Sub
+
 End Class
