@@ -46,6 +46,22 @@ Public Class ReportTests
         Return viewer.Controls.OfType(Of CrystalDecisions.Windows.Forms.CrystalReportViewer)().Single().Controls(0).Text
     End Function
 
+    ' A report type whose report this build does not hold: the viewer says it is not ready, so the pane reports the
+    ' failure instead of asking for the report's data.
+    <Fact>
+    Public Sub AReportThatFailsToLoadIsNotReady()
+        StandIn.RunAsProgram(
+            Sub()
+                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                Dim report As New ReportTypeEntity()
+                report.Description = "Stock Report"
+                report.ReportDir = "Obtavo.Windows.StockReport"
+                Using viewer As New ReportViewer()
+                    Assert.False(viewer(report))
+                End Using
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub InventoryReportShowsTheAccountsItemsInTheViewer()
         StandIn.RunAsProgram(

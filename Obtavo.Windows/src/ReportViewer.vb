@@ -79,10 +79,10 @@ Public Class ReportViewer
             Text = "WMSmart Viewer - " & _ReportTypeEntity.Description
             _ReportDoc = CreateReport(_ReportTypeEntity.ReportDir)
 
-            ' Returns False only when a report was created, has a Database, and that Database has
-            ' zero tables. A report that failed to load (Nothing) returns True. Reading this
-            ' property also sets the entity, the window title and the report document.
-            If Not IsEmpty(_ReportDoc) AndAlso Not IsEmpty(_ReportDoc.Database) AndAlso _
+            ' Returns False when the report failed to load (Nothing), or when it has a Database
+            ' with zero tables. Reading this property also sets the entity, the window title and
+            ' the report document.
+            If IsEmpty(_ReportDoc) OrElse Not IsEmpty(_ReportDoc.Database) AndAlso _
             _ReportDoc.Database.Tables.Count = 0 Then
                 Return False
             Else
