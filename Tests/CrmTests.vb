@@ -322,6 +322,23 @@ Public Class CrmTests
             End Sub)
     End Sub
 
+    ' Text dragged from another program over a category of PriceListViewPane's tree: the drop is refused.
+    <Fact>
+    Public Sub PriceListCategoryTreeRefusesDataThatIsNotAPriceList()
+        StandIn.RunAsProgram(
+            Sub()
+                UseLicence("Registered", "Financial")
+                Using main As MainAppForm = Start()
+                    Dim view As PriceListViewPane = Open(Of PriceListViewPane)(main, "PriceListViewPane", False)
+                    Dim tree As Obtavo.Windows.Forms.TreeView = Find(Of Obtavo.Windows.Forms.TreeView)(view)
+                    Dim over As Point = tree.PointToScreen(tree.Nodes(0).Bounds.Location + New Size(2, 2))
+                    Dim drag As New DragEventArgs(New DataObject("Spring Prices"), 0, over.X, over.Y, DragDropEffects.All, DragDropEffects.Move)
+                    GetType(Control).GetMethod("OnDragOver", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tree, {drag})
+                    Assert.Equal(DragDropEffects.None, drag.Effect)
+                End Using
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub PurchaseOrderAndInvoicePanesListTheStoredContactsAddressesPriceListsAndItems()
         StandIn.RunAsProgram(

@@ -418,8 +418,9 @@ Public Class PriceListViewPane
         Dim dropNodeCategory As CategoryEntity = Me.GetCategoryAtPoint(tree, pt)
         Dim pricelist As PriceListEntity = CType(e.Data.GetData(GetType(PriceListEntity)), PriceListEntity)
 
-        ' A drop is refused over empty space, or over the category the price list is already in.
-        If dropNodeCategory Is Nothing Then
+        ' A drop is refused over empty space, for data that is not a price list, or over the
+        ' category the price list is already in.
+        If dropNodeCategory Is Nothing OrElse pricelist Is Nothing Then
             e.Effect = DragDropEffects.None
             tree.CurrentDropTarget = Nothing
         ElseIf dropNodeCategory.Id = pricelist.Category.Id Then
