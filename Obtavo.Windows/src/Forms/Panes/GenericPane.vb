@@ -171,6 +171,7 @@ Namespace Forms.Panes
         Private _ShouldBeEnabled As Boolean
         Protected _DeliveryOptions As New DeliveryOptions
         Private _ThreadsCount As Integer = 0
+        Private _RetrieveError As Exception
 #End Region
 
 #Region " Properties "
@@ -970,9 +971,13 @@ Namespace Forms.Panes
                 ' running.
                 _AsyncThread = Thread.CurrentThread
                 Thread.VolatileWrite(_Finished, False)
+                _RetrieveError = Nothing
                 RetrieveDataInternal(args)
 
             Catch ex As Exception
+                ' The error is kept for the bind, which shows it instead of binding. A worker that
+                ' ClosePane aborts has no error to show.
+                If Not TypeOf ex Is ThreadAbortException Then _RetrieveError = ex
             End Try
 
         End Sub
@@ -981,8 +986,10 @@ Namespace Forms.Panes
                 ' The worker records itself here as well, for the same busy checks.
                 _AsyncThread = Thread.CurrentThread
                 Thread.VolatileWrite(_Finished, False)
+                _RetrieveError = Nothing
                 RetrieveDataForEditInternal(args)
             Catch ex As Exception
+                If Not TypeOf ex Is ThreadAbortException Then _RetrieveError = ex
             End Try
         End Sub
 
@@ -1011,7 +1018,13 @@ Namespace Forms.Panes
                 ' The flag is marked finished before the UI-thread bind. A RefreshData started
                 ' from inside BindDataInternal is then not rejected by the busy check.
                 Thread.VolatileWrite(_Finished, True)
-                InvokeBind(handler, args)
+                If IsNull(_RetrieveError) Then
+                    InvokeBind(handler, args)
+                Else
+                    ' A retrieve that failed is not bound: its error goes to the application's
+                    ' handler on the UI thread, as an error in a synchronous pane's load does.
+                    Me.Invoke(New Action(Of Exception)(AddressOf Application.OnThreadException), _RetrieveError)
+                End If
                 ' Re-enabling is a second, separate Invoke. If BindDataInternal throws, the Catch
                 ' returns before it and the pane stays disabled. The Finally still clears the
                 ' initializing flag.
@@ -1042,7 +1055,11 @@ Namespace Forms.Panes
             Try
                 handler = New BinderHandler(AddressOf BindDataForEditInternal)
                 Thread.VolatileWrite(_Finished, True)
-                InvokeBind(handler, args)
+                If IsNull(_RetrieveError) Then
+                    InvokeBind(handler, args)
+                Else
+                    Me.Invoke(New Action(Of Exception)(AddressOf Application.OnThreadException), _RetrieveError)
+                End If
             Catch ex As Exception
             Finally
                 SetIsInitializing(False)
