@@ -91,7 +91,7 @@ Public Class PriceListViewPane
 
             Me.PriceListCategoryTreeView.Nodes.Remove(node)
 
-            _Owner.ContactCategories.Remove(thisCategory)
+            _Owner.PriceListCategories.Remove(thisCategory)
             _Owner.Update()
 
         Else
