@@ -441,7 +441,7 @@ Namespace Forms.Panes
 
             If IsEmpty(node.Parent) Then
                 CategoriesTreeView.Nodes.Remove(node)
-                _Owner.ContactCategories.Remove(category)
+                _Owner.ItemCategories.Remove(category)
                 _Owner.Update()
 
             Else
