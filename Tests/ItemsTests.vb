@@ -274,4 +274,31 @@ Public Class ItemsTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Item Catalog: Add Category under All Items, named and confirmed in ItemCategoryPane: the tree is built again and
+    ''' the new category is the node selected in it (the selection was replaced by the node the rebuild had detached).
+    ''' </summary>
+    <Fact>
+    Public Sub ACategoryAddedInTheItemCatalogIsSelectedInTheTree()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Unregistered")
+                Using main As Obtavo.Windows.MainAppForm = CrmTests.Start()
+                    Dim view As Obtavo.Windows.Forms.Panes.ItemsListPane = CrmTests.Open(Of Obtavo.Windows.Forms.Panes.ItemsListPane)(main, "ItemsListPane", False)
+                    Dim tree As Obtavo.Windows.Forms.TreeView = CrmTests.Find(Of Obtavo.Windows.Forms.TreeView)(view)
+                    CrmTests.Pick(tree, "All Items")
+                    CrmTests.Dialogs("ItemCategoryPane") = Sub(pane)
+                                                               CrmTests.WaitFor(Function() pane.Enabled AndAlso pane.ThreadsCount = 0)
+                                                               CrmTests.Find(Of Obtavo.Windows.Forms.EditBoxControl)(pane, "NameEditBox").Text = "Gauges"
+                                                               CrmTests.Press(pane, "CommandSave")
+                                                           End Sub
+                    CrmTests.Press(view, "CommandAddCategory")
+                    CrmTests.WaitFor(Function() Not CrmTests.Dialogs.ContainsKey("ItemCategoryPane"), Function() "category pane")
+                    Assert.NotNull(tree.SelectedNode)
+                    Assert.Same(tree, tree.SelectedNode.TreeView)
+                    Assert.Equal("Gauges", tree.SelectedNode.Text)
+                End Using
+            End Sub)
+    End Sub
+
 End Class

@@ -573,10 +573,12 @@ Namespace Forms.Panes
                 If Not IsNull(_CurrentCategory) Then
                     CategoriesTreeView.SelectedNode = Nothing
                     ' Selects the node of the category held by the category pane, searching from
-                    ' the first root node.
+                    ' the first root node. The node found also replaces selectedNode, which the
+                    ' rebuild detached from the tree, so the lines below open and select it; when
+                    ' none is found, selectedNode is kept.
                     CategoriesTreeView.SelectedNode = CategoriesTreeView.FindNode( _
                     CType(CategoriesTreeView.Nodes(0), DataBoundNode), _
-                    itemCategory.LocalCategory.Id, Nothing)
+                    itemCategory.LocalCategory.Id, selectedNode)
                 End If
 
                 selectedNode.Collapse()
