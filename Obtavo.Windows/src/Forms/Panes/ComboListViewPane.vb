@@ -122,7 +122,8 @@ Public Class ComboListViewPane
 
         ' Order matters. Removed rows leave the collection before new and edited rows are applied,
         ' and the stored records are deleted only after Update succeeds. A failed Update returns
-        ' False and deletes nothing.
+        ' False and deletes nothing; the collection keeps what was applied, so a second save
+        ' neither adds those rows again nor removes twice.
         RemoveRowsToRemoveFromCollection()
         InsertNewAndEditedRowsToCollection()
 
@@ -178,7 +179,8 @@ Public Class ComboListViewPane
                 Dim entityFactory As New EntityFactory
                 entityToRemove = entityFactory.CreateEntity(_entityType)
                 entityToRemove.Load(dataRow.Item("Id"))
-                _entityCollection.Remove(entityToRemove)
+                ' A save that failed has taken it out already; it is left as it is then.
+                If _entityCollection.Contains(entityToRemove) Then _entityCollection.Remove(entityToRemove)
             Next
         End If
     End Sub
@@ -193,14 +195,17 @@ Public Class ComboListViewPane
             row = _entityDataTable.Rows(index)
 
             ' Id -1 marks a row added in this pane and not yet stored. It becomes a new entity
-            ' whose Name and Description both take the grid text. Other rows are written back only
+            ' whose Name and Description both take the grid text, unless a save that failed has
+            ' put one by that name in the collection already. Other rows are written back only
             ' when flagged Edited.
             If row.Item("Id") = -1 Then
-                createdEntity = entityFactory.CreateEntity(_entityType)
-                InitilizeCreatedEntity(createdEntity)
-                createdEntity.Description = CStr(row.Item("Description"))
-                createdEntity.Name = CStr(row.Item("Description"))
-                _entityCollection.Add(createdEntity)
+                If Not _entityCollection.Contains(CStr(row.Item("Description"))) Then
+                    createdEntity = entityFactory.CreateEntity(_entityType)
+                    InitilizeCreatedEntity(createdEntity)
+                    createdEntity.Description = CStr(row.Item("Description"))
+                    createdEntity.Name = CStr(row.Item("Description"))
+                    _entityCollection.Add(createdEntity)
+                End If
             ElseIf row.Item("Edited") = True Then
                 Dim currentEntity As GenericEntity = entityFactory.CreateEntity(_entityType)
 
