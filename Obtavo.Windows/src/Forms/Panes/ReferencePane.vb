@@ -41,10 +41,7 @@ Namespace Forms.Panes
             'Start bind the reference types
             Dim refTypes As ReferenceTypeEntityCollection = ReferenceTypeEntity.GetReferenceTypes(AppUser.CurrentOwner)
             index = refTypes.IndexOf(_Reference.ReferenceType)
-            If index > -1 Then
-                ReferenceNumberEditBox.Text = _Reference.ReferenceNumber
-
-            End If
+            ReferenceNumberEditBox.Text = _Reference.ReferenceNumber
             InitMultiColumnCombo(RefTypeMultiComboBox, ViewComboState.CountryView)
             RefTypeMultiComboBox.DataSource = refTypes
             RefTypeMultiComboBox.DisplayMember = "Description"
@@ -58,12 +55,10 @@ Namespace Forms.Panes
         End Sub
 
         Protected Overrides Sub BindDataInternal(ByVal i As System.IAsyncResult)
-            ' Index is -1 when the reference's type is not in the list. The number then stays
-            ' blank and no type is selected.
+            ' Index is -1 when the reference's type is not in the list. No type is then selected,
+            ' while the number is shown all the same, so a save keeps it.
             Dim index As Integer = _refList.IndexOf(_Reference.ReferenceType)
-            If index > -1 Then
-                ReferenceNumberEditBox.Text = _Reference.ReferenceNumber
-            End If
+            ReferenceNumberEditBox.Text = _Reference.ReferenceNumber
 
             RefTypeMultiComboBox.DataSource = _refList
             RefTypeMultiComboBox.DisplayMember = "Description"
