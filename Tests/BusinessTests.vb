@@ -432,4 +432,30 @@ Public Class BusinessTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The manager edited and saved, as WarehouseManagerPane saves it, while another session holds the lock on its cached
+    ''' row: the save is refused and the stored name stays; once that lock is gone, the same save goes through.
+    ''' </summary>
+    <Fact>
+    Public Sub AManagerLockedByAnotherSessionIsSavedOnlyOnceTheLockIsGone()
+        AsProgram(
+            Sub()
+                Dim manager As ManagerEntity = ManagerEntity.CurrentManager
+                Dim name As String = manager.Name
+                Dim info As System.Data.DataRow = Obtavo.DataAccess.GenericDBManager.Entities.Tables("Info").Rows.Find(manager.Id)
+                info("IsLockedForUpdate") = "another session"
+                manager.Name = "Locked Holding"
+                Assert.False(manager.Update())
+                Dim stored As New ManagerEntity(manager.Id)
+                stored.Load(manager.Id, True)
+                Assert.Equal(name, stored.Name)
+
+                info("IsLockedForUpdate") = String.Empty
+                manager.Name = "Locked Holding"
+                Assert.True(manager.Update())
+                stored.Load(manager.Id, True)
+                Assert.Equal("Locked Holding", stored.Name)
+            End Sub)
+    End Sub
+
 End Class

@@ -1159,6 +1159,7 @@ Public MustInherit Class GenericEntity
 
             If Not lda.EntitiesHash.ContainsKey(entity.Id) Then
                 lda.EntitiesHash.Add(entity.Id, Me.Id)
+                lda.EntitiesList.Add(datum)
                 entity.FillLockListforUpdate(lda)
             End If
         End If
