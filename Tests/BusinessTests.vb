@@ -458,4 +458,29 @@ Public Class BusinessTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A description stored as another type's description, renamed and saved again after the program started anew: it
+    ''' keeps its stored type, not the Item type a description saved without any type gets.
+    ''' </summary>
+    <Fact>
+    Public Sub ADescriptionSavedAgainKeepsItsStoredType()
+        ItemsTests.RunOnline(
+            Sub()
+                Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                Dim description As New DescriptionEntity(owner)
+                description.Name = "Spare part"
+                description.DescriptionEntityType = Obtavo.DataAccess.GenericDBManager.EntityType.RatioEntity
+                Assert.True(description.Update())
+
+                Restart()
+                Dim loaded As New DescriptionEntity(description.Id, owner)
+                loaded.Name = "Spare parts"
+                Assert.True(loaded.Update())
+                Restart()
+                Dim stored As New DescriptionEntity(description.Id, owner)
+                Assert.Equal("Spare parts", stored.Name)
+                Assert.Equal(Obtavo.DataAccess.GenericDBManager.EntityType.RatioEntity, stored.DescriptionEntityType)
+            End Sub)
+    End Sub
+
 End Class

@@ -52,9 +52,9 @@ Public Class DescriptionEntity
     End Property
     Public Property DescriptionEntityType() As GenericDBManager.EntityType
         Get
-            ' Read from the stored DescriptionEntityTypeId on first access, falling back to 0
-            ' when no value can be read.
-            If IsNull(_DescriptionEntityType) Then
+            ' Read from the stored DescriptionEntityTypeId while no type is cached, falling back
+            ' to 0 when no value can be read.
+            If _DescriptionEntityType = EntityType.None Then
                 Dim dsType As EntityType = GetPropertyValue(PROPERTIES_ENTITY_DescriptionEntityTypeId)
                 _DescriptionEntityType = AsInteger(dsType, 0)
             End If
@@ -96,7 +96,7 @@ Public Class DescriptionEntity
 
     Protected Overrides Function PreUpdateInternal() As Boolean
         ' A description saved without a type is stored as an Item description.
-        If _DescriptionEntityType = EntityType.None Then
+        If DescriptionEntityType = EntityType.None Then
             DescriptionEntityType = EntityType.ItemEntity
         End If
 
