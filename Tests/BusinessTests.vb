@@ -483,4 +483,40 @@ Public Class BusinessTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The item of an order line loaded with another item, as TransferOrderPane loads the item chosen in its combo: its
+    ''' description and loose carton are those of the item chosen, not of the one it held before.
+    ''' </summary>
+    <Fact>
+    Public Sub AnItemLoadedWithAnotherItemGivesThatItemsDescriptionAndLooseCarton()
+        ItemsTests.RunOnline(
+            Sub()
+                Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                Dim items As New List(Of ItemEntity)
+                For Each ratio As Integer In {1, 6}
+                    Dim description As New DescriptionEntity(owner)
+                    description.Name = "Widget by " & ratio
+                    Assert.True(description.Update())
+                    Dim item As New ItemEntity(owner)
+                    item.Name = "WB-" & ratio
+                    item.ItemDescription = description
+                    Dim loose As New RatioEntity(owner)
+                    loose.Ratio = ratio
+                    loose.IsDefault = True
+                    item.LooseMasterCartonRatio = loose
+                    item.MasterCartonRatios.Add(loose)
+                    loose.Update()
+                    Assert.True(item.Update())
+                    items.Add(item)
+                Next
+
+                Dim chosen As New ItemEntity(items(0).Id, owner)
+                Assert.Equal("Widget by 1", chosen.ItemDescription.Name)
+                Assert.Equal(1, chosen.LooseMasterCartonRatio.Ratio)
+                chosen.Load(items(1).Id)
+                Assert.Equal("Widget by 6", chosen.ItemDescription.Name)
+                Assert.Equal(6, chosen.LooseMasterCartonRatio.Ratio)
+            End Sub)
+    End Sub
+
 End Class

@@ -785,6 +785,10 @@ Public Class ItemEntity
         _GenericCurrency = Nothing
         _GenericSellPrice = Nothing
         _Creator = Nothing
+        _CountryAssembled = Nothing
+        _CountryOfOrigin = Nothing
+        _ItemDescription = Nothing
+        _LooseMasterCartonRatio = Nothing
         Return True
     End Function
 
