@@ -519,4 +519,40 @@ Public Class BusinessTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A warehouse's location with two child locations, read again as the warehouse's pane reads it: its locations, read
+    ''' after its list of locations without one child, still hold both children.
+    ''' </summary>
+    <Fact>
+    Public Sub ALocationsOwnLocationsReadAfterItsListWithoutAChildHoldBothChildren()
+        AsProgram(
+            Sub()
+                Dim warehouse As New WarehouseEntity()
+                warehouse.MailingAddress = NewAddress("12 North Road")
+                warehouse.Name = "East Warehouse"
+                Dim root As LocationEntity = warehouse.RootLocation
+                Dim children As New List(Of LocationEntity)
+                For Each name As String In {"Aisle A", "Aisle B"}
+                    ' As AddEditWarehousePane adds a location: the parent's locations are read first.
+                    Dim siblings As LocationEntityCollection = root.Locations
+                    Dim location As New LocationEntity()
+                    location.ParentLocation = root
+                    location.Name = name
+                    location.LocationType = LocationTypeEntity.GetLocationType(LocationTypeEntity.LocationZoningType.NotWarehouseZone)
+                    siblings.Add(location)
+                    location.MarkAllParentLocationModified(True)
+                    children.Add(location)
+                Next
+                warehouse.LocationType = LocationTypeEntity.GetLocationType(LocationTypeEntity.LocationZoningType.Zone)
+                ManagerEntity.CurrentManager.Warehouses.Add(warehouse)
+                Assert.True(warehouse.Update())
+
+                Dim stored As WarehouseEntity = ManagerEntity.CurrentManager.Warehouses.Cast(Of WarehouseEntity)().Single(Function(w) w.Id = warehouse.Id)
+                Dim parent As LocationEntity = stored.RootLocation
+                ' The list without the first child, read first, is no stand-in for the location's own locations.
+                Dim withoutFirst As LocationEntityCollection = parent.LocationsWithOutChild(children(0).Id)
+                Assert.Equal({"Aisle A", "Aisle B"}, parent.Locations.Cast(Of LocationEntity)().Select(Function(l) l.Name).OrderBy(Function(n) n).ToArray())
+            End Sub)
+    End Sub
+
 End Class

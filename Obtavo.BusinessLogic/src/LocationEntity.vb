@@ -41,6 +41,7 @@ Public Class LocationEntity
 
     ' Collection Property Names
     Protected Friend Const PROPERTIES_COLLECTION_Locations As String = "LocationEntity.Locations"
+    Protected Friend Const PROPERTIES_COLLECTION_LocationsWithOutChild As String = "LocationEntity.LocationsWithOutChild"
 
 #End Region
 
@@ -66,14 +67,14 @@ Public Class LocationEntity
     End Property
 
     ''' <summary>
-    ''' Exposed under the indexer name LocationsWithOutChild. It shares the cache name used by
-    ''' Locations, so a collection already cached by either property is returned here without
-    ''' querying stp_Locations_GetLocationsWithOutChild.
+    ''' Exposed under the indexer name LocationsWithOutChild. It is cached under a name of its own
+    ''' for each child id, apart from Locations, so stp_Locations_GetLocationsWithOutChild is
+    ''' queried once per child id.
     ''' </summary>
     <IndexerName("LocationsWithOutChild")> _
     Public ReadOnly Property LocationsWithOutChild(ByVal childId As Integer) As LocationEntityCollection
         Get
-            Dim collectionName As String = GetCollectionName(PROPERTIES_COLLECTION_Locations)
+            Dim collectionName As String = GetCollectionName(PROPERTIES_COLLECTION_LocationsWithOutChild & childId)
             Dim temp As GenericEntityCollection = GetCollection(collectionName)
             If IsEmpty(temp) Then
                 Dim db As GenericDBManager = Database
