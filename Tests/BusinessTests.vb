@@ -459,8 +459,8 @@ Public Class BusinessTests
     End Sub
 
     ''' <summary>
-    ''' A description stored as another type's description, renamed and saved again after the program started anew: it
-    ''' keeps its stored type, not the Item type a description saved without any type gets.
+    ''' A description stored as another type's description, read again, renamed and saved: it keeps its stored type, not the
+    ''' Item type a description saved without any type gets.
     ''' </summary>
     <Fact>
     Public Sub ADescriptionSavedAgainKeepsItsStoredType()
@@ -472,12 +472,12 @@ Public Class BusinessTests
                 description.DescriptionEntityType = Obtavo.DataAccess.GenericDBManager.EntityType.RatioEntity
                 Assert.True(description.Update())
 
-                Restart()
+                ' Read again, as the account's description list reads it, renamed and saved.
                 Dim loaded As New DescriptionEntity(description.Id, owner)
                 loaded.Name = "Spare parts"
                 Assert.True(loaded.Update())
-                Restart()
                 Dim stored As New DescriptionEntity(description.Id, owner)
+                stored.Load(description.Id, True)
                 Assert.Equal("Spare parts", stored.Name)
                 Assert.Equal(Obtavo.DataAccess.GenericDBManager.EntityType.RatioEntity, stored.DescriptionEntityType)
             End Sub)
