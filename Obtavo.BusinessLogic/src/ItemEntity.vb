@@ -777,9 +777,12 @@ Public Class ItemEntity
 
     Protected Overrides Function InitializeEntityInternal(ByVal id As Integer) As Boolean
         ' Drops the cached collections and lazy objects so the next read loads them for the
-        ' new id. The two collections are cleared with different flags.
+        ' new id. The configurations are cleared for every instance, the others for this one.
         ClearCollection(PROPERTIES_COLLECTION_Ratios, False)
         ClearCollection(PROPERTIES_COLLECTION_Configurations, True)
+        ClearCollection(PROPERTIES_COLLECTION_PostedWorkOrders, False)
+        ClearCollection(PROPERTIES_COLLECTION_BuyPriceLists, False)
+        ClearCollection(PROPERTIES_COLLECTION_SellPriceLists, False)
         _DefaultConfiguration = Nothing
         _GenericBuyPrice = Nothing
         _GenericCurrency = Nothing
