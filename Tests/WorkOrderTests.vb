@@ -649,4 +649,36 @@ Public Class WorkOrderTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Add Work Order In > Add/Edit Items: an entry of one item and one of another added, the second removed, then Close
+    ''' (cancel): the order is left with no item (the removed entry's item went back into the order, empty).
+    ''' </summary>
+    <Fact>
+    Public Sub AddEditItemsClosedAfterTwoEntriesAddedAndOneRemovedLeavesTheOrderWithoutItems()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Unregistered")
+                Using main As Obtavo.Windows.MainAppForm = CrmTests.Start()
+                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                    owner.Items.Add(NewItem(owner, "Kept Washers"))
+                    owner.Items.Add(NewItem(owner, "Removed Washers"))
+                    Dim order As WorkOrderAddEditPane = CrmTests.Open(Of WorkOrderAddEditPane)(main, "WorkOrderAddEditPane", True, -1, 1)
+                    CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(order, "AddItemButton").PerformClick()
+                    Dim items As WorkOrderInItemsAddEditPane = CrmTests.Shown(Of WorkOrderInItemsAddEditPane)(main)
+                    Dim combo As ComboBox = CrmTests.Find(Of ComboBox)(items, "ItemMultiColumnComboBox")
+                    Dim entries As DataGrid = CrmTests.Find(Of DataGrid)(items, "DataGridWorkOrdEntries")
+                    CrmTests.Choose(combo, "Kept Washers")
+                    CrmTests.WaitFor(Function() entries.RowCount = 1)
+                    CrmTests.Choose(combo, "Removed Washers")
+                    CrmTests.WaitFor(Function() entries.RowCount = 2)
+                    ' Remove Entry on the entry added last, answered Yes.
+                    CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(items, "UiButtonRemoveEntry").PerformClick()
+                    Assert.Equal("Kept Washers", CType(entries.GetRows().Single().DataRow, WorkOrderEntryEntity).ItemName)
+                    CrmTests.Press(items, "CommandClose")
+                    Dim edited As WorkOrderEntity = CType(GetType(WorkOrderAddEditPane).GetField("_WorkOrder", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(order), WorkOrderEntity)
+                    Assert.Equal(0, edited.UnPostedWorkOrderItems.Count)
+                End Using
+            End Sub)
+    End Sub
+
 End Class

@@ -305,7 +305,9 @@ Namespace Forms.Panes
 
                             Next
 
-                            If Not _ParentUnPostedWorkOrderItems.Contains(parentEntry.Id) Then _ParentUnPostedWorkOrderItems.Add(parentEntry)
+                            ' An item goes back only with an entry put back into it; one whose
+                            ' removed entries were all new stays out of the caller's collection.
+                            If Not _ParentUnPostedWorkOrderItems.Contains(parentEntry.Id) AndAlso parentEntry.UnPostedEntries.Count > 0 Then _ParentUnPostedWorkOrderItems.Add(parentEntry)
 
                         Next
 
