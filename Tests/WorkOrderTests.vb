@@ -681,4 +681,54 @@ Public Class WorkOrderTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Edit Work Order on a pending order in, Add/Edit Items on its Damaged entry (WorkOrderAddEditPane opens it on that
+    ''' entry): the entry keeps the date it was made (every entry's date was set to the time the pane opened), and Add Item
+    ''' Ratio with no item chosen in the item box adds the ratio to the entry's item (it read the ratios of no item and threw).
+    ''' </summary>
+    <Fact>
+    Public Sub AddEditItemsOpenedOnAStoredEntryKeepsItsDateAndAddsARatioToItsItem()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Unregistered")
+                Using main As Obtavo.Windows.MainAppForm = CrmTests.Start()
+                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                    Dim clamps As ItemEntity = NewItem(owner, "Stored Clamps")
+                    owner.Items.Add(clamps)
+                    Dim stored As WorkOrderEntity = NewOrder(owner, 1)
+                    Dim made As New Date(2026, 3, 2, 9, 30, 0)
+                    Dim entry As WorkOrderEntryEntity = AddEntry(stored, clamps, TransferTests.NewLocation("Clamp shelf"), 4)
+                    entry.EntryCreationDate = made
+                    entry.ConditionType = New WorkOrderEntryConditionType(2)
+                    owner.UnPostedWorkOrders.Add(stored)
+                    Assert.True(stored.Update())
+
+                    Dim order As WorkOrderAddEditPane = CrmTests.Open(Of WorkOrderAddEditPane)(main, "WorkOrderAddEditPane", True, stored.Id)
+                    CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(order, "AddItemButton").PerformClick()
+                    Dim items As WorkOrderInItemsAddEditPane = CrmTests.Shown(Of WorkOrderInItemsAddEditPane)(main)
+                    Dim opened As WorkOrderEntryEntity = CType(CrmTests.Find(Of DataGrid)(items, "DataGridWorkOrdEntries").GetRows().Single().DataRow, WorkOrderEntryEntity)
+                    Assert.Equal({"Damaged", made.ToString("s")}, {opened.ConditionTypeName, opened.EntryCreationDate.ToString("s")})
+
+                    ' The item box emptied, as by the user: no item chosen in it.
+                    Dim combo As ComboBox = CrmTests.Find(Of ComboBox)(items, "ItemMultiColumnComboBox")
+                    combo.Text = ""
+                    Assert.Null(combo.SelectedItem)
+                    Dim ratioDialog As New Timer With {.Interval = 100}
+                    AddHandler ratioDialog.Tick,
+                        Sub()
+                            Dim ratioPane As GenericPane = Application.OpenForms.Cast(Of Form)().Select(Function(f) CrmTests.Find(Of MasterCartonRatioPane)(f)).FirstOrDefault(Function(p) p IsNot Nothing AndAlso p.Enabled AndAlso p.ThreadsCount = 0)
+                            If ratioPane Is Nothing Then Return
+                            ratioDialog.Stop()
+                            CrmTests.Find(Of Obtavo.Windows.Forms.NumericBoxControl)(ratioPane, "RatioNumericBox").Value = 6
+                            CrmTests.Press(ratioPane, "CommandSave")
+                        End Sub
+                    ratioDialog.Start()
+                    CrmTests.Press(items, "CommandAddRatio")
+                    ratioDialog.Dispose()
+                    Assert.Contains(6, opened.InventoryItem.MasterCartonRatios.Cast(Of RatioEntity)().Select(Function(r) r.Ratio))
+                    CrmTests.Press(items, "CommandClose")
+                End Using
+            End Sub)
+    End Sub
+
 End Class

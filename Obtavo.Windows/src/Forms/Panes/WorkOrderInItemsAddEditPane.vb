@@ -595,8 +595,8 @@ Namespace Forms.Panes
 
         ''' <summary>
         ''' This applies the defaults of an inbound entry. An entry with no post type or condition
-        ''' gets id 1, matching POST_TYPE_Complete and CONDITION_TYPE_COMPLETE, and every call
-        ''' resets the creation date to now; BindWorkOrderInData calls it for every entry, loaded
+        ''' gets id 1, matching POST_TYPE_Complete and CONDITION_TYPE_COMPLETE, and an entry not yet
+        ''' stored gets the creation date now; BindWorkOrderInData calls it for every entry, loaded
         ''' ones included. Without a parent item the item texts are left blank.
         ''' </summary>
         Private Sub SetEntry(ByVal entry As WorkOrderEntryEntity)
@@ -608,7 +608,7 @@ Namespace Forms.Panes
 
             entry.Name = "name"
             entry.EntryDirection = WorkOrderEntryEntity.Direction.In
-            entry.EntryCreationDate = DateTime.Now
+            If entry.IsNew Then entry.EntryCreationDate = DateTime.Now
             entry.Status = StatusType.CreateSystemStatus(StatusType.SystemStatus.Active)
             entry.IsPosted = False
             If entry.PostTypeId = 0 Then entry.PostType = New WorkOrderEntryPostType(POST_TYPE_Complete)
@@ -1392,9 +1392,10 @@ Namespace Forms.Panes
 
             Dim ratioForm As MasterCartonRatioPane = CType(GenericPane.CreatePane(paneName, ParentPane), MasterCartonRatioPane)
 
-            ' This expects an item to be selected in the combo, because its ratio list is used
-            ' below.
+            ' The ratio is for the item selected in the combo or, with none selected there, for
+            ' the current item; its ratio list is used below.
             Dim itemEd As ItemEntity = CType(ItemMultiColumnComboBox.SelectedItem, ItemEntity)
+            If IsEmpty(itemEd) Then itemEd = _WorkOrderItem.InventoryItem
             Dim result As System.Windows.Forms.DialogResult = OpenModalPane(ratioForm, ratio, True, itemEd, Nothing, False)
 
             If result = System.Windows.Forms.DialogResult.OK Then
