@@ -684,10 +684,11 @@ Public Class WorkOrderTests
     ''' <summary>
     ''' Edit Work Order on a pending order in, Add/Edit Items on its Damaged entry (WorkOrderAddEditPane opens it on that
     ''' entry): the entry keeps the date it was made (every entry's date was set to the time the pane opened), and Add Item
-    ''' Ratio with no item chosen in the item box adds the ratio to the entry's item (it read the ratios of no item and threw).
+    ''' Ratio with no item chosen in the item box adds the ratio to the entry's item (it read the ratios of no item and threw);
+    ''' Close then gives the entry back the post type it had (the post type picked in its cell was kept).
     ''' </summary>
     <Fact>
-    Public Sub AddEditItemsOpenedOnAStoredEntryKeepsItsDateAndAddsARatioToItsItem()
+    Public Sub AddEditItemsOpenedOnAStoredEntryKeepsItsDateAddsARatioToItsItemAndClosesBackToItsPostType()
         StandIn.RunAsProgram(
             Sub()
                 CrmTests.UseLicence("Unregistered")
@@ -706,8 +707,12 @@ Public Class WorkOrderTests
                     Dim order As WorkOrderAddEditPane = CrmTests.Open(Of WorkOrderAddEditPane)(main, "WorkOrderAddEditPane", True, stored.Id)
                     CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(order, "AddItemButton").PerformClick()
                     Dim items As WorkOrderInItemsAddEditPane = CrmTests.Shown(Of WorkOrderInItemsAddEditPane)(main)
-                    Dim opened As WorkOrderEntryEntity = CType(CrmTests.Find(Of DataGrid)(items, "DataGridWorkOrdEntries").GetRows().Single().DataRow, WorkOrderEntryEntity)
+                    Dim entries As DataGrid = CrmTests.Find(Of DataGrid)(items, "DataGridWorkOrdEntries")
+                    Dim opened As WorkOrderEntryEntity = CType(entries.GetRows().Single().DataRow, WorkOrderEntryEntity)
                     Assert.Equal({"Damaged", made.ToString("s")}, {opened.ConditionTypeName, opened.EntryCreationDate.ToString("s")})
+                    ' Its Post Type picked Incomplete, which Close below undoes.
+                    PickInCell(entries, "Post Type", "Incomplete")
+                    Assert.Equal("Incomplete", opened.PostTypeName)
 
                     ' The item box emptied, as by the user: no item chosen in it.
                     Dim combo As ComboBox = CrmTests.Find(Of ComboBox)(items, "ItemMultiColumnComboBox")
@@ -727,6 +732,7 @@ Public Class WorkOrderTests
                     ratioDialog.Dispose()
                     Assert.Contains(6, opened.InventoryItem.MasterCartonRatios.Cast(Of RatioEntity)().Select(Function(r) r.Ratio))
                     CrmTests.Press(items, "CommandClose")
+                    Assert.Equal("Complete", opened.PostTypeName)
                 End Using
             End Sub)
     End Sub

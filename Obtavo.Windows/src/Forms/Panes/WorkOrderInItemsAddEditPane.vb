@@ -292,6 +292,7 @@ Namespace Forms.Panes
                                         deletedEntry.Configuration = CType(AsObject(deletedEntry.GetFlag(COLUMN_KEY_Configuration)), ConfigurationEntity)
                                         deletedEntry.ExpectedArrivalDate = AsDate(deletedEntry.GetFlag(COLUMN_KEY_ExpectedArrivalDate))
                                         deletedEntry.ConditionType = CType(deletedEntry.GetFlag(COLUMN_KEY_Condition), WorkOrderEntryConditionType)
+                                        deletedEntry.PostType = CType(deletedEntry.GetFlag(COLUMN_KEY_PostType), WorkOrderEntryPostType)
 
                                     End If
 
@@ -352,6 +353,7 @@ Namespace Forms.Panes
                                         entryC.Configuration = CType(AsObject(entryC.GetFlag(COLUMN_KEY_Configuration)), ConfigurationEntity)
                                         entryC.ExpectedArrivalDate = AsDate(entryC.GetFlag(COLUMN_KEY_ExpectedArrivalDate))
                                         entryC.ConditionType = CType(entryC.GetFlag(COLUMN_KEY_Condition), WorkOrderEntryConditionType)
+                                        entryC.PostType = CType(entryC.GetFlag(COLUMN_KEY_PostType), WorkOrderEntryPostType)
 
                                     End If
 
@@ -1669,6 +1671,7 @@ Namespace Forms.Panes
             entry.SetFlag("MasterCarton", entry.MasterCarton)
             entry.SetFlag(COLUMN_KEY_ExpectedArrivalDate, entry.ExpectedArrivalDate)
             entry.SetFlag(COLUMN_KEY_Condition, entry.ConditionType)
+            entry.SetFlag(COLUMN_KEY_PostType, entry.PostType)
         End Sub
 
     End Class
