@@ -121,4 +121,46 @@ Public Class CommonTests
         Assert.Equal(before, ThreadManager.WorkerCount)
     End Sub
 
+    ''' <summary>A pane as ThreadStart meets it: its validator and the main window's progress bar.</summary>
+    Private Class LoadingPane
+        Implements IValidatorPane, IProgrssBarIndicator
+        Public Count As Integer, Stopped As Integer
+        Public Function ValidatePane() As Boolean Implements IValidatorPane.ValidatePane
+            Return True
+        End Function
+        Public Property ThreadsCount() As Integer Implements IValidatorPane.ThreadsCount
+            Get
+                Return Count
+            End Get
+            Set(ByVal value As Integer)
+                Count = value
+            End Set
+        End Property
+        Public Sub StartProgressBar() Implements IProgrssBarIndicator.StartProgressBar
+        End Sub
+        Public Sub StopProgressBarCallBack() Implements IProgrssBarIndicator.StopProgressBarCallBack
+            Threading.Interlocked.Increment(Stopped)
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub AFailedBindStillEndsTheLoadsCountsAndProgressBar()
+        ' A pane's bind that fails on the pool thread: its window is gone (invalid operation), or the data did not come.
+        For Each failure As Exception In New Exception() {New InvalidOperationException("Invoke or BeginInvoke cannot be called on a control until the window handle has been created."), New NullReferenceException()}
+            Dim before As Integer = ThreadManager.WorkerCount
+            Dim pane As New LoadingPane
+            ThreadManager.ThreadStart(pane, pane, Sub(a() As Object)
+                                                  End Sub, Sub(i)
+                                                               Throw failure
+                                                           End Sub, Nothing)
+            Dim until As Date = Date.Now.AddSeconds(5)
+            While pane.Stopped = 0 AndAlso Date.Now < until
+                Threading.Thread.Sleep(10)
+            End While
+            Assert.Equal(1, pane.Stopped)
+            Assert.Equal(0, pane.ThreadsCount)
+            Assert.Equal(before, ThreadManager.WorkerCount)
+        Next
+    End Sub
+
 End Class

@@ -62,8 +62,8 @@ Public Class ThreadManager
 
     ''' <summary>
     ''' Runs on a thread-pool thread, not the caller's thread. Progress and validator
-    ''' implementations are called from there. Exceptions other than InvalidOperationException are
-    ''' caught and dropped.
+    ''' implementations are called from there. Exceptions are caught and dropped; one from the
+    ''' callback or ValidatePane still lets the counts drop and the progress bar stop.
     ''' </summary>
     Public Shared Sub ThreadCallback(ByVal i As IAsyncResult)
         Try
@@ -74,9 +74,14 @@ Public Class ThreadManager
             Dim validator As IValidatorPane = CType(result(RESULT_Validator), IValidatorPane)
             ' Invoke the callback
             If Not IsEmpty(callback) Then
-                callback.Invoke(i)
+                Try
+                    callback.Invoke(i)
+                    If Not IsEmpty(validator) Then
+                        validator.ValidatePane()
+                    End If
+                Catch Ex As Exception
+                End Try
                 If Not IsEmpty(validator) Then
-                    validator.ValidatePane()
                     validator.ThreadsCount -= 1
                 End If
             End If
@@ -87,7 +92,6 @@ Public Class ThreadManager
 
         Catch ioex As InvalidOperationException
             ' Trap cross-thread invocation
-            Thread.CurrentThread.Abort()
             DecrementWorkerCount()
         Catch Ex As Exception
 
