@@ -317,4 +317,18 @@ Public Class WindowsFormsTests
 
 #End Region
 
+#Region " EditBoxControl "
+
+    <Fact>
+    Public Sub AMultilineSetOffInTheDesignerIsSavedAndLoadedBack()
+        ' As the designer saves a form (a property is written when ShouldSerializeValue says so) and loads it (a new box, then what was written).
+        Using box As New EditBoxControl With {.Multiline = False}, loaded As New EditBoxControl
+            Dim multiline As ComponentModel.PropertyDescriptor = ComponentModel.TypeDescriptor.GetProperties(box)("Multiline")
+            If multiline.ShouldSerializeValue(box) Then multiline.SetValue(loaded, multiline.GetValue(box))
+            Assert.False(loaded.Multiline)
+        End Using
+    End Sub
+
+#End Region
+
 End Class

@@ -103,7 +103,7 @@ Public Class EditBoxControl
 
     <System.ComponentModel.BrowsableAttribute(True), _
     System.ComponentModel.CategoryAttribute("Behavior"), _
-    System.ComponentModel.DefaultValueAttribute(CType(False, Boolean))> _
+    System.ComponentModel.DefaultValueAttribute(CType(True, Boolean))> _
     Public Property Multiline() As Boolean
         Get
             Return Me.InternalEditBox.Multiline
