@@ -390,7 +390,9 @@ Public MustInherit Class GenericDBManager
                         ' In client mode all pending row states are accepted first. The Merge
                         ' below (preserveChanges False) then lets the incoming values replace
                         ' the cached ones.
-                        currentCache.AcceptChanges()
+                        SyncLock currentCache
+                            currentCache.AcceptChanges()
+                        End SyncLock
                     End If
                     ' EnforceConstraints stays False on the shared cache after this point.
                     ' Later row additions into Entities are therefore not checked for keys or
