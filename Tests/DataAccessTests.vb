@@ -1,7 +1,9 @@
+Imports Obtavo.BusinessLogic
 Imports Obtavo.Common
 Imports Obtavo.DataAccess
 Imports Xunit
 
+<Collection("Data service stand-in")>
 Public Class DataAccessTests
 
     <Fact>
@@ -44,6 +46,25 @@ Public Class DataAccessTests
         Assert.Equal(GenericMessage.Messages.CollectionModified, CType(message.MessageTypeId, GenericMessage.Messages))
         Assert.Equal(New String() {"G1", "4,5", ""}, message.Args.Split(":"c))
         Assert.Equal(String.Empty, New CacheMessage(messages.Rows(1)).Args)
+    End Sub
+
+    <Fact>
+    Public Sub AFilteredReadGivesOnlyTheEntitiesTheFilterPicks()
+        StandIn.RunAsProgram(
+            Sub()
+                Assert.True(LoginManager.CurrentLogin.LogIn("admin", "admin", False))
+                Dim country As Integer = CountryEntity.GetCountries().Cast(Of CountryEntity)().First(Function(c) c.Description = "United States").Id
+                Dim filter As New FilterCondition("EntityId", FilterCondition.EqualityCondition.EqualTo, country)
+                ' The same read twice: from the service, then from the cache.
+                For Each read As Integer In {1, 2}
+                    Dim manager As GenericDBManager = GenericDBManager.CreateDBManager()
+                    manager.CreateCommand("stp_Addresses_Countries_Load")
+                    manager.AddParameter("Id", DBNull.Value)
+                    Dim countries As CommonDataSet = manager.ExecuteDataSet(filter)
+                    Assert.Equal(country, CInt(countries.Tables("Info").Rows.Cast(Of DataRow)().Single()("EntityId")))
+                    Assert.Equal(country, CInt(countries.Tables("CountryEntity").Rows.Cast(Of DataRow)().Single()("EntityId")))
+                Next
+            End Sub)
     End Sub
 
 End Class

@@ -305,6 +305,8 @@ Public MustInherit Class GenericDBManager
             ' Execute the dataset first
             ' Make sure Execute is only called for the Server
             ExecuteDataSet = ExecuteDataSet(COMMAND_DefaultTimeout, CType(CType(ExecuteState.ForceDb, Integer) Or CType(ExecuteState.AllowCache, Integer), ExecuteState))
+            ' The result is now in the cache; the filter picks its entities there, as for a cached command.
+            ExecuteDataSet = ExecuteDataSetFilter(filter)
 
             If SessionManager.CurrentAccessMode <> SessionManager.SessionAccessMode.Client Then ' Uses FlushCache instead
             End If
@@ -905,12 +907,14 @@ Public MustInherit Class GenericDBManager
     End Function
 
     ''' <summary>
-    ''' Returns the shared cache itself rather than a copy, so changes to the result change the
-    ''' cache.
+    ''' Returns a copy of the cache's rows of the entities whose Info row matches the filter, from
+    ''' every table keyed by EntityId.
     ''' </summary>
     Private Function ExecuteDataSetFilter(ByVal filter As FilterCondition) As CommonDataSet
         Dim cacheSet As CommonDataSet = Entities
-
+        Dim filteredSet As CommonDataSet = Entities.Clone
+        ' Rows come without their parents (as in CreateFilteredDataSet).
+        filteredSet.EnforceConstraints = False
 
         Dim infoTable As System.Data.DataTable = cacheSet.Tables(ENTITIES_Common)
         Dim filtercommon As New FilterCondition()
@@ -919,14 +923,22 @@ Public MustInherit Class GenericDBManager
         Dim filterInfoId As FilterCondition
         Dim selectedFilter As String
         selectedFilter = Basic.AsString(filter)
-        rows = infoTable.Select(selectedFilter)
-        For Each infoRow As System.Data.DataRow In rows
-            infoId = CInt(infoRow.Item(ENTITIES_COMMON_EntityId))
-            filterInfoId = New FilterCondition(ENTITIES_COMMON_EntityId, FilterCondition.EqualityCondition.EqualTo, infoId)
-            filtercommon.Append(FilterCondition.LogicalCondition.Or, filterInfoId)
-        Next
+        ' Read in turn with another thread's merge, as ExecuteDataSet reads the cache.
+        SyncLock cacheSet
+            rows = infoTable.Select(selectedFilter)
+            For Each infoRow As System.Data.DataRow In rows
+                infoId = CInt(infoRow.Item(ENTITIES_COMMON_EntityId))
+                filterInfoId = New FilterCondition(ENTITIES_COMMON_EntityId, FilterCondition.EqualityCondition.EqualTo, infoId)
+                filtercommon.Append(FilterCondition.LogicalCondition.Or, filterInfoId)
+                For Each table As System.Data.DataTable In cacheSet.Tables
+                    If table.Columns.Contains(ENTITIES_COMMON_EntityId) Then
+                        CacheAccessManager.CopyTable(table.Select(Basic.AsString(filterInfoId)), filteredSet.Tables(table.TableName))
+                    End If
+                Next
+            Next
+        End SyncLock
 
-        Return cacheSet
+        Return filteredSet
     End Function
 
     ' Main EntityCommand Call
