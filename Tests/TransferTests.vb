@@ -257,19 +257,8 @@ Public Class TransferTests
                             WorkOrderTests.TypeIn(inventory, "Repackage Item Quantity:", "10")
                             CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(pane, "AddEntryButton").PerformClick()
 
-                            ' Add Item Ratio: MasterCartonRatioPane, filled on a timer of its own while this one's tick waits on it.
-                            Dim ratioDialog As New Timer With {.Interval = 100}
-                            AddHandler ratioDialog.Tick,
-                                Sub()
-                                    Dim ratioPane As GenericPane = Application.OpenForms.Cast(Of Form)().Select(Function(f) CrmTests.Find(Of MasterCartonRatioPane)(f)).FirstOrDefault(Function(p) p IsNot Nothing AndAlso p.Enabled AndAlso p.ThreadsCount = 0)
-                                    If ratioPane Is Nothing Then Return
-                                    ratioDialog.Stop()
-                                    CrmTests.Find(Of Obtavo.Windows.Forms.NumericBoxControl)(ratioPane, "RatioNumericBox").Value = 5
-                                    CrmTests.Press(ratioPane, "CommandSave")
-                                End Sub
-                            ratioDialog.Start()
-                            CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(pane, "QuickRatioButton").PerformClick()
-                            ratioDialog.Dispose()
+                            ' Add Item Ratio, while this one's tick waits on it.
+                            WorkOrderTests.AddRatio(5, Sub() CrmTests.Find(Of Janus.Windows.EditControls.UIButton)(pane, "QuickRatioButton").PerformClick())
 
                             ' The entry's Ratio cell clicked; its list shows under it.
                             listed = WorkOrderTests.PickInCell(CrmTests.Find(Of Obtavo.Windows.Forms.DataGrid)(pane, "DataGridWorkOrdEntries"), "Ratio", "5")

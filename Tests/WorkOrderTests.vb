@@ -576,6 +576,22 @@ Public Class WorkOrderTests
         Return view.Rows(0).Cells(view.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.Visible AndAlso c.HeaderText = caption).Index)
     End Function
 
+    ' Add Item Ratio: open starts MasterCartonRatioPane, filled on a timer of its own while the caller waits on it.
+    Friend Shared Sub AddRatio(ByVal ratio As Integer, ByVal open As Action)
+        Dim ratioDialog As New Timer With {.Interval = 100}
+        AddHandler ratioDialog.Tick,
+            Sub()
+                Dim ratioPane As GenericPane = Application.OpenForms.Cast(Of Form)().Select(Function(f) CrmTests.Find(Of MasterCartonRatioPane)(f)).FirstOrDefault(Function(p) p IsNot Nothing AndAlso p.Enabled AndAlso p.ThreadsCount = 0)
+                If ratioPane Is Nothing Then Return
+                ratioDialog.Stop()
+                CrmTests.Find(Of Obtavo.Windows.Forms.NumericBoxControl)(ratioPane, "RatioNumericBox").Value = ratio
+                CrmTests.Press(ratioPane, "CommandSave")
+            End Sub
+        ratioDialog.Start()
+        open()
+        ratioDialog.Dispose()
+    End Sub
+
     ' Types into the first row's cell under that caption as the user does: the grid must let the user edit it.
     Friend Shared Sub TypeIn(ByVal grid As DataGrid, ByVal caption As String, ByVal text As String)
         Dim cell As DataGridViewCell = FirstRowCell(grid, caption)
@@ -718,18 +734,7 @@ Public Class WorkOrderTests
                     Dim combo As ComboBox = CrmTests.Find(Of ComboBox)(items, "ItemMultiColumnComboBox")
                     combo.Text = ""
                     Assert.Null(combo.SelectedItem)
-                    Dim ratioDialog As New Timer With {.Interval = 100}
-                    AddHandler ratioDialog.Tick,
-                        Sub()
-                            Dim ratioPane As GenericPane = Application.OpenForms.Cast(Of Form)().Select(Function(f) CrmTests.Find(Of MasterCartonRatioPane)(f)).FirstOrDefault(Function(p) p IsNot Nothing AndAlso p.Enabled AndAlso p.ThreadsCount = 0)
-                            If ratioPane Is Nothing Then Return
-                            ratioDialog.Stop()
-                            CrmTests.Find(Of Obtavo.Windows.Forms.NumericBoxControl)(ratioPane, "RatioNumericBox").Value = 6
-                            CrmTests.Press(ratioPane, "CommandSave")
-                        End Sub
-                    ratioDialog.Start()
-                    CrmTests.Press(items, "CommandAddRatio")
-                    ratioDialog.Dispose()
+                    AddRatio(6, Sub() CrmTests.Press(items, "CommandAddRatio"))
                     Assert.Contains(6, opened.InventoryItem.MasterCartonRatios.Cast(Of RatioEntity)().Select(Function(r) r.Ratio))
                     CrmTests.Press(items, "CommandClose")
                     Assert.Equal("Complete", opened.PostTypeName)
