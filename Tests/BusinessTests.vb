@@ -555,4 +555,14 @@ Public Class BusinessTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A collection's cached group row retrieved a minute ago, as GenericCollection.GetCollectionData checks it before reading
+    ''' the collection's ids from the cache: it is not dirty yet; one retrieved longer ago than the ten minutes' gap is.
+    ''' </summary>
+    <Fact>
+    Public Sub AGroupRetrievedAMinuteAgoIsNotDirtyAndOneRetrievedElevenMinutesAgoIs()
+        Assert.False(GenericEntity.CheckDirty(DateTime.Now.AddMinutes(-1)))
+        Assert.True(GenericEntity.CheckDirty(DateTime.Now.AddMinutes(-11)))
+    End Sub
+
 End Class

@@ -1533,7 +1533,7 @@ Public MustInherit Class GenericEntity
     Public Shared Function CheckDirty(ByVal chkTime As DateTime) As Boolean
         Dim expired As Boolean = False
 
-        If DateTime.Now.AddMinutes(PROPERTIES_CACHE_DirtyTimeGapMinutes) >= chkTime Then
+        If DateTime.Now.AddMinutes(-PROPERTIES_CACHE_DirtyTimeGapMinutes) >= chkTime Then
             expired = True
         End If
 
