@@ -339,6 +339,39 @@ Public Class CrmTests
             End Sub)
     End Sub
 
+    ' A price list category of PriceListViewPane's tree: its label edited and entered unchanged closes the editor, and
+    ' a new name entered then is saved.
+    <Fact>
+    Public Sub PriceListCategoryLabelEnteredUnchangedClosesItsEditor()
+        StandIn.RunAsProgram(
+            Sub()
+                UseLicence("Registered", "Financial")
+                Using main As MainAppForm = Start()
+                    ' A category under the account's root, saved as the tree's label edit saves a new one.
+                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                    Dim root As CategoryEntity = owner.PriceListCategories(0)
+                    Dim seasonal As CategoryEntity = CategoryEntity.CreatePriceListCategory(owner)
+                    seasonal.Name = "Seasonal"
+                    root.Categories.Add(seasonal)
+                    Assert.True(seasonal.Update())
+                    Assert.True(root.Update())
+
+                    Dim view As PriceListViewPane = Open(Of PriceListViewPane)(main, "PriceListViewPane", False)
+                    Dim tree As Obtavo.Windows.Forms.TreeView = Find(Of Obtavo.Windows.Forms.TreeView)(view)
+                    Pick(tree, "All Price Lists", "Seasonal")
+                    tree.LabelEdit = True ' as the pane's AddNewPriceListCategory leaves it
+                    tree.SelectedNode.BeginEdit()
+                    WaitFor(Function() Find(Of TextBox)(tree) IsNot Nothing AndAlso Find(Of TextBox)(tree).Visible)
+                    tree.SelectedNode.EndEdit(False)
+                    Application.DoEvents()
+                    Assert.False(Find(Of TextBox)(tree).Visible)
+                    tree.SelectedNode.BeginEdit()
+                    Type(tree, "Clearance")
+                    Assert.Equal("Clearance", New CategoryEntity(seasonal.Id).Name)
+                End Using
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub PurchaseOrderAndInvoicePanesListTheStoredContactsAddressesPriceListsAndItems()
         StandIn.RunAsProgram(

@@ -349,8 +349,9 @@ Public Class PriceListViewPane
         Dim parentCategory As CategoryEntity
         Dim parentNode As DataBoundNode
 
-        ' e.Label is Nothing when the edit is cancelled or left unchanged, and that also matches
-        ' String.Empty here, so those cases reopen the editor too.
+        ' e.Label is Nothing when the edit is cancelled or left unchanged: the name stays as it is.
+        ' Only a label the user emptied reopens the editor.
+        If e.Label Is Nothing Then Exit Sub
         If e.Label = String.Empty Then
             Me.PriceListCategoryTreeView.SelectedNode.BeginEdit()
             Exit Sub
@@ -524,11 +525,9 @@ Public Class PriceListViewPane
             Me.PriceListCategoryTreeView.SelectedNode.Expand()
             Me.PriceListCategoryTreeView.SelectedNode.Collapse()
             ' Only a node without children has its edit cancelled here. A category that has
-            ' children keeps its editor open on Escape.
+            ' children has its edit cancelled by the tree, which reports a Nothing label.
             If Me.PriceListCategoryTreeView.SelectedNode.Nodes.Count = 0 Then
-                ' Editing is cancelled with the handler detached. A cancelled edit reports a
-                ' Nothing label, and VB's = treats Nothing as equal to String.Empty, so the
-                ' handler would reopen the editor straight away.
+                ' Editing is cancelled with the handler detached.
                 RemoveHandler Me.PriceListCategoryTreeView.AfterLabelEdit, AddressOf Me.PriceListCategoryTreeView_AfterLabelEdit
                 Me.PriceListCategoryTreeView.SelectedNode.EndEdit(True)
                 AddHandler Me.PriceListCategoryTreeView.AfterLabelEdit, AddressOf Me.PriceListCategoryTreeView_AfterLabelEdit
