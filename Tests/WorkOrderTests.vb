@@ -346,6 +346,43 @@ Public Class WorkOrderTests
     End Sub
 
     ''' <summary>
+    ''' The work order out item pane WorkOrderOutPane, opened on an order out's item with 3 cartons of 12 on hand: the stock
+    ''' row clicked and 30 typed in its Quantity (not a multiple of 12) is refused with the pane's ratio message and the cell
+    ''' goes back to what it held (the check tested the row's remaining quantity, not the typed one, and took 30); 24 is kept.
+    ''' </summary>
+    <Fact>
+    Public Sub AWorkOrderOutPaneRefusesAQuantityThatIsNoMultipleOfTheRatio()
+        StandIn.RunAsProgram(
+            Sub()
+                CrmTests.UseLicence("Unregistered")
+                Using main As Obtavo.Windows.MainAppForm = CrmTests.Start()
+                    Dim owner As OwnerEntity = UserEntity.CurrentUser.CurrentOwner
+                    Dim location As LocationEntity = TransferTests.NewLocation("Bay 14")
+                    Dim hinges As ItemEntity = NewItem(owner, "Boxed Hinges")
+                    Dim twelve As RatioEntity = TransferTests.NewRatio(hinges, 12)
+                    Assert.True(hinges.Update())
+                    owner.Items.Add(hinges)
+                    PostReceipt(owner, hinges, location, 3, twelve)
+                    Dim out As WorkOrderEntity = NewOrder(owner, 2)
+                    Dim orderItem As New WorkOrderItemEntity(owner, out.WOType)
+                    orderItem.Name = "Name"
+                    orderItem.InventoryItem = hinges
+
+                    Dim pane As WorkOrderOutPane = CrmTests.Open(Of WorkOrderOutPane)(main, "WorkOrderOutPane", True, orderItem, out.UnPostedWorkOrderItems)
+                    Dim stock As DataGrid = CrmTests.Find(Of DataGrid)(pane, "ViewInventoryDataGrid")
+                    ' The stock row clicked, as the user does before typing (the pane keeps the cell's value to put back).
+                    GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(stock.Controls.OfType(Of DataGridView)().Single(), {EventArgs.Empty})
+                    TypeIn(stock, "Quantity", "30")
+                    Assert.Contains("The item quantity must be a multiple of the ratio.", CrmTests.Messages.Single())
+                    Assert.Equal(0, CType(stock.GetRow(0).Cells("Quantity").Value, Integer))
+                    TypeIn(stock, "Quantity", "24")
+                    Assert.Single(CrmTests.Messages)
+                    Assert.Equal(24, CType(stock.GetRow(0).Cells("Quantity").Value, Integer))
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Edit Work Order on a pending order out > Add/Edit Items (WorkOrderOutItemsAddEditPane): its entry's 10 packages
     ''' typed as 8 and kept with OK, then Add/Edit Items opened again and closed without saving: the entry keeps 8 (the
     ''' close put back the 10 it had before the edit that OK kept).

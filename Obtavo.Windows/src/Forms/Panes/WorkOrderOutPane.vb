@@ -870,9 +870,9 @@ Partial Public Class WorkOrderOutPane
 
 
                 Dim remainingQuantity As Integer = invq.RemainingItemQuantity
-                Dim requestedQuantity As Integer
+                Dim requestedQuantity As Integer = CType(Me.ViewInventoryDataGrid.GetRow.Cells.Item(COLUMN_KEY_Quantity).Value, Integer)
 
-                If remainingQuantity > 0 Then
+                If requestedQuantity > 0 Then
 
                     Dim itemsQunatity As Integer = invq.ItemsQuantity
                     Dim cartonQuantity As Integer = invq.CartonQuantity
@@ -899,7 +899,7 @@ Partial Public Class WorkOrderOutPane
                         Me.ViewInventoryDataGrid.GetRow.EndEdit()
 
 
-                    ElseIf remainingQuantity Mod ratio <> 0 Then
+                    ElseIf requestedQuantity Mod ratio <> 0 Then
                         Me.ViewInventoryDataGrid.GetRow.BeginEdit()
                         MessageForm.ShowMessage( _
                                         Me.ParentForm, _
