@@ -67,4 +67,17 @@ Public Class DataAccessTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub AMessageDataSetHoldsTheMessageRow()
+        Dim manager As GenericDBManager = GenericDBManager.CreateDBManager()
+        Dim messages As DataTable = GenericDBManager.Entities.Tables(GenericDBManager.ENTITIES_MESSAGES).Clone()
+        Dim row As DataRow = GenericMessage.GenerateMessageRow(messages, GenericMessage.Messages.Queued, "queued", Nothing, Nothing)
+
+        Dim messageSet As CommonDataSet = manager.CreateMessageDataset(row)
+
+        Dim message As DataRow = messageSet.Tables(GenericDBManager.ENTITIES_MESSAGES).Rows.Cast(Of DataRow)().Single()
+        Assert.Equal("queued", message(GenericDBManager.ENTITIES_MESSAGES_Description))
+        Assert.Equal(CInt(GenericMessage.Messages.Queued), CInt(message(GenericDBManager.ENTITIES_MESSAGES_MessageTypeId)))
+    End Sub
+
 End Class

@@ -855,8 +855,8 @@ Public MustInherit Class GenericDBManager
 
     Public Function CreateMessageDataset(ByVal row As System.Data.DataRow) As CommonDataSet
         Dim messageSet As CommonDataSet = CType(Entities.Clone(), CommonDataSet)
-        Dim messageTable As System.Data.DataTable = messageSet.Tables(ENTITIES_MESSAGES).Clone()
-        Basic.CopyRow(row, messageTable)
+        Dim messageTable As System.Data.DataTable = messageSet.Tables(ENTITIES_MESSAGES)
+        messageTable.Rows.Add(Basic.CopyRow(row, messageTable))
         Return messageSet
     End Function
 
