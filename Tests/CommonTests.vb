@@ -163,4 +163,46 @@ Public Class CommonTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub AFileWatcherRaisesOnlyTheStimuliItWatches()
+        ' As the program watches its message file; the file is there before the watch starts.
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "obtavo-watch-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Dim file As String = Path.Combine(folder, "WMSmart.msg")
+        IO.File.WriteAllText(file, "")
+        Dim raised As New List(Of GenericWatcher.WatcherStimuli)
+        Dim watcher As New FileWatcher()
+        Try
+            AddHandler watcher.WatcherEvoked, Sub(sender As Object, e As WatcherEventArgs)
+                                                  SyncLock raised
+                                                      raised.Add(e.Stimuli)
+                                                  End SyncLock
+                                              End Sub
+            watcher.Filter = "WMSmart.msg"
+            watcher.Path = folder
+            ' Removing a stimulus that is not watched leaves the watch as it was.
+            watcher.AddStimulus(GenericWatcher.WatcherStimuli.Created)
+            watcher.RemoveStimulus(GenericWatcher.WatcherStimuli.Deleted)
+            Assert.Equal(GenericWatcher.WatcherStimuli.Created, watcher.WatchStimuli)
+            watcher.RemoveStimulus(GenericWatcher.WatcherStimuli.Created)
+            watcher.AddStimulus(GenericWatcher.WatcherStimuli.Changed)
+
+            ' Watching only Changed: a write is reported once, the file's deletion is not.
+            IO.File.AppendAllText(file, "ACTIVATE" & Environment.NewLine)
+            Dim until As Date = Date.Now.AddSeconds(5)
+            While raised.Count = 0 AndAlso Date.Now < until
+                Threading.Thread.Sleep(50)
+            End While
+            Threading.Thread.Sleep(1500)
+            IO.File.Delete(file)
+            Threading.Thread.Sleep(2500)
+            SyncLock raised
+                Assert.Equal(New GenericWatcher.WatcherStimuli() {GenericWatcher.WatcherStimuli.Changed}, raised.ToArray())
+            End SyncLock
+        Finally
+            watcher.Dispose()
+            Directory.Delete(folder, True)
+        End Try
+    End Sub
+
 End Class

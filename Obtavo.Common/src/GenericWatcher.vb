@@ -11,18 +11,18 @@ Public MustInherit Class GenericWatcher
 #Region " Enumerations "
 
     ''' <summary>
-    ''' Values run 1 to 6 instead of powers of two, so combinations overlap: Changed (1) Or Created
-    ''' (2) gives 3, the same value as Deleted.
+    ''' Values are powers of two, so a combination such as Changed Or Created (3) holds no other
+    ''' stimulus.
     ''' </summary>
     <Flags()> _
     Public Enum WatcherStimuli
         None = 0
         Changed = 1
         Created = 2
-        Deleted = 3
-        Disposed = 4
-        [Error] = 5
-        Renamed = 6
+        Deleted = 4
+        Disposed = 8
+        [Error] = 16
+        Renamed = 32
         Change = Changed
         Create = Created
     End Enum
@@ -98,8 +98,7 @@ Public MustInherit Class GenericWatcher
         ' _CurrentStimuli is the one reported.
         If Not (_AllowDelay AndAlso _DelayTimer.Enabled) Then
 
-            ' Matches on any shared bit. Watching Changed (1) also matches Deleted (3) and Error
-            ' (5).
+            ' Matches only a stimulus that is watched.
             If (Me.WatchStimuli And stimuli) > WatcherStimuli.None Then
 
                 If _AllowDelay Then
