@@ -304,7 +304,7 @@ Public MustInherit Class GenericDBManager
         Else
             ' Execute the dataset first
             ' Make sure Execute is only called for the Server
-            ExecuteDataSet = ExecuteDataSet(COMMAND_DefaultTimeout, CType(CType(ExecuteState.ForceDb, Integer) Or CType(ExecuteState.AllowCache, Integer), ExecuteState))
+            ExecuteDataSet(COMMAND_DefaultTimeout, CType(CType(ExecuteState.ForceDb, Integer) Or CType(ExecuteState.AllowCache, Integer), ExecuteState))
             ' The result is now in the cache; the filter picks its entities there, as for a cached command.
             ExecuteDataSet = ExecuteDataSetFilter(filter)
 
