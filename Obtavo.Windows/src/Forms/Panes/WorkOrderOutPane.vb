@@ -869,7 +869,6 @@ Partial Public Class WorkOrderOutPane
                 invq = CType(Me.ViewInventoryDataGrid.GetRow.DataRow, InventoryQuantity)
 
 
-                Dim remainingQuantity As Integer = invq.RemainingItemQuantity
                 Dim requestedQuantity As Integer = CType(Me.ViewInventoryDataGrid.GetRow.Cells.Item(COLUMN_KEY_Quantity).Value, Integer)
 
                 If requestedQuantity > 0 Then
